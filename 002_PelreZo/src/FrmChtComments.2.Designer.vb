@@ -1,0 +1,49 @@
+Partial Class FrmChtComments
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLoading As System.Windows.Forms.Panel
+    Friend WithEvents TxtNumberFontSize As System.Windows.Forms.TextBox
+    Friend WithEvents CbxNumberFontStrike As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxNumberFontUnderline As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxNumberFontItalic As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxNumberFontBold As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnNumberFontColor As System.Windows.Forms.Button
+    Friend WithEvents TxtNumberFontName As System.Windows.Forms.TextBox
+    Friend WithEvents LblFontNumber As System.Windows.Forms.Label
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents PbComment As System.Windows.Forms.PictureBox
+    Friend WithEvents PbNumber As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnNumberLineColor As System.Windows.Forms.Button
+    Friend WithEvents LblLineNumber As System.Windows.Forms.Label
+    Friend WithEvents UpDownNumberLineWeight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CbxNumberLineStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents LblFillNumber As System.Windows.Forms.Label
+    Friend WithEvents BtnNumberFillColor As System.Windows.Forms.Button
+    Friend WithEvents CbxNumberFillPattern As System.Windows.Forms.ComboBox
+    Friend WithEvents GBoxNumber As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxComment As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtCommentFontName As System.Windows.Forms.TextBox
+    Friend WithEvents CbxCommentFillPattern As System.Windows.Forms.ComboBox
+    Friend WithEvents LblFontComment As System.Windows.Forms.Label
+    Friend WithEvents BtnCommentFillColor As System.Windows.Forms.Button
+    Friend WithEvents BtnCommentFontColor As System.Windows.Forms.Button
+    Friend WithEvents LblFillComment As System.Windows.Forms.Label
+    Friend WithEvents CbxCommentFontBold As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxCommentLineStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxCommentFontItalic As System.Windows.Forms.CheckBox
+    Friend WithEvents UpDownCommentLineWeight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CbxCommentFontUnderline As System.Windows.Forms.CheckBox
+    Friend WithEvents LblLineComment As System.Windows.Forms.Label
+    Friend WithEvents CbxCommentFontStrike As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnCommentLineColor As System.Windows.Forms.Button
+    Friend WithEvents TxtCommentFontSize As System.Windows.Forms.TextBox
+    Friend WithEvents ImageListPatternComments As System.Windows.Forms.ImageList
+    Friend WithEvents ImageListLinePatternComments As System.Windows.Forms.ImageList
+End Class

@@ -1,0 +1,65 @@
+Partial Class FrmChtCreatorBarWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnBackAdd2 As System.Windows.Forms.Button
+    Friend WithEvents BtnBackCancel2 As System.Windows.Forms.Button
+    Friend WithEvents BtnBackAdd1 As System.Windows.Forms.Button
+    Friend WithEvents BtnBackCancel1 As System.Windows.Forms.Button
+    Friend WithEvents BtnDestAdd As System.Windows.Forms.Button
+    Friend WithEvents BtnDestCancel As System.Windows.Forms.Button
+    Friend WithEvents CheckBack1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLineTop As System.Windows.Forms.Panel
+    Friend WithEvents PanelLineBottom As System.Windows.Forms.Panel
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
+    Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents BtnNext As System.Windows.Forms.Button
+    Friend WithEvents LblStep2 As System.Windows.Forms.Label
+    Friend WithEvents LblStep0 As System.Windows.Forms.Label
+    Friend WithEvents LblStep3 As System.Windows.Forms.Label
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents LblStep1 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PanelOutlineBottom As System.Windows.Forms.Panel
+    Friend WithEvents PanelOutlineTop As System.Windows.Forms.Panel
+    Friend WithEvents PanelOutlineRight As System.Windows.Forms.Panel
+    Friend WithEvents PanelCenter As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep2_1 As System.Windows.Forms.Panel
+    Friend WithEvents BtnCreate As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontAdd1 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontCancel1 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LblStep4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents RadioPivot As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioStandard As System.Windows.Forms.RadioButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents BtnColsBack As System.Windows.Forms.Button
+    Friend WithEvents BtnColsFront As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep21_1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep22_1 As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents PanelStep4 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep3_1 As System.Windows.Forms.Panel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents CheckAxis4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAxis3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAxis2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAxis1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PboxArrow As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelStep2_2 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents CheckAxisPivot As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxDataBackPivotFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataBackColumnName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmChtCreatorFootballWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnCreate As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontAdd1 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontCancel1 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents LblStep4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents RadioPivot As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioStandard As System.Windows.Forms.RadioButton
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep21_1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep4 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep3_1 As System.Windows.Forms.Panel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents CheckAxis4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAxis3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAxis2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckAxis1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PboxArrow As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelStep2_2 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents CheckAxisPivot As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxDataBackColumnName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents CheckGrandTotal As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckSmartSort As System.Windows.Forms.CheckBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents CbxDataFrontPivotFormat As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents CbxDataFrontColumnName As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents BtnBackCancel4 As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents BtnBackAdd1 As System.Windows.Forms.Button
+    Friend WithEvents TxtBack4 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnBackAdd3 As System.Windows.Forms.Button
+    Friend WithEvents BtnBackAdd2 As System.Windows.Forms.Button
+    Friend WithEvents BtnBackAdd4 As System.Windows.Forms.Button
+    Friend WithEvents TxtBack1 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnBackCancel1 As System.Windows.Forms.Button
+    Friend WithEvents TxtBack3 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnBackCancel2 As System.Windows.Forms.Button
+    Friend WithEvents TxtBack2 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnBackCancel3 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmChtCreatorLineWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckSmartSort As System.Windows.Forms.CheckBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents CbxDataPivotFormat1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents CbxDataPivotName1 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents CheckPivotLine2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents CheckPivotLine6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents CheckPivotLine5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents CheckPivotLine4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents CheckPivotLine3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CbxDataPivotFormat6 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName6 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotFormat5 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName5 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotFormat4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotFormat3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckMarkers11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers13 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkers12 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers14 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers13 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers11 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents CheckMarkers21 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers24 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers23 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers22 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkers22 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers24 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers23 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers21 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents PanelStep21_3 As System.Windows.Forms.Panel
+    Friend WithEvents CheckMarkers31 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class FrmChtCreatorLineWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckLine43 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLine42 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents CheckLine42 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLine43 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatLine44 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLine41 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine42 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine43 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLineAdd44 As System.Windows.Forms.Button
+    Friend WithEvents TxtLine44 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLineCancel44 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd41 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd42 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd43 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel41 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel42 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel43 As System.Windows.Forms.Button
+    Friend WithEvents PanelStep21_5 As System.Windows.Forms.Panel
+    Friend WithEvents CheckMarkers51 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers54 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers53 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers52 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkers52 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers54 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers53 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers51 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents CheckLine51 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents CbxFormatLine51 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckLine54 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine53 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLine52 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents CheckLine52 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLine53 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatLine54 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLine51 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine52 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine53 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLineAdd54 As System.Windows.Forms.Button
+    Friend WithEvents TxtLine54 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLineCancel54 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd51 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd52 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmChtCreatorLineWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtLine11 As System.Windows.Forms.TextBox
+    Friend WithEvents LblChartDataFront As System.Windows.Forms.Label
+    Friend WithEvents LblXlabelsFront As System.Windows.Forms.Label
+    Friend WithEvents TxtXaxis1 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFormatLine14 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtXaxis4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine14 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFormatLine13 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtXaxis3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine13 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFormatLine12 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtXaxis2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine12 As System.Windows.Forms.TextBox
+    Friend WithEvents LblScenariosFront As System.Windows.Forms.Label
+    Friend WithEvents CbxFormatLine11 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtDest As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFormatLine24 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLine21 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine24 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFormatLine23 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatLine21 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLine22 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine23 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFormatLine22 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckLine14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine13 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine24 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine23 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine22 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnAxisAdd4 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel4 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisAdd3 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel3 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisAdd2 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel2 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisAdd1 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel1 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd14 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel14 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd13 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel13 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd12 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel12 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd24 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel24 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd23 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel23 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmChtCreatorStackedWiz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnLayerCancel31 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel32 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel33 As System.Windows.Forms.Button
+    Friend WithEvents PanelStep21_4 As System.Windows.Forms.Panel
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents CheckLayer41 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents CbxFormatLayer41 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckLayer44 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLayer43 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLayer42 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents CheckLayer42 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLayer43 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatLayer44 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLayer41 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLayer42 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLayer43 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerAdd44 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer44 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel44 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd41 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd42 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd43 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel41 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel42 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel43 As System.Windows.Forms.Button
+    Friend WithEvents PanelStep21_5 As System.Windows.Forms.Panel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents CheckLayer51 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents CbxFormatLayer51 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckLayer54 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLayer53 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLayer52 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents CheckLayer52 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLayer53 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatLayer54 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLayer51 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLayer52 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLayer53 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerAdd54 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer54 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel54 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd51 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd52 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmChtCreatorStackedWiz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnLayerAdd53 As Button
+    Friend WithEvents BtnLayerCancel51 As Button
+    Friend WithEvents BtnLayerCancel52 As Button
+    Friend WithEvents BtnLayerCancel53 As Button
+    Friend WithEvents PanelStep21_6 As Panel
+    Friend WithEvents Label38 As Label
+    Friend WithEvents CheckLayer61 As CheckBox
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents CbxFormatLayer61 As ComboBox
+    Friend WithEvents CheckLayer64 As CheckBox
+    Friend WithEvents CheckLayer63 As CheckBox
+    Friend WithEvents CbxFormatLayer62 As ComboBox
+    Friend WithEvents Label41 As Label
+    Friend WithEvents CheckLayer62 As CheckBox
+    Friend WithEvents CbxFormatLayer63 As ComboBox
+    Friend WithEvents CbxFormatLayer64 As ComboBox
+    Friend WithEvents TxtLayer61 As TextBox
+    Friend WithEvents TxtLayer62 As TextBox
+    Friend WithEvents TxtLayer63 As TextBox
+    Friend WithEvents BtnLayerAdd64 As Button
+    Friend WithEvents TxtLayer64 As TextBox
+    Friend WithEvents BtnLayerCancel64 As Button
+    Friend WithEvents BtnLayerAdd61 As Button
+    Friend WithEvents BtnLayerAdd62 As Button
+    Friend WithEvents BtnLayerAdd63 As Button
+    Friend WithEvents BtnLayerCancel61 As Button
+    Friend WithEvents BtnLayerCancel62 As Button
+    Friend WithEvents BtnLayerCancel63 As Button
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents CheckPivotLayerLabel6 As CheckBox
+    Friend WithEvents CbxPivotMarkersFormat6 As ComboBox
+    Friend WithEvents CheckPivotLayerLabel5 As CheckBox
+    Friend WithEvents CbxPivotMarkersFormat5 As ComboBox
+    Friend WithEvents CheckPivotLayerLabel4 As CheckBox
+    Friend WithEvents CbxPivotMarkersFormat4 As ComboBox
+    Friend WithEvents CheckPivotLayerLabel3 As CheckBox
+    Friend WithEvents CbxPivotMarkersFormat3 As ComboBox
+    Friend WithEvents CheckPivotLayerLabel2 As CheckBox
+    Friend WithEvents CbxPivotMarkersFormat2 As ComboBox
+    Friend WithEvents CheckPivotLayerLabel1 As CheckBox
+    Friend WithEvents CbxPivotMarkersFormat1 As ComboBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents CheckLayerLabel1 As CheckBox
+    Friend WithEvents BtnLayerLabelAdd1 As Button
+    Friend WithEvents TxtLayerLabel1 As TextBox
+    Friend WithEvents BtnLayerLabelCancel1 As Button
+    Friend WithEvents CheckLayerLabel2 As CheckBox
+End Class

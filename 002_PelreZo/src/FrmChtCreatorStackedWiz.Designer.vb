@@ -1,0 +1,52 @@
+Partial Class FrmChtCreatorStackedWiz
+  Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtLayer11 As TextBox
+    Friend WithEvents LblChartDataFront As Label
+    Friend WithEvents LblXlabelsFront As Label
+    Friend WithEvents TxtXaxis1 As TextBox
+    Friend WithEvents CbxFormatLayer14 As ComboBox
+    Friend WithEvents TxtXaxis4 As TextBox
+    Friend WithEvents TxtLayer14 As TextBox
+    Friend WithEvents CbxFormatLayer13 As ComboBox
+    Friend WithEvents TxtXaxis3 As TextBox
+    Friend WithEvents TxtLayer13 As TextBox
+    Friend WithEvents CbxFormatLayer12 As ComboBox
+    Friend WithEvents TxtXaxis2 As TextBox
+    Friend WithEvents TxtLayer12 As TextBox
+    Friend WithEvents LblScenariosFront As Label
+    Friend WithEvents CbxFormatLayer11 As ComboBox
+    Friend WithEvents TxtDest As TextBox
+    Friend WithEvents CbxFormatLayer24 As ComboBox
+    Friend WithEvents TxtLayer21 As TextBox
+    Friend WithEvents TxtLayer24 As TextBox
+    Friend WithEvents CbxFormatLayer23 As ComboBox
+    Friend WithEvents CbxFormatLayer21 As ComboBox
+    Friend WithEvents TxtLayer22 As TextBox
+    Friend WithEvents TxtLayer23 As TextBox
+    Friend WithEvents CbxFormatLayer22 As ComboBox
+    Friend WithEvents CheckLayer14 As CheckBox
+    Friend WithEvents CheckLayer13 As CheckBox
+    Friend WithEvents CheckLayer12 As CheckBox
+    Friend WithEvents CheckLayer24 As CheckBox
+    Friend WithEvents CheckLayer23 As CheckBox
+    Friend WithEvents CheckLayer22 As CheckBox
+    Friend WithEvents PictureBox12 As PictureBox
+    Friend WithEvents BtnAxisAdd4 As Button
+    Friend WithEvents BtnAxisCancel4 As Button
+    Friend WithEvents BtnAxisAdd3 As Button
+    Friend WithEvents BtnAxisCancel3 As Button
+    Friend WithEvents BtnAxisAdd2 As Button
+    Friend WithEvents BtnAxisCancel2 As Button
+    Friend WithEvents BtnAxisAdd1 As Button
+    Friend WithEvents BtnAxisCancel1 As Button
+    Friend WithEvents BtnLayerAdd14 As Button
+    Friend WithEvents BtnLayerCancel14 As Button
+    Friend WithEvents BtnLayerAdd13 As Button
+    Friend WithEvents BtnLayerCancel13 As Button
+    Friend WithEvents BtnLayerAdd12 As Button
+    Friend WithEvents BtnLayerCancel12 As Button
+    Friend WithEvents BtnLayerAdd24 As Button
+    Friend WithEvents BtnLayerCancel24 As Button
+    Friend WithEvents BtnLayerAdd23 As Button
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmChtCreatorStepWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtLine11 As TextBox
+    Friend WithEvents LblChartDataFront As Label
+    Friend WithEvents LblXlabelsFront As Label
+    Friend WithEvents TxtXaxis1 As TextBox
+    Friend WithEvents CbxFormatLine14 As ComboBox
+    Friend WithEvents TxtXaxis4 As TextBox
+    Friend WithEvents TxtLine14 As TextBox
+    Friend WithEvents CbxFormatLine13 As ComboBox
+    Friend WithEvents TxtXaxis3 As TextBox
+    Friend WithEvents TxtLine13 As TextBox
+    Friend WithEvents CbxFormatLine12 As ComboBox
+    Friend WithEvents TxtXaxis2 As TextBox
+    Friend WithEvents TxtLine12 As TextBox
+    Friend WithEvents LblScenariosFront As Label
+    Friend WithEvents CbxFormatLine11 As ComboBox
+    Friend WithEvents TxtDest As TextBox
+    Friend WithEvents CbxFormatLine24 As ComboBox
+    Friend WithEvents TxtLine21 As TextBox
+    Friend WithEvents TxtLine24 As TextBox
+    Friend WithEvents CbxFormatLine23 As ComboBox
+    Friend WithEvents CbxFormatLine21 As ComboBox
+    Friend WithEvents TxtLine22 As TextBox
+    Friend WithEvents TxtLine23 As TextBox
+    Friend WithEvents CbxFormatLine22 As ComboBox
+    Friend WithEvents CheckLine14 As CheckBox
+    Friend WithEvents CheckLine13 As CheckBox
+    Friend WithEvents CheckLine12 As CheckBox
+    Friend WithEvents CheckLine24 As CheckBox
+    Friend WithEvents CheckLine23 As CheckBox
+    Friend WithEvents CheckLine22 As CheckBox
+    Friend WithEvents PictureBox12 As PictureBox
+    Friend WithEvents BtnAxisAdd4 As Button
+    Friend WithEvents BtnAxisCancel4 As Button
+    Friend WithEvents BtnAxisAdd3 As Button
+    Friend WithEvents BtnAxisCancel3 As Button
+    Friend WithEvents BtnAxisAdd2 As Button
+    Friend WithEvents BtnAxisCancel2 As Button
+    Friend WithEvents BtnAxisAdd1 As Button
+    Friend WithEvents BtnAxisCancel1 As Button
+    Friend WithEvents BtnLineAdd14 As Button
+    Friend WithEvents BtnLineCancel14 As Button
+    Friend WithEvents BtnLineAdd13 As Button
+    Friend WithEvents BtnLineCancel13 As Button
+    Friend WithEvents BtnLineAdd12 As Button
+    Friend WithEvents BtnLineCancel12 As Button
+    Friend WithEvents BtnLineAdd24 As Button
+    Friend WithEvents BtnLineCancel24 As Button
+    Friend WithEvents BtnLineAdd23 As Button
+    Friend WithEvents BtnLineCancel23 As Button
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmChtCreatorStepWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckMarkers31 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers34 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers33 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers32 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkers32 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers34 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers33 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers31 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents CheckLine31 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents CbxFormatLine31 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckLine34 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckLine33 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLine32 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents CheckLine32 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatLine33 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatLine34 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtLine31 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine32 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLine33 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLineAdd34 As System.Windows.Forms.Button
+    Friend WithEvents TxtLine34 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLineCancel34 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd31 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd32 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineAdd33 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel31 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel32 As System.Windows.Forms.Button
+    Friend WithEvents BtnLineCancel33 As System.Windows.Forms.Button
+    Friend WithEvents PanelStep21_4 As System.Windows.Forms.Panel
+    Friend WithEvents CheckMarkers41 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers44 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers43 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkers42 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkers42 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers44 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers43 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkers41 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents CheckLine41 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents CbxFormatLine41 As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class FrmChtCreatorStepWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckLine44 As CheckBox
+    Friend WithEvents CheckLine43 As CheckBox
+    Friend WithEvents CbxFormatLine42 As ComboBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents CheckLine42 As CheckBox
+    Friend WithEvents CbxFormatLine43 As ComboBox
+    Friend WithEvents CbxFormatLine44 As ComboBox
+    Friend WithEvents TxtLine41 As TextBox
+    Friend WithEvents TxtLine42 As TextBox
+    Friend WithEvents TxtLine43 As TextBox
+    Friend WithEvents BtnLineAdd44 As Button
+    Friend WithEvents TxtLine44 As TextBox
+    Friend WithEvents BtnLineCancel44 As Button
+    Friend WithEvents BtnLineAdd41 As Button
+    Friend WithEvents BtnLineAdd42 As Button
+    Friend WithEvents BtnLineAdd43 As Button
+    Friend WithEvents BtnLineCancel41 As Button
+    Friend WithEvents BtnLineCancel42 As Button
+    Friend WithEvents BtnLineCancel43 As Button
+    Friend WithEvents PanelStep21_5 As Panel
+    Friend WithEvents CheckMarkers51 As CheckBox
+    Friend WithEvents CheckMarkers54 As CheckBox
+    Friend WithEvents CheckMarkers53 As CheckBox
+    Friend WithEvents CheckMarkers52 As CheckBox
+    Friend WithEvents CbxFormatMarkers52 As ComboBox
+    Friend WithEvents CbxFormatMarkers54 As ComboBox
+    Friend WithEvents CbxFormatMarkers53 As ComboBox
+    Friend WithEvents CbxFormatMarkers51 As ComboBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents CheckLine51 As CheckBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents CbxFormatLine51 As ComboBox
+    Friend WithEvents CheckLine54 As CheckBox
+    Friend WithEvents CheckLine53 As CheckBox
+    Friend WithEvents CbxFormatLine52 As ComboBox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents CheckLine52 As CheckBox
+    Friend WithEvents CbxFormatLine53 As ComboBox
+    Friend WithEvents CbxFormatLine54 As ComboBox
+    Friend WithEvents TxtLine51 As TextBox
+    Friend WithEvents TxtLine52 As TextBox
+    Friend WithEvents TxtLine53 As TextBox
+    Friend WithEvents BtnLineAdd54 As Button
+    Friend WithEvents TxtLine54 As TextBox
+    Friend WithEvents BtnLineCancel54 As Button
+    Friend WithEvents BtnLineAdd51 As Button
+End Class

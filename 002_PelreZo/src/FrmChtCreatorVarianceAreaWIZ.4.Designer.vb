@@ -1,0 +1,50 @@
+Partial Class FrmChtCreatorVarianceAreaWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents CbxDataFrontColumnName As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxDataPivotName As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents PanelStep2_12 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents BtnComparison As System.Windows.Forms.Button
+    Friend WithEvents BtnBase As System.Windows.Forms.Button
+    Friend WithEvents LblStep4 As System.Windows.Forms.Label
+    Friend WithEvents PanelStep4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents RadioVarNeutral As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioVarPositive As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioVarNegative As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents CheckMarkersFront4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkersFront4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckMarkersFront3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkersFront3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckMarkersFront1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkersFront2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkersFront2 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkersFront1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents CheckPivotMarkersFront As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckPivotMarkersBack As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxPivotMarkersFormatBack As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxPivotMarkersFormatFront As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents CheckMarkersBack4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkersBack4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckMarkersBack3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkersBack3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckMarkersBack1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMarkersBack2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFormatMarkersBack2 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFormatMarkersBack1 As System.Windows.Forms.ComboBox
+    Friend WithEvents LblMarkersBack As System.Windows.Forms.Label
+    Friend WithEvents CheckColorUnderChart As System.Windows.Forms.CheckBox
+End Class

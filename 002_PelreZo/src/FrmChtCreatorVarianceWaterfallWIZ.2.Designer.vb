@@ -1,0 +1,53 @@
+Partial Class FrmChtCreatorVarianceWaterfallWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtFront1 As TextBox
+    Friend WithEvents LblChartDataFront As Label
+    Friend WithEvents LblXlabelsFront As Label
+    Friend WithEvents TxtXaxis1 As TextBox
+    Friend WithEvents CbxFront4 As ComboBox
+    Friend WithEvents TxtXaxis4 As TextBox
+    Friend WithEvents TxtFront4 As TextBox
+    Friend WithEvents CbxFront3 As ComboBox
+    Friend WithEvents TxtXaxis3 As TextBox
+    Friend WithEvents TxtFront3 As TextBox
+    Friend WithEvents CbxFront2 As ComboBox
+    Friend WithEvents TxtXaxis2 As TextBox
+    Friend WithEvents TxtFront2 As TextBox
+    Friend WithEvents LblScenariosFront As Label
+    Friend WithEvents CbxFront1 As ComboBox
+    Friend WithEvents TxtDest As TextBox
+    Friend WithEvents CbxBack4 As ComboBox
+    Friend WithEvents TxtBack1 As TextBox
+    Friend WithEvents TxtBack4 As TextBox
+    Friend WithEvents CbxBack3 As ComboBox
+    Friend WithEvents CbxBack1 As ComboBox
+    Friend WithEvents TxtBack2 As TextBox
+    Friend WithEvents TxtBack3 As TextBox
+    Friend WithEvents CbxBack2 As ComboBox
+    Friend WithEvents CheckFront4 As CheckBox
+    Friend WithEvents CheckFront3 As CheckBox
+    Friend WithEvents CheckFront2 As CheckBox
+    Friend WithEvents CheckBack4 As CheckBox
+    Friend WithEvents CheckBack3 As CheckBox
+    Friend WithEvents CheckBack2 As CheckBox
+    Friend WithEvents PictureBox12 As PictureBox
+    Friend WithEvents BtnAxisAdd4 As Button
+    Friend WithEvents BtnAxisCancel4 As Button
+    Friend WithEvents BtnAxisAdd3 As Button
+    Friend WithEvents BtnAxisCancel3 As Button
+    Friend WithEvents BtnAxisAdd2 As Button
+    Friend WithEvents BtnAxisCancel2 As Button
+    Friend WithEvents BtnAxisAdd1 As Button
+    Friend WithEvents BtnAxisCancel1 As Button
+    Friend WithEvents BtnFrontAdd4 As Button
+    Friend WithEvents BtnFrontCancel4 As Button
+    Friend WithEvents BtnFrontAdd3 As Button
+    Friend WithEvents BtnFrontCancel3 As Button
+    Friend WithEvents BtnFrontAdd2 As Button
+    Friend WithEvents BtnFrontCancel2 As Button
+    Friend WithEvents BtnBackAdd4 As Button
+    Friend WithEvents BtnBackCancel4 As Button
+    Friend WithEvents BtnBackAdd3 As Button
+    Friend WithEvents BtnBackCancel3 As Button
+End Class

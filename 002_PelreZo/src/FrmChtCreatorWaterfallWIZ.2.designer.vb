@@ -1,0 +1,60 @@
+Partial Class FrmChtCreatorWaterfallWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtFront1 As System.Windows.Forms.TextBox
+    Friend WithEvents LblChartDataFront As System.Windows.Forms.Label
+    Friend WithEvents LblXlabelsFront As System.Windows.Forms.Label
+    Friend WithEvents TxtXaxis1 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFront4 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtXaxis4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFront4 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFront3 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtXaxis3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFront3 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFront2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtXaxis2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFront2 As System.Windows.Forms.TextBox
+    Friend WithEvents LblScenariosFront As System.Windows.Forms.Label
+    Friend WithEvents CbxFront1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtDest As System.Windows.Forms.TextBox
+    Friend WithEvents CheckFront4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckFront3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckFront2 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents BtnAxisAdd4 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel4 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisAdd3 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel3 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisAdd2 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel2 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisAdd1 As System.Windows.Forms.Button
+    Friend WithEvents BtnAxisCancel1 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontAdd4 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontCancel4 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontAdd3 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontCancel3 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontAdd2 As System.Windows.Forms.Button
+    Friend WithEvents BtnFrontCancel2 As System.Windows.Forms.Button
+    Friend WithEvents BtnDestAdd As System.Windows.Forms.Button
+    Friend WithEvents BtnDestCancel As System.Windows.Forms.Button
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLineTop As System.Windows.Forms.Panel
+    Friend WithEvents PanelLineBottom As System.Windows.Forms.Panel
+    Friend WithEvents BtnCancel As System.Windows.Forms.Button
+    Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents BtnNext As System.Windows.Forms.Button
+    Friend WithEvents LblStep2 As System.Windows.Forms.Label
+    Friend WithEvents LblStep0 As System.Windows.Forms.Label
+    Friend WithEvents LblStep3 As System.Windows.Forms.Label
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents LblStep1 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PanelOutlineBottom As System.Windows.Forms.Panel
+    Friend WithEvents PanelOutlineTop As System.Windows.Forms.Panel
+    Friend WithEvents PanelOutlineRight As System.Windows.Forms.Panel
+    Friend WithEvents PanelCenter As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelStep2_11 As System.Windows.Forms.Panel
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmLibraryExcel
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelLeft As System.Windows.Forms.Panel
+    Friend WithEvents PanelRight As System.Windows.Forms.Panel
+    Friend WithEvents ImageListLibrary As System.Windows.Forms.ImageList
+    Friend WithEvents TreeViewMenuPersonal As System.Windows.Forms.TreeView
+    Friend WithEvents TabControlLibrary As System.Windows.Forms.TabControl
+    Friend WithEvents TabPersonal As System.Windows.Forms.TabPage
+    Friend WithEvents TabShared As System.Windows.Forms.TabPage
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents BtnExportPersonal As System.Windows.Forms.Button
+    Friend WithEvents BtnUpPersonal As System.Windows.Forms.Button
+    Friend WithEvents BtnImportPersonal As System.Windows.Forms.Button
+    Friend WithEvents BtnDownPersonal As System.Windows.Forms.Button
+    Friend WithEvents PanelItemEdit As System.Windows.Forms.Panel
+    Friend WithEvents CMSFolderExcel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CMSItem As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSPersonalAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalDeleteFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddWorkbook As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddRange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddShape As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddImageSelected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddImageRange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSPersonalAddImageExternal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalChangeFolderName As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnTagRemove As System.Windows.Forms.Button
+    Friend WithEvents btnTagEdit As System.Windows.Forms.Button
+    Friend WithEvents btnTagAdd As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lboxTags As System.Windows.Forms.ListBox
+    Friend WithEvents txtItemNote As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtItemName As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents BtnItemEditUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnItemEditSave As System.Windows.Forms.Button
+    Friend WithEvents TabSearch As System.Windows.Forms.TabPage
+    Friend WithEvents txtSearchName As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cbxSearchLibrary As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents cbxSearchItemType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cbxSearchCreatedBy As System.Windows.Forms.ComboBox
+End Class

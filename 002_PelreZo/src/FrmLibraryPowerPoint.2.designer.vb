@@ -1,0 +1,54 @@
+Partial Class FrmLibraryPowerPoint
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelLeft As System.Windows.Forms.Panel
+    Friend WithEvents PanelRight As System.Windows.Forms.Panel
+    Friend WithEvents ImageListLibrary As System.Windows.Forms.ImageList
+    Friend WithEvents TreeViewMenuPersonal As System.Windows.Forms.TreeView
+    Friend WithEvents TabControlLibrary As System.Windows.Forms.TabControl
+    Friend WithEvents TabPersonal As System.Windows.Forms.TabPage
+    Friend WithEvents TabShared As System.Windows.Forms.TabPage
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents BtnExportPersonal As System.Windows.Forms.Button
+    Friend WithEvents BtnUpPersonal As System.Windows.Forms.Button
+    Friend WithEvents BtnImportPersonal As System.Windows.Forms.Button
+    Friend WithEvents BtnDownPersonal As System.Windows.Forms.Button
+    Friend WithEvents PanelItemEdit As System.Windows.Forms.Panel
+    Friend WithEvents CMSFolderPowerPoint As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CMSItem As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TSPersonalAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalDeleteFolder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddPresentation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddSlide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddShape As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSPersonalAddImageSelected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TSPersonalAddImageExternal As ToolStripMenuItem
+    Friend WithEvents TSPersonalChangeFolderName As ToolStripMenuItem
+    Friend WithEvents btnTagRemove As Button
+    Friend WithEvents btnTagEdit As Button
+    Friend WithEvents btnTagAdd As Button
+    Friend WithEvents Label2 As Label
+    Friend WithEvents lboxTags As ListBox
+    Friend WithEvents txtItemNote As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtItemName As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents BtnItemEditUndo As Button
+    Friend WithEvents BtnItemEditSave As Button
+    Friend WithEvents TabSearch As TabPage
+    Friend WithEvents txtSearchName As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents cbxSearchLibrary As ComboBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents cbxSearchItemType As ComboBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents cbxSearchCreatedBy As ComboBox
+    Friend WithEvents txtSearchNote As TextBox
+    Friend WithEvents Label3 As Label
+End Class

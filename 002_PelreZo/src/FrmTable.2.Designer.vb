@@ -1,0 +1,57 @@
+Partial Class FrmTable
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GBoxSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents CbxFontStrike As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontUnderline As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontItalic As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontBold As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtFontName As System.Windows.Forms.TextBox
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents TxtFontSize As System.Windows.Forms.TextBox
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLoading As System.Windows.Forms.Panel
+    Friend WithEvents BtnFontEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnFontColor As System.Windows.Forms.Button
+    Friend WithEvents CbxFontAlignVertical As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxFontAlignHorizontal As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnBorderColorTop As System.Windows.Forms.Button
+    Friend WithEvents BtnBorderColorRight As System.Windows.Forms.Button
+    Friend WithEvents BtnBorderColorLeft As System.Windows.Forms.Button
+    Friend WithEvents BtnBorderColorBottom As System.Windows.Forms.Button
+    Friend WithEvents CbxFillPattern As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnFillColor As System.Windows.Forms.Button
+    Friend WithEvents LblFill As System.Windows.Forms.Label
+    Friend WithEvents LblBorderRight As System.Windows.Forms.Label
+    Friend WithEvents LblBorderLeft As System.Windows.Forms.Label
+    Friend WithEvents LblBorderBottom As System.Windows.Forms.Label
+    Friend WithEvents LblBorderTop As System.Windows.Forms.Label
+    Friend WithEvents LblFont As System.Windows.Forms.Label
+    Friend WithEvents CbxSettings As System.Windows.Forms.ComboBox
+    Friend WithEvents PanelTable As System.Windows.Forms.Panel
+    Friend WithEvents CheckBorderBottom As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBorderTop As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBorderRight As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBorderLeft As System.Windows.Forms.CheckBox
+    Friend WithEvents UpDownColABS As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UpDownRowStandard As System.Windows.Forms.NumericUpDown
+    Friend WithEvents UpDownRowHeader As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LblRow2 As System.Windows.Forms.Label
+    Friend WithEvents LblRow3 As System.Windows.Forms.Label
+    Friend WithEvents UpDownRowHeaderGap As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LblRow1 As Label
+    Friend WithEvents LblRow5 As Label
+    Friend WithEvents LblRow4 As Label
+    Friend WithEvents UpDownRowTotalGap As NumericUpDown
+    Friend WithEvents UpDownRowTotal As NumericUpDown
+    Friend WithEvents LblRow7 As Label
+    Friend WithEvents LblRow6 As Label
+    Friend WithEvents UpDownRowGrandTotalGap As NumericUpDown
+    Friend WithEvents UpDownRowGrandTotal As NumericUpDown
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmToolNotes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GBoxNoteNew As System.Windows.Forms.GroupBox
+    Friend WithEvents GBoxNotes As System.Windows.Forms.GroupBox
+    Friend WithEvents CbxFitNew As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtFontSizeNew As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFontStrikeNew As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontUnderlineNew As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontItalicNew As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontBoldNew As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtFontNameNew As System.Windows.Forms.TextBox
+    Friend WithEvents BtnColorBorderNew As System.Windows.Forms.Button
+    Friend WithEvents LblLine0 As System.Windows.Forms.Label
+    Friend WithEvents LblFill0 As System.Windows.Forms.Label
+    Friend WithEvents BtnColorFillNew As System.Windows.Forms.Button
+    Friend WithEvents BtnColorBorder3 As System.Windows.Forms.Button
+    Friend WithEvents BtnColorFill3 As System.Windows.Forms.Button
+    Friend WithEvents TxtFontSize3 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFontStrike3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontUnderline3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontItalic3 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontBold3 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtFontName3 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFit3 As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnColorBorder2 As System.Windows.Forms.Button
+    Friend WithEvents BtnColorFill2 As System.Windows.Forms.Button
+    Friend WithEvents TxtFontSize2 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFontStrike2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontUnderline2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontItalic2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontBold2 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtFontName2 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFit2 As System.Windows.Forms.CheckBox
+    Friend WithEvents BtnColorBorder1 As System.Windows.Forms.Button
+    Friend WithEvents LblLine1 As System.Windows.Forms.Label
+    Friend WithEvents LblFill1 As System.Windows.Forms.Label
+    Friend WithEvents BtnColorFill1 As System.Windows.Forms.Button
+    Friend WithEvents TxtFontSize1 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFontStrike1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontUnderline1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontItalic1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CbxFontBold1 As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtFontName1 As System.Windows.Forms.TextBox
+    Friend WithEvents CbxFit1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents BtnColorFontNew As System.Windows.Forms.Button
+    Friend WithEvents BtnColorFont3 As System.Windows.Forms.Button
+    Friend WithEvents BtnColorFont2 As System.Windows.Forms.Button
+    Friend WithEvents BtnColorFont1 As System.Windows.Forms.Button
+    Friend WithEvents BtnUndo As System.Windows.Forms.Button
+    Friend WithEvents BtnSave As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,56 @@
+Partial Class TaskPaneChartChangeSource
+    Inherits ObroVik.XL.ADXExcelTaskPane
+
+    Friend WithEvents BtnLayerAdd42 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel41 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd44 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer41 As System.Windows.Forms.TextBox
+    Friend WithEvents PanelStandardLayer1 As System.Windows.Forms.Panel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents BtnLayerCancel13 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer12 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel12 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer13 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel11 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer11 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel14 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd14 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd11 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd12 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer14 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerAdd13 As System.Windows.Forms.Button
+    Friend WithEvents PanelStandardLayer3 As System.Windows.Forms.Panel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents BtnLayerCancel34 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel33 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd31 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer32 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLayer34 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel32 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd33 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer33 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerAdd32 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel31 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd34 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer31 As System.Windows.Forms.TextBox
+    Friend WithEvents PanelStandardLayer5 As System.Windows.Forms.Panel
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents BtnLayerCancel54 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel53 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd51 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer52 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtLayer54 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerCancel52 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd53 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer53 As System.Windows.Forms.TextBox
+    Friend WithEvents BtnLayerAdd52 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel51 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd54 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer51 As System.Windows.Forms.TextBox
+    Friend WithEvents PanelStandardLayer2 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents BtnLayerCancel24 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerCancel23 As System.Windows.Forms.Button
+    Friend WithEvents BtnLayerAdd21 As System.Windows.Forms.Button
+    Friend WithEvents TxtLayer22 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class TaskPaneChartGeneral
+    Inherits ObroVik.XL.ADXExcelTaskPane
+
+    Friend WithEvents LblTitle As Label
+    Friend WithEvents LblSeries As Label
+    Friend WithEvents CbxSeries As ComboBox
+    Friend WithEvents LblPoint As Label
+    Friend WithEvents CbxPoint As ComboBox
+    Friend WithEvents LblSelectionDesc As Label
+    Friend WithEvents BtnHighlight As Button
+    Friend WithEvents BtnScenario1 As Button
+    Friend WithEvents BtnScenario2 As Button
+    Friend WithEvents BtnScenario3 As Button
+    Friend WithEvents BtnScenario4 As Button
+    Friend WithEvents LblCutPos As Label
+    Friend WithEvents BtnCutNeg As Button
+    Friend WithEvents BtnCutPos As Button
+    Friend WithEvents BtnColumnCumulative As Button
+    Friend WithEvents BtnAxis1 As Button
+    Friend WithEvents BtnAxis2 As Button
+    Friend WithEvents BtnAxis3 As Button
+    Friend WithEvents BtnAxis4 As Button
+    Friend WithEvents BtnGood As Button
+    Friend WithEvents BtnBad As Button
+    Friend WithEvents BtnNeutral As Button
+    Friend WithEvents BtnVar4 As Button
+    Friend WithEvents BtnVar3 As Button
+    Friend WithEvents BtnVar2 As Button
+    Friend WithEvents BtnVar1 As Button
+    Friend WithEvents BtnSum As Button
+    Friend WithEvents UpDownSum As NumericUpDown
+    Friend WithEvents BtnDel As Button
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents LblOutliersDesc As Label
+    Friend WithEvents LblCutNeg As Label
+    Friend WithEvents LblOutliers As Label
+    Friend WithEvents LblSelection As Label
+    Friend WithEvents LblHighlight As Label
+    Friend WithEvents LblFormat As Label
+    Friend WithEvents LblVarDesc As Label
+    Friend WithEvents GroupBoxVariance As GroupBox
+    Friend WithEvents GroupBoxScenario As GroupBox
+    Friend WithEvents GroupBoxAxis As GroupBox
+    Friend WithEvents LblVarSettings As Label
+    Friend WithEvents LblSumDesc As Label
+    Friend WithEvents LblSum As Label
+    Friend WithEvents LblCumulative As Label
+    Friend WithEvents LblWaterfall As Label
+    Friend WithEvents BtnBack As Button
+    Friend WithEvents BtnHighlightMarker As Button
+    Friend WithEvents BtnHighlightPoint As Button
+    Friend WithEvents BtnMarkerShow As Button
+    Friend WithEvents BtnMarkerHide As Button
+    Friend WithEvents PanelMain As Panel
+    Friend WithEvents PanelHighlight As Panel
+End Class

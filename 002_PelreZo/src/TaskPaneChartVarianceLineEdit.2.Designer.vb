@@ -1,0 +1,56 @@
+Partial Class TaskPaneChartVarianceLineEdit
+    Inherits ObroVik.XL.ADXExcelTaskPane
+
+    Friend WithEvents CbxIndex As System.Windows.Forms.ComboBox
+    Friend WithEvents LvlVarLineIndex As System.Windows.Forms.Label
+    Friend WithEvents BtnDelete As System.Windows.Forms.Button
+    Friend WithEvents CbxFirstPoint As System.Windows.Forms.ComboBox
+    Friend WithEvents CbxSecondPoint As System.Windows.Forms.ComboBox
+    Friend WithEvents LblPtFirst As System.Windows.Forms.Label
+    Friend WithEvents LblPtSecond As System.Windows.Forms.Label
+    Friend WithEvents BtnChangeLocation As System.Windows.Forms.Button
+    Friend WithEvents LblLabelFormatAbsolute As Label
+    Friend WithEvents CbxPredefinedAbsolute As ComboBox
+    Friend WithEvents TxtCustomAbsolute As TextBox
+    Friend WithEvents LblPredefinedAbsolute As Label
+    Friend WithEvents LblCustomAbsolute As Label
+    Friend WithEvents RadioPredefinedAbsolute As RadioButton
+    Friend WithEvents RadioCustomAbsolute As RadioButton
+    Friend WithEvents PanelAbsolute As Panel
+    Friend WithEvents BtnChangeFormat As Button
+    Friend WithEvents LblDigitsAbsolute As Label
+    Friend WithEvents UDPredefinedAbsolute As NumericUpDown
+    Friend WithEvents CheckAbsolute As CheckBox
+    Friend WithEvents CheckRelative As CheckBox
+    Friend WithEvents PanelRelative As Panel
+    Friend WithEvents LblDigitsRelative As Label
+    Friend WithEvents UDPredefinedRelative As NumericUpDown
+    Friend WithEvents TxtCustomRelative As TextBox
+    Friend WithEvents RadioCustomRelative As RadioButton
+    Friend WithEvents RadioPredefinedRelative As RadioButton
+    Friend WithEvents LblLabelFormatRelative As Label
+    Friend WithEvents CbxPredefinedRelative As ComboBox
+    Friend WithEvents LblCustomRelative As Label
+    Friend WithEvents LblPredefinedRelative As Label
+    Friend WithEvents LblTitle As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents LblSelection As Label
+    Friend WithEvents LblGeneral As Label
+    Friend WithEvents LblFormatting As Label
+    Friend WithEvents LblVarSettings As Label
+    Friend WithEvents RadioIncreaseBad As RadioButton
+    Friend WithEvents RadioIncreaseNeutral As RadioButton
+    Friend WithEvents CbxSeriesSecond As ComboBox
+    Friend WithEvents CbxSeriesFirst As ComboBox
+    Friend WithEvents LblSettings As Label
+    Friend WithEvents BtnLblMoveRight As Button
+    Friend WithEvents BtnLblMoveUp As Button
+    Friend WithEvents BtnLblMoveDown As Button
+    Friend WithEvents BtnLblMoveLeft As Button
+    Friend WithEvents BtnLblDecrease As Button
+    Friend WithEvents BtnLblIncrease As Button
+    Friend WithEvents BtnRight As Button
+    Friend WithEvents BtnLeft As Button
+    Friend WithEvents BtnUpdateLineColor As Button
+    Friend WithEvents BtnBack As Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class TaskPanechartDataLabels
+    Inherits ObroVik.XL.ADXExcelTaskPane
+
+    Friend WithEvents CbxSeries As ComboBox
+    Friend WithEvents LblSeries As Label
+    Friend WithEvents CbxPoint As ComboBox
+    Friend WithEvents CbxViewMode As ComboBox
+    Friend WithEvents LblViewMode As Label
+    Friend WithEvents TxtCustomFormat As TextBox
+    Friend WithEvents LblCustomFormat As Label
+    Friend WithEvents LblPoint As Label
+    Friend WithEvents BtnMoveLeft As Button
+    Friend WithEvents BtnMoveUp As Button
+    Friend WithEvents BtnMoveDown As Button
+    Friend WithEvents BtnMoveRight As Button
+    Friend WithEvents BtnOrientRight As Button
+    Friend WithEvents BtnOrientLeft As Button
+    Friend WithEvents BtnXorientRight As Button
+    Friend WithEvents BtnXorientLeft As Button
+    Friend WithEvents BtnReplaceMissing As Button
+    Friend WithEvents BtnResetPosition As Button
+    Friend WithEvents BtnApplyFormatDataLabels As Button
+    Friend WithEvents LblSelection As Label
+    Friend WithEvents LblPosition As Label
+    Friend WithEvents LblVisibility As Label
+    Friend WithEvents LblNumberFormat As Label
+    Friend WithEvents LblCategory As Label
+    Friend WithEvents LblTitle As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents BtnIncrease As Button
+    Friend WithEvents BtnDecrease As Button
+    Friend WithEvents BtnDefaultSize As Button
+    Friend WithEvents BtnShow As Button
+    Friend WithEvents BtnHide As Button
+    Friend WithEvents BtnXDecrease As Button
+    Friend WithEvents BtnXIncrease As Button
+    Friend WithEvents BtnXDefault As Button
+    Friend WithEvents BtnBack As Button
+    Friend WithEvents BtnHighlight As Button
+    Friend WithEvents CbxCustomFormat As ComboBox
+    Friend WithEvents BtnXHide As Button
+    Friend WithEvents BtnXShow As Button
+    Friend WithEvents BtnDefaultFormat As Button
+    Friend WithEvents UpDownDecimals As NumericUpDown
+    Friend WithEvents PanelBack As Panel
+    Friend WithEvents PanelMain As Panel
+    Friend WithEvents Label1 As Label
+    Friend WithEvents PanelVisibilityTOP As Panel
+    Friend WithEvents PanelVisibility As Panel
+    Friend WithEvents PanelFormatting As Panel
+    Friend WithEvents Label2 As Label
+    Friend WithEvents PanelPositionTOP As Panel
+    Friend WithEvents PanelFormattingTOP As Panel
+End Class

@@ -1,0 +1,31 @@
+Imports System.Runtime.InteropServices
+
+Public Class VELBENO_COM
+
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
+
+    Public Shared Sub Release(ByVal obj As Object)
+        Try
+            ' ReleaseComObject throws for non-COM objects, so those are skipped.
+            If obj IsNot Nothing AndAlso Marshal.IsComObject(obj) Then
+                Marshal.ReleaseComObject(obj)
+                obj = Nothing
+            End If
+        Catch ex As Exception
+            Log.Error(ex, "Error during the release of COM object")
+        End Try
+    End Sub
+
+    Public Shared Sub Clean()
+        Try
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+            ' A second pass collects objects whose finalizers ran during the first wait, freeing
+            ' the COM references they held.
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        Catch ex As Exception
+            Log.Error(ex, "Error during GC Clean")
+        End Try
+    End Sub
+End Class

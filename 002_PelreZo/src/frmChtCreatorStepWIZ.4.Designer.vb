@@ -1,0 +1,53 @@
+Partial Class FrmChtCreatorStepWIZ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckGrandTotal As CheckBox
+    Friend WithEvents CheckSmartSort As CheckBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents CbxDataPivotFormat1 As ComboBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents CbxDataPivotName1 As ComboBox
+    Friend WithEvents CbxDataPivotName As ComboBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents CheckPivotLine2 As CheckBox
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents Label17 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents CheckPivotLine6 As CheckBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents CheckPivotLine5 As CheckBox
+    Friend WithEvents Label22 As Label
+    Friend WithEvents CheckPivotLine4 As CheckBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents CheckPivotLine3 As CheckBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents CbxDataPivotFormat6 As ComboBox
+    Friend WithEvents CbxDataPivotName6 As ComboBox
+    Friend WithEvents CbxDataPivotFormat5 As ComboBox
+    Friend WithEvents CbxDataPivotName5 As ComboBox
+    Friend WithEvents CbxDataPivotFormat4 As ComboBox
+    Friend WithEvents CbxDataPivotName4 As ComboBox
+    Friend WithEvents CbxDataPivotFormat3 As ComboBox
+    Friend WithEvents CbxDataPivotName3 As ComboBox
+    Friend WithEvents CheckMarkers11 As CheckBox
+    Friend WithEvents CheckMarkers14 As CheckBox
+    Friend WithEvents CheckMarkers13 As CheckBox
+    Friend WithEvents CheckMarkers12 As CheckBox
+    Friend WithEvents CbxFormatMarkers12 As ComboBox
+    Friend WithEvents CbxFormatMarkers14 As ComboBox
+    Friend WithEvents CbxFormatMarkers13 As ComboBox
+    Friend WithEvents CbxFormatMarkers11 As ComboBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents CheckMarkers21 As CheckBox
+    Friend WithEvents CheckMarkers24 As CheckBox
+    Friend WithEvents CheckMarkers23 As CheckBox
+    Friend WithEvents CheckMarkers22 As CheckBox
+    Friend WithEvents CbxFormatMarkers22 As ComboBox
+    Friend WithEvents CbxFormatMarkers24 As ComboBox
+    Friend WithEvents CbxFormatMarkers23 As ComboBox
+    Friend WithEvents CbxFormatMarkers21 As ComboBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents PanelStep21_3 As Panel
+End Class
