@@ -406,6 +406,15 @@ namespace ObroVik.PP {
 
 		#region Public properties
 
+		/// <summary>
+		/// A control of the host program that shown panes are docked into (at their Position); with none
+		/// set, a shown pane is a window of its own.
+		/// </summary>
+		public static System.Windows.Forms.Control DockHost {
+			get { return ParkingWindow.DockHost; }
+			set { ParkingWindow.DockHost = value; }
+		}
+
 		[Browsable(false)]
 		[Description("Returns the add-in module the component is located on.")]
 		public object AddinModule {
@@ -675,7 +684,9 @@ namespace ObroVik.PP {
 		/// a child of class "mdiClass".
 		/// </summary>
 		internal bool CheckDocumentWindow(IntPtr appWindow) {
-			if ((int)PowerPointVersion < (int)ADXPowerPointVersion.v2010)
+			// Without window classes (GetClassName gives nothing) no child can be found by class, and
+			// every app window counts as a document window.
+			if ((int)PowerPointVersion < (int)ADXPowerPointVersion.v2010 || WindowsAPI.GetClassName(appWindow).Length == 0)
 				return true;
 			else
 				return Utils.FindChildWindow(appWindow, string.Empty, "mdiClass", string.Empty, false) != IntPtr.Zero;

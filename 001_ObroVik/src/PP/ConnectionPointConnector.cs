@@ -17,7 +17,10 @@ namespace ObroVik.PP
   private Guid _requestedInterface;
   private bool Connect()
   {
-   IConnectionPointContainer iConnectionPointContainer = (IConnectionPointContainer)_connectionPointContainer;
+   IConnectionPointContainer iConnectionPointContainer = _connectionPointContainer as IConnectionPointContainer;
+   // An object without connection points (a .NET object of this process) cannot be connected to.
+   if (iConnectionPointContainer == null)
+    return false;
    // FindConnectionPoint may return no point, in which case Advise is skipped and the cookie stays
    // zero.
    iConnectionPointContainer.FindConnectionPoint(ref _requestedInterface, out m_oConnectionPoint);
