@@ -30,6 +30,11 @@ namespace ObroVik.MSO
   public event ADXRibbonBeforeCreate_EventHandler OnRibbonBeforeCreate;
   public event ADXRibbonLoaded_EventHandler OnRibbonLoaded;
 
+  // Raised after AddinInitialize / AddinBeginShutdown so the module's components (the Excel task
+  // panes manager) start after, and stop after, the add-in's own handlers.
+  internal event EventHandler ComponentsInitialize;
+  internal event EventHandler ComponentsShutdown;
+
   public ADXAddinModule()
   {
    _currentInstance = this;
@@ -161,7 +166,7 @@ namespace ObroVik.MSO
 
   /// <summary>
   /// Connects the module to a host: sets HostApplication, HostType and CurrentInstance and raises
-  /// AddinInitialize (to which the task-pane managers set up with SetOwner listen).
+  /// AddinInitialize; then the task-pane managers set up with SetOwner initialise.
   /// </summary>
   public void ConnectToHost(object hostApplication, ADXOfficeHostApp hostType)
   {
@@ -173,6 +178,8 @@ namespace ObroVik.MSO
     if (AddinInitialize != null)
      AddinInitialize(this, EventArgs.Empty);
    });
+   if (ComponentsInitialize != null)
+    ComponentsInitialize(this, EventArgs.Empty);
   }
 
   /// <summary>The host is about to build the ribbon with the given id (e.g. "Microsoft.Excel.Workbook").</summary>
@@ -217,6 +224,8 @@ namespace ObroVik.MSO
     if (AddinBeginShutdown != null)
      AddinBeginShutdown(this, EventArgs.Empty);
    });
+   if (ComponentsShutdown != null)
+    ComponentsShutdown(this, EventArgs.Empty);
   }
 
   /// <summary>
@@ -226,7 +235,7 @@ namespace ObroVik.MSO
   public bool ClickControl(string id, bool pressed = false)
   {
    ADXRibbonControl control = FindControl(id);
-   if (control == null || !control.Enabled)
+   if (control == null || !IsEnabled(control))
     return false;
    IRibbonControl ribbonControl = new RibbonControl(control.Id, _hostApplication);
    ADXRibbonButton button = control as ADXRibbonButton;
@@ -249,7 +258,7 @@ namespace ObroVik.MSO
   public bool ChangeControl(string id, string text)
   {
    ADXRibbonComboBox comboBox = FindControl(id) as ADXRibbonComboBox;
-   if (comboBox == null || !comboBox.Enabled)
+   if (comboBox == null || !IsEnabled(comboBox))
     return false;
    comboBox.Text = text;
    IRibbonControl ribbonControl = new RibbonControl(comboBox.Id, _hostApplication);
@@ -318,6 +327,30 @@ namespace ObroVik.MSO
    return null;
   }
 
+  /// <summary>
+  /// True if the control and every group, menu, gallery or context menu it sits in are enabled:
+  /// a host cannot reach a control inside a disabled one.
+  /// </summary>
+  public bool IsEnabled(ADXRibbonControl control)
+  {
+   return IsEnabled(control, GetComponents(), 0);
+  }
+
+  private static bool IsEnabled(ADXRibbonControl control, IEnumerable<IComponent> components, int depth)
+  {
+   if (control == null || !control.Enabled)
+    return false;
+   if (depth > 32)
+    return true;
+   foreach (IComponent component in components)
+   {
+    ADXRibbonContainerControl parent = component as ADXRibbonContainerControl;
+    if (parent != null && parent.Controls.Contains(control) && !IsEnabled(parent, components, depth + 1))
+     return false;
+   }
+   return true;
+  }
+
   private static ADXRibbonControl FindControl(ADXRibbonControl control, string id)
   {
    if (control == null)
@@ -348,6 +381,16 @@ namespace ObroVik.MSO
    {
     ReportError(ex);
    }
+  }
+
+  /// <summary>Runs a handler call for the current module (OnError on failure); rethrows if there is none.</summary>
+  internal static void RaiseInCurrent(Action action)
+  {
+   ADXAddinModule module = _currentInstance;
+   if (module != null)
+    module.Raise(action);
+   else
+    action();
   }
 
   internal void ReportError(Exception ex)

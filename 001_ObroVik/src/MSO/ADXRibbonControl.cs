@@ -179,6 +179,11 @@ namespace ObroVik.MSO
    return _items.Count - 1;
   }
 
+  public bool Contains(ADXRibbonControl control)
+  {
+   return _items.Contains(control);
+  }
+
   public IEnumerator<ADXRibbonControl> GetEnumerator()
   {
    return _items.GetEnumerator();

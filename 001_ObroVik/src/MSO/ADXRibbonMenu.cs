@@ -84,11 +84,7 @@ namespace ObroVik.MSO
    ADXRibbonCreateMenu_EventHandler handler = OnCreate;
    if (handler == null)
     return;
-   ADXAddinModule module = ADXAddinModule.CurrentInstance;
-   if (module == null)
-    handler(this, new ADXRibbonCreateMenuEventArgs(this));
-   else
-    module.Raise(delegate { handler(this, new ADXRibbonCreateMenuEventArgs(this)); });
+   ADXAddinModule.RaiseInCurrent(delegate { handler(this, new ADXRibbonCreateMenuEventArgs(this)); });
   }
  }
 }

@@ -166,7 +166,7 @@ namespace ObroVik.MSO
    catch (TargetInvocationException ex)
    {
     if (ex.InnerException != null)
-     throw ex.InnerException;
+     System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw();
     throw;
    }
   }

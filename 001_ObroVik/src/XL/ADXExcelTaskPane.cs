@@ -65,7 +65,10 @@ namespace ObroVik.XL
    }
    set
    {
-    base.Visible = value;
+    if (_inBeforeShow)
+     _pendingVisible = value;
+    else
+     base.Visible = value;
    }
   }
 

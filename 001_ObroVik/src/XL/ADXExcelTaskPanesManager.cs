@@ -8,8 +8,8 @@ namespace ObroVik.XL
 {
  /// <summary>
  /// Manages the add-in's Excel task panes. SetOwner ties it to the add-in module: when the module is
- /// connected to Excel (AddinInitialize) the manager raises ADXInitialize and its enabled items
- /// create their panes; at AddinBeginShutdown the panes are closed.
+ /// connected to Excel (after its AddinInitialize) the manager raises ADXInitialize and its enabled
+ /// items create their panes; after AddinBeginShutdown the panes are closed.
  /// </summary>
  public class ADXExcelTaskPanesManager : Component
  {
@@ -72,12 +72,12 @@ namespace ObroVik.XL
     return;
    if (_owner != null)
    {
-    _owner.AddinInitialize -= Owner_AddinInitialize;
-    _owner.AddinBeginShutdown -= Owner_AddinBeginShutdown;
+    _owner.ComponentsInitialize -= Owner_AddinInitialize;
+    _owner.ComponentsShutdown -= Owner_AddinBeginShutdown;
    }
    _owner = module;
-   _owner.AddinInitialize += Owner_AddinInitialize;
-   _owner.AddinBeginShutdown += Owner_AddinBeginShutdown;
+   _owner.ComponentsInitialize += Owner_AddinInitialize;
+   _owner.ComponentsShutdown += Owner_AddinBeginShutdown;
   }
 
   private void Owner_AddinInitialize(object sender, EventArgs e)
@@ -117,8 +117,8 @@ namespace ObroVik.XL
   {
    if (disposing && _owner != null)
    {
-    _owner.AddinInitialize -= Owner_AddinInitialize;
-    _owner.AddinBeginShutdown -= Owner_AddinBeginShutdown;
+    _owner.ComponentsInitialize -= Owner_AddinInitialize;
+    _owner.ComponentsShutdown -= Owner_AddinBeginShutdown;
     _owner = null;
    }
    base.Dispose(disposing);
