@@ -63,7 +63,7 @@ Public Class PatternAnalyzer
         Dim lowerCaseCount As Integer = 0
         Dim nonEmptyCount As Integer = 0
 
-        For Each val In values
+        For Each val As Object In values
             Dim s As String = ChartExtractionCoordinator.SafeString(val)
             If String.IsNullOrWhiteSpace(s) Then Continue For
             
@@ -110,7 +110,7 @@ Public Class PatternAnalyzer
         Dim totalChars As Integer = 0
         Dim punctuationChars As Integer = 0
         
-        For Each val In values
+        For Each val As Object In values
             Dim s As String = ChartExtractionCoordinator.SafeString(val)
             totalChars += s.Length
             ' Only '.', '?' and '!' are counted. The denominator includes spaces, so "Hi. Ok!"
@@ -127,7 +127,7 @@ Public Class PatternAnalyzer
         Dim totalWords As Integer = 0
         Dim stopWordsCount As Integer = 0
         
-        For Each val In values
+        For Each val As Object In values
             Dim s As String = ChartExtractionCoordinator.SafeString(val)
             If String.IsNullOrWhiteSpace(s) Then Continue For
             

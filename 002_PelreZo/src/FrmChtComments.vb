@@ -18,7 +18,7 @@ Partial Public Class FrmChtComments
     Friend WithEvents BtnFontEditNumber As Button
     Friend WithEvents BtnFontEditComment As Button
 
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Private ReadOnly Font_Dialog As New FontDialog
     Private ReadOnly Color_Dialog As New ColorDialog

@@ -7,7 +7,7 @@ Partial Public Class FrmChtCreatorBarWIZ
     ''' Receives exceptions caught in the handlers below. They are logged rather than shown, so a
     ''' failing handler leaves the form open without a message.
     ''' </summary>
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
     ''' <summary>
     ''' Set to True whenever a check rejects input after showing a message to the user.
     ''' </summary>

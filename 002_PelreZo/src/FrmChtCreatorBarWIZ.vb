@@ -13,15 +13,15 @@ Partial Public Class FrmChtCreatorBarWIZ
     ''' because their initializers read it.
     ''' </summary>
     Dim currentStep As Integer = 0
-    Dim ptStart As Point = New Point(220, 105)
-    Dim ptRest As Point = New Point(1000, 500)
-    Dim ptNextBtnStart As Point = New Point(722, 547)
+    Dim ptStart As System.Drawing.Point = New System.Drawing.Point(220, 105)
+    Dim ptRest As System.Drawing.Point = New System.Drawing.Point(1000, 500)
+    Dim ptNextBtnStart As System.Drawing.Point = New System.Drawing.Point(722, 547)
     Dim BtnBackColorDisabled As Color = Color.FromArgb(210, 210, 210)
     Dim BtnBackColorEnabledMain As Color = Color.FromArgb(56, 114, 70)
     Dim BtnBackColorEnabledOver As Color = Color.FromArgb(43, 92, 55)
     Dim BtnBackColorEnabledDown As Color = Color.FromArgb(33, 74, 47)
-    Dim LabelFontDisabled As Font = VELBENO_DPI.DPI_SetFont(New Font("Segoe UI", 11, FontStyle.Regular), DPI)
-    Dim LabelFontActive As Font = VELBENO_DPI.DPI_SetFont(New Font("Segoe UI", 11, FontStyle.Bold), DPI)
+    Dim LabelFontDisabled As System.Drawing.Font = VELBENO_DPI.DPI_SetFont(New System.Drawing.Font("Segoe UI", 11, FontStyle.Regular), DPI)
+    Dim LabelFontActive As System.Drawing.Font = VELBENO_DPI.DPI_SetFont(New System.Drawing.Font("Segoe UI", 11, FontStyle.Bold), DPI)
 
     Friend WithEvents CheckGrandTotal As CheckBox
     Friend WithEvents CheckSmartSort As CheckBox
@@ -217,7 +217,7 @@ Partial Public Class FrmChtCreatorBarWIZ
 #Region "Main Method"
 
     'Main functionality integrated into the click events
-    Private Function ClickEvents(textbox As TextBox, destination As Boolean) As Boolean
+    Private Function ClickEvents(textbox As System.Windows.Forms.TextBox, destination As Boolean) As Boolean
 
 
         Dim app As Excel.Application = CType(AddinModule.CurrentInstance.ExcelApp, Excel.Application)

@@ -7,7 +7,7 @@ Imports NLog
 Partial Public Class FrmChtCreatorColumnWIZ
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
     ''' <summary>
     ''' Shared, so the flag is seen by every instance of the form. DataCheck and PivotCheck set it
     ''' to True whenever they show a validation message.

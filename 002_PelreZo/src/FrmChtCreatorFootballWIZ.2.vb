@@ -4,7 +4,7 @@ Imports NLog
 Partial Public Class FrmChtCreatorFootballWIZ
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Private Sub ShowStep(ByVal stepID As Integer)
         Try

@@ -4,6 +4,9 @@ Imports Microsoft.VisualBasic.CompilerServices
 Partial Class FrmChtCreatorLine
     Inherits System.Windows.Forms.Form
 
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
     'UWAGA: następująca procedura jest wymagana przez Projektanta formularzy systemu Windows
     'Możesz to zmodyfikować, używając Projektanta formularzy systemu Windows.  
     'Nie należy modyfikować za pomocą edytora kodu.

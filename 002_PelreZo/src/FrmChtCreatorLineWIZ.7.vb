@@ -1,7 +1,7 @@
 Partial Public Class FrmChtCreatorLineWIZ
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
 
 #Region "Line Wizard Code"
 

@@ -5,7 +5,7 @@ Imports NLog
 Partial Public Class FrmChtCreatorStackedWiz
 	Inherits System.Windows.Forms.Form
 
-	Private Shared ReadOnly Log As Logger
+	Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 	''' <summary>
 	''' This flag is set to True by the validation functions below whenever they reject input. It is
 	''' never reset here.

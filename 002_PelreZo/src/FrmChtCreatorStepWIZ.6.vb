@@ -4,7 +4,7 @@ Imports NLog
 Partial Public Class FrmChtCreatorStepWIZ
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
     Private Shared Chk As Boolean
 
 #Region "Check Pivot - councerpart in FrmChtCreator"

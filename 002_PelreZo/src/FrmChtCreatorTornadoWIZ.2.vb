@@ -11,7 +11,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
     ''' so a failure in one button or checkbox never leaves the event handler. The user sees no
     ''' message, only a log entry.
     ''' </summary>
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
 #Region "Front"
     ''' <summary>

@@ -11,7 +11,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
     ''' Shared logger. The Catch blocks log the exception and carry on, so these failures reach the
     ''' log, not the user.
     ''' </summary>
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
 
 #End Region
 

@@ -17,7 +17,7 @@ Imports Wpf.Ui.Controls
 Partial Class FrmChtCreatorVarianceWIZ
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
     Private Shared Chk As Boolean
 
 #Region "Form Events"

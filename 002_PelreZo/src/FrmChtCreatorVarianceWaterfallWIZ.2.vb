@@ -3,7 +3,7 @@ Imports NLog
 Partial Public Class FrmChtCreatorVarianceWaterfallWIZ
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     ''' <summary>
     ''' Cancel clears only the address text; the format chosen in the matching combobox is kept.

@@ -483,7 +483,7 @@ err_exit:
                     PanelStep2_11.Location = ptStart
                     PanelStep2_11.BringToFront()
                     PanelStep21_1.Visible = True
-                    PanelStep21_1.Location = New Point(0, 147)
+                    PanelStep21_1.Location = New System.Drawing.Point(0, 147)
                     PanelStep21_1.BringToFront()
                     ' Back is disabled on the first step, so the Back button cannot push
                     ' currentStep below 0.
@@ -495,7 +495,7 @@ err_exit:
                     BtnNext.Location = ptNextBtnStart
                     BtnCreate.Visible = False
                     BtnCreate.Location = ptRest
-                    PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                    PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                     'hide
                     PanelStep1.Location = ptRest
                     PanelStep2_11.Location = ptRest
@@ -519,7 +519,7 @@ err_exit:
                     BtnNext.Location = ptNextBtnStart
                     BtnCreate.Visible = False
                     BtnCreate.Location = ptRest
-                    PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                    PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                     'show
                     PanelStep1.Location = ptStart
                     PanelStep1.BringToFront()
@@ -561,9 +561,9 @@ err_exit:
                         ' Going back from 4 to 2 in pivot mode jumps over step 3, so the arrow
                         ' climbs two steps: -100 pixels instead of -50.
                         If direction = 1 Then
-                            PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                            PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                         Else
-                            PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 100 * direction)
+                            PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 100 * direction)
                         End If
                     Else
                         'show
@@ -571,7 +571,7 @@ err_exit:
                         PanelStep2_11.BringToFront()
                         'hide
                         PanelStep2_2.Location = ptRest
-                        PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                        PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                     End If
                     LblStep0.Font = LabelFontDisabled
                     LblStep1.Font = LabelFontDisabled
@@ -588,7 +588,7 @@ err_exit:
                     BtnNext.Location = ptNextBtnStart
                     BtnCreate.Visible = False
                     BtnCreate.Location = ptRest
-                    PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                    PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                     'show
                     PanelStep3_1.Location = ptStart
                     PanelStep3_1.BringToFront()
@@ -616,9 +616,9 @@ err_exit:
                     ' Going forward from 2 to 4 in pivot mode also jumps over step 3, so the arrow
                     ' moves 100 pixels down instead of 50.
                     If RadioPivot.Checked = True And direction = 1 Then
-                        PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 100 * direction)
+                        PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 100 * direction)
                     Else
-                        PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                        PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                     End If
                     'hide
                     PanelStep1.Location = ptRest
@@ -645,8 +645,8 @@ err_exit:
                     BtnNext.Visible = False
                     BtnNext.Location = ptRest
                     BtnCreate.Visible = True
-                    BtnCreate.Location = New Point(ptNextBtnStart.X + 12, ptNextBtnStart.Y + 12)
-                    PboxArrow.Location = New Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
+                    BtnCreate.Location = New System.Drawing.Point(ptNextBtnStart.X + 12, ptNextBtnStart.Y + 12)
+                    PboxArrow.Location = New System.Drawing.Point(PboxArrow.Left, PboxArrow.Top + 50 * direction)
                     'hide
                     PanelStep1.Location = ptRest
                     PanelStep2_11.Location = ptRest

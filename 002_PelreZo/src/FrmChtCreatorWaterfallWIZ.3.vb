@@ -39,7 +39,7 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
     Private LabelFontDisabled As Font
     Private LabelFontActive As Font
 
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
     Private Shared Chk As Boolean
 
     Private Sub BtnCreate_Click(sender As Object, e As EventArgs) Handles BtnCreate.Click

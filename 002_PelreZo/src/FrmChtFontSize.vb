@@ -53,7 +53,7 @@ Partial Public Class FrmChtFontSize
     Private ColorChecked As Color = Color.FromArgb(88, 88, 88)
     Private ColorUnChecked As Color = Color.FromArgb(210, 210, 210)
 
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
 
     ''' <summary>
     ''' DPI is read once, while the form's fields are initialized and before InitializeComponent

@@ -10,7 +10,7 @@ Partial Public Class FrmChtScenarios
     ''' used below to scale fonts.
     ''' </summary>
     Private DPI As Single = DPI_check(CreateGraphics())
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Public Sub New()
 

@@ -403,7 +403,7 @@ Partial Public Class FrmChtStacked
     ''' Edit layer name
     ''' </summary>
     ''' <param name="txt">TextBox</param>
-    Private Sub EditLayerName(ByVal txt As TextBox)
+    Private Sub EditLayerName(ByVal txt As System.Windows.Forms.TextBox)
         ' Prompts for a new layer name through Excel's InputBox, prefilled with the current text.
         ' Only a name that passes every check replaces txt.Text.
         Try

@@ -1,6 +1,9 @@
 Partial Class FrmChtStacked
     Inherits System.Windows.Forms.Form
 
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
     'UWAGA: następująca procedura jest wymagana przez Projektanta formularzy systemu Windows
     'Możesz to modyfikować, używając Projektanta formularzy systemu Windows.  
     'Nie należy tego modyfikować za pomocą edytora kodu.

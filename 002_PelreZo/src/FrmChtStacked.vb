@@ -42,7 +42,7 @@ Partial Public Class FrmChtStacked
     ''' InitializeComponent.
     ''' </summary>
     Private DPI As Single = VELBENO_DPI.DPI_check(CreateGraphics())
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
 
 

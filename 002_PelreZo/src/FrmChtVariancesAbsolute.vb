@@ -23,7 +23,7 @@ Partial Public Class FrmChtVariancesAbsolute
 
     Private ReadOnly MyDialog As New ColorDialog
     Private DPI As Single = VELBENO_DPI.DPI_check(CreateGraphics)
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
 
     Public Sub New()

@@ -34,7 +34,7 @@ Partial Public Class FrmChtVariancesRelative
     ''' <summary>
     ''' The NLog logger
     ''' </summary>
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Public Sub New()
         InitializeComponent()

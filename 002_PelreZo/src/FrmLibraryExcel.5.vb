@@ -62,7 +62,7 @@ Partial Public Class FrmLibraryExcel
                         ' Check if the library is in a good state
                         If Not LibraryConnector.isLibraryOK(connection, "EXCEL") Then Exit Try
 
-                        If Not LibraryConnector.IsLibrarySignatureValid(connection) Then Exit Try
+                        If Not LibraryConnector.IsLibrarySignatureValid(connection, False) Then Exit Try
 
                         VELBENO_LibrarySQL.LoadTreeView(TreeViewMenuShared, connection)
                     End Using

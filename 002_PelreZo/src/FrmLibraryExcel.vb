@@ -45,7 +45,7 @@ Partial Public Class FrmLibraryExcel
     Private isSaving As Boolean = False
 
     ' NLog logger
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
     Private Shared PanelBorderColor As Color
 
 

@@ -512,7 +512,7 @@ Partial Public Class FrmLibraryPowerPoint
                 ' New tags are stored in lower case. The duplicate test compares lower case on
                 ' both sides, so "Alpha" counts as a duplicate of "alpha".
                 Dim tagName As String = inputboxTagName.ToLower()
-                For Each tag In Me.lboxTags.Items
+                For Each tag As Object In Me.lboxTags.Items
                     If CStr(tag).ToLower = tagName Then
                         MsgBox(LibMsgTagDuplicateError, MsgBoxStyle.Exclamation, MsgBoxTITLE)
                         Exit Try

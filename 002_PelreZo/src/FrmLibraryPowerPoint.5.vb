@@ -41,9 +41,9 @@ Partial Public Class FrmLibraryPowerPoint
 
                     ' The connection below is built from LibraryConnectionString, not from
                     ' LibraryPath. The path is only handed to isConnectionOK.
-                    If Not LibraryConnector.isConnectionOK(isPathLocal:=False, databasePath:=LibraryPath,
-                                              checkDatabaseSignature:=True, fromExportImportList:=False,
-                                              libType:="POWERPOINT", isImporting:=False) Then Exit Try
+                    If Not LibraryConnector.isConnectionOK(False, LibraryPath,
+                                              True, False,
+                                              "POWERPOINT", False) Then Exit Try
 
                     Using conn As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                         conn.Open()
@@ -52,7 +52,7 @@ Partial Public Class FrmLibraryPowerPoint
                         ' the cursor.
                         If Not LibraryConnector.isLibraryOK(conn, "POWERPOINT") Then Exit Try
 
-                        If Not IsLibrarySignatureValid(conn, False) Then Exit Try
+                        If Not LibraryConnector.IsLibrarySignatureValid(conn, False) Then Exit Try
 
                         LoadTreeView(TreeViewMenuShared, conn)
                     End Using
@@ -105,9 +105,9 @@ Partial Public Class FrmLibraryPowerPoint
 
                 Dim LibraryPath As String = My.Settings.LibraryPowerPointSharedPath
 
-                If Not LibraryConnector.isConnectionOK(isPathLocal:=False, databasePath:=LibraryPath,
-                                              checkDatabaseSignature:=True, fromExportImportList:=False,
-                                              libType:="POWERPOINT", isImporting:=False) Then Exit Try
+                If Not LibraryConnector.isConnectionOK(False, LibraryPath,
+                                              True, False,
+                                              "POWERPOINT", False) Then Exit Try
 
                 Using conn As New SQLiteConnection(LibraryConnectionString)
                     conn.Open()
@@ -338,7 +338,7 @@ Partial Public Class FrmLibraryPowerPoint
 
             ' The signature is checked before the list is cleared, so a failed check leaves the
             ' list as it was. The panel is already hidden by then.
-            If Not LibraryConnector.isConnectionOK(isPathLocal:=isPath, databasePath:=dbPath, checkDatabaseSignature:=True, fromExportImportList:=False, libType:="POWERPOINT", isImporting:=False) Then Exit Try
+            If Not LibraryConnector.isConnectionOK(isPath, dbPath, True, False, "POWERPOINT", False) Then Exit Try
 
             LvItems.Items.Clear()
 
@@ -408,7 +408,7 @@ Partial Public Class FrmLibraryPowerPoint
                     isPath = False
                 End If
 
-                If Not LibraryConnector.isConnectionOK(isPathLocal:=isPath, databasePath:=dbPath, checkDatabaseSignature:=True, fromExportImportList:=False, libType:="POWERPOINT", isImporting:=False) Then Exit Try
+                If Not LibraryConnector.isConnectionOK(isPath, dbPath, True, False, "POWERPOINT", False) Then Exit Try
 
                 Using conn As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                     conn.Open()
@@ -456,7 +456,7 @@ Partial Public Class FrmLibraryPowerPoint
                     ' leave the outer one.
                     Try
                         ' Decrypt the exported file
-                        DecryptLibFile(encryptedExportFilePath, tempPath)
+                        LibraryConnector.DecryptLibFile(encryptedExportFilePath, tempPath)
 
                     Catch ex As Exception
                         ' Clean up partial file if it exists
@@ -483,7 +483,7 @@ Partial Public Class FrmLibraryPowerPoint
                         End If
                         ' ImportFilePath is already set at this point. If the check fails, the
                         ' temp file stays until the next BtnImport_Click deletes it.
-                        If Not LibraryConnector.isConnectionOK(isPathLocal:=isPathLocal, databasePath:=tempPath, checkDatabaseSignature:=True, fromExportImportList:=False, libType:="POWERPOINT", isImporting:=True) Then Exit Try
+                        If Not LibraryConnector.isConnectionOK(isPathLocal, tempPath, True, False, "POWERPOINT", True) Then Exit Try
                         ' Load data into ListView for preview
                         Using conn As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                             conn.Open()
@@ -546,7 +546,7 @@ Partial Public Class FrmLibraryPowerPoint
 
                 ' The signature is not checked on this connection, unlike the export and preview
                 ' paths.
-                If Not LibraryConnector.isConnectionOK(isPathLocal:=isPath, databasePath:=dbPath, checkDatabaseSignature:=False, fromExportImportList:=False, libType:="POWERPOINT", isImporting:=False) Then Exit Try
+                If Not LibraryConnector.isConnectionOK(isPath, dbPath, False, False, "POWERPOINT", False) Then Exit Try
 
                 Using conn As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                     conn.Open()

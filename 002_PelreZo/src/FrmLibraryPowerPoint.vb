@@ -38,7 +38,7 @@ Partial Public Class FrmLibraryPowerPoint
     Friend WithEvents BtnExport As Button
 
 #Region "Properties"
-    Private Shared ReadOnly Log As NLog.Logger
+    Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
     Private Shared PanelBorderColor As Color
 
     ''' <summary>

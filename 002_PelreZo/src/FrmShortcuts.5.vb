@@ -14,7 +14,7 @@ Partial Public Class FrmShortcuts
         End Try
     End Sub
 
-    Private Sub BtnDeleteShortcut_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDeleteShortcut_Click(sender As Object, e As EventArgs) Handles BtnDeleteShortcut.Click
         Log.InfoExtended("BEG", "BtnDeleteShortcut_Click")
         Try
             For Each SelectedShortcuts As ListViewItem In LvShortcuts.Items
@@ -38,7 +38,7 @@ Partial Public Class FrmShortcuts
         Log.InfoExtended("END", "BtnDeleteShortcut_Click")
     End Sub
 
-    Private Sub BtnDeleteAllShortcuts_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDeleteAllShortcuts_Click(sender As Object, e As EventArgs) Handles BtnDeleteAllShortcuts.Click
         Log.InfoExtended("BEG", "BtnDeleteAllShortcuts_Click")
         Try
             For Each SelectedShortcuts As ListViewItem In LvShortcuts.Items
@@ -61,7 +61,7 @@ Partial Public Class FrmShortcuts
 
 #Region "Settings - Shortcuts"
 
-    Private Sub BtnUndo_Click(sender As Object, e As EventArgs)
+    Private Sub BtnUndo_Click(sender As Object, e As EventArgs) Handles BtnUndo.Click
         Try
             Cursor.Current = Cursors.WaitCursor
             ' Reloading the stored set discards every unsaved change in the list.
@@ -77,7 +77,7 @@ Partial Public Class FrmShortcuts
         End Try
     End Sub
 
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         Log.InfoExtended("BEG", "BtnSave_Click")
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -103,7 +103,7 @@ Partial Public Class FrmShortcuts
 #Region "Forbid changing listview column width"
 
     'Bloquer le changement de largeur des colonnes
-    Private Sub LvShortcuts_ColumnWidthChanging(sender As Object, e As ColumnWidthChangingEventArgs)
+    Private Sub LvShortcuts_ColumnWidthChanging(sender As Object, e As ColumnWidthChangingEventArgs) Handles LvShortcuts.ColumnWidthChanging
         ' Setting NewWidth back to the current width along with Cancel keeps the column at its
         ' width while the divider is dragged.
         e.Cancel = True
@@ -114,16 +114,16 @@ Partial Public Class FrmShortcuts
 
 #Region "Cursor"
 
-    Private Sub FrmShortcuts_Load(sender As Object, e As EventArgs)
+    Private Sub FrmShortcuts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Resets any wait cursor left over when the form opens.
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub FrmShortcuts_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmShortcuts_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub FrmShortcuts_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub FrmShortcuts_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Cursor.Current = Cursors.Default
     End Sub
 

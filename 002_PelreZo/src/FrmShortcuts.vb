@@ -3,7 +3,7 @@ Imports NLog
 Partial Public Class FrmShortcuts
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Friend WithEvents CbxShift As CheckBox
     Friend WithEvents CbxCtrl As CheckBox
@@ -12,7 +12,7 @@ Partial Public Class FrmShortcuts
     Friend WithEvents LvShortcuts As ListView
 
 #Region "GUI"
-    Private Sub LvShortcuts_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub LvShortcuts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LvShortcuts.SelectedIndexChanged
         Try
             Dim item As ListViewItem
             If LvShortcuts.SelectedItems.Count = 0 Then
@@ -65,7 +65,7 @@ Partial Public Class FrmShortcuts
     End Sub
 
     'This is a manual solution to make the combobox fully manual and not keep a text box active..
-    Private Sub CbxList_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub CbxList_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxList.KeyPress
         e.Handled = True
     End Sub
 
@@ -204,7 +204,7 @@ Partial Public Class FrmShortcuts
         Return returnstring
     End Function
 
-    Private Sub CbxCtrl_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CbxCtrl_CheckedChanged(sender As Object, e As EventArgs) Handles CbxCtrl.CheckedChanged
         Try
             ' Without a chosen key ShortcutUpdater returns "", so this guard keeps a modifier
             ' toggle from wiping the row's shortcut.
@@ -230,7 +230,7 @@ Partial Public Class FrmShortcuts
         End Try
     End Sub
 
-    Private Sub CbxShift_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CbxShift_CheckedChanged(sender As Object, e As EventArgs) Handles CbxShift.CheckedChanged
         Try
             If CbxList.SelectedIndex <> -1 Then
                 Dim item As ListViewItem
@@ -250,7 +250,7 @@ Partial Public Class FrmShortcuts
         End Try
     End Sub
 
-    Private Sub CbxAlt_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CbxAlt_CheckedChanged(sender As Object, e As EventArgs) Handles CbxAlt.CheckedChanged
         Try
             If CbxList.SelectedIndex <> -1 Then
                 Dim item As ListViewItem
@@ -270,7 +270,7 @@ Partial Public Class FrmShortcuts
         End Try
     End Sub
 
-    Private Sub CbxList_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CbxList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbxList.SelectedIndexChanged
         Try
             If CbxList.SelectedIndex <> -1 Then
                 Dim item As ListViewItem

@@ -14,7 +14,7 @@ Partial Public Class FrmTable
     ''' </summary>
     Private DPI As Single = VELBENO_DPI.DPI_check(CreateGraphics())
     Private isProgrammaticNumberFormat As Boolean = False
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Friend WithEvents UpDownColREL As NumericUpDown
     Friend WithEvents UpDownColVarAbsRelGap As NumericUpDown

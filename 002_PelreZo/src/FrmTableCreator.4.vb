@@ -253,7 +253,7 @@ Partial Public Class FrmTableCreator
                 Next
 
                 If doNext = True Then
-                    CreateTable(TxtDest.Text, lstSce, lstVar, CheckHeadersGap.Checked, UpDownColsScenario1.Value, UpDownColsScenario2.Value, UpDownColsScenario3.Value, UpDownColsScenario4.Value, scenRow1, scenRow2, scenRow3, scenRow4, scenRow5, scenRow6, scenRow7, scenRow8, scenRow9, scenRow10, CheckColsGap.Checked, CheckCategoryColGap.Checked, CheckCategoryLabels.Checked, isCat, ctrSections, CheckSectionGap.Checked, CheckSectionTotals.Checked, CheckGrandTotal.Checked, CheckGrandTotalGap.Checked, CheckAddVarianceAbsolute.Checked, RadioVarianceAbsoluteNumerical.Checked, RadioVarianceAbsolutePlaceholder.Checked, CheckAddVarianceRelative.Checked, RadioVarianceRelativeNumerical.Checked, RadioVarianceRelativePlaceholder.Checked, CheckVarianceGapInner.Checked, CheckVarianceGapOuter.Checked, CheckVarianceGapData.Checked, CheckSecondDataSet.Checked, CheckSecondDataSetGap.Checked, CheckSampleCategory.Checked, CheckSampleHeader.Checked, CheckSampleNumerical.Checked, CheckSampleHeaderVar.Checked)
+                    VELBENO_Tables.CreateTable(TxtDest.Text, lstSce, lstVar, CheckHeadersGap.Checked, UpDownColsScenario1.Value, UpDownColsScenario2.Value, UpDownColsScenario3.Value, UpDownColsScenario4.Value, scenRow1, scenRow2, scenRow3, scenRow4, scenRow5, scenRow6, scenRow7, scenRow8, scenRow9, scenRow10, CheckColsGap.Checked, CheckCategoryColGap.Checked, CheckCategoryLabels.Checked, isCat, ctrSections, CheckSectionGap.Checked, CheckSectionTotals.Checked, CheckGrandTotal.Checked, CheckGrandTotalGap.Checked, CheckAddVarianceAbsolute.Checked, RadioVarianceAbsoluteNumerical.Checked, RadioVarianceAbsolutePlaceholder.Checked, CheckAddVarianceRelative.Checked, RadioVarianceRelativeNumerical.Checked, RadioVarianceRelativePlaceholder.Checked, CheckVarianceGapInner.Checked, CheckVarianceGapOuter.Checked, CheckVarianceGapData.Checked, CheckSecondDataSet.Checked, CheckSecondDataSetGap.Checked, CheckSampleCategory.Checked, CheckSampleHeader.Checked, CheckSampleNumerical.Checked, CheckSampleHeaderVar.Checked)
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error while creating the table")
@@ -537,8 +537,8 @@ Partial Public Class FrmTableCreator
             e.DrawBackground()
             e.DrawFocusRectangle()
 
-            Dim brush As New Drawing.SolidBrush(e.ForeColor)
-            e.Graphics.DrawString(LBoxScenarios.Items(e.Index).ToString(), New Drawing.Font(LBoxScenarios.Font.FontFamily, 11), brush, e.Bounds)
+            Dim brush As New System.Drawing.SolidBrush(e.ForeColor)
+            e.Graphics.DrawString(LBoxScenarios.Items(e.Index).ToString(), New System.Drawing.Font(LBoxScenarios.Font.FontFamily, 11), brush, e.Bounds)
             ' The brush is disposed after each draw because this handler runs for every item
             ' repaint.
             brush.Dispose()

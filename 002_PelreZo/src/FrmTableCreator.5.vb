@@ -10,11 +10,8 @@ Imports ObroVik.MSO
 Partial Public Class FrmTableCreator
     Inherits System.Windows.Forms.Form
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
-    Friend WithEvents CheckedListBoxVariances As CheckedListBox
-    Friend WithEvents TxtDest As TextBox
-    Friend WithEvents BtnCreate As Button
 
     Private Sub BtnDestAdd_Click(sender As Object, e As EventArgs) Handles BtnDestAdd.Click
         Dim xlApp As Excel.Application = AddinModule.CurrentInstance.ExcelApp

@@ -21,7 +21,7 @@ Partial Public Class FrmTableCreatorWIZ
         check.Top = CInt(check.Top - (scaling / 2))
     End Sub
 
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     ''' <summary>
     ''' Prepares the destination cell by highlighting the current sheet in the workspace

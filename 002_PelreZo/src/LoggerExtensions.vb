@@ -10,6 +10,7 @@ Public Module LoggerExtensions
     ''' <param name="message"></param>
     ''' <param name="methodName">Name of the calling method. Will automatically be provided by the compiler.</param>
     ''' <param name="lineNumber">Line of the code calling this method. Will automatically be provided by the compiler.</param>
+    <Extension()>
     Public Sub InfoExtended(logger As ILogger, message As String, <CallerMemberName> Optional methodName As String = Nothing, <CallerLineNumber> Optional lineNumber As Integer = 0)
         ' Produces "Caller|message", for example "Save|Done". The lineNumber argument does not
         ' appear in the output.

@@ -11,7 +11,7 @@ Imports NLog.Fluent
 
 Partial Public Class TaskPaneChartChangeSource
     Inherits ADXExcelTaskPane
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     ''' <summary>
     ''' Errors are logged, not raised, so a failure never escapes the click event.

@@ -587,7 +587,7 @@ Partial Public Class TaskPaneChartGeneral
             ElseIf CbxPoint.SelectedIndex = -1 Then
 
             Else
-                VELBENO_Formatting.MakeColumnCumulative(CbxPoint.SelectedIndex)
+                VELBENO_ChartsMisc.VELBENO_Formatting.MakeColumnCumulative(CbxPoint.SelectedIndex)
             End If
 
             ' The point index is saved before PopulateEverything and written back afterwards so

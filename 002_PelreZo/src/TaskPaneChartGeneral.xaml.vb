@@ -243,11 +243,11 @@ Partial Public Class TaskPaneChartGeneral
                                         LabelText = ""
                                     Else
                                         'still delivering nothing, but some characters
-                                        LabelText = GetFormattedTextFromCell(RngPercent, ExcelApp)
+                                        LabelText = TaskPaneChartVarianceLine.GetFormattedTextFromCell(RngPercent, ExcelApp)
                                     End If
                                 Else
                                     'still delivering nothing, but some characters
-                                    LabelText = GetFormattedTextFromCell(RngValue, ExcelApp)
+                                    LabelText = TaskPaneChartVarianceLine.GetFormattedTextFromCell(RngValue, ExcelApp)
                                 End If
 
                                 ' Entries read like "(3) label text". The number is the 1-based
@@ -266,7 +266,7 @@ Partial Public Class TaskPaneChartGeneral
                             For rowindexlab As Integer = 1 To RowCount
 
                                 RngValue = RngTextAll.Item(rowindexlab) 'Individual cell ALL labels
-                                LabelText = GetFormattedTextFromCell(RngValue, ExcelApp)
+                                LabelText = TaskPaneChartVarianceLine.GetFormattedTextFromCell(RngValue, ExcelApp)
 
                                 CbxPoint.Items.Add("(" & rowindexlab & ") " & LabelText)
                                 LabelText = ""

@@ -14,7 +14,7 @@ Imports System.ComponentModel
 ''' <summary>
 ''' Task pane for adding variance line(s) to selected types of chart
 ''' </summary>
-Public Class TaskPaneChartVarianceLine
+Partial Public Class TaskPaneChartVarianceLine
     Inherits ObroVik.XL.ADXExcelTaskPane
 
     ''' <summary>
@@ -484,7 +484,7 @@ Public Class TaskPaneChartVarianceLine
             Dim dropDownWidth As Integer
             Dim tempWidth As Integer
             With CbxSeries
-                For Each item In .Items
+                For Each item As Object In .Items
                     tempWidth = TextRenderer.MeasureText(item.ToString, .Font).Width
                     If tempWidth > dropDownWidth Then
                         dropDownWidth = tempWidth
@@ -503,7 +503,7 @@ Public Class TaskPaneChartVarianceLine
             Dim dropDownWidth As Integer
             Dim tempWidth As Integer
             With CbxSeriesFirst
-                For Each item In .Items
+                For Each item As Object In .Items
                     tempWidth = TextRenderer.MeasureText(item.ToString, .Font).Width
                     If tempWidth > dropDownWidth Then
                         dropDownWidth = tempWidth
@@ -520,7 +520,7 @@ Public Class TaskPaneChartVarianceLine
             Dim dropDownWidth As Integer
             Dim tempWidth As Integer
             With CbxSeriesSecond
-                For Each item In .Items
+                For Each item As Object In .Items
                     tempWidth = TextRenderer.MeasureText(item.ToString, .Font).Width
                     If tempWidth > dropDownWidth Then
                         dropDownWidth = tempWidth

@@ -1,4 +1,4 @@
-Friend Class TaskPaneLibraryExcel
+Partial Friend Class TaskPaneLibraryExcel
 
     ''' <summary>
     ''' InitializeComponent creates every control; they stay Nothing until it runs.

@@ -1,4 +1,4 @@
-Friend Class TaskPaneLibraryPPT
+Partial Friend Class TaskPaneLibraryPPT
 
     ''' <summary>
     ''' Keep InitializeComponent first, because the pane's controls exist only after it runs.

@@ -5,7 +5,7 @@ Imports NLog
 Imports ObroVik.PP
 Imports Microsoft.Office.Interop
 
-Public Class TaskPanePptManagerRefresh
+Partial Public Class TaskPanePptManagerRefresh
     Inherits ADXPowerPointTaskPane
 
     ' Initialize logger

@@ -229,7 +229,7 @@ Partial Public Class TaskPanechartDataLabels
                     ' This compares the two characters right after "#". "...#1S" gives "STO";
                     ' anything else gives "STD". With no "#", Left takes 2 characters, so the
                     ' first two characters of the name are compared instead.
-                    If Right(Left(xlShapeObj.Name, NamePosEnd + 3), 2) = "1S" Then
+                    If Strings.Right(Strings.Left(xlShapeObj.Name, NamePosEnd + 3), 2) = "1S" Then
                         StackedType = "STO"
                     Else
                         StackedType = "STD"

@@ -268,7 +268,7 @@ Partial Public Class TaskPanechartDataLabels
 
                                 xlrngpos = xlrngvalssel.Item(i)
 
-                                splabcontent = GetFormattedTextFromCell(xlrngpos, xlapp)
+                                splabcontent = TaskPaneChartVarianceLine.GetFormattedTextFromCell(xlrngpos, xlapp)
 
                                 ' Each entry reads "(i) text". For example, point 3 with label
                                 ' 12.5 shows "(3) 12.5". The position of an entry in CbxPoint
@@ -321,13 +321,13 @@ Partial Public Class TaskPanechartDataLabels
 
                                     Else
 
-                                        splabcontent = GetFormattedTextFromCell(xlrngneg, xlapp)
+                                        splabcontent = TaskPaneChartVarianceLine.GetFormattedTextFromCell(xlrngneg, xlapp)
 
                                     End If
 
                                 Else
 
-                                    splabcontent = GetFormattedTextFromCell(xlrngpos, xlapp)
+                                    splabcontent = TaskPaneChartVarianceLine.GetFormattedTextFromCell(xlrngpos, xlapp)
 
                                 End If
 

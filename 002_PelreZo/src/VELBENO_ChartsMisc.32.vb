@@ -100,7 +100,7 @@ Partial Public Class VELBENO_Resize
                     sName = Mid(SHAPE.Name, posGerade + 2, gridriGerade)
                     ' geklammert is the single character right after "#". For "A_B_COLUMN#1", Left
                     ' keeps 12 characters and Right keeps "1".
-                    geklammert = Right(Left(SHAPE.Name, ChartType + 2), 1)
+                    geklammert = Strings.Right(Strings.Left(SHAPE.Name, ChartType + 2), 1)
                     Dim count, contentsize, contentsize_page, value As Double
                     Dim withBAR, withROW, withFOOTNOTE, withX_Connection As Boolean
                     withBAR = False
@@ -663,7 +663,7 @@ Partial Public Class VELBENO_Resize
                         posGerade = SHAPE.Name.IndexOf("_", SHAPE.Name.IndexOf("_") + 1)
                         gridriGerade = ChartType - posGerade - 1
                         sName = Mid(SHAPE.Name, posGerade + 2, gridriGerade)
-                        geklammert = Right(Left(SHAPE.Name, ChartType + 2), 1)
+                        geklammert = Strings.Right(Strings.Left(SHAPE.Name, ChartType + 2), 1)
                         Dim count, contentsize, contentsize_page, value As Double
                         Dim withBAR, withROW, withFOOTNOTE, withX_Connection As Boolean
                         ' In VB a local declared inside a loop without an initializer keeps its

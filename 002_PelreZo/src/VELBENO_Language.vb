@@ -260,6 +260,7 @@ Public Class VELBENO_Language
     Public Shared ChtHeight As Double
     Public Shared MsgSettingsVarianceFromScenario As String
     Public Shared MsgSettingsVarianceCustom As String
+    Public Shared Custom As String
     Public Shared MsgSettingsChartInputBoxStyle As String
     Public Shared MsgSettingsChartInputBoxScenario As String
     Public Shared MsgSettingsImported As String
@@ -317,6 +318,8 @@ Public Class VELBENO_Language
     Public Shared MsgTextBoxColRow As String
     Public Shared MsgTopLabelBox As String
     Public Shared MsgDestBox As String
+    Public Shared DestCOMMON As String
+    Public Shared XVAlueCOMMON As String
     Public Shared MsgCreateWbProt As String
     Public Shared MsgRangeCheck As String
     Public Shared MsgFormatCheck As String
@@ -1435,6 +1438,7 @@ Public Class VELBENO_Language
                 ChtHeight = My.Settings.StyleActiveChartHeightWidth
                 MsgSettingsVarianceFromScenario = "From scenario"
                 MsgSettingsVarianceCustom = "Custom"
+                Custom = "Custom"
                 MsgSettingsChartInputBoxStyle = "Please type new style name:"
                 MsgSettingsChartInputBoxScenario = "Please type new scenario name:"
                 MsgSettingsImported = "Settings imported successfully. Please restart the application for changes to have full effect."
@@ -1491,6 +1495,8 @@ Public Class VELBENO_Language
                 MsgTextBoxColRow = "Please select only one row or one column. You cannot select multiple rows and columns at the same time."
                 MsgTopLabelBox = "Please select only one cell."
                 MsgDestBox = "Please select only one cell."
+                DestCOMMON = "DEST"
+                XVAlueCOMMON = "X"
                 MsgCreateWbProt = "It appears that the active workbook or active worksheet is protected. Unprotect the workbook/worksheet and try again."
                 MsgRangeCheck = "One of your selected ranges is wrong. Please correct the error and try again."
                 MsgFormatCheck = "One of your formatting selections is wrong. Please correct the error and try again."

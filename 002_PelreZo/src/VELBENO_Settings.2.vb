@@ -9,19 +9,19 @@ Partial Public Class VELBENO_Settings
 
     Private Shared Sub GenerateHMAC(xmlPath As String)
 
-        Dim doc As New Xml.XmlDocument
+        Dim doc As New System.Xml.XmlDocument
 
         ' Whitespace must be preserved both when signing and when validating, or the Settings text
         ' hashed here will not match the text hashed on validation.
         doc.PreserveWhitespace = True
         doc.Load(xmlPath)   ' XML's path
 
-        Dim settingsNode As Xml.XmlNode = doc.SelectSingleNode("/Root/Settings")
+        Dim settingsNode As System.Xml.XmlNode = doc.SelectSingleNode("/Root/Settings")
         If settingsNode Is Nothing Then
             Throw New Exception("Missing <Settings> node.")
         End If
 
-        Dim signatureNode As Xml.XmlNode = doc.SelectSingleNode("/Root/Signature")
+        Dim signatureNode As System.Xml.XmlNode = doc.SelectSingleNode("/Root/Signature")
         If Not signatureNode Is Nothing Then
             ' Removing any old Signature keeps a single signature element after the append below.
             doc.DocumentElement.RemoveChild(signatureNode)
@@ -37,15 +37,15 @@ Partial Public Class VELBENO_Settings
 
         '☝️🧠 Now we save the document with "proper format".
         ' Work around Xml.XmlDocument's infamous design
-        Dim settings As New Xml.XmlWriterSettings With {
+        Dim settings As New System.Xml.XmlWriterSettings With {
             .Indent = False,
-            .NewLineHandling = Xml.NewLineHandling.None,
+            .NewLineHandling = System.Xml.NewLineHandling.None,
             .Encoding = New UTF8Encoding(False),
             .OmitXmlDeclaration = False
         }
 
         ' No indentation, so saving leaves the signed Settings text unchanged.
-        Using writer As Xml.XmlWriter = Xml.XmlWriter.Create(xmlPath, settings)
+        Using writer As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(xmlPath, settings)
             doc.Save(writer)
         End Using
 
@@ -67,12 +67,12 @@ Partial Public Class VELBENO_Settings
 
     Public Shared Function ValidateHMAC(xmlPath As String) As Boolean
 
-        Dim doc As New Xml.XmlDocument() With {.PreserveWhitespace = True}
+        Dim doc As New System.Xml.XmlDocument() With {.PreserveWhitespace = True}
 
         doc.Load(xmlPath)   ' XML's path
 
-        Dim settingsNode As Xml.XmlNode = doc.SelectSingleNode("/Root/Settings")
-        Dim signatureNode As Xml.XmlNode = doc.SelectSingleNode("/Root/Signature")
+        Dim settingsNode As System.Xml.XmlNode = doc.SelectSingleNode("/Root/Settings")
+        Dim signatureNode As System.Xml.XmlNode = doc.SelectSingleNode("/Root/Signature")
 
         ' A missing node throws instead of returning False.
         If settingsNode Is Nothing OrElse signatureNode Is Nothing Then

@@ -54,7 +54,7 @@ Partial Public Class FrmToolNotes
     ''' already set when the constructor body and CheckPosition use it as a scale factor.
     ''' </summary>
     Dim DPI As Single = DPI_check(Me.CreateGraphics)
-    Private Shared ReadOnly Log As Logger
+    Private Shared ReadOnly Log As Logger = NLog.LogManager.GetCurrentClassLogger()
 
     Public Sub New()
 

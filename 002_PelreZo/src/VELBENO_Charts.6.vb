@@ -1,0 +1,41 @@
+Partial Public Class VELBENO_Charts
+
+    Public Shared Sub Tornado(ByVal Dest As String,
+            ByVal Front1 As String,
+            ByVal Front1Format As Integer,
+            ByVal CheckTopLabel As Boolean,
+            ByVal TopLabelLeft As String,
+            ByVal TopLabelRight As String,
+            ByVal CheckPivotLabels As Boolean,
+            ByVal CheckPlotGap As Boolean,
+            ByVal CheckPlotInside As Boolean,
+            ByVal Front2 As String,
+            ByVal Front3 As String,
+            ByVal Front4 As String,
+            ByVal Back1 As String,
+            ByVal Back2 As String,
+            ByVal Back3 As String,
+            ByVal Back4 As String,
+            ByVal Front2Format As Integer,
+            ByVal Front3Format As Integer,
+            ByVal Front4Format As Integer,
+            ByVal Back1Format As Integer,
+            ByVal Back2Format As Integer,
+            ByVal Back3Format As Integer,
+            ByVal Back4Format As Integer,
+            ByVal Xaxis1 As String,
+            ByVal Xaxis2 As String,
+            ByVal Xaxis3 As String,
+            ByVal Xaxis4 As String,
+            ByVal p28 As Boolean,
+            ByVal PivotTable As String,
+            ByVal DataSet As String,
+            ByVal FrontValue As String,
+            ByVal BackValue As String,
+            ByVal CheckGrandTotal As Boolean,
+            ByVal CheckSmartSort As Boolean,
+            ByVal CheckAxisPivot As Boolean)
+        Throw New NotImplementedException("issue 11")
+    End Sub
+
+End Class

@@ -1,0 +1,161 @@
+Partial Public Class VELBENO_DataUpdateRefresh
+
+    Public Shared Sub RefreshChartDataWATERFALLHORIZONTAL(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p10 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+    Public Shared Sub RefreshChartDataWATERFALLVERTICAL(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p10 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+    Public Shared Sub RefreshChartDataVARIANCEHORREL(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Back1 As String = "",
+            Optional ByVal Back2 As String = "",
+            Optional ByVal Back3 As String = "",
+            Optional ByVal Back4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p14 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal field2 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+    Public Shared Sub RefreshChartDataVARIANCEVERREL(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Back1 As String = "",
+            Optional ByVal Back2 As String = "",
+            Optional ByVal Back3 As String = "",
+            Optional ByVal Back4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p14 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal field2 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+    Public Shared Sub RefreshChartDataVARIANCEAREASTANDARD(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Back1 As String = "",
+            Optional ByVal Back2 As String = "",
+            Optional ByVal Back3 As String = "",
+            Optional ByVal Back4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p14 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal field2 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+    Public Shared Sub RefreshChartDataVARIANCEWATERFALLHORIZONTAL(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Back1 As String = "",
+            Optional ByVal Back2 As String = "",
+            Optional ByVal Back3 As String = "",
+            Optional ByVal Back4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p14 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal field2 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+    Public Shared Sub RefreshChartDataVARIANCEWATERFALLVERTICAL(ByVal paramChart As Excel.Chart,
+            Optional ByVal Front1 As String = "",
+            Optional ByVal Front2 As String = "",
+            Optional ByVal Front3 As String = "",
+            Optional ByVal Front4 As String = "",
+            Optional ByVal Back1 As String = "",
+            Optional ByVal Back2 As String = "",
+            Optional ByVal Back3 As String = "",
+            Optional ByVal Back4 As String = "",
+            Optional ByVal Xaxis1 As String = "",
+            Optional ByVal Xaxis2 As String = "",
+            Optional ByVal Xaxis3 As String = "",
+            Optional ByVal Xaxis4 As String = "",
+            Optional ByVal p14 As Boolean = False,
+            Optional ByVal cache As String = "",
+            Optional ByVal table As String = "",
+            Optional ByVal field1 As String = "",
+            Optional ByVal field2 As String = "",
+            Optional ByVal subtotal As String = "",
+            Optional ByVal smartsort As String = "",
+            Optional ByVal axis As String = "")
+        Throw New NotImplementedException("issue 10")
+    End Sub
+
+End Class
