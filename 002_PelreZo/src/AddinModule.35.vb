@@ -69,6 +69,7 @@ Partial Public Class AddinModule
         ''' </summary>
         Public Sub New()
             Dim cp = New CreateParams()
+            cp.Caption = "" ' Mono's X11 windows need a caption text (Nothing throws)
             CreateHandle(cp)
         End Sub
 

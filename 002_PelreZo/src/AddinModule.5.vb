@@ -19,7 +19,7 @@ Partial Public Class AddinModule
             Log.InfoExtended("BEG", NameOf(AddinModule_AddinBeginShutdown))
 
             'Release the managed object
-            If (Not (Me.HostApplication) Is Nothing) Then Marshal.ReleaseComObject(Me.HostApplication)
+            If (Not (Me.HostApplication) Is Nothing) Then VELBENO_COM.Release(Me.HostApplication) ' skips a host that is not a COM object
         Catch ex As Exception
             Log.Error(ex, "Error while shutting down the addin")
         Finally

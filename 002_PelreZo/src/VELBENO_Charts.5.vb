@@ -26,7 +26,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        WaterfallChart("WATERFALLHOR", False, Dest, {Front1, Front2, Front3, Front4}, Front1Format, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, ConstColor, ColorType, SlopeIndexes,
+                       p20, cubeD, cubeS, DataFrontColumnNameFormat, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub WaterfallVertical(ByVal Dest As String,
@@ -55,7 +56,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        WaterfallChart("WATERFALLVER", True, Dest, {Front1, Front2, Front3, Front4}, Front1Format, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, ConstColor, ColorType, SlopeIndexes,
+                       p20, cubeD, cubeS, DataFrontColumnNameFormat, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceHorizontalAbsolute(ByVal Dest As String,
@@ -88,7 +90,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceChart("VARIANCEHORABS", False, False, Dest, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, VariancesType,
+                      p23, PivotWBName, PivotSheetName, FrontColumnName, BackColumnName, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceHorizontalRelative(ByVal Dest As String,
@@ -121,7 +124,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceChart("VARIANCEHORREL", False, True, Dest, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, VariancesType,
+                      p23, PivotWBName, PivotSheetName, FrontColumnName, BackColumnName, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceVerticalAbsolute(ByVal Dest As String,
@@ -154,7 +158,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceChart("VARIANCEVERABS", True, False, Dest, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, VariancesType,
+                      p23, PivotWBName, PivotSheetName, FrontColumnName, BackColumnName, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceVerticalRelative(ByVal Dest As String,
@@ -187,7 +192,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceChart("VARIANCEVERREL", True, True, Dest, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, VariancesType,
+                      p23, PivotWBName, PivotSheetName, FrontColumnName, BackColumnName, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceWaterfallHorizontal(ByVal Dest As String,
@@ -223,7 +229,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceWaterfallChart("VARIANCEWATHOR", False, Dest, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, Front1Format, Back1Format,
+                               varianceDirection, chartElementRow, p26, pivotTable1, pivotTable2, pivotTable1Axis, pivotTable2Axis, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceWaterfallVertical(ByVal Dest As String,
@@ -259,7 +266,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceWaterfallChart("VARIANCEWATVER", True, Dest, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4}, Front1Format, Back1Format,
+                               varianceDirection, chartElementRow, p26, pivotTable1, pivotTable2, pivotTable1Axis, pivotTable2Axis, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceAreaZeroLine(ByVal Dest As String,

@@ -183,25 +183,4 @@ Partial Public Class VELBENO_ChartsMisc
 
     End Class
 
-    Partial Public Class VELBENO_VarianceLine
-        ''' <summary>
-        ''' Adds a variance line between two points of the selected add-in chart.
-        ''' Placeholder until issue 12 writes it.
-        ''' </summary>
-        Public Shared Sub Create(ByVal FirstPoint As Integer,
-                ByVal SecondPoint As Integer,
-                ByVal Absolute As Boolean,
-                ByVal Relative As Boolean,
-                ByVal FType As Integer,
-                ByVal LblIncr As String,
-                ByVal SeriesFirst As Integer,
-                ByVal SeriesSecond As Integer,
-                ByVal Dif1 As Integer,
-                ByVal Dif2 As Integer,
-                ByVal FirstPointID As Integer,
-                ByVal SecondPointID As Integer)
-            Throw New NotImplementedException("issue 12")
-        End Sub
-    End Class
-
 End Class

@@ -363,6 +363,8 @@ Namespace Microsoft.Office.Interop.Excel
 
         Friend Function CellValue(r As Integer, c As Integer, datesAsDate As Boolean) As Object
             Try
+                Dim own As Object = Nothing
+                If App.UserFunctions.TryEvaluate(m_Sheet, XL.Cell(r, c), own) Then Return own ' an add-in function (UserFunctions.vb)
                 Return FromXL(XL.Cell(r, c).Value, datesAsDate)
             Catch ex As Exception When Not TypeOf ex Is OutOfMemoryException
                 ' a formula ClosedXML cannot evaluate shows as #NAME?, as in an Excel without that function

@@ -53,6 +53,12 @@ namespace ObroVik.XL
    }
   }
 
+  /// <summary>
+  /// Whether panes show while Excel runs under automation (started by a program, no user). Not public:
+  /// an add-in sets it by reflection at ADXInitialize. Here no host runs under automation, so it is kept only.
+  /// </summary>
+  private bool ShowInAutomation { get; set; }
+
   /// <summary>True once the owner module has been connected to Excel.</summary>
   public bool IsInitialized
   {
