@@ -153,7 +153,7 @@ Partial Public Class AddinModule
                 ' GetActiveObject only attaches to an Outlook that is already running and never
                 ' starts one. Exit Sub here still runs the outer Finally, so the COM releases
                 ' below always execute.
-                olApp = Runtime.InteropServices.Marshal.GetActiveObject("Outlook.Application")
+                olApp = VELBENO_COM.GetActiveObject("Outlook.Application")
             Catch ex As Runtime.InteropServices.COMException
                 MsgBox(VELBENO_Language.MailWithLogsOutlookNotRun, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                 Exit Sub

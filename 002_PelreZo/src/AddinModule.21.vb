@@ -104,7 +104,7 @@ Partial Public Class AddinModule
                                 ' GetActiveObject throws when no Excel instance is running. A
                                 ' failure anywhere in this block, including Open, falls into the
                                 ' Catch, which starts a new instance.
-                                xApp = Marshal.GetActiveObject("Excel.Application")
+                                xApp = VELBENO_COM.GetActiveObject("Excel.Application")
                                 xBooks = xApp.Workbooks
                                 ' A match leaves xBook set and exits. A non-match resets it to
                                 ' Nothing, so after the loop Nothing means the workbook is not
@@ -214,7 +214,7 @@ Partial Public Class AddinModule
                             Process.Start("explorer.exe", folder)
                         ElseIf continueExcel = False Then
                             Try
-                                xApp = Marshal.GetActiveObject("Excel.Application")
+                                xApp = VELBENO_COM.GetActiveObject("Excel.Application")
                                 xBooks = xApp.Workbooks
                                 For i = xBooks.Count To 1 Step -1
                                     xBook = xBooks.Item(i)

@@ -38,7 +38,7 @@ Partial Public Class AddinModule
                 Try
                     ' GetActiveObject throws when no Excel instance is running. The reference only
                     ' confirms Excel is available and is released in Finally.
-                    EXCApp = Marshal.GetActiveObject("Excel.Application")
+                    EXCApp = VELBENO_COM.GetActiveObject("Excel.Application")
                 Catch
                     MsgBox(VELBENO_Language.MsgExcelNotRunning, vbInformation, VELBENO_Language.MsgBoxTITLE)
                     noExcel = True

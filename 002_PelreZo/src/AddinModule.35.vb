@@ -73,6 +73,18 @@ Partial Public Class AddinModule
             CreateHandle(cp)
         End Sub
 
+        ''' <summary>
+        ''' Mono's X11 DestroyWindow takes every native window for a Control's and throws
+        ''' InvalidCastException for this one; the handle is then released (the window ends with the process).
+        ''' </summary>
+        Public Overrides Sub DestroyHandle()
+            Try
+                MyBase.DestroyHandle()
+            Catch ex As InvalidCastException
+                ReleaseHandle()
+            End Try
+        End Sub
+
         Public Shared Sub ResetDpiCache()
             s_DpiX = 0
             s_DpiY = 0

@@ -499,7 +499,7 @@ Partial Public Class TaskPanePptManagerRefresh
             Try
                 ' Refresh needs an Excel instance that is already running. GetActiveObject fails
                 ' when none is running, and the handler then stops after the message.
-                xlApp = CType(Runtime.InteropServices.Marshal.GetActiveObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
+                xlApp = CType(VELBENO_COM.GetActiveObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
             Catch ex As Exception
                 MsgBox(VELBENO_Language.MsgExcelNotRunning, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                 noExcelFound = True
@@ -1039,7 +1039,7 @@ Partial Public Class TaskPanePptManagerRefresh
                 Dim noExcelFound As Boolean = False
 
                 Try
-                    xlApp = CType(Runtime.InteropServices.Marshal.GetActiveObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
+                    xlApp = CType(VELBENO_COM.GetActiveObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
                 Catch ex As Exception
                     MsgBox(VELBENO_Language.MsgExcelNotRunning, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     noExcelFound = True

@@ -16,6 +16,20 @@ Public Class VELBENO_COM
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Marshal.GetActiveObject, or, where there is no running object table (Mono), the
+    ''' application a host program lists under the ProgId in the AppDomain's data.
+    ''' </summary>
+    Public Shared Function GetActiveObject(ByVal progId As String) As Object
+        Try
+            Return Marshal.GetActiveObject(progId)
+        Catch ex As NotImplementedException
+            Dim running As Object = AppDomain.CurrentDomain.GetData(progId)
+            If running Is Nothing Then Throw New COMException("Operation unavailable", &H800401E3)
+            Return running
+        End Try
+    End Function
+
     Public Shared Sub Clean()
         Try
             GC.Collect()

@@ -28,7 +28,7 @@ Public Class VELBENO_Mailing
         Try
             ' GetActiveObject only attaches to a running Outlook and never starts one. When
             ' Outlook is not running, it throws and the user sees the "not running" message.
-            oOL = Runtime.InteropServices.Marshal.GetActiveObject("Outlook.Application")
+            oOL = VELBENO_COM.GetActiveObject("Outlook.Application")
         Catch
             ' Style 64 is the information icon, so these messages carry no buttons other than OK.
             MsgBox(VELBENO_Language.MsgMailOutlookNotRunning, 64, VELBENO_Language.MsgBoxTITLE)
@@ -59,15 +59,15 @@ Public Class VELBENO_Mailing
                                 ' The Finally blocks still run after the Return above, so the
                                 ' add-in, collection and Outlook references are released whether
                                 ' or not an object is returned.
-                                Runtime.InteropServices.Marshal.ReleaseComObject(oAddIn)
+                                VELBENO_COM.Release(oAddIn)
                             End Try
                         End If
                     Finally
-                        Runtime.InteropServices.Marshal.ReleaseComObject(oAddIns)
+                        VELBENO_COM.Release(oAddIns)
                     End Try
                 End If
             Finally
-                Runtime.InteropServices.Marshal.ReleaseComObject(oOL)
+                VELBENO_COM.Release(oOL)
             End Try
         End If
         Return Nothing

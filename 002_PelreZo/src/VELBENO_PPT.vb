@@ -63,7 +63,7 @@ Public Class VELBENO_PPT
             Try
                 ' This only attaches to a PowerPoint that is already running; it never starts one
                 ' and throws when none is found.
-                PPTApp = System.Runtime.InteropServices.Marshal.GetActiveObject("PowerPoint.Application")
+                PPTApp = VELBENO_COM.GetActiveObject("PowerPoint.Application")
             Catch
                 MsgBox(VELBENO_Language.MsgPowerPointNotRunning, vbExclamation, VELBENO_Language.MsgBoxTITLE)
                 mustReturn = True
@@ -654,7 +654,7 @@ Public Class VELBENO_PPT
             'See if excel is running; Otherwise, exit the sub
             Dim ExcelNotRunning = False
             Try
-                ExcelApp = System.Runtime.InteropServices.Marshal.GetActiveObject("Excel.Application")
+                ExcelApp = VELBENO_COM.GetActiveObject("Excel.Application")
             Catch
                 MsgBox(VELBENO_Language.MsgExcelNotRunning, vbInformation, VELBENO_Language.MsgBoxTITLE)
                 ExcelNotRunning = True

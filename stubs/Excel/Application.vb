@@ -391,7 +391,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property SelectedSheets As Sheets
             Get
-                Return New Sheets(m_Workbook, {m_Workbook.ActiveSheet}.OfType(Of Worksheet)().ToList())
+                Return New Sheets(m_Workbook, SelectedSheetList())
             End Get
         End Property
 

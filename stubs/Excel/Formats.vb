@@ -11,6 +11,42 @@ Namespace Microsoft.Office.Interop.Excel
             Return XLColor.FromArgb(rgb And &HFF, (rgb >> 8) And &HFF, (rgb >> 16) And &HFF)
         End Function
 
+        ''' <summary>The format code Excel shows for a cell's number format: the text of a custom one, else the code of
+        ''' the built-in format of that id (0 is "General", as Excel returns for a cell never formatted).</summary>
+        Public Function FormatCode(nf As IXLNumberFormat) As String
+            If Not String.IsNullOrEmpty(nf.Format) Then Return nf.Format
+            Select Case nf.NumberFormatId
+                Case 1 : Return "0"
+                Case 2 : Return "0.00"
+                Case 3 : Return "#,##0"
+                Case 4 : Return "#,##0.00"
+                Case 9 : Return "0%"
+                Case 10 : Return "0.00%"
+                Case 11 : Return "0.00E+00"
+                Case 12 : Return "# ?/?"
+                Case 13 : Return "# ??/??"
+                Case 14 : Return "m/d/yyyy"
+                Case 15 : Return "d-mmm-yy"
+                Case 16 : Return "d-mmm"
+                Case 17 : Return "mmm-yy"
+                Case 18 : Return "h:mm AM/PM"
+                Case 19 : Return "h:mm:ss AM/PM"
+                Case 20 : Return "h:mm"
+                Case 21 : Return "h:mm:ss"
+                Case 22 : Return "m/d/yyyy h:mm"
+                Case 37 : Return "#,##0 ;(#,##0)"
+                Case 38 : Return "#,##0 ;[Red](#,##0)"
+                Case 39 : Return "#,##0.00;(#,##0.00)"
+                Case 40 : Return "#,##0.00;[Red](#,##0.00)"
+                Case 45 : Return "mm:ss"
+                Case 46 : Return "[h]:mm:ss"
+                Case 47 : Return "mmss.0"
+                Case 48 : Return "##0.0E+0"
+                Case 49 : Return "@"
+                Case Else : Return "General"
+            End Select
+        End Function
+
         Public Function ColorFromXL(c As XLColor) As Integer
             Try
                 If c.ColorType = XLColorType.Color Then

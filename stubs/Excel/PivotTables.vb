@@ -56,10 +56,13 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public ReadOnly Property Name As String
+        Public Property Name As String
             Get
                 Return m_XL.Name
             End Get
+            Set(value As String)
+                m_XL.Name = value ' renaming, as a user does in the PivotTable tab
+            End Set
         End Property
 
         Public ReadOnly Property ColumnGrand As Boolean

@@ -594,7 +594,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Property NumberFormat As Object
             Get
-                Return StyleOf(Function(s) s.NumberFormat.Format)
+                Return StyleOf(Function(s) FormatCode(s.NumberFormat))
             End Get
             Set(value As Object)
                 Dim f = CStr(value)

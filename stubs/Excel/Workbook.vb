@@ -288,6 +288,9 @@ Namespace Microsoft.Office.Interop.Excel
             Next
             Dim dir = IO.Path.GetDirectoryName(IO.Path.GetFullPath(path))
             If Not IO.Directory.Exists(dir) Then Throw New COMException("Cannot access '" & dir & "'.")
+            For Each ws In m_Sheets
+                ws.StoreNoteShapes()
+            Next
             m_XL.SaveAs(path)
         End Sub
 

@@ -286,6 +286,13 @@ Namespace Microsoft.Office.Interop.Excel
         Public Sub Activate()
             Dim wb = m_Workbook
             wb.Activate()
+            If Not m_XL.TabSelected Then
+                ' a sheet outside the selected sheets ends their group; one inside keeps it
+                For Each s In wb.m_Sheets
+                    s.m_XL.TabSelected = False
+                Next
+                m_XL.TabSelected = True
+            End If
             Dim was = TryCast(wb.ActiveSheet, Worksheet)
             If was Is Me Then Return
             wb.m_ActiveSheet = CType(Me, Worksheet)
@@ -295,7 +302,19 @@ Namespace Microsoft.Office.Interop.Excel
             App.OnSheetActivate(Me)
         End Sub
 
+        ''' <summary>Replace:=False adds the sheet to the selected sheets (the active sheet stays); else it alone is selected and active.</summary>
         Public Sub [Select](Optional Replace As Object = Nothing)
+            If Not IsOmitted(Replace) AndAlso Not CBool(Replace) Then
+                Dim act = TryCast(m_Workbook.ActiveSheet, Worksheet)
+                If act IsNot Nothing Then act.m_XL.TabSelected = True
+                m_XL.TabSelected = True
+                Return
+            End If
+            If m_XL.TabSelected Then
+                For Each s In m_Workbook.m_Sheets
+                    s.m_XL.TabSelected = False
+                Next
+            End If
             Activate()
         End Sub
 
