@@ -40,6 +40,12 @@ Partial Public Class FrmGeneralSettings
         Cursor.Current = Cursors.Default
     End Sub
 
+    Private Sub FrmGeneralSettings_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ' A dialog the callers never dispose is finalized later; without an owner then, its
+        ' finalizer leaves the window that opened it alone (Mono lays that window out again).
+        Me.Owner = Nothing
+    End Sub
+
     Private Sub FrmGeneralSettings_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub

@@ -33,6 +33,9 @@ Partial Public Class FrmResizeStack
 
     Private Sub FrmResizeStack_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
+        ' A dialog the callers never dispose is finalized later; without an owner then, its
+        ' finalizer leaves the window that opened it alone (Mono lays that window out again).
+        Me.Owner = Nothing
     End Sub
 
     Private Sub BtnStack_Click(sender As Object, e As EventArgs) Handles BtnStack.Click

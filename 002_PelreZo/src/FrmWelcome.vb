@@ -38,6 +38,12 @@ Partial Public Class FrmWelcome
         End Try
     End Sub
 
+    Private Sub FrmWelcome_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ' A dialog the callers never dispose is finalized later; without an owner then, its
+        ' finalizer leaves the window that opened it alone (Mono lays that window out again).
+        Me.Owner = Nothing
+    End Sub
+
     Private Sub BtnStart_Click(sender As Object, e As EventArgs) Handles BtnStart.Click
         Me.DialogResult = DialogResult.OK
         Me.Close()

@@ -538,7 +538,7 @@ Partial Public Class VELBENO_Charts
                 .Size = My.Settings.StyleActiveFontDLabelsFont.Size
                 .Bold = My.Settings.StyleActiveFontDLabelsFont.Bold
                 .Italic = My.Settings.StyleActiveFontDLabelsFont.Italic
-                .Color = My.Settings.StyleActiveFontDLabelsColor
+                .Color = RGB(My.Settings.StyleActiveFontDLabelsColor.R, My.Settings.StyleActiveFontDLabelsColor.G, My.Settings.StyleActiveFontDLabelsColor.B)
             End With
         Catch ex As Exception
             ' A label series that cannot be formatted still carries its values.
@@ -676,7 +676,7 @@ Partial Public Class VELBENO_Charts
                         .Size = My.Settings.StyleActiveFontALabelsFont.Size
                         .Bold = My.Settings.StyleActiveFontALabelsFont.Bold
                         .Italic = My.Settings.StyleActiveFontALabelsFont.Italic
-                        .Color = My.Settings.StyleActiveFontALabelsColor
+                        .Color = RGB(My.Settings.StyleActiveFontALabelsColor.R, My.Settings.StyleActiveFontALabelsColor.G, My.Settings.StyleActiveFontALabelsColor.B)
                     End With
                 Else
                     catAxis.Delete()

@@ -238,7 +238,7 @@ Partial Public Class VELBENO_Charts
             With labels.Font
                 .Name = My.Settings.StyleActiveFontALabelsFont.Name
                 .Size = My.Settings.StyleActiveFontALabelsFont.Size
-                .Color = My.Settings.StyleActiveFontALabelsColor
+                .Color = RGB(My.Settings.StyleActiveFontALabelsColor.R, My.Settings.StyleActiveFontALabelsColor.G, My.Settings.StyleActiveFontALabelsColor.B)
             End With
             RelinkStepAxisLabels(ser, b, n)
         Catch ex As Exception

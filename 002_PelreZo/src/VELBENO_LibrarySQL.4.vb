@@ -73,7 +73,7 @@ Partial Public Class VELBENO_LibrarySQL
 
                     Using reader As New StreamReader(contentTypesEntry.Open())
                         Dim doc = XDocument.Load(reader)
-                        Dim [overrides] = doc.Descendants().Where(Function(x) x.Name.LocalName = "Override")
+                        Dim [overrides] = doc.Descendants().Where(Function(x) x.Name.LocalName = "Override" OrElse x.Name.LocalName = "Default") ' a package may name its main part by a Default (by extension) as well
 
                         Dim expectedMainContentType As String = ""
                         If expectedType = "xlsx" Then

@@ -367,6 +367,8 @@ Partial Public Class VELBENO_LibrarySQL
 
                 'Use PasteSpecial to preserve column withs
                 XlActiveBkDest = XlApp.Selection
+                ' The content itself (values, formulas, formats), as AddRange stored it.
+                XlActiveBkDest.PasteSpecial(Paste:=Excel.XlPasteType.xlPasteAll, Operation:=Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone, SkipBlanks:=False, Transpose:=False)
                 ' This paste type transfers only the source column widths to the selection.
                 XlActiveBkDest.PasteSpecial(Paste:=Excel.XlPasteType.xlPasteColumnWidths, Operation:=Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone, SkipBlanks:=False, Transpose:=False)
 

@@ -31,6 +31,7 @@ Namespace Microsoft.Office.Interop.Excel
             DecimalSeparator = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
             ThousandsSeparator = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator
             UserName = Environment.UserName
+            AddMissingFunctions()
         End Sub
 
         ' ---------------------------------------------------------------- answers a user would give

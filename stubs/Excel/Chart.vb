@@ -757,7 +757,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Private Function PlotVisibleOnlyHides(ws As Worksheet, r As Integer, c As Integer) As Boolean
             If Not m_Chart.PlotVisibleOnly Then Return False
-            Return ws.XL.Row(r).IsHidden OrElse ws.XL.Column(c).IsHidden
+            Return ws.RowIsHidden(r) OrElse ws.ColumnIsHidden(c)
         End Function
 
         Private Shared Function StripBook(t As String, wb As Workbook) As String

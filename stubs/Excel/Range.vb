@@ -803,9 +803,9 @@ Namespace Microsoft.Office.Interop.Excel
         ''' <summary>Hidden rows (for a range of whole rows) or columns (whole columns), as Excel allows.</summary>
         Public Property Hidden As Object
             Get
-                If First.IsEntireColumns AndAlso Not First.IsEntireRows Then Return ColumnNumbers().All(Function(c) XL.Column(c).IsHidden)
-                If First.IsEntireRows OrElse m_Mode = RangeMode.Rows Then Return RowNumbers().All(Function(r) XL.Row(r).IsHidden)
-                If m_Mode = RangeMode.Columns Then Return ColumnNumbers().All(Function(c) XL.Column(c).IsHidden)
+                If First.IsEntireColumns AndAlso Not First.IsEntireRows Then Return m_Areas.All(Function(a) m_Sheet.ColumnsAllHidden(a.C1, a.C2))
+                If First.IsEntireRows OrElse m_Mode = RangeMode.Rows Then Return m_Areas.All(Function(a) m_Sheet.RowsAllHidden(a.R1, a.R2))
+                If m_Mode = RangeMode.Columns Then Return m_Areas.All(Function(a) m_Sheet.ColumnsAllHidden(a.C1, a.C2))
                 Throw New COMException("Unable to get the Hidden property of the Range class (not whole rows or columns).")
             End Get
             Set(value As Object)
@@ -813,12 +813,12 @@ Namespace Microsoft.Office.Interop.Excel
                 Dim byColumns = (First.IsEntireColumns AndAlso Not First.IsEntireRows) OrElse m_Mode = RangeMode.Columns
                 Dim byRows = First.IsEntireRows OrElse m_Mode = RangeMode.Rows
                 If byColumns Then
-                    For Each c In ColumnNumbers()
-                        If hide Then XL.Column(c).Hide() Else XL.Column(c).Unhide()
+                    For Each a In m_Areas
+                        m_Sheet.SetColumnsHidden(a.C1, a.C2, hide)
                     Next
                 ElseIf byRows Then
-                    For Each r In RowNumbers()
-                        If hide Then XL.Row(r).Hide() Else XL.Row(r).Unhide()
+                    For Each a In m_Areas
+                        m_Sheet.SetRowsHidden(a.R1, a.R2, hide)
                     Next
                 Else
                     Throw New COMException("Unable to set the Hidden property of the Range class (not whole rows or columns).")
@@ -880,7 +880,7 @@ Namespace Microsoft.Office.Interop.Excel
             If toRow - fromRow > 5000 Then Return (toRow - fromRow + 1) * XL.RowHeight
             Dim s As Double = 0
             For r = fromRow To toRow
-                If Not XL.Row(r).IsHidden Then s += XL.Row(r).Height
+                If Not m_Sheet.RowIsHidden(r) Then s += XL.Row(r).Height
             Next
             Return s
         End Function
@@ -889,7 +889,7 @@ Namespace Microsoft.Office.Interop.Excel
             If toCol < fromCol Then Return 0
             Dim s As Double = 0
             For c = fromCol To toCol
-                If Not XL.Column(c).IsHidden Then s += ColumnPoints(XL.Column(c).Width)
+                If Not m_Sheet.ColumnIsHidden(c) Then s += ColumnPoints(XL.Column(c).Width)
             Next
             Return s
         End Function
@@ -1097,7 +1097,8 @@ Namespace Microsoft.Office.Interop.Excel
             ElseIf SearchDirection = XlSearchDirection.xlPrevious Then
                 start = cells.Count - 1
             End If
-            Dim cmp = If(caseSens, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
+            Dim rx As New Global.System.Text.RegularExpressions.Regex(WildcardPattern(target, whole),
+                If(caseSens, Global.System.Text.RegularExpressions.RegexOptions.None, Global.System.Text.RegularExpressions.RegexOptions.IgnoreCase) Or Global.System.Text.RegularExpressions.RegexOptions.Singleline)
             For k = 1 To cells.Count
                 Dim t = cells((start + k) Mod cells.Count)
                 Dim cl = Cell(t.Item1, t.Item2)
@@ -1108,11 +1109,32 @@ Namespace Microsoft.Office.Interop.Excel
                 Else
                     text = Convert.ToString(CellValue(t.Item1, t.Item2, True), Globalization.CultureInfo.CurrentCulture)
                 End If
-                If If(whole, String.Equals(text, target, cmp), text.IndexOf(target, cmp) >= 0) Then
+                If rx.IsMatch(text) Then
                     Return New Range(m_Sheet, New XlArea(t.Item1, t.Item2, t.Item1, t.Item2))
                 End If
             Next
             Return Nothing
+        End Function
+
+        ''' <summary>Find's wildcards: * any text, ? one character, ~ takes the next character as it is.</summary>
+        Private Shared Function WildcardPattern(target As String, whole As Boolean) As String
+            Dim sb As New Global.System.Text.StringBuilder()
+            Dim i = 0
+            While i < target.Length
+                Dim ch = target(i)
+                If ch = "~"c AndAlso i + 1 < target.Length Then
+                    i += 1
+                    sb.Append(Global.System.Text.RegularExpressions.Regex.Escape(target(i).ToString()))
+                ElseIf ch = "*"c Then
+                    sb.Append(".*")
+                ElseIf ch = "?"c Then
+                    sb.Append(".")
+                Else
+                    sb.Append(Global.System.Text.RegularExpressions.Regex.Escape(ch.ToString()))
+                End If
+                i += 1
+            End While
+            Return If(whole, "\A" & sb.ToString() & "\z", sb.ToString())
         End Function
 
         Public Function SpecialCells(Type As XlCellType, Optional Value As Object = Nothing) As Range
@@ -1124,8 +1146,8 @@ Namespace Microsoft.Office.Interop.Excel
                     Return New Range(m_Sheet, New XlArea(r, c, r, c))
                 Case XlCellType.xlCellTypeVisible
                     For Each a In m_Areas
-                        Dim rowRuns = Runs(a.R1, a.R2, Function(r) XL.Row(r).IsHidden, a.IsEntireColumns)
-                        Dim colRuns = Runs(a.C1, a.C2, Function(c) XL.Column(c).IsHidden, False)
+                        Dim rowRuns = Runs(a.R1, a.R2, Function(r) m_Sheet.RowIsHidden(r), a.IsEntireColumns)
+                        Dim colRuns = Runs(a.C1, a.C2, Function(c) m_Sheet.ColumnIsHidden(c), False)
                         For Each rr In rowRuns
                             For Each cc In colRuns
                                 res.Add(New XlArea(rr.Item1, cc.Item1, rr.Item2, cc.Item2))
@@ -1166,11 +1188,11 @@ Namespace Microsoft.Office.Interop.Excel
                     res.Add(Tuple.Create(runStart, i - 1)) : runStart = -1
                 End If
             Next
-            If scanTo < toI Then
+            If scanTo < toI AndAlso Not hidden(scanTo + 1) Then
                 If runStart < 0 Then runStart = scanTo + 1
                 res.Add(Tuple.Create(runStart, toI))
             ElseIf runStart >= 0 Then
-                res.Add(Tuple.Create(runStart, toI))
+                res.Add(Tuple.Create(runStart, scanTo))
             End If
             Return res
         End Function
