@@ -262,6 +262,7 @@ Partial Public Class VELBENO_Charts
         Dim ser As Excel.Series = Nothing
         Dim group As Excel.ChartGroup = Nothing
         Dim catAxis As Excel.Axis = Nothing
+        Log.InfoExtended("BEG", typeCode)
         Try
             Dim front As SourceData = Nothing, back As SourceData = Nothing, axis As SourceData = Nothing
             ReadFrontBack(fronts, backs, axes, pivot, ptSheet, ptName, fieldFront, fieldBack, grandTotal, smartSort, front, back, axis)
@@ -274,10 +275,12 @@ Partial Public Class VELBENO_Charts
             Dim posColor As Color, negColor As Color
             VarianceColors(variancesType, relative, posColor, negColor)
             b = ChartBlock.Open(typeCode, n)
+            Log.Info("TMPDBG open")
             WriteVarianceData(b, front, back, axis, n, relative, vertical, posColor, negColor)
             WritePivotSetting(b, "_DATA_POSITIVE_INPUT_PT", ptSheet, ptName, fieldFront, grandTotal, smartSort, axisBool)
             WritePivotSetting(b, "_DATA_NEGATIVE_INPUT_PT", ptSheet, ptName, fieldBack, grandTotal, smartSort, axisBool)
 
+            Log.Info("TMPDBG data")
             Dim length As Double = n * VELBENO_Language.ChtSizeFront
             Dim mainType As XlChartType = If(vertical, XlChartType.xlBarClustered, XlChartType.xlColumnClustered)
             If vertical Then
@@ -325,6 +328,7 @@ Partial Public Class VELBENO_Charts
             End If
             FinishChart(ch, hasAxis, If(vertical, VELBENO_Language.ChtHeight, length))
             If vertical Then ch.ChartArea.Height = length
+            Log.Info("TMPDBG done")
         Catch ex As Exception
             CreationFailed(ex, ch, typeCode.ToLower)
         Finally
@@ -333,6 +337,7 @@ Partial Public Class VELBENO_Charts
             VELBENO_COM.Release(ch)
             If b IsNot Nothing Then b.Release()
         End Try
+        Log.InfoExtended("END", typeCode)
     End Sub
 
     ''' <summary>

@@ -201,7 +201,7 @@ Partial Public Class VELBENO_ChartsMisc
                 ' The relative value in the unit _LAB_VAL_CHECK names: ratio (shown as %), number
                 ' of percent, percentage points, basis points.
                 Dim ratio As String = "(" & cellOf(5) & "-" & cellOf(4) & ")/ABS(" & cellOf(4) & ")"
-                setCell(13, "=IF(" & cellOf(4) & "=0,NA(),CHOOSE(" & cellOf(14) & "+1," & ratio & "," & ratio & "*100," & ratio & "*100," & ratio & "*10000))", "_LAB_VAL_REL")
+                setCell(13, "=IF(" & cellOf(4) & "=0,NA(),IF(" & cellOf(14) & "=0," & ratio & ",IF(" & cellOf(14) & "=3," & ratio & "*10000," & ratio & "*100)))", "_LAB_VAL_REL")
                 setCell(14, 0, "_LAB_VAL_CHECK")
                 setCell(15, vlIndex, "_NO")
                 ' Label positions across the value axis: the middle of the vertical line; a
@@ -275,7 +275,7 @@ Partial Public Class VELBENO_ChartsMisc
                         .Name = My.Settings.StyleActiveFontDLabelsFont.Name
                         .Size = My.Settings.StyleActiveFontDLabelsFont.Size
                         .Bold = My.Settings.StyleActiveFontDLabelsFont.Bold
-                        .Color = My.Settings.StyleActiveFontDLabelsColor
+                        .Color = RGB(My.Settings.StyleActiveFontDLabelsColor.R, My.Settings.StyleActiveFontDLabelsColor.G, My.Settings.StyleActiveFontDLabelsColor.B)
                     End With
                 Catch exFont As Exception
                     Log.Warn(exFont, "Variance line label font")

@@ -92,7 +92,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property ActiveWorkbook As Workbook
             Get
                 If m_ActiveWorkbook IsNot Nothing AndAlso Not m_Workbooks.Contains(m_ActiveWorkbook) Then m_ActiveWorkbook = Nothing
-                If m_ActiveWorkbook Is Nothing AndAlso m_Workbooks.Count > 0 Then m_ActiveWorkbook = m_Workbooks(m_Workbooks.Count)
+                If m_ActiveWorkbook Is Nothing AndAlso m_Workbooks.Count > 0 Then m_ActiveWorkbook = If(LastVisibleWorkbook(), m_Workbooks(m_Workbooks.Count))
                 Return m_ActiveWorkbook
             End Get
         End Property
@@ -387,7 +387,24 @@ Namespace Microsoft.Office.Interop.Excel
             m_Workbook = wb
         End Sub
 
-        Public Property Visible As Boolean = True
+        Private m_Visible As Boolean = True
+
+        ''' <summary>Hiding the active workbook's window makes the workbook last active with a visible window the
+        ''' active one (a hidden workbook is not active); showing it again does not activate it.</summary>
+        Public Property Visible As Boolean
+            Get
+                Return m_Visible
+            End Get
+            Set(value As Boolean)
+                m_Visible = value
+                Dim app = m_Workbook.m_App
+                If Not value AndAlso app.m_ActiveWorkbook Is m_Workbook Then
+                    Dim nxt = app.LastVisibleWorkbook()
+                    If nxt IsNot Nothing Then nxt.Activate()
+                End If
+            End Set
+        End Property
+
         Public Property Caption As Object
 
         Public ReadOnly Property SelectedSheets As Sheets

@@ -11,8 +11,6 @@ Namespace Microsoft.Office.Interop.Excel
 
     ''' <summary>The notes of a sheet, row by row.</summary>
     Public Class Comments
-        Implements IEnumerable
-
         Private ReadOnly m_Sheet As Worksheet
 
         Friend Sub New(sheet As Worksheet)
@@ -29,26 +27,10 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public ReadOnly Property Parent As Object
-            Get
-                Return m_Sheet
-            End Get
-        End Property
-
         Public Function Item(Index As Integer) As Comment
             Dim l = List()
             If Index < 1 OrElse Index > l.Count Then Throw New COMException("The index into the specified collection is out of bounds.")
             Return l(Index - 1)
-        End Function
-
-        Default Public ReadOnly Property _Default(Index As Integer) As Comment
-            Get
-                Return Item(Index)
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List().GetEnumerator()
         End Function
     End Class
 

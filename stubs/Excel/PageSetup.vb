@@ -11,12 +11,6 @@ Namespace Microsoft.Office.Interop.Excel
             m_Sheet = sheet
         End Sub
 
-        Public ReadOnly Property Parent As Object
-            Get
-                Return m_Sheet
-            End Get
-        End Property
-
         ''' <summary>The print area as an absolute address ("$A$1:$B$2", areas joined by commas), "" when none;
         ''' set an address or a name of the sheet, or "" (or False) to remove it.</summary>
         Public Property PrintArea As String

@@ -999,8 +999,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Function
 
         Public Function CopyPicture(Optional Appearance As XlPictureAppearance = XlPictureAppearance.xlScreen, Optional Format As XlCopyPictureFormat = XlCopyPictureFormat.xlPicture) As Object
-            Dim img As New System.Drawing.Bitmap(Math.Max(1, CInt(CDbl(Width) / 0.75)), Math.Max(1, CInt(CDbl(Height) / 0.75)))
-            Global.Microsoft.Office.Core.OfficeClipboard.SetContent(Me, True, img)
+            Global.Microsoft.Office.Core.OfficeClipboard.SetContent(Me, True, RenderPicture())
             Return True
         End Function
 

@@ -1,7 +1,8 @@
 ' Stand-in for the view settings of Microsoft.Office.Interop.Excel: Window.Zoom, DisplayGridlines, DisplayHeadings,
 ' FreezePanes, Split, the scroll bars and sheet tabs of a window, the sheets selected in it (SelectedSheets), and
-' Application.DisplayFormulaBar / DisplayFullScreen. What Excel keeps per sheet (zoom, gridlines, headings, frozen
-' panes, selected tabs) lives in the ClosedXML sheet, so it is saved with the file; the rest is held here.
+' Application.DisplayFormulaBar / DisplayFullScreen, and which workbook becomes active when the active one's window
+' is hidden. What Excel keeps per sheet (zoom, gridlines, headings, frozen panes, selected tabs) lives in the
+' ClosedXML sheet, so it is saved with the file; the rest is held here.
 Imports System.Runtime.InteropServices
 
 Namespace Microsoft.Office.Interop.Excel
@@ -9,6 +10,22 @@ Namespace Microsoft.Office.Interop.Excel
     Partial Public Class _Application
         Public Property DisplayFormulaBar As Boolean = True
         Public Property DisplayFullScreen As Boolean
+
+        ' the open workbooks, the one activated last at the end
+        Private ReadOnly m_ActivationOrder As New List(Of Workbook)
+
+        Friend Sub NoteActivated(wb As Workbook)
+            m_ActivationOrder.Remove(wb)
+            m_ActivationOrder.Add(wb)
+        End Sub
+
+        ''' <summary>The open workbook with a visible window that was active last (or opened last), Nothing when none.</summary>
+        Friend Function LastVisibleWorkbook() As Workbook
+            Dim open = Workbooks.ToList()
+            m_ActivationOrder.RemoveAll(Function(w) Not open.Contains(w))
+            Dim order = open.Where(Function(w) Not m_ActivationOrder.Contains(w)).Concat(m_ActivationOrder).ToList()
+            Return order.LastOrDefault(Function(w) w.Windows(1).Visible)
+        End Function
     End Class
 
     Partial Public Class _Worksheet

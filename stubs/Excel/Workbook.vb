@@ -242,6 +242,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public Sub Activate()
             Dim was = m_App.m_ActiveWorkbook
             m_App.m_ActiveWorkbook = CType(Me, Workbook)
+            m_App.NoteActivated(CType(Me, Workbook))
             If was IsNot Me Then
                 m_App.m_Selection = Nothing
                 m_App.m_ActiveChart = Nothing

@@ -2,7 +2,8 @@
 ' DocumentWindow, Selection and View (PowerPoint's application object, its windows and what they show).
 ' No PowerPoint runs here: the application holds its presentations and windows in memory. A window shows
 ' one slide of its presentation (View.Slide) and keeps a selection (none, slides or shapes); Shape.Select
-' and Slide.Select change it and raise WindowSelectionChange, as PowerPoint does.
+' and Slide.Select change it and raise WindowSelectionChange, as PowerPoint does; a window that becomes the
+' active one raises WindowActivate.
 Imports System.Runtime.InteropServices
 
 Namespace Microsoft.Office.Interop.PowerPoint
@@ -16,6 +17,9 @@ Namespace Microsoft.Office.Interop.PowerPoint
 
         ''' <summary>Raised when the selection in a document window changes (Sel: that window's selection).</summary>
         Public Event WindowSelectionChange(Sel As Selection)
+
+        ''' <summary>Raised when a document window becomes the active one (opened, or another one left).</summary>
+        Public Event WindowActivate(Pres As Presentation, Wn As DocumentWindow)
 
         Public Sub New()
             m_Presentations = New Presentations(Me)
@@ -72,15 +76,22 @@ Namespace Microsoft.Office.Interop.PowerPoint
         Friend Function OpenWindow(pres As Presentation) As DocumentWindow
             Dim win As New DocumentWindow(pres)
             m_Windows.m_Items.Add(win)
-            m_ActiveWindow = win
+            Activate(win)
             Return win
         End Function
+
+        ''' <summary>Makes the window (or none) the active one; a change to a window raises WindowActivate.</summary>
+        Friend Sub Activate(win As DocumentWindow)
+            If win Is m_ActiveWindow Then Return
+            m_ActiveWindow = win
+            If win IsNot Nothing Then RaiseEvent WindowActivate(win.Presentation, win)
+        End Sub
 
         ''' <summary>Closes the presentation's windows; the last remaining window becomes active.</summary>
         Friend Sub CloseWindows(pres As Presentation)
             m_Windows.m_Items.RemoveAll(Function(w) w.m_Presentation Is pres)
             If m_ActiveWindow IsNot Nothing AndAlso m_ActiveWindow.m_Presentation Is pres Then
-                m_ActiveWindow = m_Windows.m_Items.LastOrDefault()
+                Activate(m_Windows.m_Items.LastOrDefault())
             End If
         End Sub
 
@@ -202,7 +213,7 @@ Namespace Microsoft.Office.Interop.PowerPoint
             If replace OrElse m_SelectionType <> PpSelectionType.ppSelectionShapes Then ClearSelection()
             If Not m_SelectedShapes.Contains(shp) Then m_SelectedShapes.Add(shp)
             m_SelectionType = PpSelectionType.ppSelectionShapes
-            m_Presentation.m_Application.m_ActiveWindow = Me
+            m_Presentation.m_Application.Activate(Me)
             m_Presentation.m_Application.OnSelectionChange(Me)
         End Sub
 
@@ -211,7 +222,7 @@ Namespace Microsoft.Office.Interop.PowerPoint
             ClearSelection()
             m_SelectedSlides.Add(sld)
             m_SelectionType = PpSelectionType.ppSelectionSlides
-            m_Presentation.m_Application.m_ActiveWindow = Me
+            m_Presentation.m_Application.Activate(Me)
             m_Presentation.m_Application.OnSelectionChange(Me)
         End Sub
 
