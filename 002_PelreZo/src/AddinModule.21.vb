@@ -93,7 +93,7 @@ Partial Public Class AddinModule
                         For Each filePath As String In Items
                             Dim folder = System.IO.Path.GetDirectoryName(filePath)
                             If Not extractedFolderPath.Contains(folder) Then
-                                Process.Start("explorer.exe", folder)
+                                Process.Start(New ProcessStartInfo(folder) With {.UseShellExecute = True}) ' the shell's file manager on the folder (Explorer on Windows, xdg-open elsewhere)
                                 extractedFolderPath.Add(folder)
                             End If
                         Next
@@ -211,7 +211,7 @@ Partial Public Class AddinModule
 
                         If continueExcel = True Then
                             Dim folder As String = System.IO.Path.GetDirectoryName(filePath)
-                            Process.Start("explorer.exe", folder)
+                            Process.Start(New ProcessStartInfo(folder) With {.UseShellExecute = True}) ' the shell's file manager on the folder (Explorer on Windows, xdg-open elsewhere)
                         ElseIf continueExcel = False Then
                             Try
                                 xApp = VELBENO_COM.GetActiveObject("Excel.Application")

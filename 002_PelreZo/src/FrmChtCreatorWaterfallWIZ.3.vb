@@ -15,29 +15,31 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
     Private currentStep As Integer
 
     ' Positons for wizards steps
-    Private ptStart As Point
+    Private ptStart As Point = New Point(220, 105)
     ''' <summary>
     ''' Parking location for panels and buttons that are not shown in the current step.
     ''' </summary>
-    Private ptRest As Point
+    Private ptRest As Point = New Point(1000, 500)
 
     ' Positions for control buttons (Next = Create)
-    Private ptNextBtnStart As Point
+    Private ptNextBtnStart As Point = New Point(722, 547)
 
     ' Back button colors and font formatting
-    Private BtnBackColorDisabled As Color
+    Private BtnBackColorDisabled As Color = Color.FromArgb(210, 210, 210)
     ''' <summary>
     ''' The Back button gets these three colours when enabled and BtnBackColorDisabled for all three
     ''' states when disabled.
     ''' </summary>
-    Private BtnBackColorEnabledMain As Color
-    Private BtnBackColorEnabledOver As Color
-    Private BtnBackColorEnabledDown As Color
+    Private BtnBackColorEnabledMain As Color = Color.FromArgb(56, 114, 70)
+    Private BtnBackColorEnabledOver As Color = Color.FromArgb(43, 92, 55)
+    Private BtnBackColorEnabledDown As Color = Color.FromArgb(33, 74, 47)
+    ' The DPI factor is taken here rather than from the DPI field, which another part of the
+    ' class may initialise later.
     ''' <summary>
     ''' The active step label uses LabelFontActive and all the others LabelFontDisabled.
     ''' </summary>
-    Private LabelFontDisabled As Font
-    Private LabelFontActive As Font
+    Private LabelFontDisabled As Font = VELBENO_DPI.DPI_SetFont(New Font("Segoe UI", 11, FontStyle.Regular), VELBENO_DPI.DPI_check(CreateGraphics))
+    Private LabelFontActive As Font = VELBENO_DPI.DPI_SetFont(New Font("Segoe UI", 11, FontStyle.Bold), VELBENO_DPI.DPI_check(CreateGraphics))
 
     Private Shared ReadOnly Log As NLog.Logger = NLog.LogManager.GetCurrentClassLogger()
     Private Shared Chk As Boolean

@@ -300,7 +300,7 @@ Partial Public Class FrmLibraryExcel
             ' Verify that the directory exists before trying to open it
             If IO.Directory.Exists(directoryPath) Then
                 ' Use Process.Start to open the directory in Windows Explorer
-                Process.Start("explorer.exe", directoryPath)
+                Process.Start(New ProcessStartInfo(directoryPath) With {.UseShellExecute = True}) ' the shell's file manager on the folder (Explorer on Windows, xdg-open elsewhere)
             Else
                 MsgBox(VELBENO_Language.LibMsgFileNotFound, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
             End If

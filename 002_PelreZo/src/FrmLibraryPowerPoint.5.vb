@@ -250,7 +250,7 @@ Partial Public Class FrmLibraryPowerPoint
 
             If IO.Directory.Exists(directoryPath) Then
                 ' This opens the containing folder, not the file itself.
-                Process.Start("explorer.exe", directoryPath)
+                Process.Start(New ProcessStartInfo(directoryPath) With {.UseShellExecute = True}) ' the shell's file manager on the folder (Explorer on Windows, xdg-open elsewhere)
             Else
                 MsgBox(LibMsgFileNotFound, MsgBoxStyle.Information, MsgBoxTITLE)
             End If

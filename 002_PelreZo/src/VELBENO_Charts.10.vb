@@ -75,8 +75,9 @@ Partial Public Class VELBENO_Charts
 
     ''' <summary>
     ''' Writes six fill columns (C = 0, A, R, G, B, pattern P) and six line columns (A, R, G, B,
-    ''' line pattern LP, line style LS) of count points in one colour, and names them
-    ''' baseName &amp; "_HIGHLIGHT_" C..P and baseName &amp; "_HIGHLIGHT_" &amp; tag &amp; "_" A..LS.
+    ''' line pattern LP, line style LS) of count points in one colour, and names them (after the
+    ''' chart's data prefix) baseName &amp; "_HIGHLIGHT_" C..P and baseName &amp; "_HIGHLIGHT_" &amp;
+    ''' tag &amp; "_" A..LS.
     ''' </summary>
     Friend Shared Sub WriteUniformHighlight(ByVal b As ChartBlock, ByVal fillOffset As Integer, ByVal lineOffset As Integer, ByVal count As Integer,
                                             ByVal fill As Color, ByVal pattern As Integer, ByVal line As Color, ByVal linePattern As Integer, ByVal lineStyle As Integer,
@@ -151,7 +152,7 @@ Partial Public Class VELBENO_Charts
         End Try
     End Function
 
-    ''' <summary>Writes the pivot setting text of one input of the chart: the _PT texts of its inputs.</summary>
+    ''' <summary>Writes the pivot setting text (the _PT name) of one input of the chart.</summary>
     Friend Shared Sub WritePivotSetting(ByVal b As ChartBlock, ByVal suffix As String, ByVal ptSheet As String, ByVal ptName As String, ByVal field As String, ByVal grandTotal As Boolean, ByVal smartSort As Boolean, ByVal axisBool As Boolean)
         VELBENO_COM.Release(SetName(b.Names, b.DataPrefix & suffix, PivotSettingText(ptSheet, ptName, field, grandTotal, smartSort, axisBool)))
     End Sub
@@ -241,8 +242,8 @@ Partial Public Class VELBENO_Charts
         ' Formats of every point: positive columns +28..+33 / +50..+55, negative +34..+39 / +56..+61.
         Dim pattern As Integer = My.Settings.StyleActiveVarAbsScenario1Pattern
         Dim lineStyle As Integer = My.Settings.StyleActiveVarAbsColumnScenario1LineStyle
-        WriteUniformHighlight(b, 28, 50, nF, posColor, pattern, posColor, 0, lineStyle, b.DataPrefix & "_DATA_POSITIVE", "BF")
-        WriteUniformHighlight(b, 34, 56, nB, negColor, pattern, negColor, 0, lineStyle, b.DataPrefix & "_DATA_NEGATIVE", "BB")
+        WriteUniformHighlight(b, 28, 50, nF, posColor, pattern, posColor, 0, lineStyle, "_DATA_POSITIVE", "BF")
+        WriteUniformHighlight(b, 34, 56, nB, negColor, pattern, negColor, 0, lineStyle, "_DATA_NEGATIVE", "BB")
         WriteValueColumn(b, 40, nF, Function(r) 0)
         VELBENO_COM.Release(b.SetColumnName("_MARK", 40, nF))
     End Sub
@@ -275,12 +276,9 @@ Partial Public Class VELBENO_Charts
             Dim posColor As Color, negColor As Color
             VarianceColors(variancesType, relative, posColor, negColor)
             b = ChartBlock.Open(typeCode, n)
-            Log.Info("TMPDBG open")
             WriteVarianceData(b, front, back, axis, n, relative, vertical, posColor, negColor)
             WritePivotSetting(b, "_DATA_POSITIVE_INPUT_PT", ptSheet, ptName, fieldFront, grandTotal, smartSort, axisBool)
             WritePivotSetting(b, "_DATA_NEGATIVE_INPUT_PT", ptSheet, ptName, fieldBack, grandTotal, smartSort, axisBool)
-
-            Log.Info("TMPDBG data")
             Dim length As Double = n * VELBENO_Language.ChtSizeFront
             Dim mainType As XlChartType = If(vertical, XlChartType.xlBarClustered, XlChartType.xlColumnClustered)
             If vertical Then
@@ -328,7 +326,6 @@ Partial Public Class VELBENO_Charts
             End If
             FinishChart(ch, hasAxis, If(vertical, VELBENO_Language.ChtHeight, length))
             If vertical Then ch.ChartArea.Height = length
-            Log.Info("TMPDBG done")
         Catch ex As Exception
             CreationFailed(ex, ch, typeCode.ToLower)
         Finally

@@ -308,7 +308,8 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceAreaZeroChart(Dest, {frontrange1, frontrange2, frontrange3, frontrange4}, {backrange1, backrange2, backrange3, backrange4}, {axisparam1, axisparam2, axisparam3, axisparam4},
+                              varianceType, frontmarker1, valueient1, p31, firstnum, secondnum, lookupfield1, lookupfield2, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
     Public Shared Sub VarianceAreaStandard(ByVal Dest As String,
@@ -358,7 +359,9 @@ Partial Public Class VELBENO_Charts
             ByVal CheckGrandTotal As Boolean,
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
-        Throw New NotImplementedException("issue 10")
+        VarianceAreaStandardChart(Dest, {frontrange1, frontrange2, frontrange3, frontrange4}, {backrange1, backrange2, backrange3, backrange4}, {axisparam1, axisparam2, axisparam3, axisparam4},
+                                  remotefrontindex1, remotebackindex1, varianceType, CheckColorUnderChart, frontmarker1, valueient1, backmarker1, valueientback1,
+                                  p40, firstnum, secondnum, lookupfield1, lookupfield2, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 
 End Class

@@ -230,8 +230,9 @@ Partial Public Class VELBENO_Charts
         WriteTornadoLabels(b, 5, nB, 18, "_LAB_BACK_SWITCH", "_DATA_LAB_PL", "")
 
         WriteScaleCells(b, 22, New List(Of String) From {b.Addr(14, 1) & ":" & b.Addr(14, nF), b.Addr(12, 1) & ":" & b.Addr(13, n), backColumn})
-        WriteStyleColumns(b, 28, 40, nF, frontRowFormats, "_DATA_FRONT_HIGHLIGHT_", "BF_")
-        WriteStyleColumns(b, 34, 46, nB, backRowFormats, "_DATA_BACK_HIGHLIGHT_", "BB_")
+        ' A refresh passes no formats: it keeps and extends the colours the points have.
+        If frontRowFormats IsNot Nothing Then WriteStyleColumns(b, 28, 40, nF, frontRowFormats, "_DATA_FRONT_HIGHLIGHT_", "BF_")
+        If backRowFormats IsNot Nothing Then WriteStyleColumns(b, 34, 46, nB, backRowFormats, "_DATA_BACK_HIGHLIGHT_", "BB_")
     End Sub
 
     Private Shared Sub WriteTornadoLabels(ByVal b As ChartBlock, ByVal valueOffset As Integer, ByVal count As Integer, ByVal switchOffset As Integer,

@@ -123,7 +123,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
             Optional ByVal subtotal As String = "",
             Optional ByVal smartsort As String = "",
             Optional ByVal axis As String = "")
-        Throw New NotImplementedException("issue 10")
+        RefreshVarianceAreaStandard(paramChart, {Front1, Front2, Front3, Front4}, {Back1, Back2, Back3, Back4}, {Xaxis1, Xaxis2, Xaxis3, Xaxis4},
+                                    p14, cache, table, field1, field2, AsBool(subtotal), AsBool(smartsort), AsBool(axis))
     End Sub
 
     Public Shared Sub RefreshChartDataVARIANCEWATERFALLHORIZONTAL(ByVal paramChart As Excel.Chart,
@@ -470,6 +471,57 @@ Partial Public Class VELBENO_DataUpdateRefresh
         Finally
             VELBENO_COM.Release(catAxis) : VELBENO_COM.Release(ser) : VELBENO_COM.Release(seriesCol)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Refreshes a standard variance-area chart (VARIANCEAREAINPUT) from new front, back and axis
+    ''' ranges, or from the pivot fields field1 (front) and field2 (back). Line colours and
+    ''' markers stay those the chart has.
+    ''' </summary>
+    Private Shared Sub RefreshVarianceAreaStandard(ByVal paramChart As Excel.Chart,
+                                                   ByVal fronts() As String, ByVal backs() As String, ByVal axes() As String,
+                                                   ByVal pivot As Boolean, ByVal ptSheet As String, ByVal ptName As String, ByVal field1 As String, ByVal field2 As String,
+                                                   ByVal grandTotal As Boolean, ByVal smartSort As Boolean, ByVal axisBool As Boolean)
+        Const typeCode As String = "VARIANCEAREAINPUT"
+        Dim xlApp As Excel.Application = AddinModule.CurrentInstance.ExcelApp
+        Dim b As VELBENO_Charts.ChartBlock = Nothing
+        Log.InfoExtended("BEG", "RefreshChartData" & typeCode)
+        Using New VELBENO_PerformanceBoost(xlApp)
+            Try
+                b = VELBENO_Charts.ChartBlock.FromChart(paramChart)
+                If b Is Nothing OrElse b.TypeCode <> typeCode Then Exit Try
+                If Not pivot AndAlso String.Join("", fronts) & String.Join("", backs) = "" Then Exit Try
+                Dim front As VELBENO_Charts.SourceData = Nothing, back As VELBENO_Charts.SourceData = Nothing, axis As VELBENO_Charts.SourceData = Nothing
+                VELBENO_Charts.ReadFrontBack(fronts, backs, axes, pivot, ptSheet, ptName, field1, field2, grandTotal, smartSort, front, back, axis)
+                If front.Count = 0 OrElse back.Count = 0 Then Exit Try
+                Dim n As Integer = Math.Max(front.Count, Math.Max(back.Count, axis.Count))
+
+                Dim frontLine As Color? = VELBENO_Charts.ReadHighlightColor(b, "_DATA_FRONT")
+                Dim backLine As Color? = VELBENO_Charts.ReadHighlightColor(b, "_DATA_BACK")
+                Dim markerFront As Excel.Range = b.Cell(52, 1), markerBack As Excel.Range = b.Cell(52, 2)
+                Dim frontMarkers As Boolean = IsNumeric(markerFront.Value) AndAlso CDbl(markerFront.Value) = 1
+                Dim backMarkers As Boolean = IsNumeric(markerBack.Value) AndAlso CDbl(markerBack.Value) = 1
+                VELBENO_COM.Release(markerFront) : VELBENO_COM.Release(markerBack)
+
+                b.Resize(n)
+                ClearRows(b, n + 1, b.Rows, 1, 51)
+                VELBENO_Charts.WriteAreaStandardData(b, front, back, axis, n,
+                                                     If(frontLine.HasValue, frontLine.Value, VELBENO_Charts.LineColorOf(0)),
+                                                     If(backLine.HasValue, backLine.Value, VELBENO_Charts.LineColorOf(1)), frontMarkers, backMarkers)
+                If pivot Then
+                    VELBENO_Charts.WritePivotSetting(b, "_DATA_POSITIVE_INPUT_PT", ptSheet, ptName, field1, grandTotal, smartSort, axisBool)
+                    VELBENO_Charts.WritePivotSetting(b, "_DATA_NEGATIVE_INPUT_PT", ptSheet, ptName, field2, grandTotal, smartSort, axisBool)
+                End If
+                RelinkSeries(paramChart, b, n, False, If(pivot, axisBool, axis.Count > 0))
+                ResizeAfterRefresh(paramChart, typeCode)
+            Catch ex As Exception
+                Log.Error(ex, "Error in " & typeCode & " data source change")
+            Finally
+                If b IsNot Nothing Then b.Release()
+                VELBENO_COM.Clean()
+            End Try
+        End Using
+        Log.InfoExtended("END", "RefreshChartData" & typeCode)
     End Sub
 
 End Class

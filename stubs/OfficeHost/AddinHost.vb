@@ -19,6 +19,7 @@ Public Class AddinHost
     Public ReadOnly [Module] As ADXAddinModule
     Public ReadOnly ExcelEvents As ADXExcelAppEvents
     Public ReadOnly PowerPointEvents As ADXPowerPointAppEvents
+    Public ReadOnly XllModule As ADXXLLModule
     Private WithEvents XlApp As Excel.Application
     Private WithEvents PpApp As PowerPoint.Application
 
@@ -38,10 +39,35 @@ Public Class AddinHost
                 Throw New ArgumentException("The host is excel or powerpoint, not " & hostName)
         End Select
         If String.IsNullOrEmpty(addinPath) Then addinPath = Path.Combine(Path.GetDirectoryName(GetType(AddinHost).Assembly.Location), "PelreZo.dll")
-        [Module] = CType(Activator.CreateInstance(FindProgId(Assembly.LoadFrom(Path.GetFullPath(addinPath)), AddinProgId)), ADXAddinModule)
+        Dim asm = Assembly.LoadFrom(Path.GetFullPath(addinPath))
+        [Module] = CType(Activator.CreateInstance(FindProgId(asm, AddinProgId)), ADXAddinModule)
+        If XlApp IsNot Nothing Then XllModule = LoadXll(asm)
         ExcelEvents = Components(Of ADXExcelAppEvents)().FirstOrDefault()
         PowerPointEvents = Components(Of ADXPowerPointAppEvents)().FirstOrDefault()
     End Sub
+
+    ''' <summary>
+    ''' Excel loading the add-in's XLL: the module's class is created and each function it describes joins
+    ''' Excel's (the stand-in's UserFunctions); a reference argument reaches the function as an ADXExcelRef,
+    ''' an ADXExcelError result returns as Excel's error value.
+    ''' </summary>
+    Private Function LoadXll(asm As Assembly) As ADXXLLModule
+        Dim t = asm.GetTypes().FirstOrDefault(Function(x) GetType(ADXXLLModule).IsAssignableFrom(x) AndAlso Not x.IsAbstract)
+        If t Is Nothing Then Return Nothing
+        Dim xll = CType(Activator.CreateInstance(t), ADXXLLModule)
+        For Each d In xll.GetFunctionDescriptors()
+            Dim name = d.FunctionName
+            XlApp.UserFunctions.Add(name, Function(args)
+                                              Dim v = xll.CallFunction(name, args.Select(Function(a) If(TypeOf a Is Excel.Range, ToXllRef(CType(a, Excel.Range)), a)).ToArray())
+                                              Return If(TypeOf v Is ADXExcelError, CObj(&H800A0000 + CInt(v)), v)
+                                          End Function)
+        Next
+        Return xll
+    End Function
+
+    Private Shared Function ToXllRef(r As Excel.Range) As ADXExcelRef
+        Return New ADXExcelRef(r.Row - 1, r.Row + r.Rows.Count - 2, r.Column - 1, r.Column + r.Columns.Count - 2)
+    End Function
 
     ''' <summary>The class registered under the ProgId, as COM would find it.</summary>
     Private Shared Function FindProgId(asm As Assembly, progId As String) As Type

@@ -48,6 +48,8 @@ Public Class LicenceTests
     Public Sub StartupWritesTheLogWhereTheCodeSays()
         Using closer As New ModalCloser(), ui As New UiThreadContext()
             Dim started As DateTime = DateTime.Now.AddSeconds(-2)
+            ' Another test's AddinBeginShutdown shuts NLog down for the whole process; a program start loads it once.
+            If NLog.LogManager.Configuration Is Nothing Then NLog.LogManager.Setup().LoadConfigurationFromFile("NLog.config")
             StartAddin()
             PumpUntil(Function() False, 1)
 
@@ -132,12 +134,30 @@ End Class
 ''' awaits begun in the add-in's handlers continue on this thread when it pumps messages.
 ''' </summary>
 Friend NotInheritable Class UiThreadContext
+    Inherits Threading.SynchronizationContext
     Implements IDisposable
 
     Private ReadOnly previous As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+    ' Posts go to this thread's queue, which the tests pump (Mono's WindowsFormsSynchronizationContext
+    ' posts to the thread that first made one, and xunit runs tests on several threads).
+    Private ReadOnly target As New System.Windows.Forms.Control()
+
+    Shared Sub New()
+        ' Checks run on pool threads; dialogs left waiting by earlier tests must not starve them.
+        Threading.ThreadPool.SetMinThreads(64, 64)
+    End Sub
 
     Public Sub New()
-        Threading.SynchronizationContext.SetSynchronizationContext(New System.Windows.Forms.WindowsFormsSynchronizationContext())
+        Dim handle = target.Handle ' BeginInvoke needs the handle
+        Threading.SynchronizationContext.SetSynchronizationContext(Me)
+    End Sub
+
+    Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+        target.BeginInvoke(d, state)
+    End Sub
+
+    Public Overrides Sub Send(d As Threading.SendOrPostCallback, state As Object)
+        target.Invoke(d, state)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
