@@ -168,12 +168,7 @@ Partial Public Class TaskPanechartDataLabels
 
         Try
 
-#If XlC Then
             VELBENO_ChartsMisc.VELBENO_Labels.X_ShowHide(CbxPoint.SelectedIndex, True)
-#Else
-            ' The X_ engines of VELBENO_Labels compile only with the XlC constant.
-            Throw New NotImplementedException("issue 14")
-#End If
 
         Catch ex As Exception
 
@@ -191,12 +186,7 @@ Partial Public Class TaskPanechartDataLabels
 
         Try
 
-#If XlC Then
             VELBENO_ChartsMisc.VELBENO_Labels.X_ShowHide(CbxPoint.SelectedIndex, False)
-#Else
-            ' The X_ engines of VELBENO_Labels compile only with the XlC constant.
-            Throw New NotImplementedException("issue 14")
-#End If
 
         Catch ex As Exception
 
@@ -214,12 +204,7 @@ Partial Public Class TaskPanechartDataLabels
 
         Try
 
-#If XlC Then
             VELBENO_ChartsMisc.VELBENO_Labels.X_IncreaseDecreaseShowHide("INC")
-#Else
-            ' The X_ engines of VELBENO_Labels compile only with the XlC constant.
-            Throw New NotImplementedException("issue 14")
-#End If
 
         Catch ex As Exception
 
@@ -237,12 +222,7 @@ Partial Public Class TaskPanechartDataLabels
 
         Try
 
-#If XlC Then
             VELBENO_ChartsMisc.VELBENO_Labels.X_IncreaseDecreaseShowHide("DEC")
-#Else
-            ' The X_ engines of VELBENO_Labels compile only with the XlC constant.
-            Throw New NotImplementedException("issue 14")
-#End If
 
         Catch ex As Exception
 
@@ -260,12 +240,7 @@ Partial Public Class TaskPanechartDataLabels
 
         Try
 
-#If XlC Then
             VELBENO_ChartsMisc.VELBENO_Labels.X_IncreaseDecreaseShowHide("DEFAULT")
-#Else
-            ' The X_ engines of VELBENO_Labels compile only with the XlC constant.
-            Throw New NotImplementedException("issue 14")
-#End If
 
         Catch ex As Exception
 

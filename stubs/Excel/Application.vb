@@ -66,8 +66,25 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        ''' <summary>The host's window handle, set by the program that shows this Excel (0 when none).</summary>
+        Private m_Hwnd As Integer
+        Private m_OwnWindow As System.Windows.Forms.Form
+
+        ''' <summary>The handle of Excel's main window: the host's window, set by the program that shows this Excel;
+        ''' without one, a hidden window of this Excel's own (so forms can be shown with it as their owner).</summary>
         Public Property Hwnd As Integer
+            Get
+                If m_Hwnd <> 0 Then Return m_Hwnd
+                Try
+                    If m_OwnWindow Is Nothing Then m_OwnWindow = New System.Windows.Forms.Form With {.Text = Name, .ShowInTaskbar = False}
+                    Return m_OwnWindow.Handle.ToInt32()
+                Catch ex As Exception When Not TypeOf ex Is OutOfMemoryException
+                    Return 0 ' no display to make a window on
+                End Try
+            End Get
+            Set(value As Integer)
+                m_Hwnd = value
+            End Set
+        End Property
 
         Public ReadOnly Property Version As String
             Get

@@ -1203,7 +1203,20 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property Left As Double
         Public Property Top As Double
         Public Property Orientation As Object = XlOrientation.xlHorizontal
-        Public Property Position As XlDataLabelPosition = XlDataLabelPosition.xlLabelPositionBestFit
+        Private m_Position As XlDataLabelPosition = XlDataLabelPosition.xlLabelPositionBestFit
+
+        ''' <summary>Setting a position puts the label back at that position's own place (Left/Top 0 here), as Excel
+        ''' drops a label's custom place when its position is set.</summary>
+        Public Property Position As XlDataLabelPosition
+            Get
+                Return m_Position
+            End Get
+            Set(value As XlDataLabelPosition)
+                m_Position = value
+                Left = 0 : Top = 0
+            End Set
+        End Property
+
         Public Property ShowValue As Boolean = True
         Public Property ShowCategoryName As Boolean
         Public Property ShowSeriesName As Boolean
@@ -1376,9 +1389,9 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property Crosses As Integer = -4105
         Public Property CrossesAt As Double
 
+        ''' <summary>Excel only hides a deleted axis: its scale still governs the plot and shows again with HasAxis = True.</summary>
         Public Function Delete() As Object
             m_Chart.HasAxis(m_Type, m_Group) = False
-            m_Chart.m_Axes.Remove(Chart.AxisKey(m_Type, m_Group))
             Return True
         End Function
 

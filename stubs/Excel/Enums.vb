@@ -48,6 +48,7 @@ Namespace Microsoft.Office.Interop.Excel
         xlColumnStacked = 52
         xlBarClustered = 57
         xlArea = 1
+        xlAreaStacked = 76
         xlBarStacked = 58
         xlColumnClustered = 51
         xlXYScatter = -4169

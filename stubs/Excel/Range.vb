@@ -1046,7 +1046,13 @@ Namespace Microsoft.Office.Interop.Excel
             If src Is Nothing OrElse Global.Microsoft.Office.Core.OfficeClipboard.AsPicture Then
                 Throw New COMException("PasteSpecial method of Range class failed (no cells on the clipboard).")
             End If
-            src.PasteInto(Me, Paste, Not IsOmitted(Transpose) AndAlso CBool(Transpose), Not IsOmitted(SkipBlanks) AndAlso CBool(SkipBlanks))
+            Dim tr = Not IsOmitted(Transpose) AndAlso CBool(Transpose)
+            src.PasteInto(Me, Paste, tr, Not IsOmitted(SkipBlanks) AndAlso CBool(SkipBlanks))
+            ' the pasted block is left selected, as in Excel
+            Dim s = src.First, d = First
+            Dim nr = If(tr, s.Cols, s.Rows), nc = If(tr, s.Rows, s.Cols)
+            Dim block As New Range(m_Sheet, New XlArea(d.R1, d.C1, Math.Min(MaxRows, d.R1 + nr - 1), Math.Min(MaxCols, d.C1 + nc - 1)))
+            block.Select()
             Return True
         End Function
 

@@ -112,6 +112,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Friend Sub Init(app As Application, x As XLWorkbook, fullName As String, name As String)
             m_App = app : m_XL = x : m_FullName = fullName : m_Name = name
+            Dim storedShapes = TakeShapeStore(x)
             For Each ws In x.Worksheets
                 m_Sheets.Add(New Worksheet(CType(Me, Workbook), ws))
             Next
@@ -125,6 +126,7 @@ Namespace Microsoft.Office.Interop.Excel
             For Each p In x.CustomProperties
                 m_Props.Add(p.Name, False, Nothing, p.Value)
             Next
+            RestoreShapes(storedShapes)
             Saved = True
         End Sub
 
@@ -292,7 +294,10 @@ Namespace Microsoft.Office.Interop.Excel
             For Each ws In m_Sheets
                 ws.StoreNoteShapes()
             Next
-            m_XL.SaveAs(path)
+            ' written whole each time (ClosedXML would otherwise update an existing file in place, keeping parts of it)
+            Dim ms As New FileBuffer()
+            m_XL.SaveAs(ms)
+            IO.File.WriteAllBytes(path, WithShapes(ms).ToArray())
         End Sub
 
         Public Sub Save()
