@@ -65,12 +65,19 @@ Partial Public Class VELBENO_Charts
     ''' <summary>
     ''' The relative variance of front f to back k, in the unit the code cell picks (the
     ''' _DATA_CHECKNFORMAT codes: 0 and 1 per cent of |back|, 2 percentage points, 3 basis
-    ''' points), when it has the wanted sign; "" otherwise and where it cannot be computed.
+    ''' points), when it has the wanted sign; "" otherwise and where it cannot be computed. A number
+    ''' in the cut cell (_DATA_POSSWITCH/_NEGSWITCH; a fraction with code 0) caps it there.
     ''' </summary>
-    Friend Shared Function RelativeVarianceFormula(ByVal f As String, ByVal k As String, ByVal code As String, ByVal positive As Boolean) As String
+    Friend Shared Function RelativeVarianceFormula(ByVal f As String, ByVal k As String, ByVal code As String, ByVal positive As Boolean, ByVal cut As String) As String
+        Dim rel As String = RelativeVariance(f, k, code)
+        Dim capped As String = "IF(ISNUMBER(" & cut & ")," & If(positive, "MIN(", "MAX(") & rel & ",IF(" & code & "=0,100,1)*" & cut & ")," & rel & ")"
+        Return "=IFERROR(IF(" & rel & If(positive, ">=0", "<0") & "," & capped & ",""""),"""")"
+    End Function
+
+    ''' <summary>The uncut relative variance of front f to back k in the unit of code.</summary>
+    Friend Shared Function RelativeVariance(ByVal f As String, ByVal k As String, ByVal code As String) As String
         Dim d As String = "(" & f & "-" & k & ")"
-        Dim rel As String = "IF(" & code & "=2," & d & "*100,IF(" & code & "=3," & d & "*10000," & d & "/ABS(" & k & ")*100))"
-        Return "=IFERROR(IF(" & rel & If(positive, ">=0", "<0") & "," & rel & ",""""),"""")"
+        Return "IF(" & code & "=2," & d & "*100,IF(" & code & "=3," & d & "*10000," & d & "/ABS(" & k & ")*100))"
     End Function
 
     ''' <summary>
@@ -175,7 +182,8 @@ Partial Public Class VELBENO_Charts
     ''' non-negative variances (_DATA_POSITIVE), +5 the negative ones (_DATA_NEGATIVE), +6 axis
     ''' labels (_DATA_AXIS), +7 the zero baseline, one row longer (_DATA_AXIS_PLOT), from the
     ''' label offset L: L label values (_LAB_FRONT_CALC), L+1 switch, L+2 positions, L+3/L+4
-    ''' label values by sign; +16 the relative unit codes (_DATA_CHECKNFORMAT, relative only),
+    ''' label values by sign; +16 the relative unit codes (_DATA_CHECKNFORMAT), +17/+18 the
+    ''' outlier cuts (_DATA_POSSWITCH/_DATA_NEGSWITCH; these three relative only),
     ''' +20 to +23 scale cells, +28 to +39 fill and +50 to +61 outline of the positive and negative
     ''' columns, +40 the marks (_MARK).
     ''' </summary>
@@ -206,8 +214,11 @@ Partial Public Class VELBENO_Charts
                 VELBENO_COM.Release(codeCell)
             Next
             VELBENO_COM.Release(b.SetColumnName("_DATA_CHECKNFORMAT", 16, n))
-            WriteFormulaColumn(b, 4, nF, Function(r) RelativeVarianceFormula(b.Addr(1, r), b.Addr(2, r), b.Addr(16, r), True))
-            WriteFormulaColumn(b, 5, nB, Function(r) RelativeVarianceFormula(b.Addr(1, r), b.Addr(2, r), b.Addr(16, r), False))
+            ' The outlier cuts (+17 positive, +18 negative; empty or "x" uncut) stay as the cut job left them.
+            VELBENO_COM.Release(b.SetColumnName("_DATA_POSSWITCH", 17, n))
+            VELBENO_COM.Release(b.SetColumnName("_DATA_NEGSWITCH", 18, n))
+            WriteFormulaColumn(b, 4, nF, Function(r) RelativeVarianceFormula(b.Addr(1, r), b.Addr(2, r), b.Addr(16, r), True, b.Addr(17, r)))
+            WriteFormulaColumn(b, 5, nB, Function(r) RelativeVarianceFormula(b.Addr(1, r), b.Addr(2, r), b.Addr(16, r), False, b.Addr(18, r)))
         Else
             WriteFormulaColumn(b, 4, nF, Function(r) AbsoluteVarianceFormula(b.Addr(1, r), b.Addr(2, r), True))
             WriteFormulaColumn(b, 5, nB, Function(r) AbsoluteVarianceFormula(b.Addr(1, r), b.Addr(2, r), False))
@@ -220,7 +231,9 @@ Partial Public Class VELBENO_Charts
         VELBENO_COM.Release(b.SetColumnName("_DATA_AXIS_PLOT", 7, n + 1))
 
         ' Labels
-        WriteFormulaColumn(b, L, nF, Function(r) "=IFERROR(IF(" & b.Addr(4, r) & "=""""," & b.Addr(5, r) & "," & b.Addr(4, r) & "),"""")")
+        ' Relative labels show the uncut variance.
+        WriteFormulaColumn(b, L, nF, Function(r) If(relative, "=IFERROR(" & RelativeVariance(b.Addr(1, r), b.Addr(2, r), b.Addr(16, r)) & ","""")",
+                                                    "=IFERROR(IF(" & b.Addr(4, r) & "=""""," & b.Addr(5, r) & "," & b.Addr(4, r) & "),"""")"))
         VELBENO_COM.Release(b.SetColumnName("_LAB_FRONT_CALC", L, nF))
         Dim sw As Excel.Range = b.Cell(L + 1, 1)
         If sw.Value Is Nothing OrElse CStr(sw.Value) = "" Then sw.Value = 1

@@ -14,7 +14,7 @@ Partial Public Class VELBENO_Charts
 
     ''' <summary>
     ''' Writes the waterfall columns of m rows from the values in column +4 and the total flags in
-    ''' column +26 (1 = total bar): +5 running total after the row (_DATA_END), +7 the same as
+    ''' column +26 (1 = total bar), pillars in +27 (_PILLARCHK): +5 running total after the row (_DATA_END), +7 the same as
     ''' variance-line values (_VL0_F), +8 running total before the row (_DATA_START), +9/+10 bar
     ''' bottom and top, +11/+12 invisible bases above and below zero (_DATA_BASE_PL/_MN), +13/+14
     ''' visible parts above and below zero (_DATA_BAR_PL/_MN), +15 the label values
@@ -24,11 +24,16 @@ Partial Public Class VELBENO_Charts
     ''' </summary>
     Friend Shared Sub WriteWaterfallColumns(ByVal b As ChartBlock, ByVal m As Integer, ByVal rowFills As List(Of Color), ByVal rowPatterns As List(Of Integer))
         Dim prevEnd As Func(Of Integer, String) = Function(r) If(r = 1, "0", b.Addr(5, r - 1))
-        WriteFormulaColumn(b, 5, m, Function(r) "=IF(" & b.Addr(26, r) & "=1," & b.Addr(4, r) & "," & prevEnd(r) & "+" & b.Addr(4, r) & ")")
+        ' Pillar checks +27 (_PILLARCHK, kept as the cumulative jobs left them): "X" draws the bar
+        ' from zero to the running total, a number n from zero to the sum of the n bars before it.
+        Dim vals As String = b.Addr(4, 1) & ":" & b.Addr(4, m)
+        WriteFormulaColumn(b, 5, m, Function(r) "=IF(ISNUMBER(" & b.Addr(27, r) & "),SUMPRODUCT((ROW(" & vals & ")>=ROW()-" & b.Addr(27, r) & ")*(ROW(" & vals & ")<ROW())*" & vals & ")," &
+                                                "IF(" & b.Addr(26, r) & "=1," & b.Addr(4, r) & "," & prevEnd(r) & "+" & b.Addr(4, r) & "))")
         VELBENO_COM.Release(b.SetColumnName("_DATA_END", 5, m))
+        VELBENO_COM.Release(b.SetColumnName("_PILLARCHK", 27, m))
         WriteFormulaColumn(b, 7, m, Function(r) "=" & b.Addr(5, r))
         VELBENO_COM.Release(b.SetColumnName("_VL0_F", 7, m))
-        WriteFormulaColumn(b, 8, m, Function(r) "=IF(" & b.Addr(26, r) & "=1,0," & prevEnd(r) & ")")
+        WriteFormulaColumn(b, 8, m, Function(r) "=IF(OR(" & b.Addr(26, r) & "=1," & b.Addr(27, r) & "<>""""),0," & prevEnd(r) & ")")
         VELBENO_COM.Release(b.SetColumnName("_DATA_START", 8, m))
         WriteFormulaColumn(b, 9, m, Function(r) "=MIN(" & b.Addr(5, r) & "," & b.Addr(8, r) & ")")
         WriteFormulaColumn(b, 10, m, Function(r) "=MAX(" & b.Addr(5, r) & "," & b.Addr(8, r) & ")")
@@ -42,7 +47,7 @@ Partial Public Class VELBENO_Charts
         VELBENO_COM.Release(b.SetColumnName("_DATA_BAR_MN", 14, m))
 
         ' Labels: the value of each bar, above a rising bar, below a falling one.
-        WriteFormulaColumn(b, 15, m, Function(r) "=" & b.Addr(4, r))
+        WriteFormulaColumn(b, 15, m, Function(r) "=IF(" & b.Addr(27, r) & "=""""," & b.Addr(4, r) & "," & b.Addr(5, r) & ")")
         VELBENO_COM.Release(b.SetColumnName("_DATA_LABWART", 15, m))
         Dim sw As Excel.Range = b.Cell(16, 1)
         If sw.Value Is Nothing OrElse CStr(sw.Value) = "" Then sw.Value = 1
