@@ -274,10 +274,12 @@ Partial Public Class VELBENO_Charts
     ''' <summary>
     ''' Writes a waterfall block: +1 the joined front input (_DATA_FRONT_INPUT), +3 axis input,
     ''' +4 the values ("" as 0, _DATA_FRONT), +26 total flags (the rows in totalRows), then the
-    ''' waterfall columns. Returns the row fills.
+    ''' waterfall columns. A bar in the scenario colour (a total, or any bar with constColor) takes
+    ''' the format of its row in rowFormats (its front slot's), else fmt. Returns the row fills.
     ''' </summary>
     Friend Shared Function WriteWaterfallData(ByVal b As ChartBlock, ByVal front As SourceData, ByVal axis As SourceData, ByVal n As Integer,
-                                              ByVal totalRows As List(Of Integer), ByVal constColor As Boolean, ByVal colorType As String, ByVal fmt As Integer) As List(Of Color)
+                                              ByVal totalRows As List(Of Integer), ByVal constColor As Boolean, ByVal colorType As String, ByVal fmt As Integer,
+                                              Optional ByVal rowFormats As List(Of Integer) = Nothing) As List(Of Color)
         WriteInputColumn(b, 1, front)
         VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT_INPUT", 1, front.Count))
         WriteFormulaColumn(b, 4, n, Function(r) If(r <= front.Count, "=IF(" & b.Addr(1, r) & "="""",0," & b.Addr(1, r) & ")", "=0"))
@@ -300,7 +302,10 @@ Partial Public Class VELBENO_Charts
         Dim fills As List(Of Color) = WaterfallRowFills(b, n, Function(r) scenFill, up, down)
         Dim patterns As New List(Of Integer)
         For r As Integer = 1 To n
-            patterns.Add(If(constColor OrElse totalRows.Contains(r), pattern, 0))
+            Dim rowFill As Color = scenFill, rowPattern As Integer = pattern
+            If rowFormats IsNot Nothing AndAlso r <= rowFormats.Count Then ColumnStyle(rowFormats(r - 1), rowFill, scenLine, rowPattern, lineSize, linePattern, lineStyle)
+            If constColor OrElse totalRows.Contains(r) Then fills(r - 1) = rowFill
+            patterns.Add(If(constColor OrElse totalRows.Contains(r), rowPattern, 0))
         Next
         WriteWaterfallColumns(b, n, fills, patterns)
         Return fills
@@ -316,8 +321,8 @@ Partial Public Class VELBENO_Charts
         Return rows
     End Function
 
-    ''' <summary>Builds a WATERFALLHOR or WATERFALLVER chart.</summary>
-    Friend Shared Sub WaterfallChart(ByVal typeCode As String, ByVal vertical As Boolean, ByVal Dest As String, ByVal fronts() As String, ByVal fmt As Integer, ByVal axes() As String,
+    ''' <summary>Builds a WATERFALLHOR or WATERFALLVER chart; formats holds the scenario format of each front slot.</summary>
+    Friend Shared Sub WaterfallChart(ByVal typeCode As String, ByVal vertical As Boolean, ByVal Dest As String, ByVal fronts() As String, ByVal formats() As Integer, ByVal axes() As String,
                                      ByVal constColor As Boolean, ByVal colorType As String, ByVal totals As List(Of Integer),
                                      ByVal pivot As Boolean, ByVal ptSheet As String, ByVal ptName As String, ByVal field As String,
                                      ByVal grandTotal As Boolean, ByVal smartSort As Boolean, ByVal axisBool As Boolean)
@@ -325,12 +330,16 @@ Partial Public Class VELBENO_Charts
         Dim ch As Excel.Chart = Nothing
         Try
             Dim front As SourceData, axis As SourceData
+            Dim rowFormats As New List(Of Integer)
             If pivot Then
                 front = SourceData.FromPivot(ptSheet, ptName, field, grandTotal, smartSort)
                 axis = front.AxisFromItems()
             Else
                 front = SourceData.FromRanges(fronts)
                 axis = SourceData.FromRanges(axes)
+                For slot As Integer = 0 To 3
+                    For Each link As String In CellLinks(fronts(slot)) : rowFormats.Add(formats(slot)) : Next
+                Next
             End If
             If front.Count = 0 Then Throw New ArgumentException("No data for the " & typeCode & " chart.")
             Dim n As Integer = Math.Max(front.Count, axis.Count)
@@ -338,9 +347,9 @@ Partial Public Class VELBENO_Charts
             Dim totalRows As List(Of Integer) = WaterfallTotalRows(totals, pivot And grandTotal, n)
 
             b = ChartBlock.Open(typeCode, n)
-            Dim fills As List(Of Color) = WriteWaterfallData(b, front, axis, n, totalRows, constColor, colorType, fmt)
+            Dim fills As List(Of Color) = WriteWaterfallData(b, front, axis, n, totalRows, constColor, colorType, formats(0), rowFormats)
             WritePivotSetting(b, "_DATA_FRONT_INPUT_PT", ptSheet, ptName, field, grandTotal, smartSort, axisBool)
-            WriteColorSetting(b, constColor.ToString, colorType, fmt.ToString)
+            WriteColorSetting(b, constColor.ToString, colorType, formats(0).ToString)
             AddWaterfallChart(ch, b, Dest, n, vertical, hasAxis, fills, PatternsOf(b, n))
         Catch ex As Exception
             CreationFailed(ex, ch, typeCode.ToLower)

@@ -22,10 +22,10 @@ Partial Public Class VELBENO_Charts
     ''' +6 axis labels, +11 the variance per category (_MAIN), +12 its x positions (_LABELS_AXIS),
     ''' +13 to +15 label values, +16 switch, +17/+18 labels by sign, +20 the axis line's x
     ''' positions (_XAXIS), +21 the variance with 0 for gaps (_DATA_SCALE1), +40 to +50 line and
-    ''' marker colours, +60/+61 the markers and their flags.
+    ''' marker colours, +60/+61 the markers and their flags (rowMarkers, one per front row).
     ''' </summary>
     Friend Shared Sub WriteAreaZeroData(ByVal b As ChartBlock, ByVal front As SourceData, ByVal back As SourceData, ByVal axis As SourceData,
-                                        ByVal markers As Boolean, ByVal posColor As Color, ByVal negColor As Color, ByVal lineColor As Color, ByVal markerColor As Color, ByVal markerPattern As Integer)
+                                        ByVal rowMarkers As List(Of Boolean), ByVal posColor As Color, ByVal negColor As Color, ByVal lineColor As Color, ByVal markerColor As Color, ByVal markerPattern As Integer)
         Dim n As Integer = front.Count
         Dim nB As Integer = back.Count
         Dim m As Integer = 2 * n - 1
@@ -111,11 +111,11 @@ Partial Public Class VELBENO_Charts
         WriteScaleCells(b, 62, New List(Of String) From {b.Addr(21, 1) & ":" & b.Addr(21, n)})
 
         ' Markers
-        WriteValueColumn(b, 61, n, Function(r) If(markers, 1, 0))
+        WriteValueColumn(b, 61, n, Function(r) If(rowMarkers(r - 1), 1, 0))
         VELBENO_COM.Release(b.SetColumnName("_MARKER_FRONT_CHECK", 61, n))
         WriteFormulaColumn(b, 60, n, Function(r) "=IF(" & b.Addr(61, r) & "<>1,NA(),IF(OR(ISBLANK(" & b.Addr(11, r) & "),ISTEXT(" & b.Addr(11, r) & ")),NA()," & b.Addr(11, r) & "))")
         VELBENO_COM.Release(b.SetColumnName("_MARKER_FRONT", 60, n))
-        b.Cell(35, 1).Value = If(markers, 1, 0)
+        b.Cell(35, 1).Value = If(rowMarkers.Contains(True), 1, 0)
         VELBENO_COM.Release(b.SetCellName("_MARKERS", 35, 1))
 
         ' Colours: line and markers of the variance, areas above and below zero.
@@ -137,9 +137,9 @@ Partial Public Class VELBENO_Charts
         Next
     End Sub
 
-    ''' <summary>Builds a VARIANCEAREAZERO chart.</summary>
+    ''' <summary>Builds a VARIANCEAREAZERO chart; markers and markerFmts hold each front slot's marker flag and format.</summary>
     Friend Shared Sub VarianceAreaZeroChart(ByVal Dest As String, ByVal fronts() As String, ByVal backs() As String, ByVal axes() As String,
-                                            ByVal varianceType As String, ByVal markers As Boolean, ByVal markerFmt As Integer,
+                                            ByVal varianceType As String, ByVal markers() As Boolean, ByVal markerFmts() As Integer,
                                             ByVal pivot As Boolean, ByVal ptSheet As String, ByVal ptName As String, ByVal fieldFront As String, ByVal fieldBack As String,
                                             ByVal grandTotal As Boolean, ByVal smartSort As Boolean, ByVal axisBool As Boolean)
         Const typeCode As String = "VARIANCEAREAZERO"
@@ -153,14 +153,20 @@ Partial Public Class VELBENO_Charts
             If front.Count = 0 OrElse back.Count = 0 Then Throw New ArgumentException("The " & typeCode & " chart needs front and back data.")
             Dim n As Integer = front.Count
             Dim hasAxis As Boolean = axis.Count > 0 And (Not pivot Or axisBool)
+            ' The marker flag and format of each front row: those of its slot (slot 1 from a pivot).
+            Dim rowMarkers As New List(Of Boolean), rowMarkerFmts As New List(Of Integer)
+            For slot As Integer = 0 To If(pivot, -1, 3)
+                For Each link As String In CellLinks(fronts(slot)) : rowMarkers.Add(markers(slot)) : rowMarkerFmts.Add(markerFmts(slot)) : Next
+            Next
+            Do While rowMarkers.Count < n : rowMarkers.Add(markers(0)) : rowMarkerFmts.Add(markerFmts(0)) : Loop
 
             Dim posColor As Color, negColor As Color
             VarianceColors(varianceType, False, posColor, negColor)
             Dim lineColor As Color = My.Settings.StyleActiveVarRelScenario1MarkerColor
             Dim markerColor As Color, markerStyle As Integer
-            MarkerStyleOf(markerFmt, markerColor, markerStyle)
+            MarkerStyleOf(markerFmts(0), markerColor, markerStyle)
             b = ChartBlock.Open(typeCode, 3 * Math.Max(n, Math.Max(back.Count, axis.Count)))
-            WriteAreaZeroData(b, front, back, axis, markers, posColor, negColor, lineColor, markerColor, 0)
+            WriteAreaZeroData(b, front, back, axis, rowMarkers, posColor, negColor, lineColor, markerColor, 0)
             WritePivotSetting(b, "_DATA_POSITIVE_INPUT_PT", ptSheet, ptName, fieldFront, grandTotal, smartSort, axisBool)
             WritePivotSetting(b, "_DATA_NEGATIVE_INPUT_PT", ptSheet, ptName, fieldBack, grandTotal, smartSort, axisBool)
 
@@ -207,6 +213,7 @@ Partial Public Class VELBENO_Charts
             ser.Values = b.SeriesRef("_MARKER_FRONT")
             ser.Format.Line.Visible = MsoTriState.msoFalse
             ApplyMarker(ser, markerColor, markerStyle)
+            FormatSlotMarkers(ser, rowMarkerFmts)
             VELBENO_COM.Release(ser)
             ser = seriesCol.NewSeries
             ser.Name = "Axis"
@@ -243,18 +250,50 @@ Partial Public Class VELBENO_Charts
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Gives each marker whose slot format differs from the series format (the first row's) the
+    ''' marker colour and style of its slot, as FormatSlotPoints does for columns.
+    ''' </summary>
+    Friend Shared Sub FormatSlotMarkers(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer))
+        Dim points As Excel.Points = Nothing
+        Dim pt As Excel.Point = Nothing
+        Try
+            If rowFormats.Count = 0 OrElse rowFormats.TrueForAll(Function(f) f = rowFormats(0)) Then Exit Sub
+            points = ser.Points
+            For i As Integer = 1 To Math.Min(points.Count, rowFormats.Count)
+                If rowFormats(i - 1) = rowFormats(0) Then Continue For
+                pt = points.Item(i)
+                Dim color As Color, style As Integer
+                MarkerStyleOf(rowFormats(i - 1), color, style)
+                pt.MarkerStyle = MarkerStyleCode(style)
+                pt.Format.Fill.Solid()
+                pt.Format.Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
+                VELBENO_COM.Release(pt)
+            Next
+        Catch ex As Exception
+            Log.Warn(ex, "Slot marker formatting")
+        Finally
+            VELBENO_COM.Release(pt) : VELBENO_COM.Release(points)
+        End Try
+    End Sub
+
     ''' <summary>Gives a series markers of the given colour and style (codes as FormatLineSeries reads them).</summary>
     Friend Shared Sub ApplyMarker(ByVal ser As Excel.Series, ByVal color As Color, ByVal style As Integer)
-        Select Case style
-            Case 1 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleSquare
-            Case 2 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleDiamond
-            Case 3 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleTriangle
-            Case 4 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleX
-            Case Else : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleCircle
-        End Select
+        ser.MarkerStyle = MarkerStyleCode(style)
         ser.Format.Fill.Solid()
         ser.Format.Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
     End Sub
+
+    ''' <summary>The marker of a style code (as FormatLineSeries reads them).</summary>
+    Friend Shared Function MarkerStyleCode(ByVal style As Integer) As XlMarkerStyle
+        Select Case style
+            Case 1 : Return XlMarkerStyle.xlMarkerStyleSquare
+            Case 2 : Return XlMarkerStyle.xlMarkerStyleDiamond
+            Case 3 : Return XlMarkerStyle.xlMarkerStyleTriangle
+            Case 4 : Return XlMarkerStyle.xlMarkerStyleX
+            Case Else : Return XlMarkerStyle.xlMarkerStyleCircle
+        End Select
+    End Function
 
 #End Region
 

@@ -12,7 +12,7 @@ Partial Public Class VELBENO_Charts
     ''' labels. With CheckTopLabel each side gets a title above it: the cells TopLabelLeft and
     ''' TopLabelRight, or, with CheckPivotLabels, the texts themselves (the pivot field names).
     ''' CheckPlotGap leaves a gap between the two sides; CheckPlotInside puts the value labels
-    ''' inside the bar ends. With p28 the values are the fields FrontValue and BackValue of the
+    ''' inside the bar ends. With RadioPivot the values are the fields FrontValue and BackValue of the
     ''' pivot DataSet on sheet PivotTable, their item names the categories (CheckAxisPivot shows
     ''' them).
     ''' </summary>
@@ -43,7 +43,7 @@ Partial Public Class VELBENO_Charts
             ByVal Xaxis2 As String,
             ByVal Xaxis3 As String,
             ByVal Xaxis4 As String,
-            ByVal p28 As Boolean,
+            ByVal RadioPivot As Boolean,
             ByVal PivotTable As String,
             ByVal DataSet As String,
             ByVal FrontValue As String,
@@ -62,7 +62,7 @@ Partial Public Class VELBENO_Charts
             Dim backFormats() As Integer = {Back1Format, Back2Format, Back3Format, Back4Format}
             Dim front As SourceData, back As SourceData, axis As SourceData
             Dim frontRowFormats As New List(Of Integer), backRowFormats As New List(Of Integer)
-            If p28 Then
+            If RadioPivot Then
                 front = SourceData.FromPivot(PivotTable, DataSet, FrontValue, CheckGrandTotal, CheckSmartSort)
                 back = SourceData.FromPivot(PivotTable, DataSet, BackValue, CheckGrandTotal, CheckSmartSort)
                 axis = If(front.Count > 0, front.AxisFromItems(), back.AxisFromItems())
@@ -86,7 +86,7 @@ Partial Public Class VELBENO_Charts
             If front.Count = 0 OrElse back.Count = 0 Then
                 Throw New ArgumentException("No left or right data for the tornado chart.")
             End If
-            Dim hasAxis As Boolean = axis.Count > 0 And (Not p28 Or CheckAxisPivot)
+            Dim hasAxis As Boolean = axis.Count > 0 And (Not RadioPivot Or CheckAxisPivot)
             Dim n As Integer = Math.Max(front.Count, Math.Max(back.Count, axis.Count))
 
             b = ChartBlock.Open("TORNADO", n)

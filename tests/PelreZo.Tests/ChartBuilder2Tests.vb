@@ -55,12 +55,19 @@ Public Class ChartBuilder2Tests
     <Fact>
     Public Sub WaterfallFromTheWizardAndItsRefresh()
         Using t As New ChartTest()
-            Dim chart = t.CreateThrough(WaterfallId, {"TxtFront1=" & t.Addr("B2:B4"), "CbxFront1#0", "TxtXaxis1=" & t.Addr("A2:A4"), "CheckAxis1", "TxtDest=" & t.Addr("E2")})
+            ' Two front slots: Jan and Feb in scenario 1, Mar in scenario 2.
+            Dim chart = t.CreateThrough(WaterfallId, {"TxtFront1=" & t.Addr("B2:B3"), "CbxFront1#0", "CheckFront2", "TxtFront2=" & t.Addr("B4"), "CbxFront2#1",
+                                                      "TxtXaxis1=" & t.Addr("A2:A4"), "CheckAxis1", "TxtDest=" & t.Addr("E2")})
             Dim prefix = t.AssertAddinChart(chart, "WATERFALLHOR", "_DATA_FRONT_INPUT_PT", "_DATA_LABWART", "_VL0_F", "_LAB_FRONT_SWITCH", "_DATA_SCALE_MIN_EDIT", "_DATA_FRONT_HIGHLIGHT_BF_LS")
             ' Running totals 10, 30, 60: each bar stands on the total before it.
             Assert.Equal({10.0, 30.0, 60.0}, t.NameValues(prefix & "_VL0_F"))
             Assert.Equal({0.0, 10.0, 30.0}, Values(chart, "Base +"))
             Assert.Equal({10.0, 20.0, 30.0}, Values(chart, "Bars +"))
+            ' In scenario colours (the wizard's default) each bar shows the fill of its slot's scenario.
+            Dim settings = CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+            Dim fill = Function(k As Integer) Drawing.ColorTranslator.ToOle(CType(settings("StyleActiveColumnFillColor" & k), Drawing.Color))
+            Dim bars = Series(chart, "Bars +")
+            Assert.Equal({fill(1), fill(1), fill(2)}, {1, 2, 3}.Select(Function(i) CInt(CType(bars.Points(i), Excel.Point).Format.Fill.ForeColor.RGB)).ToArray())
 
             t.Sheet.Range("B3").Value = -5
             VELBENO_DataUpdateRefresh.RefreshChartDataWATERFALLHORIZONTAL(chart, t.Addr("B2:B4"), Xaxis1:=t.Addr("A2:A4"))
