@@ -330,21 +330,18 @@ Partial Public Class VELBENO_Charts
         Dim ch As Excel.Chart = Nothing
         Try
             Dim front As SourceData, axis As SourceData
-            Dim rowFormats As New List(Of Integer)
             If pivot Then
                 front = SourceData.FromPivot(ptSheet, ptName, field, grandTotal, smartSort)
                 axis = front.AxisFromItems()
             Else
                 front = SourceData.FromRanges(fronts)
                 axis = SourceData.FromRanges(axes)
-                For slot As Integer = 0 To 3
-                    For Each link As String In CellLinks(fronts(slot)) : rowFormats.Add(formats(slot)) : Next
-                Next
             End If
             If front.Count = 0 Then Throw New ArgumentException("No data for the " & typeCode & " chart.")
             Dim n As Integer = Math.Max(front.Count, axis.Count)
             Dim hasAxis As Boolean = axis.Count > 0 And (Not pivot Or axisBool)
             Dim totalRows As List(Of Integer) = WaterfallTotalRows(totals, pivot And grandTotal, n)
+            Dim rowFormats As List(Of Integer) = SlotsOfRows(fronts, pivot, n).Select(Function(slot) formats(slot)).ToList()
 
             b = ChartBlock.Open(typeCode, n)
             Dim fills As List(Of Color) = WriteWaterfallData(b, front, axis, n, totalRows, constColor, colorType, formats(0), rowFormats)

@@ -153,12 +153,10 @@ Partial Public Class VELBENO_Charts
             If front.Count = 0 OrElse back.Count = 0 Then Throw New ArgumentException("The " & typeCode & " chart needs front and back data.")
             Dim n As Integer = front.Count
             Dim hasAxis As Boolean = axis.Count > 0 And (Not pivot Or axisBool)
-            ' The marker flag and format of each front row: those of its slot (slot 1 from a pivot).
-            Dim rowMarkers As New List(Of Boolean), rowMarkerFmts As New List(Of Integer)
-            For slot As Integer = 0 To If(pivot, -1, 3)
-                For Each link As String In CellLinks(fronts(slot)) : rowMarkers.Add(markers(slot)) : rowMarkerFmts.Add(markerFmts(slot)) : Next
-            Next
-            Do While rowMarkers.Count < n : rowMarkers.Add(markers(0)) : rowMarkerFmts.Add(markerFmts(0)) : Loop
+            ' The marker flag and format of each front row: those of its slot.
+            Dim slots As List(Of Integer) = SlotsOfRows(fronts, pivot, n)
+            Dim rowMarkers As List(Of Boolean) = slots.Select(Function(slot) markers(slot)).ToList()
+            Dim rowMarkerFmts As List(Of Integer) = slots.Select(Function(slot) markerFmts(slot)).ToList()
 
             Dim posColor As Color, negColor As Color
             VarianceColors(varianceType, False, posColor, negColor)
@@ -249,6 +247,16 @@ Partial Public Class VELBENO_Charts
             Case Else : color = My.Settings.StyleActiveMarkerColor1 : style = My.Settings.StyleActiveMarkerStyle1
         End Select
     End Sub
+
+    ''' <summary>The slot (0 to 3) of each of the count rows joined from ranges; slot 0 for a pivot's rows.</summary>
+    Friend Shared Function SlotsOfRows(ByVal ranges() As String, ByVal pivot As Boolean, ByVal count As Integer) As List(Of Integer)
+        Dim slots As New List(Of Integer)
+        For slot As Integer = 0 To If(pivot, -1, 3)
+            For Each link As String In CellLinks(ranges(slot)) : slots.Add(slot) : Next
+        Next
+        Do While slots.Count < count : slots.Add(0) : Loop
+        Return slots
+    End Function
 
     ''' <summary>
     ''' Gives each marker whose slot format differs from the series format (the first row's) the
@@ -360,10 +368,13 @@ Partial Public Class VELBENO_Charts
         VELBENO_COM.Release(b.SetColumnName("_MARKERS", 52, 2))
     End Sub
 
-    ''' <summary>Builds a VARIANCEAREAINPUT (standard variance area) chart.</summary>
+    ''' <summary>
+    ''' Builds a VARIANCEAREAINPUT (standard variance area) chart; the format, marker and marker
+    ''' format arrays hold those of each front and back slot.
+    ''' </summary>
     Friend Shared Sub VarianceAreaStandardChart(ByVal Dest As String, ByVal fronts() As String, ByVal backs() As String, ByVal axes() As String,
-                                                ByVal frontFmt As Integer, ByVal backFmt As Integer, ByVal varianceType As String, ByVal colorUnder As Boolean,
-                                                ByVal frontMarkers As Boolean, ByVal frontMarkerFmt As Integer, ByVal backMarkers As Boolean, ByVal backMarkerFmt As Integer,
+                                                ByVal frontFmts() As Integer, ByVal backFmts() As Integer, ByVal varianceType As String, ByVal colorUnder As Boolean,
+                                                ByVal frontMarkers() As Boolean, ByVal frontMarkerFmts() As Integer, ByVal backMarkers() As Boolean, ByVal backMarkerFmts() As Integer,
                                                 ByVal pivot As Boolean, ByVal ptSheet As String, ByVal ptName As String, ByVal fieldFront As String, ByVal fieldBack As String,
                                                 ByVal grandTotal As Boolean, ByVal smartSort As Boolean, ByVal axisBool As Boolean)
         Const typeCode As String = "VARIANCEAREAINPUT"
@@ -379,10 +390,11 @@ Partial Public Class VELBENO_Charts
             Dim hasAxis As Boolean = axis.Count > 0 And (Not pivot Or axisBool)
             Dim posColor As Color, negColor As Color
             VarianceColors(varianceType, False, posColor, negColor)
-            Dim frontLine As Color = LineColorOf(frontFmt), backLine As Color = LineColorOf(backFmt)
+            Dim frontLine As Color = LineColorOf(frontFmts(0)), backLine As Color = LineColorOf(backFmts(0))
+            Dim frontSlots As List(Of Integer) = SlotsOfRows(fronts, pivot, front.Count), backSlots As List(Of Integer) = SlotsOfRows(backs, pivot, back.Count)
 
             b = ChartBlock.Open(typeCode, n)
-            WriteAreaStandardData(b, front, back, axis, n, frontLine, backLine, frontMarkers, backMarkers)
+            WriteAreaStandardData(b, front, back, axis, n, frontLine, backLine, frontMarkers.Contains(True), backMarkers.Contains(True))
             WritePivotSetting(b, "_DATA_POSITIVE_INPUT_PT", ptSheet, ptName, fieldFront, grandTotal, smartSort, axisBool)
             WritePivotSetting(b, "_DATA_NEGATIVE_INPUT_PT", ptSheet, ptName, fieldBack, grandTotal, smartSort, axisBool)
 
@@ -421,9 +433,11 @@ Partial Public Class VELBENO_Charts
                 ser.Values = b.SeriesRef("_DATA_" & side.ToUpper)
                 If hasAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")
                 If side = "Front" Then
-                    FormatLineSeries(ser, frontFmt, frontMarkers, frontMarkerFmt)
+                    FormatLineSeries(ser, frontFmts(0), frontMarkers(0), frontMarkerFmts(0))
+                    FormatSlotLinePoints(ser, frontSlots, frontFmts, frontMarkers, frontMarkerFmts)
                 Else
-                    FormatLineSeries(ser, backFmt, backMarkers, backMarkerFmt)
+                    FormatLineSeries(ser, backFmts(0), backMarkers(0), backMarkerFmts(0))
+                    FormatSlotLinePoints(ser, backSlots, backFmts, backMarkers, backMarkerFmts)
                 End If
                 VELBENO_COM.Release(ser)
             Next
@@ -438,6 +452,46 @@ Partial Public Class VELBENO_Charts
             VELBENO_COM.Release(ser) : VELBENO_COM.Release(seriesCol)
             VELBENO_COM.Release(ch)
             If b IsNot Nothing Then b.Release()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Gives each point of a line whose slot (in slots, one per row) is not slot 1 the line format
+    ''' and markers of its slot, as FormatSlotPoints does for columns.
+    ''' </summary>
+    Friend Shared Sub FormatSlotLinePoints(ByVal ser As Excel.Series, ByVal slots As List(Of Integer), ByVal formats() As Integer, ByVal markers() As Boolean, ByVal markerFormats() As Integer)
+        Dim points As Excel.Points = Nothing
+        Dim pt As Excel.Point = Nothing
+        Try
+            If slots.TrueForAll(Function(s) formats(s) = formats(0) AndAlso markers(s) = markers(0) AndAlso markerFormats(s) = markerFormats(0)) Then Exit Sub
+            points = ser.Points
+            For i As Integer = 1 To Math.Min(points.Count, slots.Count)
+                Dim slot As Integer = slots(i - 1)
+                If slot = 0 Then Continue For
+                pt = points.Item(i)
+                Dim color As Color, size As Double, pattern As Integer, style As Integer
+                LineStyleOf(formats(slot), color, size, pattern, style)
+                With pt.Format.Line
+                    .Visible = MsoTriState.msoTrue
+                    .ForeColor.RGB = RGB(color.R, color.G, color.B)
+                    .Weight = CSng(size)
+                    .DashStyle = VELBENO_ChartsMisc.VELBENO_ChartFormats.LinePatternTranslator(pattern)
+                    .Style = VELBENO_ChartsMisc.VELBENO_ChartFormats.LineStyleTranslator(style)
+                End With
+                If markers(slot) Then
+                    MarkerStyleOf(markerFormats(slot), color, style)
+                    pt.MarkerStyle = MarkerStyleCode(style)
+                    pt.Format.Fill.Solid()
+                    pt.Format.Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
+                Else
+                    pt.MarkerStyle = XlMarkerStyle.xlMarkerStyleNone
+                End If
+                VELBENO_COM.Release(pt)
+            Next
+        Catch ex As Exception
+            Log.Warn(ex, "Slot line formatting")
+        Finally
+            VELBENO_COM.Release(pt) : VELBENO_COM.Release(points)
         End Try
     End Sub
 

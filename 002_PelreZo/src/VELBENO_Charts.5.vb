@@ -360,7 +360,9 @@ Partial Public Class VELBENO_Charts
             ByVal CheckSmartSort As Boolean,
             ByVal CheckAxisPivot As Boolean)
         VarianceAreaStandardChart(Dest, {frontrange1, frontrange2, frontrange3, frontrange4}, {backrange1, backrange2, backrange3, backrange4}, {axisparam1, axisparam2, axisparam3, axisparam4},
-                                  Front1Format, Back1Format, varianceType, CheckColorUnderChart, frontmarker1, FrontMarker1Format, backmarker1, BackMarker1Format,
+                                  {Front1Format, Front2Format, Front3Format, Front4Format}, {Back1Format, Back2Format, Back3Format, Back4Format}, varianceType, CheckColorUnderChart,
+                                  {frontmarker1, frontmarker2, frontmarker3, frontmarker4}, {FrontMarker1Format, FrontMarker2Format, FrontMarker3Format, FrontMarker4Format},
+                                  {backmarker1, backmarker2, backmarker3, backmarker4}, {BackMarker1Format, BackMarker2Format, BackMarker3Format, BackMarker4Format},
                                   RadioPivot, PtShName, PtName, FrontColumnName, BackColumnName, CheckGrandTotal, CheckSmartSort, CheckAxisPivot)
     End Sub
 

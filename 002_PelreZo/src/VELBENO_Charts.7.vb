@@ -601,16 +601,7 @@ Partial Public Class VELBENO_Charts
     ''' </summary>
     Friend Shared Sub FormatLineSeries(ByVal ser As Excel.Series, ByVal fmt As Integer, ByVal markers As Boolean, ByVal markerFmt As Integer)
         Dim color As Color, size As Double, pattern As Integer, style As Integer
-        Select Case fmt
-            Case 1
-                color = My.Settings.StyleActiveLineColor2 : size = My.Settings.StyleActiveLineSize2 : pattern = My.Settings.StyleActiveLinePattern2 : style = My.Settings.StyleActiveLineStyle2
-            Case 2
-                color = My.Settings.StyleActiveLineColor3 : size = My.Settings.StyleActiveLineSize3 : pattern = My.Settings.StyleActiveLinePattern3 : style = My.Settings.StyleActiveLineStyle3
-            Case 3
-                color = My.Settings.StyleActiveLineColor4 : size = My.Settings.StyleActiveLineSize4 : pattern = My.Settings.StyleActiveLinePattern4 : style = My.Settings.StyleActiveLineStyle4
-            Case Else
-                color = My.Settings.StyleActiveLineColor1 : size = My.Settings.StyleActiveLineSize1 : pattern = My.Settings.StyleActiveLinePattern1 : style = My.Settings.StyleActiveLineStyle1
-        End Select
+        LineStyleOf(fmt, color, size, pattern, style)
         With ser.Format.Line
             .Visible = MsoTriState.msoTrue
             .ForeColor.RGB = RGB(color.R, color.G, color.B)
@@ -642,6 +633,20 @@ Partial Public Class VELBENO_Charts
         End Select
         ser.Format.Fill.Solid()
         ser.Format.Fill.ForeColor.RGB = RGB(mColor.R, mColor.G, mColor.B)
+    End Sub
+
+    ''' <summary>The line colour, weight, dash pattern and line style of scenario fmt (0 to 3) in the active style.</summary>
+    Friend Shared Sub LineStyleOf(ByVal fmt As Integer, ByRef color As Color, ByRef size As Double, ByRef pattern As Integer, ByRef style As Integer)
+        Select Case fmt
+            Case 1
+                color = My.Settings.StyleActiveLineColor2 : size = My.Settings.StyleActiveLineSize2 : pattern = My.Settings.StyleActiveLinePattern2 : style = My.Settings.StyleActiveLineStyle2
+            Case 2
+                color = My.Settings.StyleActiveLineColor3 : size = My.Settings.StyleActiveLineSize3 : pattern = My.Settings.StyleActiveLinePattern3 : style = My.Settings.StyleActiveLineStyle3
+            Case 3
+                color = My.Settings.StyleActiveLineColor4 : size = My.Settings.StyleActiveLineSize4 : pattern = My.Settings.StyleActiveLinePattern4 : style = My.Settings.StyleActiveLineStyle4
+            Case Else
+                color = My.Settings.StyleActiveLineColor1 : size = My.Settings.StyleActiveLineSize1 : pattern = My.Settings.StyleActiveLinePattern1 : style = My.Settings.StyleActiveLineStyle1
+        End Select
     End Sub
 
     ''' <summary>
