@@ -909,7 +909,7 @@ Public Class VELBENO_ChartsMiscNEW
                         ChartType = Mid(oShape.Name, M1 + 2, LEN_STR)
                         Dim baseName As String = Replace(Left(oShape.Name, M2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix)
 
-                        If ChartType = "SMARTCOLUMN" Or ChartType = "BAR" Or ChartType = "FOOTHOR" Or ChartType = "FOOTVER" Or ChartType = "TORNADO" Then
+                        If ChartType = "SMARTCOLUMN" Or ChartType = "COLUMN" Or ChartType = "BAR" Or ChartType = "FOOTHOR" Or ChartType = "FOOTVER" Or ChartType = "TORNADO" Then
 
                             Dim lineWeight As Double
                             Dim seriesName As String

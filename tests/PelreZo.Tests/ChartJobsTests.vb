@@ -270,10 +270,9 @@ Public Class ChartJobsTests
     <Fact>
     Public Sub FormattingPaneScenarioVarianceAndLayers()
         Using t As New JobsTest()
-            ' Jobs 66-67 on a bar chart: scenario 2 on the second bar, "good" on the third.
-            Dim bar = t.Build(Sub() VELBENO_Charts.Bar(t.Addr("E6"), t.Addr("B2:B4"), 0, "", "", "", "", "", "", "", 0, 0, 0, 0, 0, 0, 0,
-                                                      t.Addr("A2:A4"), "", "", "", False, "", "", "", "", False, False, False))
-            t.Pane(bar, FormatId, "TaskPaneChartGeneral",
+            ' Jobs 66-67 on a column chart (type COLUMN): scenario 2 on the second column, "good" on the third.
+            Dim column = t.ColumnChart("E6", "B2:B4")
+            t.Pane(column, FormatId, "TaskPaneChartGeneral",
                    Sub(pane)
                        CType(t.Find(pane, "CbxSeries"), ComboBox).SelectedIndex = 0
                        CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
@@ -282,9 +281,9 @@ Public Class ChartJobsTests
                        CType(t.Find(pane, "BtnGood"), Button).PerformClick()
                    End Sub)
             Dim color2 = CType(Settings("StyleActiveColumnFillColor2"), Drawing.Color), color1 = CType(Settings("StyleActiveColumnFillColor1"), Drawing.Color)
-            Assert.Equal(CDbl(color2.R), CDbl(t.NamedRange(bar, "_DATA_FRONT_HIGHLIGHT_R").Cells(2, 1).Value))
-            Assert.Equal(CDbl(color1.G), CDbl(t.NamedRange(bar, "_DATA_FRONT_HIGHLIGHT_G").Cells(3, 1).Value))
-            Dim front As Excel.Series = bar.SeriesCollection.Item(t.SeriesIndex(bar, "_DATA_FRONT"))
+            Assert.Equal(CDbl(color2.R), CDbl(t.NamedRange(column, "_DATA_FRONT_HIGHLIGHT_R").Cells(2, 1).Value))
+            Assert.Equal(CDbl(color1.G), CDbl(t.NamedRange(column, "_DATA_FRONT_HIGHLIGHT_G").Cells(3, 1).Value))
+            Dim front As Excel.Series = column.SeriesCollection.Item(t.SeriesIndex(column, "_DATA_FRONT"))
             If CInt(Settings("StyleActiveColumnFillPattern2")) = 0 Then
                 Assert.Equal(Drawing.ColorTranslator.ToOle(color2), CType(front.Points(2), Excel.Point).Format.Fill.ForeColor.RGB)
             End If
@@ -297,13 +296,26 @@ Public Class ChartJobsTests
             Dim labels = {t.Addr("D2"), t.Addr("D3"), "", "", "", ""}
             Dim stacked = t.Build(Sub() VELBENO_Charts.StackedHorizontal(t.Addr("M30"), layers, formats, labels, t.Addr("A2:A4"), "", "", "",
                                                                         True, False, True, True, True, True, True, False, "", "", New String() {}, False, False, False))
+            ' The drawn cells follow: hidden layer labels and top line are #N/A, the marker moves to
+            ' the last stack, its label (the stack's total) goes.
+            Dim hiddenLabels As String = ""
             t.Pane(stacked, FormatId, "TaskPaneChartGeneral",
                    Sub(pane)
-                       CType(t.Find(pane, "BtnLayerLabelRight"), Button).PerformClick()
-                       CType(t.Find(pane, "BtnTopLineHide"), Button).PerformClick()
+                       CType(t.Find(pane, "BtnLayerLabelHide"), Button).PerformClick()
+                       hiddenLabels = CStr(t.NamedRange(stacked, "_LAYLAB_POS").Cells(1, 1).Text)
+                       For Each name In {"BtnLayerLabelShow", "BtnLayerLabelRight", "BtnTopLineHide", "BtnTopLineLabelHide", "BtnTopLineMarkerLeftHide", "BtnTopLineMarkerRightShow"}
+                           CType(t.Find(pane, name), Button).PerformClick()
+                       Next
                    End Sub)
+            Assert.Equal("#N/A", hiddenLabels)
             Assert.Equal(2.0, CDbl(t.NamedRange(stacked, "_LAYLAB_SWITCH").Value))
+            Assert.Equal(3.0, CDbl(t.NamedRange(stacked, "_LAYLAB_X").Cells(1, 1).Value))
+            Assert.NotEqual("#N/A", CStr(t.NamedRange(stacked, "_LAYLAB_POS").Cells(1, 1).Text))
             Assert.Equal(0.0, CDbl(t.NamedRange(stacked, "_TOP100LINESWITCH").Value))
+            Assert.Equal("#N/A", CStr(t.NamedRange(stacked, "_TOP100LINE_Y").Cells(1, 1).Text))
+            Assert.Equal("#N/A", CStr(t.NamedRange(stacked, "_TOP100MARK_Y").Cells(1, 1).Text))
+            Assert.Equal(1.0, CDbl(t.NamedRange(stacked, "_TOP100MARK_Y").Cells(2, 1).Value))
+            Assert.Equal("", CStr(t.NamedRange(stacked, "_TOP100MARK_LAB").Cells(2, 1).Text))
         End Using
     End Sub
 
