@@ -18,7 +18,9 @@ Partial Public Class TaskPanePptConnectionInfo
     End Sub
 
     Private Sub TaskPanePptConnectionInfo_ADXBeforeTaskPaneShow(sender As Object, e As ADXBeforeTaskPaneShowEventArgs) Handles Me.ADXBeforeTaskPaneShow
-        UpdateConnectionInfo()
+        ' Set the visibility of the task pane based on the control tag
+        Me.Visible = VELBENO_Language.TaskPaneVisibilityPPT
+        If Me.Visible Then UpdateConnectionInfo()
     End Sub
 
     ''' <summary>

@@ -556,6 +556,11 @@ Partial Public Class VELBENO_LibrarySQL
     ''' </summary>
     Public Shared Sub SaveUserData(ByVal connection As SQLiteConnection)
         Try
+            ' Users removed from the list (UserRemove) are deleted from the database
+            Using cmdDelete As New SQLiteCommand("DELETE FROM Users WHERE instr(',' || @IDs || ',', ',' || UserID || ',') = 0", connection)
+                cmdDelete.Parameters.AddWithValue("@IDs", String.Join(",", UsersList.Select(Function(u) u.ID)))
+                cmdDelete.ExecuteNonQuery()
+            End Using
             ' Iterate through the list and save or update records in the database
             For Each user As UserData In UsersList
                 ' Existence is checked per user by UserID. The INSERT writes the ID from the list,

@@ -131,7 +131,7 @@ Partial Public Class VELBENO_LibrarySQL
                 Dim selectedIndex As Integer = dgv.SelectedRows(0).Index
                 ' The grid row index is used as the list index, so the grid order must match
                 ' UsersList. Nothing here writes to the library database; only UsersList and the
-                ' grid change.
+                ' grid change, and SaveUserData deletes the users no longer in UsersList.
                 UsersList.RemoveAt(selectedIndex)
                 dgv.Rows.Remove(dgv.SelectedRows(0))
             Else

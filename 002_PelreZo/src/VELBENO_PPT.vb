@@ -1612,9 +1612,11 @@ Public Class VELBENO_PPT
 
             Next
 
-            ' This runs after the names are deleted. If the workbook has no such property, it
-            ' throws, the removal error message is shown, and the deleted names stay deleted.
-            Wb.CustomDocumentProperties("UnsavedLinksPending").Delete()
+            ' A workbook without the property (saved since linking, or never linked) has none to delete.
+            Try
+                Wb.CustomDocumentProperties("UnsavedLinksPending").Delete()
+            Catch
+            End Try
 
             MsgBox(VELBENO_Language.MsgPowerPointLinkRemoveSuccess, vbInformation, VELBENO_Language.MsgBoxTITLE)
             Return

@@ -132,7 +132,7 @@ Partial Public Class VELBENO_Productivity
             Try
                 Dim rng As Excel.Range = SelectedRange()
                 If rng Is Nothing Then Exit Sub
-                If rng.Count <> 1 Then
+                If rng.CountLarge <> 1 Then
                     MsgBox(VELBENO_Language.MsgNotesAddInput, MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
                     Exit Sub
                 End If
@@ -184,11 +184,11 @@ Partial Public Class VELBENO_Productivity
                 Dim rng As Excel.Range = SelectedRange()
                 If rng Is Nothing Then Exit Sub
                 Dim notes As List(Of Object) = NotesIn(rng)
-                If rng.Count > 1 OrElse notes.Count > 0 Then
+                If rng.CountLarge > 1 OrElse notes.Count > 0 Then
                     For Each note As Object In notes
                         note.Delete()
                     Next
-                    If rng.Count > 1 Then MsgBox(VELBENO_Language.MsgNotesDeleteInfo, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
+                    If rng.CountLarge > 1 Then MsgBox(VELBENO_Language.MsgNotesDeleteInfo, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     Exit Sub
                 End If
                 If Not AskYesNo(VELBENO_Language.MsgNotesDelete) Then Exit Sub
@@ -211,7 +211,7 @@ Partial Public Class VELBENO_Productivity
                 Dim rng As Excel.Range = SelectedRange()
                 If rng Is Nothing Then Exit Sub
                 Dim notes As List(Of Object)
-                If rng.Count > 1 Then
+                If rng.CountLarge > 1 Then
                     notes = NotesIn(rng)
                 Else
                     Dim sheets As List(Of Object) = SelectedSheets()
@@ -269,7 +269,7 @@ Partial Public Class VELBENO_Productivity
         ''' </summary>
         Private Shared Function AreaFor(ws As Excel.Worksheet) As String
             Dim rng As Excel.Range = SelectedRange()
-            If rng IsNot Nothing AndAlso rng.Count > 1 Then Return rng.Address()
+            If rng IsNot Nothing AndAlso rng.CountLarge > 1 Then Return rng.Address()
             Return ws.UsedRange.Address()
         End Function
 

@@ -557,7 +557,7 @@ Partial Public Class VELBENO_Productivity
             Dim ws As Excel.Worksheet = rng.Worksheet
             Dim used As Integer() = UsedBounds(ws)
             If used Is Nothing Then Exit Sub
-            Dim scopeNumbers As List(Of Integer) = If(rng.Count = 1, UsedNumbers(ws, isRow), Scope(rng, isRow, False))
+            Dim scopeNumbers As List(Of Integer) = If(rng.CountLarge = 1, UsedNumbers(ws, isRow), Scope(rng, isRow, False))
             Dim blank As New List(Of Integer)
             For Each n As Integer In scopeNumbers
                 Dim empty As Boolean = True

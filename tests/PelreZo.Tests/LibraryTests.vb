@@ -704,6 +704,11 @@ Public Class LibraryTests
                 Press(frm, "BtnUserAddConfirm")
                 Press(frm, "btnUserSave")
                 Assert.Equal({"ADMIN|ann", "READER|rob"}, Query(sharedFile, "SELECT UserRole || '|' || UserLogin FROM Users ORDER BY UserID").Select(Function(r) CStr(r(0))).ToArray())
+                ' ... and removes him again.
+                Member(Of DataGridView)(frm, "DataGridViewUsers").Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Login").Value) = "rob").Selected = True
+                Press(frm, "btnUserRemove")
+                Press(frm, "btnUserSave")
+                Assert.Equal({"ADMIN|ann"}, Query(sharedFile, "SELECT UserRole || '|' || UserLogin FROM Users").Select(Function(r) CStr(r(0))).ToArray())
 
                 ' Import the exported item into the sharedFile library.
                 Press(frm, "BtnImportPersonal")
@@ -769,9 +774,11 @@ Public Class LibraryTests
                 CType(book2.Sheets(1), Excel.Worksheet).Range("A1").Select()
                 Click(xlHost, "AdxRBtnPPTlink")
                 Assert.Equal(1, book2.Names.Count)
+                book2.Save()
                 d.Answers.Enqueue("Yes")
                 Click(xlHost, "AdxRBtnPPTLinksRemove")
                 Assert.Equal(0, book2.Names.Count)
+                Assert.Contains(PelreZo.VELBENO_Language.MsgPowerPointLinkRemoveSuccess, d.Seen.Last())
                 book2.Close(False)
                 pp.ActivePresentation.SaveAs(deck)
             Finally

@@ -37,6 +37,8 @@ Public Class PowerPointPaneTests
                 PelreZo.AddinModule.isWorking = True
                 GetType(PelreZo.AddinModule).GetMethod("EnableFeatures", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(addin, Nothing)
                 host.OpenDocument(Nothing)
+                Dim item = CType(GetType(PelreZo.AddinModule).GetProperty("TaskPanePptConnectionInfo", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(addin), ObroVik.PP.ADXPowerPointTaskPanesCollectionItem)
+                Assert.False(item.TaskPaneInstance IsNot Nothing AndAlso item.TaskPaneInstance.Visible, "shown at the start")
 
                 Dim shp = host.PowerPointApp.ActivePresentation.Slides(1).Shapes.AddPicture(picture, Office.MsoTriState.msoFalse, Office.MsoTriState.msoTrue, 30, 30)
                 With shp.Tags
@@ -52,7 +54,6 @@ Public Class PowerPointPaneTests
                 End With
                 shp.Select()
 
-                Dim item = CType(GetType(PelreZo.AddinModule).GetProperty("TaskPanePptConnectionInfo", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(addin), ObroVik.PP.ADXPowerPointTaskPanesCollectionItem)
                 Dim button = CType(GetType(PelreZo.AddinModule).GetProperty("AdxRBtnSourceInfo", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(addin), ADXRibbonControl)
                 Assert.True(addin.ClickControl(button.Id))
 

@@ -129,6 +129,11 @@ Public Class ProductivityTests
             h.Cell("A1").Select()
             h.Click("AdxRBtnRowDeleteBlank")
             Assert.Equal({"A1", "A2", "A4", "A5"}, Enumerable.Range(1, 4).Select(Function(r) CStr(h.Sheet.Cells(r, 1).Value)).ToArray())
+            ' The whole sheet selected (Ctrl+A): the blank rows within the used range go.
+            h.Cell("A7").Value = "A7"
+            h.Sheet.Cells.Select()
+            h.Click("AdxRBtnRowDeleteBlank")
+            Assert.Equal("A7", h.Cell("A5").Value)
 
             h.Cell("A2:A3").Select()
             h.Click("AdxRBtnRowGroup")
@@ -471,6 +476,15 @@ Public Class ProductivityTests
             Assert.Equal("$A$1:$B$2", CStr(page.PrintArea))
             h.Click("AdxRBtnPageSetupPrintAreaDelete")
             Assert.Equal("", CStr(page.PrintArea))
+
+            ' The whole sheet selected (Ctrl+A): it becomes the print area, and its notes go.
+            h.Sheet.Cells.Select()
+            h.Click("AdxRBtnPageSetupPrintAreaActive")
+            Assert.Equal(h.Sheet.Cells.Address, CStr(page.PrintArea))
+            Using closer As New ModalCloser()
+                h.Click("AdxRBtnNotesDelete")
+            End Using
+            Assert.Null(h.Cell("A1").Comment)
         End Using
     End Sub
 
