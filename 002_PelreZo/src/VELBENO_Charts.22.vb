@@ -325,7 +325,9 @@ Partial Public Class VELBENO_Charts
             VELBENO_COM.Release(b.SetColumnName("_DATA_CUM" & k, c + 7, n))
             WriteFormulaColumn(b, c + 4, n, Function(r) "=IF(OR(" & b.Addr(c + 3, r) & "=""""," & b.Addr(c + 3, r) & "=0),NA()," & b.Addr(c + 7, r) & "-" & b.Addr(c + 3, r) & "/2)")
             VELBENO_COM.Release(b.SetColumnName("_DATA_LAB_POS" & k, c + 4, n))
-            WriteFormulaColumn(b, c + 5, n, Function(r) "=IF(ISNA(" & b.Addr(c + 4, r) & "),NA()," & b.Addr(c + 2, r) & ")")
+            ' The layer's label switch (+6, first row, _DATA_LAB_SWITCHK, the Labels pane's view mode) picks the labels shown.
+            If Not b.HasName("_DATA_LAB_SWITCH" & k) Then b.Cell(c + 6, 1).Value = 1 : VELBENO_COM.Release(b.SetCellName("_DATA_LAB_SWITCH" & k, c + 6, 1))
+            WriteFormulaColumn(b, c + 5, n, Function(r) "=IF(ISNA(" & b.Addr(c + 4, r) & "),NA()," & ChooseLabelFormula(b.Addr(c + 1, r), b.Addr(c + 6, 1), b.Addr(c + 1, 1) & ":" & b.Addr(c + 1, n), b.Addr(c + 1, 1) & ":" & b.Addr(c + 1, r)).Substring(1) & ")")
             VELBENO_COM.Release(b.SetColumnName("_DATA_LAB_VAL" & k, c + 5, n))
             previousTop = c + 7
         Next

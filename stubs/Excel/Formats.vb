@@ -189,6 +189,8 @@ Namespace Microsoft.Office.Interop.Excel
                 Return GetCells(Function(f) XlColors.ColorFromXL(f.FontColor))
             End Get
             Set(value As Object)
+                ' .NET's COM interop passes a System.Drawing.Color in a VARIANT as its OLE colour.
+                If TypeOf value Is System.Drawing.Color Then value = System.Drawing.ColorTranslator.ToOle(CType(value, System.Drawing.Color))
                 If m_Range Is Nothing Then SetChart("Color", CInt(value)) : Return
                 Dim c = XlColors.ColorToXL(CInt(value))
                 m_Range.ForEachStyle(Sub(s) s.Font.FontColor = c)

@@ -370,18 +370,24 @@ Public Class ChartJobsTests
             Assert.Equal(top0, labels.Item(1).Top, 3)
             Assert.True(CBool(labels.Item(2).Font.Bold))
             Assert.True(labels.Item(2).Font.Size > size0, "size " & labels.Item(2).Font.Size)
-            ' A label deleted by hand comes back ("Replace missing"); then the moved one goes back.
+            ' A label deleted by hand comes back ("Replace missing"); then the moved, red one goes back.
             Dim labelSeries As Excel.Series = chart.SeriesCollection.Item(t.SeriesIndex(chart, "_LAB_FRONT_VAL_PL"))
             CType(labelSeries.Points(3), Excel.Point).DataLabel.Delete()
+            labels.Item(2).Font.Color = &HFF
             t.Pane(chart, LabelsId, "TaskPanechartDataLabels",
                    Sub(pane)
                        CType(t.Find(pane, "CbxSeries"), ComboBox).SelectedIndex = 0
                        CType(t.Find(pane, "BtnReplaceMissing"), Button).PerformClick()
                        CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
                        CType(t.Find(pane, "BtnResetPosition"), Button).PerformClick()
+                       ' The style's label font again: its colour (a Color setting) goes to Excel as a colour number.
+                       CType(t.Find(pane, "BtnDefaultFormat"), Button).PerformClick()
                    End Sub)
             Assert.True(CType(labelSeries.Points(3), Excel.Point).HasDataLabel)
             Assert.Equal(top0, labels.Item(2).Top, 3)
+            Assert.Equal(size0, labels.Item(2).Font.Size)
+            Assert.False(CBool(labels.Item(2).Font.Bold))
+            Assert.Equal(Drawing.ColorTranslator.ToOle(CType(Settings("StyleActiveFontDLabelsColor"), Drawing.Color)), CInt(labels.Item(2).Font.Color))
         End Using
     End Sub
 
