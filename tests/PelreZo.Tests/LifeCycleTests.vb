@@ -121,13 +121,17 @@ Public Class LifeCycleTests
     <Fact>
     Public Sub RenamedPivotIsFollowedByTheChartNamesOnWorkbookActivate()
         Using t As New Started(PivotBook())
+            ' as OfficeHost passes the application's event on; switching back to the book raises it
+            AddHandler t.App.WorkbookActivate, Sub(wb) t.Events.RaiseWorkbookActivate(wb)
             Dim chart = PivotColumnChart(t)
-            t.Events.RaiseWorkbookActivate(t.Book) ' the pivot tables are noted
+            Dim other As Excel.Workbook = t.App.Workbooks.Add()
+            t.Book.Activate() ' the pivot tables are noted
             Dim input As Excel.Name = t.Book.Names.Item(BlockNames(t.Book, chart).Single(Function(n) n.EndsWith("_DATA_FRONT_INPUT_PT")))
             Assert.Contains("[PT1]", CStr(input.RefersTo))
 
             CType(CType(t.Book.Worksheets("Pivot"), Excel.Worksheet).PivotTables("PT1"), Excel.PivotTable).Name = "Sales"
-            t.Events.RaiseWorkbookActivate(t.Book)
+            other.Activate()
+            t.Book.Activate()
             Assert.Contains("[Pivot][Sales][Sum of Sales]", CStr(input.RefersTo))
         End Using
     End Sub
