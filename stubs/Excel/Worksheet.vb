@@ -174,6 +174,8 @@ Namespace Microsoft.Office.Interop.Excel
             Dim sheet As Worksheet = Nothing
             For Each part In SplitTop(text, ","c)
                 Dim bookName As String = Nothing, sheetName As String = Nothing, rest As String = Nothing
+                ' Excel also takes the sheet named at both ends of a range: "Sheet1!$A$2:Sheet1!$A$7".
+                part = System.Text.RegularExpressions.Regex.Replace(part, "^(.+)!([^!:]+):\1!([^!:]+)$", "$1!$2:$3", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
                 SplitSheet(part, bookName, sheetName, rest)
                 Dim ws As Worksheet = context
                 Dim wb As Workbook = If(context IsNot Nothing, context.Workbook, app.ActiveWorkbook)
