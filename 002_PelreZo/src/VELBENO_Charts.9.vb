@@ -147,7 +147,7 @@ Partial Public Class VELBENO_Charts
     ''' -1 axis flags (_DATA_AXIS_CHECK), +1 axis input (_DATA_AXIS_INPUT), +2 axis labels
     ''' (_DATA_AXIS), +3 step x positions (_DATA_STEP_X, 2n rows: 0, 1, 1, 2, 2 ...), +4 label
     ''' positions (_LAB_POS: the category k, for steps its middle k - 0.5), +5 zeros for the step
-    ''' axis labels (_DATA_STEP_LABY); then seven columns per line K from 6 + 7 (K - 1): input
+    ''' axis labels (_DATA_AXIS_LABS, the name the X-axis label jobs look for); then seven columns per line K from 6 + 7 (K - 1): input
     ''' (_DATAK_INPUT), clean values (_DATAK), variance-line values (_VL0_K), label switch
     ''' (_LAB_DATA_K_SWITCH), label values (_LAB_DATA_K_VAL_PL / _VAL_MN) and, for steps, every
     ''' value twice (_DATAK_STEP); the scale cells follow at +48. Lines whose source is Nothing
@@ -168,7 +168,7 @@ Partial Public Class VELBENO_Charts
             VELBENO_COM.Release(b.SetColumnName("_DATA_STEP_X", 3, 2 * n))
             WriteValueColumn(b, 4, n, Function(r) r - 0.5)
             WriteValueColumn(b, 5, n, Function(r) 0)
-            VELBENO_COM.Release(b.SetColumnName("_DATA_STEP_LABY", 5, n))
+            VELBENO_COM.Release(b.SetColumnName("_DATA_AXIS_LABS", 5, n))
         Else
             WriteValueColumn(b, 4, n, Function(r) CDbl(r))
         End If
@@ -230,7 +230,7 @@ Partial Public Class VELBENO_Charts
             ser.Name = "Axis labels"
             ser.ChartType = XlChartType.xlXYScatter
             ser.XValues = b.SeriesRef("_LAB_POS")
-            ser.Values = b.SeriesRef("_DATA_STEP_LABY")
+            ser.Values = b.SeriesRef("_DATA_AXIS_LABS")
             ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleNone
             ser.HasDataLabels = True
             labels = ser.DataLabels
