@@ -373,21 +373,28 @@ Public Class ChartJobsTests
             ' A label deleted by hand comes back ("Replace missing"); then the moved, red one goes back.
             Dim labelSeries As Excel.Series = chart.SeriesCollection.Item(t.SeriesIndex(chart, "_LAB_FRONT_VAL_PL"))
             CType(labelSeries.Points(3), Excel.Point).DataLabel.Delete()
+            Dim minus As Excel.DataLabels = chart.SeriesCollection.Item(t.SeriesIndex(chart, "_LAB_FRONT_VAL_MN")).DataLabels, colorAfterSize As Integer = 0
             labels.Item(2).Font.Color = &HFF
+            minus.Item(2).Font.Color = &HFF
             t.Pane(chart, LabelsId, "TaskPanechartDataLabels",
                    Sub(pane)
                        CType(t.Find(pane, "CbxSeries"), ComboBox).SelectedIndex = 0
                        CType(t.Find(pane, "BtnReplaceMissing"), Button).PerformClick()
                        CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
                        CType(t.Find(pane, "BtnResetPosition"), Button).PerformClick()
-                       ' The style's label font again: its colour (a Color setting) goes to Excel as a colour number.
+                       ' The style's size (it also colours the point's - label), then its font: the colour (a Color
+                       ' setting) goes to Excel as a colour number.
+                       CType(t.Find(pane, "BtnDefaultSize"), Button).PerformClick()
+                       colorAfterSize = CInt(minus.Item(2).Font.Color)
                        CType(t.Find(pane, "BtnDefaultFormat"), Button).PerformClick()
                    End Sub)
             Assert.True(CType(labelSeries.Points(3), Excel.Point).HasDataLabel)
             Assert.Equal(top0, labels.Item(2).Top, 3)
             Assert.Equal(size0, labels.Item(2).Font.Size)
             Assert.False(CBool(labels.Item(2).Font.Bold))
-            Assert.Equal(Drawing.ColorTranslator.ToOle(CType(Settings("StyleActiveFontDLabelsColor"), Drawing.Color)), CInt(labels.Item(2).Font.Color))
+            Dim styleColor As Integer = Drawing.ColorTranslator.ToOle(CType(Settings("StyleActiveFontDLabelsColor"), Drawing.Color))
+            Assert.Equal(styleColor, colorAfterSize)
+            Assert.Equal(styleColor, CInt(labels.Item(2).Font.Color))
         End Using
     End Sub
 
