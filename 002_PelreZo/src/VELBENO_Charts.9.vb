@@ -147,7 +147,8 @@ Partial Public Class VELBENO_Charts
     ''' -1 axis flags (_DATA_AXIS_CHECK), +1 axis input (_DATA_AXIS_INPUT), +2 axis labels
     ''' (_DATA_AXIS), +3 step x positions (_DATA_STEP_X, 2n rows: 0, 1, 1, 2, 2 ...), +4 label
     ''' positions (_LAB_POS: the category k, for steps its middle k - 0.5), +5 zeros for the step
-    ''' axis labels (_DATA_AXIS_LABS, the name the X-axis label jobs look for); then seven columns per line K from 6 + 7 (K - 1): input
+    ''' axis labels (_DATA_AXIS_LABS, the name the X-axis label jobs look for); then seven
+    ''' columns per line K from 6 + 7 (K - 1): input
     ''' (_DATAK_INPUT), clean values (_DATAK), variance-line values (_VL0_K), label switch
     ''' (_LAB_DATA_K_SWITCH), label values (_LAB_DATA_K_VAL_PL / _VAL_MN) and, for steps, every
     ''' value twice (_DATAK_STEP); the scale cells follow at +48. Lines whose source is Nothing
