@@ -85,6 +85,11 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        ''' <summary>The chart object resized by these factors: the plot area's box with it.</summary>
+        Friend Sub Resized(fx As Double, fy As Double)
+            If m_PlotArea IsNot Nothing Then m_PlotArea.Scale(fx, fy)
+        End Sub
+
         Public Property HasTitle As Boolean
             Get
                 Return m_HasTitle
@@ -413,6 +418,10 @@ Namespace Microsoft.Office.Interop.Excel
             m_Left = 7 : m_Top = 7
             m_Width = Math.Max(0, ch.ChartArea.Width - 14) : m_Height = Math.Max(0, ch.ChartArea.Height - 14)
             m_InL = 25 : m_InT = 5 : m_InR = 5 : m_InB = 20
+        End Sub
+
+        Friend Sub Scale(fx As Double, fy As Double)
+            m_Left *= fx : m_Width *= fx : m_Top *= fy : m_Height *= fy
         End Sub
 
         Friend Sub CopyFrom(p As PlotArea)
@@ -1496,6 +1505,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Return m_MinAuto
             End Get
             Set(value As Boolean)
+                If m_MinAuto AndAlso Not value Then m_Min = MinimumScale ' turned off, the axis keeps what it shows
                 m_MinAuto = value
             End Set
         End Property
@@ -1505,6 +1515,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Return m_MaxAuto
             End Get
             Set(value As Boolean)
+                If m_MaxAuto AndAlso Not value Then m_Max = MaximumScale ' turned off, the axis keeps what it shows
                 m_MaxAuto = value
             End Set
         End Property
@@ -1514,6 +1525,7 @@ Namespace Microsoft.Office.Interop.Excel
                 Return m_MajorAuto
             End Get
             Set(value As Boolean)
+                If m_MajorAuto AndAlso Not value Then m_Major = MajorUnit ' turned off, the axis keeps what it shows
                 m_MajorAuto = value
             End Set
         End Property

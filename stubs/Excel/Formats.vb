@@ -137,7 +137,7 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
-        ''' <summary>XlUnderlineStyle: xlUnderlineStyleNone -4142, Single 2, Double -4119.</summary>
+        ''' <summary>XlUnderlineStyle: xlUnderlineStyleNone -4142, Single 2, Double -4119, SingleAccounting 4, DoubleAccounting 5.</summary>
         Public Property Underline As Object
             Get
                 If m_Range Is Nothing Then Return GetChart("Underline", XlUnderlineStyle.xlUnderlineStyleNone)
@@ -146,15 +146,18 @@ Namespace Microsoft.Office.Interop.Excel
             Set(value As Object)
                 Dim n As Integer = If(TypeOf value Is Boolean, If(CBool(value), XlUnderlineStyle.xlUnderlineStyleSingle, XlUnderlineStyle.xlUnderlineStyleNone), CInt(value))
                 If m_Range Is Nothing Then SetChart("Underline", n) : Return
-                Dim u = If(n = XlUnderlineStyle.xlUnderlineStyleSingle, XLFontUnderlineValues.Single, If(n = XlUnderlineStyle.xlUnderlineStyleDouble, XLFontUnderlineValues.Double, XLFontUnderlineValues.None))
+                Dim u = If(n = XlUnderlineStyle.xlUnderlineStyleSingle, XLFontUnderlineValues.Single, If(n = XlUnderlineStyle.xlUnderlineStyleDouble, XLFontUnderlineValues.Double,
+                        If(n = 4, XLFontUnderlineValues.SingleAccounting, If(n = 5, XLFontUnderlineValues.DoubleAccounting, XLFontUnderlineValues.None))))
                 m_Range.ForEachStyle(Sub(s) s.Font.Underline = u)
             End Set
         End Property
 
         Private Shared Function UnderlineToXl(u As XLFontUnderlineValues) As Integer
             Select Case u
-                Case XLFontUnderlineValues.Single, XLFontUnderlineValues.SingleAccounting : Return XlUnderlineStyle.xlUnderlineStyleSingle
-                Case XLFontUnderlineValues.Double, XLFontUnderlineValues.DoubleAccounting : Return XlUnderlineStyle.xlUnderlineStyleDouble
+                Case XLFontUnderlineValues.Single : Return XlUnderlineStyle.xlUnderlineStyleSingle
+                Case XLFontUnderlineValues.Double : Return XlUnderlineStyle.xlUnderlineStyleDouble
+                Case XLFontUnderlineValues.SingleAccounting : Return 4
+                Case XLFontUnderlineValues.DoubleAccounting : Return 5
                 Case Else : Return XlUnderlineStyle.xlUnderlineStyleNone
             End Select
         End Function
@@ -421,7 +424,7 @@ Namespace Microsoft.Office.Interop.Excel
             Select Case FirstStyle()
                 Case XLBorderStyleValues.Hair : Return XlBorderWeight.xlHairline
                 Case XLBorderStyleValues.Medium, XLBorderStyleValues.MediumDashed, XLBorderStyleValues.MediumDashDot, XLBorderStyleValues.MediumDashDotDot : Return XlBorderWeight.xlMedium
-                Case XLBorderStyleValues.Thick : Return XlBorderWeight.xlThick
+                Case XLBorderStyleValues.Thick, XLBorderStyleValues.Double : Return XlBorderWeight.xlThick ' as Excel reports a double line
                 Case Else : Return XlBorderWeight.xlThin
             End Select
         End Function

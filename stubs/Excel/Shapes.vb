@@ -192,8 +192,29 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property AlternativeText As String = ""
         Public Property Left As Single
         Public Property Top As Single
+        Private m_Width, m_Height As Single
+
+        ''' <summary>A chart's plot area grows and shrinks with the chart object, as in Excel.</summary>
         Public Property Width As Single
+            Get
+                Return m_Width
+            End Get
+            Set(value As Single)
+                If m_Chart IsNot Nothing AndAlso m_Width > 0 Then m_Chart.Resized(value / m_Width, 1)
+                m_Width = value
+            End Set
+        End Property
+
         Public Property Height As Single
+            Get
+                Return m_Height
+            End Get
+            Set(value As Single)
+                If m_Chart IsNot Nothing AndAlso m_Height > 0 Then m_Chart.Resized(1, value / m_Height)
+                m_Height = value
+            End Set
+        End Property
+
         Public Property Visible As Core.MsoTriState = Core.MsoTriState.msoTrue
         Public Property AutoShapeType As Core.MsoAutoShapeType
         Public Property Placement As XlPlacement = XlPlacement.xlMoveAndSize

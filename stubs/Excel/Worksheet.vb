@@ -174,6 +174,15 @@ Namespace Microsoft.Office.Interop.Excel
             Dim sheet As Worksheet = Nothing
             For Each part In SplitTop(text, ","c)
                 Dim bookName As String = Nothing, sheetName As String = Nothing, rest As String = Nothing
+                ' "Sheet1!$A$2:Sheet1!$A$7": the range between two references on one sheet is "Sheet1!$A$2:$A$7"
+                Dim ends = SplitTop(part, ":"c)
+                If ends.Count = 2 AndAlso ends(1).Contains("!") Then
+                    SplitSheet(ends(1), bookName, sheetName, rest)
+                    Dim b1 As String = Nothing, s1 As String = Nothing, r1 As String = Nothing
+                    SplitSheet(ends(0), b1, s1, r1)
+                    If Not String.Equals(b1, bookName, StringComparison.OrdinalIgnoreCase) OrElse Not String.Equals(s1, sheetName, StringComparison.OrdinalIgnoreCase) Then Return Nothing
+                    part = ends(0) & ":" & rest
+                End If
                 SplitSheet(part, bookName, sheetName, rest)
                 Dim ws As Worksheet = context
                 Dim wb As Workbook = If(context IsNot Nothing, context.Workbook, app.ActiveWorkbook)

@@ -142,6 +142,10 @@ Namespace Microsoft.Office.Core
     End Enum
 
     Public Class Font2
+        Public Property Name As String = "Calibri"
+        Public Property Size As Single = 11
+        Public Property Bold As MsoTriState = MsoTriState.msoFalse
+        Public Property Italic As MsoTriState = MsoTriState.msoFalse
         Private m_Fill As FillFormat
         Public ReadOnly Property Fill As FillFormat
             Get
@@ -160,6 +164,13 @@ Namespace Microsoft.Office.Core
 
     Public Class FillFormat
         Public Property Transparency As Single
+        Private m_ForeColor As ColorFormat
+        Public ReadOnly Property ForeColor As ColorFormat
+            Get
+                If m_ForeColor Is Nothing Then m_ForeColor = New ColorFormat()
+                Return m_ForeColor
+            End Get
+        End Property
     End Class
 
     Public Class GlowFormat

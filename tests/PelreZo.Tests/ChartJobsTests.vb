@@ -58,6 +58,10 @@ Public Class ChartJobsTests
             t.Click(AllGroupsId)
             Assert.Equal(Max(big), Max(small))
             Assert.True(Max(small) >= 300, "max " & Max(small))
+            ' Half as high, its plot area shrinking with it: the same points per unit give a smaller span.
+            CType(small.Parent, Excel.ChartObject).Height /= 2
+            t.Click(AllGroupsId)
+            Assert.True(Max(small) < Max(big), "max " & Max(small))
 
             ' Fixed group 1 from the context menu and the ribbon: one shared range.
             small.ChartArea.Select()
@@ -92,6 +96,17 @@ Public Class ChartJobsTests
             Assert.NotEmpty(t.Dialogs)
             Assert.True(Axis(small).MaximumScaleIsAuto)
 
+            ' Changed to 100..1000 and reset, the scales are automatic again: unified from 0.
+            Const ScaleChangeId As String = "adxRibbonButton_5bf8b26755a74670b0767f577de3adff"
+            t.SelectCharts(small, big)
+            t.Click(ScaleChangeId, "FrmScaleChange", Sub(f)
+                                                          t.Find(f, "TxtMin").Text = "100"
+                                                          t.Find(f, "TxtMax").Text = "1000"
+                                                          CType(t.Find(f, "BtnChange"), Button).PerformClick()
+                                                      End Sub)
+            Assert.Equal(100.0, Axis(small).MinimumScale)
+            t.SelectCharts(small, big)
+            t.Click(ContextResetId)
             t.SelectCharts(small, big)
             t.Dialogs.Clear()
             t.Click(UnifyId)
@@ -99,6 +114,7 @@ Public Class ChartJobsTests
             Assert.False(Axis(small).MaximumScaleIsAuto)
             Assert.Equal(Max(big), Max(small))
             Assert.True(Max(small) >= 300)
+            Assert.Equal(0.0, Axis(small).MinimumScale)
 
             t.SelectCharts(small, big)
             t.Click(ContextResetId)
@@ -396,9 +412,9 @@ Public Class ChartJobsTests
                        ' The range pickers ask Excel for a range (InputBox Type 8).
                        t.App.InputBoxHandler = Function(prompt, title, dflt, type) t.Sheet.Range("B2:B5")
                        CType(t.Find(pane, "BtnFrontAdd1"), Button).PerformClick()
-                       t.App.InputBoxHandler = Function(prompt, title, dflt, type) t.Sheet.Range("A2:A5")
-                       CType(t.Find(pane, "BtnAxisAdd1"), Button).PerformClick()
                        Assert.Equal(t.Addr("B2:B5"), t.Find(pane, "TxtFront1").Text)
+                       ' The axis box keeps what the pane read from the chart.
+                       Assert.Equal("Sheet1!$A$2:Sheet1!$A$4", t.Find(pane, "TxtXaxis1").Text)
                        CType(t.Find(pane, "BtnUpdate"), Button).PerformClick()
                    End Sub)
             Dim front As Excel.Series = chart.SeriesCollection.Item(t.SeriesIndex(chart, "_DATA_FRONT"))

@@ -245,6 +245,12 @@ Public Class ProductivityTests
             Assert.Equal(2, CInt(h.Cell("A1").Font.Underline))
             h.Click("AdxRBtnFontUnderlineCycle")
             Assert.Equal(-4119, CInt(h.Cell("A1").Font.Underline))
+            h.Click("AdxRBtnFontUnderlineCycle")
+            Assert.Equal(4, CInt(h.Cell("A1").Font.Underline))
+            h.Click("AdxRBtnFontUnderlineCycle")
+            Assert.Equal(5, CInt(h.Cell("A1").Font.Underline))
+            h.Click("AdxRBtnFontUnderlineCycle")
+            Assert.Equal(-4142, CInt(h.Cell("A1").Font.Underline))
 
             h.Click("AdxRBtnFontCaseStyleCycle")
             Assert.Equal("Hello World", h.Cell("A1").Value)
@@ -273,6 +279,12 @@ Public Class ProductivityTests
             h.Click("AdxRBtnBorderAround")
             Assert.Equal(-4138, CInt(edge(9).Weight))
             Assert.Equal(-4138, CInt(edge(7).Weight))
+            ' Top goes on: thick, double (whose weight Excel reads as thick), then no line.
+            h.Click("AdxRBtnBorderTop")
+            h.Click("AdxRBtnBorderTop")
+            Assert.Equal({-4119, 4}, {CInt(edge(8).LineStyle), CInt(edge(8).Weight)})
+            h.Click("AdxRBtnBorderTop")
+            Assert.Equal(-4142, CInt(edge(8).LineStyle))
 
             h.Click("AdxRBtnBorderColor")
             Dim colors = {RGB(0, 0, 0), RGB(128, 128, 128), RGB(255, 0, 0), RGB(0, 128, 64)}
