@@ -42,6 +42,7 @@ Public Class HostForm
     Private ReadOnly Refresher As New Windows.Forms.Timer With {.Interval = 500}
     Private Loading As Boolean
     Private Selected As String ' the cells last selected, so a repaint does not select them again
+    Private ShownPart As Object ' the sheet or slide shown, so the window follows what the application has active
 
     Public Sub New(host As AddinHost)
         Me.Host = host
@@ -71,14 +72,18 @@ Public Class HostForm
         AddHandler Parts.SelectedIndexChanged, AddressOf PartChosen
         AddHandler Objects.SelectedIndexChanged, AddressOf ObjectsChosen
         AddHandler Objects.MouseUp, AddressOf ObjectsMouseUp
-        AddHandler Refresher.Tick, Sub() RefreshRibbon()
+        AddHandler Refresher.Tick, Sub()
+                                       RefreshRibbon()
+                                       If Not Loading AndAlso ActivePart() IsNot ShownPart Then LoadDocument()
+                                   End Sub
         Refresher.Start()
         CreateHandle() ' the add-in's startup makes its own controls on this thread
         Dim hwnd = Handle.ToInt64() ' Excel's window, the owner of the add-in's dialogs
         If host.ExcelApp IsNot Nothing AndAlso hwnd <= Integer.MaxValue Then host.ExcelApp.Hwnd = CInt(hwnd)
     End Sub
 
-    ' ---- Ribbon: tabs, groups and controls as the module holds them; their state is read again twice a second.
+    ' ---- Ribbon: tabs, groups and controls as the module holds them; their state is read again twice a second
+    ' (and the document shown again when the application's active sheet or slide has changed).
     Public Sub BuildRibbon()
         For Each ribbonTab In Host.RibbonTabs()
             Dim strip As New ToolStrip With {.Dock = DockStyle.Fill, .LayoutStyle = ToolStripLayoutStyle.Flow, .GripStyle = ToolStripGripStyle.Hidden}
@@ -214,6 +219,7 @@ Public Class HostForm
     Public Sub LoadDocument()
         Loading = True
         Try
+            ShownPart = ActivePart()
             Dim keep = Objects.SelectedItems.Cast(Of String)().ToList()
             Parts.Items.Clear()
             Objects.Items.Clear()
@@ -229,6 +235,16 @@ Public Class HostForm
         End Try
         ShowSelection()
     End Sub
+
+    ''' <summary>What the application has active: Excel's sheet, or PowerPoint's slide in view.</summary>
+    Private Function ActivePart() As Object
+        Try
+            If Host.ExcelApp IsNot Nothing Then Return If(Host.ExcelApp.ActiveWorkbook Is Nothing, Nothing, Host.ExcelApp.ActiveWorkbook.ActiveSheet)
+            Return Host.PowerPointApp.ActiveWindow.View.Slide
+        Catch
+            Return Nothing
+        End Try
+    End Function
 
     Private Sub LoadSheet()
         Dim wb = Host.ExcelApp.ActiveWorkbook

@@ -7,6 +7,7 @@ Imports OfficeHost
 ''' </summary>
 Public Class OfficeHostTests
     Private Const LicenseId As String = "adxRibbonButton_a2786e6fb7ed445d89e08b7ed604a7d7"
+    Private Const SheetsNextId As String = "adxRibbonButton_465b7aa1e9ac485e8edde0cf3b7b180d"
 
     Private Shared Function StartAddin(hostName As String, seen As List(Of String)) As AddinHost
         Dim host As New AddinHost(hostName)
@@ -78,6 +79,38 @@ Public Class OfficeHostTests
                 Assert.Empty(EnabledAfterLicenceCheck(tab))
             Finally
                 host.Shutdown()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheWindowShowsTheSheetTheAddinActivates()
+        Using closer As New ModalCloser(), ui As New UiThreadContext()
+            PelreZo.AddinModule.isWorking = True
+            Dim host As New AddinHost("excel")
+            Dim form As New HostForm(host)
+            Try
+                host.Connect()
+                form.BuildRibbon()
+                host.OpenDocument(Nothing)
+                Dim book = host.ExcelApp.ActiveWorkbook
+                book.Sheets.Add(After:=book.Sheets(1)).Range("A1").Value = "two"
+                book.Sheets(1).Activate()
+                form.LoadDocument()
+                EnabledAfterLicenceCheck(host.RibbonTabs().Single())
+                GetType(PelreZo.AddinModule).GetMethod("EnableFeatures", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(host.Module, Nothing)
+                PelreZo.AddinModule.isWorking = True
+                ' The add-in activates the next sheet outside a command of the window (as its sheet menu does).
+                Assert.True(host.Module.ClickControl(SheetsNextId))
+                Dim grid = form.Controls.OfType(Of System.Windows.Forms.DataGridView)().Single()
+                Dim watch = Diagnostics.Stopwatch.StartNew()
+                While Not Equals(grid(0, 0).Value, "two") AndAlso watch.Elapsed.TotalSeconds < 5
+                    System.Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(10)
+                End While
+                Assert.Equal("two", grid(0, 0).Value)
+            Finally
+                form.Close() ' Excel's window closing: the workbooks close and the add-in shuts down
             End Try
         End Using
     End Sub
