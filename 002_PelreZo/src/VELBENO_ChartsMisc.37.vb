@@ -164,21 +164,17 @@ Partial Public Class VELBENO_ChartsMisc
             End With
         End Sub
 
-        ''' <summary>Sets the shape's text; the font is applied where the host's text range has one.</summary>
+        ''' <summary>Sets the shape's text in the given font and colour.</summary>
         Private Shared Sub SetText(ByVal oShape As Excel.Shape, ByVal text As String, ByVal font As System.Drawing.Font, ByVal color As System.Drawing.Color)
             Dim textRange As Microsoft.Office.Core.TextRange2 = oShape.TextFrame2.TextRange
             textRange.Text = text
-            Try
-                Dim textFont As Object = textRange.Font
-                textFont.Name = font.Name
-                textFont.Size = font.Size
-                textFont.Bold = If(font.Bold, MsoTriState.msoTrue, MsoTriState.msoFalse)
-                textFont.Italic = If(font.Italic, MsoTriState.msoTrue, MsoTriState.msoFalse)
-                textFont.Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
-            Catch ex As Exception
-                ' The text stays in the default font.
-                VELBENO_ChartsMisc.Log.Warn(ex, "Comment font")
-            End Try
+            With textRange.Font
+                .Name = font.Name
+                .Size = font.Size
+                .Bold = If(font.Bold, MsoTriState.msoTrue, MsoTriState.msoFalse)
+                .Italic = If(font.Italic, MsoTriState.msoTrue, MsoTriState.msoFalse)
+                .Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
+            End With
         End Sub
 
     End Class
