@@ -108,7 +108,7 @@ Partial Public Class VELBENO_Charts
             ser.Values = b.SeriesRef("_DATA_DIFF")
             If hasAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")
             FormatColumnSeries(ser, rowFormats(0))
-            FormatStackPoints(ser, rowFormats)
+            FormatSlotPoints(ser, rowFormats)
             Try
                 group = ser.Parent
                 group.GapWidth = 60
@@ -254,45 +254,6 @@ Partial Public Class VELBENO_Charts
             WriteValueColumn(b, lineOffset + i, count, lineValues(i))
             VELBENO_COM.Release(b.SetColumnName(baseName & outlineTag & lineTags(i), lineOffset + i, count))
         Next
-    End Sub
-
-    ''' <summary>
-    ''' Gives each point whose scenario differs from the first one the column style of its own
-    ''' scenario, so joined slots keep their look inside one series.
-    ''' </summary>
-    Friend Shared Sub FormatStackPoints(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer))
-        Dim points As Excel.Points = Nothing
-        Dim pt As Excel.Point = Nothing
-        Try
-            If rowFormats.Count = 0 OrElse rowFormats.TrueForAll(Function(f) f = rowFormats(0)) Then Exit Sub
-            points = ser.Points
-            For i As Integer = 1 To Math.Min(points.Count, rowFormats.Count)
-                If rowFormats(i - 1) = rowFormats(0) Then Continue For
-                pt = points.Item(i)
-                Dim fill As Color, line As Color, pattern As Integer, lineSize As Double, linePattern As Integer, lineStyle As Integer
-                ColumnStyle(rowFormats(i - 1), fill, line, pattern, lineSize, linePattern, lineStyle)
-                pt.Format.Line.Visible = MsoTriState.msoTrue
-                pt.Format.Line.ForeColor.RGB = RGB(line.R, line.G, line.B)
-                pt.Format.Line.Weight = CSng(lineSize)
-                Select Case pattern
-                    Case 0
-                        pt.Format.Fill.Solid()
-                        pt.Format.Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
-                    Case 1
-                        pt.Format.Fill.Solid()
-                        pt.Format.Fill.ForeColor.RGB = RGB(255, 255, 255)
-                    Case Else
-                        pt.Format.Fill.Patterned(VELBENO_ChartsMisc.VELBENO_ChartFormats.PatternTranslatorColumns(pattern))
-                        pt.Format.Fill.BackColor.RGB = RGB(255, 255, 255)
-                        pt.Format.Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
-                End Select
-                VELBENO_COM.Release(pt)
-            Next
-        Catch ex As Exception
-            Log.Warn(ex, "Point formatting")
-        Finally
-            VELBENO_COM.Release(pt) : VELBENO_COM.Release(points)
-        End Try
     End Sub
 
 End Class

@@ -143,7 +143,7 @@ Partial Public Class VELBENO_Charts
                 ser.Values = b.SeriesRef("_DATA_PLOT" & (k + 1))
                 If hasAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")
                 FormatColumnSeries(ser, rowFormats(k)(0))
-                FormatStackPoints(ser, rowFormats(k))
+                FormatSlotPoints(ser, rowFormats(k))
                 If group Is Nothing Then
                     Try
                         group = ser.Parent

@@ -118,10 +118,10 @@ Partial Public Class VELBENO_Charts
                 Select Case i
                     Case 1
                         FormatColumnSeries(ser, frontRowFormats(0))
-                        FormatStackPoints(ser, frontRowFormats)
+                        FormatSlotPoints(ser, frontRowFormats)
                     Case 3
                         FormatColumnSeries(ser, backRowFormats(0))
-                        FormatStackPoints(ser, backRowFormats)
+                        FormatSlotPoints(ser, backRowFormats)
                     Case Else
                         ' The gaps only push the bars apart.
                         ser.Format.Fill.Visible = MsoTriState.msoFalse

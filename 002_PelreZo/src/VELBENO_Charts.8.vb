@@ -183,7 +183,7 @@ Partial Public Class VELBENO_Charts
     ''' Gives each point whose slot format differs from the series format the format of its slot,
     ''' so Front2 data drawn in another scenario keeps that look inside the joined series.
     ''' </summary>
-    Private Shared Sub FormatSlotPoints(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer))
+    Friend Shared Sub FormatSlotPoints(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer))
         Dim points As Excel.Points = Nothing
         Dim pt As Excel.Point = Nothing
         Try
