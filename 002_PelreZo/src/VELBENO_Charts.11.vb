@@ -18,8 +18,10 @@ Partial Public Class VELBENO_Charts
     ''' variance-line values (_VL0_F), +8 running total before the row (_DATA_START), +9/+10 bar
     ''' bottom and top, +11/+12 invisible bases above and below zero (_DATA_BASE_PL/_MN), +13/+14
     ''' visible parts above and below zero (_DATA_BAR_PL/_MN), +15 the label values
-    ''' (_DATA_LABWART), +16 label switch, +17 label positions, +18/+19 label values by sign,
-    ''' +20 to +23 scale cells, +24/+25 label anchors (_DATA_YVALS_PL/_MN), +28 to +33 fill and +40
+    ''' (_DATA_LABWART, the cells the labels show), +16 label switch, +17 label positions, +18/+19
+    ''' label values by sign (_LAB_FRONT_CALC_PL/_MN), +20 to +23 scale cells, +24/+25 label
+    ''' anchors on the bar ends (_LAB_FRONT_VAL_PL/_MN, the names the label jobs find the label
+    ''' carriers by), +28 to +33 fill and +40
     ''' to +45 outline of each bar (_DATA_FRONT_HIGHLIGHT_...), in rowFills.
     ''' </summary>
     Friend Shared Sub WriteWaterfallColumns(ByVal b As ChartBlock, ByVal m As Integer, ByVal rowFills As List(Of Color), ByVal rowPatterns As List(Of Integer))
@@ -55,11 +57,11 @@ Partial Public Class VELBENO_Charts
         VELBENO_COM.Release(b.SetCellName("_LAB_FRONT_SWITCH", 16, 1))
         WriteValueColumn(b, 17, m, Function(r) r)
         VELBENO_COM.Release(b.SetColumnName("_LAB_FRONT_POS", 17, m))
-        WriteLabelColumns(b, 15, m, 16, 18, 19, "_LAB_FRONT_VAL_PL", "_LAB_FRONT_VAL_MN")
+        WriteLabelColumns(b, 15, m, 16, 18, 19, "_LAB_FRONT_CALC_PL", "_LAB_FRONT_CALC_MN")
         WriteFormulaColumn(b, 24, m, Function(r) "=IF(ISNA(" & b.Addr(18, r) & "),NA()," & b.Addr(10, r) & ")")
         WriteFormulaColumn(b, 25, m, Function(r) "=IF(ISNA(" & b.Addr(19, r) & "),NA()," & b.Addr(9, r) & ")")
-        VELBENO_COM.Release(b.SetColumnName("_DATA_YVALS_PL", 24, m))
-        VELBENO_COM.Release(b.SetColumnName("_DATA_YVALS_MN", 25, m))
+        VELBENO_COM.Release(b.SetColumnName("_LAB_FRONT_VAL_PL", 24, m))
+        VELBENO_COM.Release(b.SetColumnName("_LAB_FRONT_VAL_MN", 25, m))
         VELBENO_COM.Release(b.SetColumnName("_DATA_TOTAL", 26, m))
 
         WriteScaleCells(b, 20, New List(Of String) From {b.Addr(9, 1) & ":" & b.Addr(9, m), b.Addr(10, 1) & ":" & b.Addr(10, m)})
@@ -171,11 +173,11 @@ Partial Public Class VELBENO_Charts
             VELBENO_COM.Release(group) : VELBENO_COM.Release(ser)
 
             If vertical Then
-                AddLinkedLabelSeries(ch, b, "Labels +", "_DATA_YVALS_PL", "_LAB_FRONT_POS", 18, m, XlDataLabelPosition.xlLabelPositionRight)
-                AddLinkedLabelSeries(ch, b, "Labels -", "_DATA_YVALS_MN", "_LAB_FRONT_POS", 19, m, XlDataLabelPosition.xlLabelPositionLeft)
+                AddLinkedLabelSeries(ch, b, "Labels +", "_LAB_FRONT_VAL_PL", "_LAB_FRONT_POS", 15, m, XlDataLabelPosition.xlLabelPositionRight)
+                AddLinkedLabelSeries(ch, b, "Labels -", "_LAB_FRONT_VAL_MN", "_LAB_FRONT_POS", 15, m, XlDataLabelPosition.xlLabelPositionLeft)
             Else
-                AddLinkedLabelSeries(ch, b, "Labels +", "_LAB_FRONT_POS", "_DATA_YVALS_PL", 18, m, XlDataLabelPosition.xlLabelPositionAbove)
-                AddLinkedLabelSeries(ch, b, "Labels -", "_LAB_FRONT_POS", "_DATA_YVALS_MN", 19, m, XlDataLabelPosition.xlLabelPositionBelow)
+                AddLinkedLabelSeries(ch, b, "Labels +", "_LAB_FRONT_POS", "_LAB_FRONT_VAL_PL", 15, m, XlDataLabelPosition.xlLabelPositionAbove)
+                AddLinkedLabelSeries(ch, b, "Labels -", "_LAB_FRONT_POS", "_LAB_FRONT_VAL_MN", 15, m, XlDataLabelPosition.xlLabelPositionBelow)
             End If
             AddAxisSeries(ch, m, vertical)
 

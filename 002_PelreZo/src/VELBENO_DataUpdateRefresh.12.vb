@@ -451,9 +451,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     Case "Bars +", "Bars -"
                         VELBENO_Charts.ColorWaterfallPoints(ser, fills, patterns, My.Settings.StyleActiveColumnLineSize1)
                     Case "Labels +"
-                        VELBENO_Charts.LinkLabels(ser, b, 18, m)
+                        VELBENO_Charts.LinkLabels(ser, b, 15, m)
                     Case "Labels -"
-                        VELBENO_Charts.LinkLabels(ser, b, 19, m)
+                        VELBENO_Charts.LinkLabels(ser, b, 15, m)
                 End Select
                 If ser.Name.StartsWith("Bars") OrElse ser.Name.StartsWith("Base") Then
                     If showAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")

@@ -423,6 +423,22 @@ Public Class ChartJobsTests
             Dim styleColor As Integer = Drawing.ColorTranslator.ToOle(CType(Settings("StyleActiveFontDLabelsColor"), Drawing.Color))
             Assert.Equal(styleColor, colorAfterSize)
             Assert.Equal(styleColor, CInt(labels.Item(2).Font.Color))
+
+            ' Waterfall: its label carriers stand on the bar tops; the format goes on the label cell they show.
+            Dim waterfall = t.Build(Sub() VELBENO_Charts.WaterfallHorizontal(t.Addr("E30"), t.Addr("B2:B4"), 0, CStr(False), False, "", New List(Of Integer), False, False, "", "", "",
+                                                                            0, 0, 0, t.Addr("A2:A4"), "", "", "", False, "", "", "", False, False, False))
+            t.Pane(waterfall, LabelsId, "TaskPanechartDataLabels",
+                   Sub(pane)
+                       CType(t.Find(pane, "CbxSeries"), ComboBox).SelectedIndex = 0
+                       CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
+                       CType(t.Find(pane, "BtnOrientLeft"), Button).PerformClick()
+                       CType(t.Find(pane, "CbxCustomFormat"), ComboBox).SelectedIndex = 16
+                       t.Find(pane, "TxtCustomFormat").Text = "0.0"
+                       CType(t.Find(pane, "BtnApplyFormatDataLabels"), Button).PerformClick()
+                   End Sub)
+            Dim barLabels As Excel.DataLabels = waterfall.SeriesCollection.Item(t.SeriesIndex(waterfall, "_LAB_FRONT_VAL_PL")).DataLabels
+            Assert.NotEqual(CObj(Excel.XlOrientation.xlHorizontal), barLabels.Item(2).Orientation)
+            Assert.Equal("20.0", barLabels.Item(2).Text)
         End Using
     End Sub
 
