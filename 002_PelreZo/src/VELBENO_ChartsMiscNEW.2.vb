@@ -71,11 +71,22 @@ Partial Public Class VELBENO_ChartsMiscNEW
                     If (f.Contains(dataName & ",") Or f.Contains(dataName & "_STEP,")) And Not f.Contains("_LAB") Then Exit For
                     oSeries = Nothing
                 Next
-                ' A chart of another layout: the series of that name, or at that place.
+                ' A chart of another layout: the series of that name, else the one that draws the
+                ' chosen point (a value there, visible, no area, no label carrier; not an invisible
+                ' waterfall base or the empty part of a variance), else the one at that place.
                 If oSeries Is Nothing Then
                     For k As Integer = 1 To oSeriesCollection.Count
                         oSeries = oSeriesCollection.Item(k)
                         If oSeries.Name = SeriesNameFromCbx Then Exit For
+                        oSeries = Nothing
+                    Next
+                End If
+                If oSeries Is Nothing AndAlso ID > 0 Then
+                    For k As Integer = 1 To oSeriesCollection.Count
+                        oSeries = oSeriesCollection.Item(k)
+                        Dim v As Object = oSeries.Values
+                        If ID <= UBound(v) AndAlso TypeOf v(ID) Is Double AndAlso v(ID) <> 0 AndAlso oSeries.ChartType <> Excel.XlChartType.xlArea AndAlso Not oSeries.Formula.Contains("_LAB_") AndAlso
+                           (oSeries.Format.Fill.Visible = MsoTriState.msoTrue Or oSeries.Format.Line.Visible = MsoTriState.msoTrue) Then Exit For
                         oSeries = Nothing
                     Next
                 End If
