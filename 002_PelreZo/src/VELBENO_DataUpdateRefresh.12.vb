@@ -450,9 +450,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         If vertical Then ser.Values = pos Else ser.XValues = pos
                     Case "Bars +", "Bars -"
                         VELBENO_Charts.ColorWaterfallPoints(ser, fills, patterns, My.Settings.StyleActiveColumnLineSize1)
-                    Case "Labels +"
-                        VELBENO_Charts.LinkLabels(ser, b, 15, m)
-                    Case "Labels -"
+                    Case "Labels +", "Labels -"
                         VELBENO_Charts.LinkLabels(ser, b, 15, m)
                 End Select
                 If ser.Name.StartsWith("Bars") OrElse ser.Name.StartsWith("Base") Then
