@@ -27,9 +27,15 @@ Partial Public Class AddinModule
     Private Async Sub VerifyLicenseAsync(isButtonClicked As Boolean)
         Try
             Dim success As Boolean = Await System.Threading.Tasks.Task.Run(Function() VerifyLicenseCheck(isButtonClicked))
-            ' The invoker can be gone or disposed by the time the check finishes. In that case the
-            ' result is dropped and the UI is not updated.
-            If uiThreadInvoker Is Nothing OrElse uiThreadInvoker.IsDisposed Then
+            ' A check that ends before AddinStartupComplete has made the invoker lets the Await go on
+            ' at once, on the thread that called it: the result is applied here.
+            If uiThreadInvoker Is Nothing Then
+                UpdateUIForLicense(success)
+                Return
+            End If
+            ' The invoker can be disposed by the time the check finishes. In that case the result is
+            ' dropped and the UI is not updated.
+            If uiThreadInvoker.IsDisposed Then
                 Return
             End If
             ' BeginInvoke returns without waiting. UpdateUIForLicense runs later on the thread

@@ -170,7 +170,7 @@ Public Class LibraryTests
             End While
             Pump(0.5)
         End Using
-        ' (Under the test runner the check's answer may be posted to a thread no longer pumped: then it never comes.)
+        Assert.False(AddinModule.isWorking, "the startup licence check never ended")
         ' What a licence that passed would do: the add-in's controls and panes switched on.
         GetType(AddinModule).GetMethod("EnableFeatures", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(host.Module, Nothing)
         Assert.True(AddinModule.isWorking)

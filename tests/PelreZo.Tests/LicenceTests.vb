@@ -141,6 +141,9 @@ Friend NotInheritable Class UiThreadContext
     ' Posts go to this thread's queue, which the tests pump (Mono's WindowsFormsSynchronizationContext
     ' posts to the thread that first made one, and xunit runs tests on several threads).
     Private ReadOnly target As New System.Windows.Forms.Control()
+    ' Mono's Control constructor puts a WindowsFormsSynchronizationContext in place of any other
+    ' context: while this one lives, the controls made on this thread must leave it be.
+    Private ReadOnly previousAutoInstall As Boolean = System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall
 
     Shared Sub New()
         ' Checks run on pool threads; dialogs left waiting by earlier tests must not starve them.
@@ -149,6 +152,7 @@ Friend NotInheritable Class UiThreadContext
 
     Public Sub New()
         Dim handle = target.Handle ' BeginInvoke needs the handle
+        System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
         Threading.SynchronizationContext.SetSynchronizationContext(Me)
     End Sub
 
@@ -161,6 +165,7 @@ Friend NotInheritable Class UiThreadContext
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = previousAutoInstall
         Threading.SynchronizationContext.SetSynchronizationContext(previous)
     End Sub
 End Class
