@@ -450,6 +450,7 @@ Partial Public Class AddinModule
                 End If
             End If
         Else
+            errorMessage = errorMsg
             ' Prepare for online validation
             RegisterEvent()
             ' RegisterEvent forces ValidateOnServer to True, and this line puts back the saved

@@ -10,7 +10,8 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub StartupCheckRefusesAndDisablesFeatures()
-        Using closer As New ModalCloser(), ui As New UiThreadContext()
+        Dim messages As New Concurrent.ConcurrentQueue(Of String)
+        Using closer As New ModalCloser(Sub(form) messages.Enqueue(MessageText(form))), ui As New UiThreadContext()
             ' As if a licence had been in force: only the refusal's DisableFeatures can clear it.
             AddinModule.isWorking = True
             Dim addin As AddinModule = StartAddin()
@@ -18,15 +19,19 @@ Public Class LicenceTests
             ' The check runs on a pool thread and hands its result back to this (the UI) thread.
             Assert.True(PumpUntil(Function() Not AddinModule.isWorking, 30), "the startup check never applied its result")
             AssertOnlyLicenseEnabled(addin)
+            ' The user is told why: no key is stored.
+            Assert.Contains(VELBENO_Language.LicenseFailedReason & vbCrLf & vbCrLf & "No activation key", String.Join("|", messages))
         End Using
     End Sub
 
     <Fact>
     Public Sub LicenseButtonCheckRefusesAfterTheWizard()
         Dim wizardStatus As String = Nothing
+        Dim messages As New Concurrent.ConcurrentQueue(Of String)
         Dim onWindow = Sub(form As System.Windows.Forms.Form)
                            Dim status As String = TryActivate(form)
                            If status IsNot Nothing Then wizardStatus = status
+                           messages.Enqueue(MessageText(form))
                        End Sub
         Using closer As New ModalCloser(onWindow), ui As New UiThreadContext()
             AddinModule.isWorking = True
@@ -34,6 +39,7 @@ Public Class LicenceTests
             Assert.True(PumpUntil(Function() Not AddinModule.isWorking, 30), "the startup check never applied its result")
 
             AddinModule.isWorking = True
+            While messages.TryDequeue(Nothing) : End While
             Assert.True(addin.ClickControl(LicenseButtonId))
 
             ' The click opened the wizard, whose activation failed, then validated and refused.
@@ -41,6 +47,8 @@ Public Class LicenceTests
             Assert.StartsWith("Activation failed", wizardStatus)
             Assert.False(AddinModule.isWorking)
             AssertOnlyLicenseEnabled(addin)
+            ' After the wizard the add-in says why it refused.
+            Assert.Contains(VELBENO_Language.LicenseFailedReason & vbCrLf & vbCrLf & "No activation key", String.Join("|", messages))
         End Using
     End Sub
 
@@ -114,6 +122,12 @@ Public Class LicenceTests
         form.Controls.Find("txtActivationKey", True).Single().Text = "AAAA-BBBB-CCCC-DDDD"
         CType(form.Controls.Find("btnActivate", True).Single(), System.Windows.Forms.Button).PerformClick()
         Return form.Controls.Find("lblStatus", True).Single().Text
+    End Function
+
+    ''' <summary>A message box's text (Mono draws it itself and keeps it in a field); "" for other windows.</summary>
+    Private Shared Function MessageText(form As System.Windows.Forms.Form) As String
+        Dim field = form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(field Is Nothing, "", CStr(field.GetValue(form)))
     End Function
 
     ''' <summary>Runs this thread's messages until done() or the time is up.</summary>
