@@ -1171,7 +1171,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("IBCS compliant")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Custom style 2")>  _
         Public Property ChartStyleName1() As String
             Get
                 Return CType(Me("ChartStyleName1"),String)
@@ -1183,7 +1183,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("IBCS compliant")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Custom style 3")>  _
         Public Property ChartStyleName2() As String
             Get
                 Return CType(Me("ChartStyleName2"),String)
@@ -1195,7 +1195,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("IBCS compliant")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Custom style 4")>  _
         Public Property ChartStyleName3() As String
             Get
                 Return CType(Me("ChartStyleName3"),String)
@@ -1207,7 +1207,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("IBCS compliant")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Custom style 5")>  _
         Public Property ChartStyleName4() As String
             Get
                 Return CType(Me("ChartStyleName4"),String)
