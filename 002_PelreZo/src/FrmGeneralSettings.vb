@@ -15,8 +15,8 @@ Partial Public Class FrmGeneralSettings
 
     Private Shared ReadOnly Log As Logger = LogManager.GetCurrentClassLogger()
 
-    ''' <summary>The languages VELBENO_Language.Load knows, by the name it reads from My.Settings.Language.</summary>
-    Private Shared ReadOnly Languages As String() = {"English", "Polish", "French", "Spanish", "Portuguese", "Italian", "German", "Russian"}
+    ''' <summary>The languages VELBENO_Language.Load has texts for (only Reload.EN holds any), by the name it reads from My.Settings.Language.</summary>
+    Private Shared ReadOnly Languages As String() = {"English"}
 
     ''' <summary>The editor shown in PanelContent, or Nothing while the General page is shown.</summary>
     Private CurrentPage As Form

@@ -173,7 +173,7 @@ Public Class SettingsFormsTests
     Public Sub SettingsHubOpensEachEditorAndSavesShortcutsAndLanguage()
         Using t As New ExcelTest()
             Dim keepShortcut = Settings("AdxShortcut1"), keepEnabled = Settings("AdxShortcutEnabled1"), keepLanguage = Settings("Language")
-            Dim pages As New List(Of String)
+            Dim pages As New List(Of String), offered As String() = Nothing
             Try
                 t.Drive(SettingsId, "FrmGeneralSettings",
                         Sub(f)
@@ -194,15 +194,19 @@ Public Class SettingsFormsTests
                             Assert.Equal("CTRL+SHIFT+ALT+Numeric /", list.Items(0).SubItems(2).Text)
                             Press(f, "BtnSave")
 
+                            ' A language stored with no texts: the list offers only the one that has them.
+                            Settings("Language") = "Polish"
                             Press(f, "BtnMenuGeneral")
-                            CType(f.Controls.Find("CbxLanguage", True)(0), ComboBox).SelectedItem = "Polish"
+                            Dim languages = CType(f.Controls.Find("CbxLanguage", True)(0), ComboBox)
+                            offered = languages.Items.Cast(Of String)().ToArray()
                             Press(f, "BtnSaveGeneral")
                         End Sub)
                 Assert.Equal({"FrmChtScenarios", "FrmChtFontSize", "FrmChtStacked", "FrmChtVariancesAbsolute", "FrmChtVariancesRelative",
                               "FrmChtComments", "FrmTable", "FrmToolNotes", "FrmShortcuts"}, pages)
                 Assert.Equal("CTRL+SHIFT+ALT+Divide", Settings("AdxShortcut1"))
                 Assert.True(CBool(Settings("AdxShortcutEnabled1")))
-                Assert.Equal("Polish", Settings("Language"))
+                Assert.Equal({"English"}, offered)
+                Assert.Equal("English", Settings("Language"))
             Finally
                 Settings("AdxShortcut1") = keepShortcut
                 Settings("AdxShortcutEnabled1") = keepEnabled
