@@ -212,6 +212,12 @@ Partial Public Class AddinModule
             If isLicensed Then
                 EnableFeatures()
             Else
+                ' Why the check refused, on this (the UI) thread: at startup the check runs on a pool
+                ' thread, where a message box crashes Mono's X11 windows.
+                ' this is burdensome at start up but critical on button click
+                If errorMessage <> String.Empty Then
+                    MsgBox(VELBENO_Language.LicenseFailedReason & vbCrLf & vbCrLf & errorMessage, MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
+                End If
                 DisableFeatures()
             End If
         Catch ex As Exception
@@ -267,11 +273,7 @@ Partial Public Class AddinModule
                     Return False
                 End If
             Else
-                ' For invalid licenses, show appropriate message
-                ' this is burdensome at start up but critical on button click
-                If errorMessage <> String.Empty Then
-                    MsgBox(VELBENO_Language.LicenseFailedReason & vbCrLf & vbCrLf & errorMessage, MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
-                End If
+                ' For invalid licenses, UpdateUIForLicense shows the reason in errorMessage
                 wasDeactivated = True
                 Return False
             End If
