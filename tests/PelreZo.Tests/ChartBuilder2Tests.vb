@@ -181,11 +181,13 @@ Public Class ChartBuilder2Tests
             Addin.StartupComplete()
             ' The licence stand-in refuses at startup (DisableFeatures); once that has run, the test
             ' lifts the licence itself, as an accepted licence would (EnableFeatures).
+            Dim closer As New ModalCloser() ' closes the refusal's message box
             Dim watch = Diagnostics.Stopwatch.StartNew()
             While AddinModule.isWorking AndAlso watch.Elapsed.TotalSeconds < 10
                 Application.DoEvents()
                 Threading.Thread.Sleep(10)
             End While
+            closer.Dispose()
             GetType(AddinModule).GetMethod("EnableFeatures", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Addin, Nothing)
             AddinModule.isWorking = True
         End Sub

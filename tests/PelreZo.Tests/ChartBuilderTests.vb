@@ -141,7 +141,9 @@ Public Class ChartBuilderTests
             Addin.StartupComplete()
             ' The licence stand-in refuses at startup (DisableFeatures); once that has run, the test
             ' lifts the licence itself, as an accepted licence would (EnableFeatures).
+            Dim closer As New ModalCloser() ' closes the refusal's message box
             Pump(Function() Not AddinModule.isWorking, 10)
+            closer.Dispose()
             GetType(AddinModule).GetMethod("EnableFeatures", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Addin, Nothing)
             AddinModule.isWorking = True
         End Sub
