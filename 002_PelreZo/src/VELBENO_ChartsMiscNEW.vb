@@ -909,16 +909,25 @@ Public Class VELBENO_ChartsMiscNEW
                         ChartType = Mid(oShape.Name, M1 + 2, LEN_STR)
                         Dim baseName As String = Replace(Left(oShape.Name, M2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix)
 
-                        If ChartType = "SMARTCOLUMN" Or ChartType = "COLUMN" Or ChartType = "BAR" Or ChartType = "FOOTHOR" Or ChartType = "FOOTVER" Or ChartType = "TORNADO" Then
+                        If ChartType = "SMARTCOLUMN" Or ChartType = "COLUMN" Or ChartType = "BAR" Or ChartType = "FOOTHOR" Or ChartType = "FOOTVER" Or ChartType = "TORNADO" Or ((ChartType = "VARIANCEHORABS" Or ChartType = "VARIANCEVERABS") And ID > 0) Then
 
                             Dim lineWeight As Double
                             Dim seriesName As String
+                            ' An absolute variance point is drawn by the Positive series where its
+                            ' _DATA_POSITIVE cell holds a number, else by the Negative one. Only
+                            ' a single point is formatted there (ID 0 is not accepted above).
+                            Dim varSide As String = ""
+                            If ChartType = "VARIANCEHORABS" Or ChartType = "VARIANCEVERABS" Then
+                                oRangeC = oNames.Item(baseName & "_DATA_POSITIVE").RefersToRange
+                                varSide = If(IsNumeric(oRangeC.Item(ID).Value), "_DATA_POSITIVE", "_DATA_NEGATIVE")
+                                VELBENO_COM.Release(oRangeC)
+                            End If
 
                             ' Here a missing name throws and ends the whole call, unlike the
                             ' per-name Try in FormatPoint. For FOOTHOR and FOOTVER with Series 0
                             ' no names are set, so the RefersToRange reads below throw and are
                             ' logged.
-                            Select Case Series
+                            Select Case If(varSide = "", Series, -1)
                                 Case 0
                                     If Not (ChartType = "FOOTHOR" Or ChartType = "FOOTVER") Then
                                         oNameC = oNames.Item(baseName & "_DATA_FRONT_HIGHLIGHT_C")
@@ -947,6 +956,21 @@ Public Class VELBENO_ChartsMiscNEW
                                     oNameLineB = oNames.Item(baseName & "_DATA_BACK_HIGHLIGHT_BB_B")
                                     oNameLinePattern = oNames.Item(baseName & "_DATA_BACK_HIGHLIGHT_BB_LP")
                                     oNameLineStyle = oNames.Item(baseName & "_DATA_BACK_HIGHLIGHT_BB_LS")
+                                Case -1
+                                    ' The variance builder's names: fill C..P, outline BF (positive) or BB (negative).
+                                    Dim lineTag As String = If(varSide = "_DATA_POSITIVE", "_HIGHLIGHT_BF_", "_HIGHLIGHT_BB_")
+                                    oNameC = oNames.Item(baseName & varSide & "_HIGHLIGHT_C")
+                                    oNameFillA = oNames.Item(baseName & varSide & "_HIGHLIGHT_A")
+                                    oNameFillR = oNames.Item(baseName & varSide & "_HIGHLIGHT_R")
+                                    oNameFillG = oNames.Item(baseName & varSide & "_HIGHLIGHT_G")
+                                    oNameFillB = oNames.Item(baseName & varSide & "_HIGHLIGHT_B")
+                                    oNameFillPattern = oNames.Item(baseName & varSide & "_HIGHLIGHT_P")
+                                    oNameLineA = oNames.Item(baseName & varSide & lineTag & "A")
+                                    oNameLineR = oNames.Item(baseName & varSide & lineTag & "R")
+                                    oNameLineG = oNames.Item(baseName & varSide & lineTag & "G")
+                                    oNameLineB = oNames.Item(baseName & varSide & lineTag & "B")
+                                    oNameLinePattern = oNames.Item(baseName & varSide & lineTag & "LP")
+                                    oNameLineStyle = oNames.Item(baseName & varSide & lineTag & "LS")
                             End Select
 
                             oRangeC = oNameC.RefersToRange
@@ -968,6 +992,8 @@ Public Class VELBENO_ChartsMiscNEW
                             seriesName = ""
                             If ChartType = "FOOTHOR" Or ChartType = "FOOTVER" Then
                                 seriesName = baseName & "_DATA_DIFF"
+                            ElseIf varSide <> "" Then
+                                seriesName = baseName & varSide
                             Else
                                 Select Case Series
                                     Case 0
@@ -1157,6 +1183,7 @@ Public Class VELBENO_ChartsMiscNEW
                                 Dim patternType As MsoPatternType
                                 Dim dashStyle As MsoLineDashStyle
                                 Dim lineStyle As MsoLineStyle
+                                Dim keptColor As Drawing.Color = If(varSide = "", Nothing, Drawing.Color.FromArgb(CInt(oCellFillA.Value), CInt(oCellFillR.Value), CInt(oCellFillG.Value), CInt(oCellFillB.Value)))
 
                                 Select Case Scenario
                                     Case 1
@@ -1225,6 +1252,22 @@ Public Class VELBENO_ChartsMiscNEW
                                         oCellLineStyle.Value = My.Settings.StyleActiveColumnLineStyle1
                                         lineWeight = My.Settings.StyleActiveColumnLineSize1
                                 End Select
+
+                                ' Absolute variance: Reverse picks the style's good (1), bad (0) or
+                                ' neutral (2) colour for fill and outline, any other value (4 from
+                                ' the Var buttons) keeps the point's colour; Scenario 1 to 4 picks
+                                ' the variance scheme's pattern, line style and weight, as the
+                                ' variance builder writes them.
+                                If varSide <> "" Then
+                                    Dim varColor As Drawing.Color = If(Reverse = 1, My.Settings.StyleActiveVarAbsPos, If(Reverse = 0, My.Settings.StyleActiveVarAbsNeg, If(Reverse = 2, My.Settings.StyleActiveVarAbsNeutral, keptColor)))
+                                    Dim s As Integer = If(Scenario >= 1 And Scenario <= 4, Scenario, 1)
+                                    oCellFillA.Value = CInt(varColor.A) : oCellFillR.Value = CInt(varColor.R) : oCellFillG.Value = CInt(varColor.G) : oCellFillB.Value = CInt(varColor.B)
+                                    oCellLineA.Value = CInt(varColor.A) : oCellLineR.Value = CInt(varColor.R) : oCellLineG.Value = CInt(varColor.G) : oCellLineB.Value = CInt(varColor.B)
+                                    oCellFillPattern.Value = Choose(s, My.Settings.StyleActiveVarAbsScenario1Pattern, My.Settings.StyleActiveVarAbsScenario2Pattern, My.Settings.StyleActiveVarAbsScenario3Pattern, My.Settings.StyleActiveVarAbsScenario4Pattern)
+                                    oCellLinePattern.Value = 0
+                                    oCellLineStyle.Value = Choose(s, My.Settings.StyleActiveVarAbsColumnScenario1LineStyle, My.Settings.StyleActiveVarAbsColumnScenario2LineStyle, My.Settings.StyleActiveVarAbsColumnScenario3LineStyle, My.Settings.StyleActiveVarAbsColumnScenario4LineStyle)
+                                    lineWeight = Choose(s, My.Settings.StyleActiveVarAbsColumnScenario1Weight, My.Settings.StyleActiveVarAbsColumnScenario2Weight, My.Settings.StyleActiveVarAbsColumnScenario3Weight, My.Settings.StyleActiveVarAbsColumnScenario4Weight)
+                                End If
 
                                 patternType = VELBENO_ChartsMisc.VELBENO_ChartFormats.PatternTranslatorColumns(CInt(oCellFillPattern.Value))
                                 dashStyle = VELBENO_ChartsMisc.VELBENO_ChartFormats.LinePatternTranslator(CInt(oCellLinePattern.Value))

@@ -304,6 +304,28 @@ Public Class ChartJobsTests
                 Assert.Equal(Drawing.ColorTranslator.ToOle(color2), CType(front.Points(2), Excel.Point).Format.Fill.ForeColor.RGB)
             End If
 
+            ' Jobs 66-67 on an absolute variance chart: "bad", then "good" on the second point (300 - 200 > 0, so
+            ' the Positive series draws it); the point and its _DATA_POSITIVE_HIGHLIGHT cells take each colour.
+            Dim variance = t.Build(Sub() VELBENO_Charts.VarianceHorizontalAbsolute(t.Addr("E30"), t.Addr("C2:C4"), 0, "", "", "", "", t.Addr("B2:B4"), "", "", "",
+                                                                                  0, 0, 0, 1, 0, 0, 0, t.Addr("A2:A4"), "", "", "", False, "", "", "", "", False, False, False))
+            Dim positive As Excel.Series = variance.SeriesCollection.Item(t.SeriesIndex(variance, "_DATA_POSITIVE"))
+            Dim cellsR As New List(Of Double), fills As New List(Of Integer)
+            t.Pane(variance, FormatId, "TaskPaneChartGeneral",
+                   Sub(pane)
+                       CType(t.Find(pane, "CbxSeries"), ComboBox).SelectedIndex = 0
+                       CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
+                       For Each name In {"BtnBad", "BtnGood"}
+                           CType(t.Find(pane, name), Button).PerformClick()
+                           cellsR.Add(CDbl(t.NamedRange(variance, "_DATA_POSITIVE_HIGHLIGHT_R").Cells(2, 1).Value))
+                           fills.Add(CType(positive.Points(2), Excel.Point).Format.Fill.ForeColor.RGB)
+                       Next
+                   End Sub)
+            Dim bad = CType(Settings("StyleActiveVarAbsNeg"), Drawing.Color), good = CType(Settings("StyleActiveVarAbsPos"), Drawing.Color)
+            Assert.Equal({CDbl(bad.R), CDbl(good.R)}, cellsR)
+            If CInt(Settings("StyleActiveVarAbsScenario1Pattern")) = 0 Then
+                Assert.Equal({Drawing.ColorTranslator.ToOle(bad), Drawing.ColorTranslator.ToOle(good)}, fills)
+            End If
+
             ' Job 71 on stacked columns: layer labels after the last stack, the top line hidden.
             ' Layer k's ranges are slots 4(k-1) to 4(k-1)+3, as the stacked wizard passes them.
             Dim layers = Enumerable.Repeat("", 24).ToArray(), formats(23) As Integer
