@@ -927,7 +927,7 @@ Public Class VELBENO_ChartsMiscNEW
                             ' per-name Try in FormatPoint. For FOOTHOR and FOOTVER with Series 0
                             ' no names are set, so the RefersToRange reads below throw and are
                             ' logged.
-                            Select Case If(varSide = "", Series, -1)
+                            Select Case If(varSide = "", Series, -2)
                                 Case 0
                                     If Not (ChartType = "FOOTHOR" Or ChartType = "FOOTVER") Then
                                         oNameC = oNames.Item(baseName & "_DATA_FRONT_HIGHLIGHT_C")
@@ -956,7 +956,7 @@ Public Class VELBENO_ChartsMiscNEW
                                     oNameLineB = oNames.Item(baseName & "_DATA_BACK_HIGHLIGHT_BB_B")
                                     oNameLinePattern = oNames.Item(baseName & "_DATA_BACK_HIGHLIGHT_BB_LP")
                                     oNameLineStyle = oNames.Item(baseName & "_DATA_BACK_HIGHLIGHT_BB_LS")
-                                Case -1
+                                Case -2
                                     ' The variance builder's names: fill C..P, outline BF (positive) or BB (negative).
                                     Dim lineTag As String = If(varSide = "_DATA_POSITIVE", "_HIGHLIGHT_BF_", "_HIGHLIGHT_BB_")
                                     oNameC = oNames.Item(baseName & varSide & "_HIGHLIGHT_C")
