@@ -10,7 +10,8 @@ Partial Public Class VELBENO_Charts
     ''' LineK4 are joined, in that order, into line K; a line with no range is left out. The
     ''' format arguments are scenario indexes (0 to 3) of the active style: FormatLineK1 gives
     ''' line K its line style, MarkersK1 switches its markers on and FormatMarkersK1 gives their
-    ''' style. Axis1 to Axis4 are joined into the category labels. With PivotBool the lines come
+    ''' style; the points joined from LineK2 to LineK4 take the format and markers of their own
+    ''' slot. Axis1 to Axis4 are joined into the category labels. With PivotBool the lines come
     ''' from the data fields PtDataField1 to PtDataField6 of the pivot PtName on sheet PtShName,
     ''' their item names being the categories (PtAxisBool shows them).
     ''' </summary>
@@ -120,6 +121,12 @@ Partial Public Class VELBENO_Charts
                     If hasAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")
                 End If
                 FormatLineSeries(ser, lineFormats(k * 4), markers(k * 4), markerFormats(k * 4))
+                If Not PivotBool Then
+                    ' The points of the line's other slots (LineK2 to LineK4) take their own slot's format; a step draws each row twice.
+                    Dim slots As List(Of Integer) = SlotsOfRows(ranges.Skip(k * 4).Take(4).ToArray(), False, n)
+                    If isStep Then slots = slots.SelectMany(Function(slot) {slot, slot}).ToList()
+                    FormatSlotLinePoints(ser, slots, lineFormats.Skip(k * 4).Take(4).ToArray(), markers.Skip(k * 4).Take(4).ToArray(), markerFormats.Skip(k * 4).Take(4).ToArray())
+                End If
                 VELBENO_COM.Release(ser)
                 AddLabelSeries(ch, "Labels " & lineNo & " +", b.SeriesRef("_LAB_POS"), b.SeriesRef("_LAB_DATA_" & lineNo & "_VAL_PL"), XlDataLabelPosition.xlLabelPositionAbove)
                 AddLabelSeries(ch, "Labels " & lineNo & " -", b.SeriesRef("_LAB_POS"), b.SeriesRef("_LAB_DATA_" & lineNo & "_VAL_MN"), XlDataLabelPosition.xlLabelPositionBelow)

@@ -45,10 +45,18 @@ Public Class ChartBuilderTests
     <Fact>
     Public Sub LineChartFromTheWizardAndItsRefresh()
         Using t As New ChartTest()
-            Dim chart = t.CreateThrough(LineId, {"TxtLine11=" & t.Addr("B2:B4"), "CbxFormatLine11=0", "CbxFormatMarkers11=0", "TxtLine21=" & t.Addr("C2:C4"), "CbxFormatLine21=1", "CbxFormatMarkers21=1", "CheckLine21", "TxtXaxis1=" & t.Addr("A2:A4"), "CheckAxis1", "TxtDest=" & t.Addr("D2")})
+            ' Line 1 joins two slots: Jan and Feb in scenario 1, Mar in scenario 2.
+            Dim chart = t.CreateThrough(LineId, {"TxtLine11=" & t.Addr("B2:B3"), "CbxFormatLine11=0", "CbxFormatMarkers11=0", "CheckLine12", "TxtLine12=" & t.Addr("B4"), "CbxFormatLine12=1",
+                                                 "TxtLine21=" & t.Addr("C2:C4"), "CbxFormatLine21=1", "CbxFormatMarkers21=1", "CheckLine21", "TxtXaxis1=" & t.Addr("A2:A4"), "CheckAxis1", "TxtDest=" & t.Addr("D2")})
             t.AssertAddinChart(chart, "LINE", "_DATA1", "_DATA1_INPUT", "_DATA1_INPUT_PT", "_DATA2_INPUT", "_VL0_1", "_VL0_2", "_LAB_DATA_1_VAL_PL", "_LAB_DATA_2_SWITCH", "_DATA_AXIS_INPUT", "_DATA_SCALE_MIN_EDIT")
             Assert.Equal({10.0, 20.0, 30.0}, Values(chart, "Line 1"))
             Assert.Equal({12.0, 18.0, 33.0}, Values(chart, "Line 2"))
+            ' Each point of Line 1 shows the line colour of its slot's scenario.
+            Dim settings = CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+            Dim lineColor = Function(k As Integer) Drawing.ColorTranslator.ToOle(CType(settings("StyleActiveLineColor" & k), Drawing.Color))
+            Dim line1 = Series(chart, "Line 1")
+            Assert.Equal(lineColor(2), CInt(CType(line1.Points(3), Excel.Point).Format.Line.ForeColor.RGB))
+            Assert.NotEqual(lineColor(2), CInt(CType(line1.Points(2), Excel.Point).Format.Line.ForeColor.RGB))
 
             t.Sheet.Range("B5").Value = 40
             VELBENO_DataUpdateRefresh.RefreshChartDataLINE(chart, HideAxisLine1:=True, Line11:=t.Addr("B2:B5"), Axis1:=t.Addr("A2:A5"))
