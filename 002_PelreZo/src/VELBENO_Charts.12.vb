@@ -263,26 +263,13 @@ Partial Public Class VELBENO_Charts
     ''' marker colour and style of its slot, as FormatSlotPoints does for columns.
     ''' </summary>
     Friend Shared Sub FormatSlotMarkers(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer))
-        Dim points As Excel.Points = Nothing
-        Dim pt As Excel.Point = Nothing
-        Try
-            If rowFormats.Count = 0 OrElse rowFormats.TrueForAll(Function(f) f = rowFormats(0)) Then Exit Sub
-            points = ser.Points
-            For i As Integer = 1 To Math.Min(points.Count, rowFormats.Count)
-                If rowFormats(i - 1) = rowFormats(0) Then Continue For
-                pt = points.Item(i)
-                Dim color As Color, style As Integer
-                MarkerStyleOf(rowFormats(i - 1), color, style)
-                pt.MarkerStyle = MarkerStyleCode(style)
-                pt.Format.Fill.Solid()
-                pt.Format.Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
-                VELBENO_COM.Release(pt)
-            Next
-        Catch ex As Exception
-            Log.Warn(ex, "Slot marker formatting")
-        Finally
-            VELBENO_COM.Release(pt) : VELBENO_COM.Release(points)
-        End Try
+        FormatSlotPoints(ser, rowFormats, Sub(pt, fmt)
+                                              Dim color As Color, style As Integer
+                                              MarkerStyleOf(fmt, color, style)
+                                              pt.MarkerStyle = MarkerStyleCode(style)
+                                              pt.Format.Fill.Solid()
+                                              pt.Format.Fill.ForeColor.RGB = RGB(color.R, color.G, color.B)
+                                          End Sub)
     End Sub
 
     ''' <summary>Gives a series markers of the given colour and style (codes as FormatLineSeries reads them).</summary>

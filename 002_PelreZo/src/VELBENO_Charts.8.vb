@@ -181,42 +181,48 @@ Partial Public Class VELBENO_Charts
 
     ''' <summary>
     ''' Gives each point whose slot format differs from the series format the format of its slot,
-    ''' so Front2 data drawn in another scenario keeps that look inside the joined series.
+    ''' so Front2 data drawn in another scenario keeps that look inside the joined series: the
+    ''' column style of the slot's scenario, or what style gives a point for that format.
     ''' </summary>
-    Friend Shared Sub FormatSlotPoints(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer))
+    Friend Shared Sub FormatSlotPoints(ByVal ser As Excel.Series, ByVal rowFormats As List(Of Integer), Optional ByVal style As Action(Of Excel.Point, Integer) = Nothing)
+        If style Is Nothing Then style = AddressOf ColumnPointStyle
         Dim points As Excel.Points = Nothing
         Dim pt As Excel.Point = Nothing
         Try
             If rowFormats.Count = 0 OrElse rowFormats.TrueForAll(Function(f) f = rowFormats(0)) Then Exit Sub
             points = ser.Points
             For i As Integer = 1 To Math.Min(points.Count, rowFormats.Count)
-                If rowFormats(i - 1) <> rowFormats(0) Then
-                    pt = points.Item(i)
-                    Dim fill As Color, line As Color, pattern As Integer, lineSize As Double, linePattern As Integer, lineStyle As Integer
-                    ColumnStyle(rowFormats(i - 1), fill, line, pattern, lineSize, linePattern, lineStyle)
-                    pt.Format.Line.Visible = MsoTriState.msoTrue
-                    pt.Format.Line.ForeColor.RGB = RGB(line.R, line.G, line.B)
-                    pt.Format.Line.Weight = CSng(lineSize)
-                    Select Case pattern
-                        Case 0
-                            pt.Format.Fill.Solid()
-                            pt.Format.Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
-                        Case 1
-                            pt.Format.Fill.Solid()
-                            pt.Format.Fill.ForeColor.RGB = RGB(255, 255, 255)
-                        Case Else
-                            pt.Format.Fill.Patterned(VELBENO_ChartsMisc.VELBENO_ChartFormats.PatternTranslatorColumns(pattern))
-                            pt.Format.Fill.BackColor.RGB = RGB(255, 255, 255)
-                            pt.Format.Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
-                    End Select
-                    VELBENO_COM.Release(pt)
-                End If
+                If rowFormats(i - 1) = rowFormats(0) Then Continue For
+                pt = points.Item(i)
+                style(pt, rowFormats(i - 1))
+                VELBENO_COM.Release(pt)
             Next
         Catch ex As Exception
             Log.Warn(ex, "Slot point formatting")
         Finally
             VELBENO_COM.Release(pt) : VELBENO_COM.Release(points)
         End Try
+    End Sub
+
+    ''' <summary>Gives one point the column style (outline, fill or pattern) of scenario fmt.</summary>
+    Private Shared Sub ColumnPointStyle(ByVal pt As Excel.Point, ByVal fmt As Integer)
+        Dim fill As Color, line As Color, pattern As Integer, lineSize As Double, linePattern As Integer, lineStyle As Integer
+        ColumnStyle(fmt, fill, line, pattern, lineSize, linePattern, lineStyle)
+        pt.Format.Line.Visible = MsoTriState.msoTrue
+        pt.Format.Line.ForeColor.RGB = RGB(line.R, line.G, line.B)
+        pt.Format.Line.Weight = CSng(lineSize)
+        Select Case pattern
+            Case 0
+                pt.Format.Fill.Solid()
+                pt.Format.Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
+            Case 1
+                pt.Format.Fill.Solid()
+                pt.Format.Fill.ForeColor.RGB = RGB(255, 255, 255)
+            Case Else
+                pt.Format.Fill.Patterned(VELBENO_ChartsMisc.VELBENO_ChartFormats.PatternTranslatorColumns(pattern))
+                pt.Format.Fill.BackColor.RGB = RGB(255, 255, 255)
+                pt.Format.Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
+        End Select
     End Sub
 
     ''' <summary>
