@@ -64,7 +64,7 @@ Public Class ChartBuilder2Tests
             Assert.Equal({0.0, 10.0, 30.0}, Values(chart, "Base +"))
             Assert.Equal({10.0, 20.0, 30.0}, Values(chart, "Bars +"))
             ' In scenario colours (the wizard's default) each bar shows the fill of its slot's scenario.
-            Dim settings = CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+            Dim settings = AddinSettings
             Dim fill = Function(k As Integer) Drawing.ColorTranslator.ToOle(CType(settings("StyleActiveColumnFillColor" & k), Drawing.Color))
             Dim bars = Series(chart, "Bars +")
             Assert.Equal({fill(1), fill(1), fill(2)}, {1, 2, 3}.Select(Function(i) CInt(CType(bars.Points(i), Excel.Point).Format.Fill.ForeColor.RGB)).ToArray())

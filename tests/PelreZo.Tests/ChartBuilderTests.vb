@@ -52,7 +52,7 @@ Public Class ChartBuilderTests
             Assert.Equal({10.0, 20.0, 30.0}, Values(chart, "Line 1"))
             Assert.Equal({12.0, 18.0, 33.0}, Values(chart, "Line 2"))
             ' Each point of Line 1 shows the line colour of its slot's scenario.
-            Dim settings = CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
+            Dim settings = AddinSettings
             Dim lineColor = Function(k As Integer) Drawing.ColorTranslator.ToOle(CType(settings("StyleActiveLineColor" & k), Drawing.Color))
             Dim line1 = Series(chart, "Line 1")
             Assert.Equal(lineColor(2), CInt(CType(line1.Points(3), Excel.Point).Format.Line.ForeColor.RGB))

@@ -136,12 +136,12 @@ Public Class ChartJobsTests
                 ' Declined: the box goes off again and the setting stays off.
                 t.Answer = "No"
                 t.Click(AutoScaleId, pressed:=True)
-                Assert.False(CBool(Settings("ChartsAutoScaleBoolean")))
+                Assert.False(CBool(AddinSettings("ChartsAutoScaleBoolean")))
                 Assert.False(CType(t.Control(AutoScaleId), ObroVik.MSO.ADXRibbonCheckBox).Pressed)
                 ' Turned on after the user confirms.
                 t.Answer = "Yes"
                 t.Click(AutoScaleId, pressed:=True)
-                Assert.True(CBool(Settings("ChartsAutoScaleBoolean")))
+                Assert.True(CBool(AddinSettings("ChartsAutoScaleBoolean")))
                 Threading.Thread.Sleep(1100)
                 t.Sheet.Range("C3").Value = 500
                 t.App.Calculate()
@@ -159,7 +159,7 @@ Public Class ChartJobsTests
             Finally
                 t.Click(AutoScaleId, pressed:=False)
             End Try
-            Assert.False(CBool(Settings("ChartsAutoScaleBoolean")))
+            Assert.False(CBool(AddinSettings("ChartsAutoScaleBoolean")))
         End Using
     End Sub
 
@@ -219,13 +219,13 @@ Public Class ChartJobsTests
             Assert.True(t.Control(ContextSizeCheckId).Visible)
             Assert.Equal(VELBENO_Language.ShortcutDisabledText, CType(t.Control(ContextResetId), ObroVik.MSO.ADXRibbonButton).ScreenTip)
             ' With the reset shortcut (132) set and on, its tip names the keys.
-            Dim oldKeys = Settings("AdxShortcut132"), oldOn = Settings("AdxShortcutEnabled132")
+            Dim oldKeys = AddinSettings("AdxShortcut132"), oldOn = AddinSettings("AdxShortcutEnabled132")
             Try
-                Settings("AdxShortcut132") = "Ctrl+Shift+R" : Settings("AdxShortcutEnabled132") = True
+                AddinSettings("AdxShortcut132") = "Ctrl+Shift+R" : AddinSettings("AdxShortcutEnabled132") = True
                 t.ShowContextMenu()
                 Assert.Equal(VELBENO_Language.ShortcutText & "Ctrl+Shift+R", CType(t.Control(ContextResetId), ObroVik.MSO.ADXRibbonButton).ScreenTip)
             Finally
-                Settings("AdxShortcut132") = oldKeys : Settings("AdxShortcutEnabled132") = oldOn
+                AddinSettings("AdxShortcut132") = oldKeys : AddinSettings("AdxShortcutEnabled132") = oldOn
             End Try
 
             t.SelectCharts(small, big)
@@ -296,11 +296,11 @@ Public Class ChartJobsTests
                        CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 3
                        CType(t.Find(pane, "BtnGood"), Button).PerformClick()
                    End Sub)
-            Dim color2 = CType(Settings("StyleActiveColumnFillColor2"), Drawing.Color), color1 = CType(Settings("StyleActiveColumnFillColor1"), Drawing.Color)
+            Dim color2 = CType(AddinSettings("StyleActiveColumnFillColor2"), Drawing.Color), color1 = CType(AddinSettings("StyleActiveColumnFillColor1"), Drawing.Color)
             Assert.Equal(CDbl(color2.R), CDbl(t.NamedRange(column, "_DATA_FRONT_HIGHLIGHT_R").Cells(2, 1).Value))
             Assert.Equal(CDbl(color1.G), CDbl(t.NamedRange(column, "_DATA_FRONT_HIGHLIGHT_G").Cells(3, 1).Value))
             Dim front As Excel.Series = column.SeriesCollection.Item(t.SeriesIndex(column, "_DATA_FRONT"))
-            If CInt(Settings("StyleActiveColumnFillPattern2")) = 0 Then
+            If CInt(AddinSettings("StyleActiveColumnFillPattern2")) = 0 Then
                 Assert.Equal(Drawing.ColorTranslator.ToOle(color2), CType(front.Points(2), Excel.Point).Format.Fill.ForeColor.RGB)
             End If
 
@@ -320,9 +320,9 @@ Public Class ChartJobsTests
                            fills.Add(CType(positive.Points(2), Excel.Point).Format.Fill.ForeColor.RGB)
                        Next
                    End Sub)
-            Dim bad = CType(Settings("StyleActiveVarAbsNeg"), Drawing.Color), good = CType(Settings("StyleActiveVarAbsPos"), Drawing.Color)
+            Dim bad = CType(AddinSettings("StyleActiveVarAbsNeg"), Drawing.Color), good = CType(AddinSettings("StyleActiveVarAbsPos"), Drawing.Color)
             Assert.Equal({CDbl(bad.R), CDbl(good.R)}, cellsR)
-            If CInt(Settings("StyleActiveVarAbsScenario1Pattern")) = 0 Then
+            If CInt(AddinSettings("StyleActiveVarAbsScenario1Pattern")) = 0 Then
                 Assert.Equal({Drawing.ColorTranslator.ToOle(bad), Drawing.ColorTranslator.ToOle(good)}, fills)
             End If
 
@@ -442,7 +442,7 @@ Public Class ChartJobsTests
             Assert.Equal(top0, labels.Item(2).Top, 3)
             Assert.Equal(size0, labels.Item(2).Font.Size)
             Assert.False(CBool(labels.Item(2).Font.Bold))
-            Dim styleColor As Integer = Drawing.ColorTranslator.ToOle(CType(Settings("StyleActiveFontDLabelsColor"), Drawing.Color))
+            Dim styleColor As Integer = Drawing.ColorTranslator.ToOle(CType(AddinSettings("StyleActiveFontDLabelsColor"), Drawing.Color))
             Assert.Equal(styleColor, colorAfterSize)
             Assert.Equal(styleColor, CInt(labels.Item(2).Font.Color))
 
@@ -509,13 +509,6 @@ Public Class ChartJobsTests
     Private Shared Function SelectedCount(t As JobsTest) As Integer
         Return CInt(t.App.Selection.ShapeRange.Count)
     End Function
-
-    ''' <summary>The add-in's settings (My.Settings of PelreZo).</summary>
-    Private Shared ReadOnly Property Settings As Configuration.ApplicationSettingsBase
-        Get
-            Return CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
-        End Get
-    End Property
 
     ''' <summary>
     ''' A stand-in Excel with a book whose first sheet holds the test data, the add-in connected

@@ -234,12 +234,6 @@ Public Class LibraryTests
         If addin.FrmLibraryPowerPointInstance IsNot Nothing AndAlso Not addin.FrmLibraryPowerPointInstance.IsDisposed Then addin.FrmLibraryPowerPointInstance.Close()
     End Sub
 
-    ''' <summary>The add-in's settings object (PelreZo's My.Settings).</summary>
-    Private Shared Function Settings() As System.Configuration.ApplicationSettingsBase
-        Dim t = GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), System.Configuration.ApplicationSettingsBase)
-    End Function
-
     ''' <summary>
     ''' The files the tests make, in a folder of their own: a file dialog lists the folder it was last
     ''' in, and Mono's gives up on a folder as busy as the temp folder.
@@ -303,7 +297,7 @@ Public Class LibraryTests
             Try
                 Dim libFile = IO.Path.Combine(libDir, "Personal.ExcelLibrary")
                 Assert.True(IO.File.Exists(libFile), libFile)
-                Assert.Equal(libFile, CStr(Settings()("LibraryExcelPersonalPath")))
+                Assert.Equal(libFile, CStr(AddinSettings()("LibraryExcelPersonalPath")))
 
                 Dim book = host.ExcelApp.Workbooks.Add()
                 Dim sheet As Excel.Worksheet = book.Sheets(1)
@@ -499,7 +493,7 @@ Public Class LibraryTests
         Using d As New Dialogs(), ui As New UiThreadContext()
             Dim host = Start("excel")
             Try
-                Dim libFile = CStr(Settings()("LibraryExcelPersonalPath"))
+                Dim libFile = CStr(AddinSettings()("LibraryExcelPersonalPath"))
                 Dim book = host.ExcelApp.Workbooks.Add()
                 Dim sheet As Excel.Worksheet = book.Sheets(1)
                 sheet.Range("A1").Value = "Total"
@@ -574,7 +568,7 @@ Public Class LibraryTests
         Using d As New Dialogs(), ui As New UiThreadContext()
             Dim host = Start("powerpoint")
             Try
-                Dim libFile = CStr(Settings()("LibraryPowerPointPersonalPath"))
+                Dim libFile = CStr(AddinSettings()("LibraryPowerPointPersonalPath"))
                 host.OpenDocument(Nothing)
                 Dim pres = host.PowerPointApp.ActivePresentation
                 Dim slide = pres.Slides(1)
@@ -640,7 +634,7 @@ Public Class LibraryTests
             Dim host = Start("excel")
             Try
                 For Each s In {"LibraryExcelSharedPath", "LibraryExcelSharedLogin", "LibraryExcelSharedPassword", "LibraryExcelSharedName"}
-                    Settings()(s) = ""
+                    AddinSettings()(s) = ""
                 Next
                 Dim book = host.ExcelApp.Workbooks.Add()
                 CType(book.Sheets(1), Excel.Worksheet).Range("A1").Value = "Shared value"
@@ -674,11 +668,11 @@ Public Class LibraryTests
                 Assert.Equal({"ADMIN|ann"}, Query(sharedFile, "SELECT UserRole || '|' || UserLogin FROM Users").Select(Function(r) CStr(r(0))).ToArray())
                 Dim tvShared = Member(Of TreeView)(frm, "TreeViewMenuShared")
                 Assert.StartsWith("Team", tvShared.Nodes(0).Text)
-                Assert.Equal(sharedFile, CStr(Settings()("LibraryExcelSharedPath")))
+                Assert.Equal(sharedFile, CStr(AddinSettings()("LibraryExcelSharedPath")))
 
                 ' Disconnect, then connect to the file again: wrong password, then the right one.
                 Press(frm, "BtnLibraryDisconnect")
-                Assert.Equal("", CStr(Settings()("LibraryExcelSharedPath")))
+                Assert.Equal("", CStr(AddinSettings()("LibraryExcelSharedPath")))
                 WithFile(d, sharedFile, Sub() Press(frm, "BtnConnectToCustomLibrary"), Function() Member(Of Panel)(frm, "PanelLogin").Visible)
                 Assert.True(Member(Of Panel)(frm, "PanelLogin").Visible)
                 tvShared.Nodes.Clear()
@@ -721,7 +715,7 @@ Public Class LibraryTests
             Finally
                 Console.WriteLine(String.Join(ControlChars.Lf, d.Seen))
                 For Each s In {"LibraryExcelSharedPath", "LibraryExcelSharedLogin", "LibraryExcelSharedPassword", "LibraryExcelSharedName"}
-                    Settings()(s) = ""
+                    AddinSettings()(s) = ""
                 Next
                 CloseLibraries(host)
                 host.Shutdown()

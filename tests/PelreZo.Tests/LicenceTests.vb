@@ -184,6 +184,15 @@ Friend NotInheritable Class UiThreadContext
     End Sub
 End Class
 
+''' <summary>The add-in's settings (My.Settings of PelreZo, a Friend class; in memory), for the tests to read and set.</summary>
+Friend Module AddinSettingsAccess
+    Friend ReadOnly Property AddinSettings As System.Configuration.ApplicationSettingsBase
+        Get
+            Return CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), System.Configuration.ApplicationSettingsBase)
+        End Get
+    End Property
+End Module
+
 ''' <summary>
 ''' Closes each window that opens while it lives (message boxes, the licence wizard), on the
 ''' window's own thread, so a modal dialog can't hang a test under Xvfb. An optional action sees

@@ -33,7 +33,7 @@ Public Class LifeCycleTests
     ''' <summary>Job 1 in a clean profile: the first start writes the settings file and copies the personal libraries; the next start finds both.</summary>
     <Fact>
     Public Sub FirstStartCreatesSettingsAndLibrariesAndTheNextFindsThem()
-        Dim settings = MySettings()
+        Dim settings = AddinSettings
         Dim libraries = IO.Path.Combine(DllFolder, "Library")
         Dim started = DateTime.Now.AddSeconds(-1)
         settings("LibraryExcelPersonalName") = Guid.NewGuid().ToString() ' marks this program's file (the start writes the user name over it)
@@ -71,7 +71,7 @@ Public Class LifeCycleTests
     ''' <summary>Job 123: each CommandBarsUpdate reads the active style's chart sizes into the cache the builders use.</summary>
     <Fact>
     Public Sub CommandBarsUpdateRefreshesTheStyleSizeCache()
-        Dim settings = MySettings()
+        Dim settings = AddinSettings
         Dim size = settings("StyleActiveChartSize"), height = settings("StyleActiveChartHeightWidth")
         Try
             Using t As New Started()
@@ -214,10 +214,6 @@ Public Class LifeCycleTests
             wb.SaveAs(file)
         End Using
         Return file
-    End Function
-
-    Private Shared Function MySettings() As Configuration.ApplicationSettingsBase
-        Return CType(Type.GetType("PelreZo.My.MySettings, PelreZo").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
     End Function
 
     ''' <summary>The user settings file (Mono: under LocalApplicationData) that holds this text.</summary>

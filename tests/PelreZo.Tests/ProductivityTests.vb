@@ -67,12 +67,6 @@ Public Class ProductivityTests
         End Sub
     End Class
 
-    ''' <summary>The add-in's settings (My.Settings of PelreZo, in memory; nothing is saved).</summary>
-    Private Shared Function AddinSettings() As System.Configuration.ApplicationSettingsBase
-        Dim t = GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings")
-        Return CType(t.GetProperty("Default", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), System.Configuration.ApplicationSettingsBase)
-    End Function
-
     Private Shared Function Names(book As Excel.Workbook) As String()
         Return Enumerable.Range(1, book.Sheets.Count).Select(Function(i) CStr(CType(book.Sheets(i), Excel.Worksheet).Name)).ToArray()
     End Function

@@ -97,9 +97,9 @@ Public Class SettingsFormsTests
     <Fact>
     Public Sub StartPaneShowsOnChartSelectionAndLeadsToThePanes()
         Using t As New ExcelTest()
-            Dim keep = Settings("ChartsShowTaskPaneSTART")
+            Dim keep = AddinSettings("ChartsShowTaskPaneSTART")
             Try
-                Settings("ChartsShowTaskPaneSTART") = True
+                AddinSettings("ChartsShowTaskPaneSTART") = True
                 Dim co = t.NewChart("D2")
                 co.Activate()
                 t.Addin.GetComponents().OfType(Of ObroVik.MSO.ADXExcelAppEvents)().Single().RaiseCommandBarsUpdate()
@@ -117,7 +117,7 @@ Public Class SettingsFormsTests
                 Assert.True(start.Visible)
                 Assert.False(marker.Visible)
             Finally
-                Settings("ChartsShowTaskPaneSTART") = keep
+                AddinSettings("ChartsShowTaskPaneSTART") = keep
             End Try
         End Using
     End Sub
@@ -172,7 +172,7 @@ Public Class SettingsFormsTests
     <Fact>
     Public Sub SettingsHubOpensEachEditorAndSavesShortcutsAndLanguage()
         Using t As New ExcelTest()
-            Dim keepShortcut = Settings("AdxShortcut1"), keepEnabled = Settings("AdxShortcutEnabled1"), keepLanguage = Settings("Language")
+            Dim keepShortcut = AddinSettings("AdxShortcut1"), keepEnabled = AddinSettings("AdxShortcutEnabled1"), keepLanguage = AddinSettings("Language")
             Dim pages As New List(Of String), offered As String() = Nothing
             Try
                 t.Drive(SettingsId, "FrmGeneralSettings",
@@ -195,7 +195,7 @@ Public Class SettingsFormsTests
                             Press(f, "BtnSave")
 
                             ' A language stored with no texts: the list offers only the one that has them.
-                            Settings("Language") = "Polish"
+                            AddinSettings("Language") = "Polish"
                             Press(f, "BtnMenuGeneral")
                             Dim languages = CType(f.Controls.Find("CbxLanguage", True)(0), ComboBox)
                             offered = languages.Items.Cast(Of String)().ToArray()
@@ -203,15 +203,15 @@ Public Class SettingsFormsTests
                         End Sub)
                 Assert.Equal({"FrmChtScenarios", "FrmChtFontSize", "FrmChtStacked", "FrmChtVariancesAbsolute", "FrmChtVariancesRelative",
                               "FrmChtComments", "FrmTable", "FrmToolNotes", "FrmShortcuts"}, pages)
-                Assert.Equal("CTRL+SHIFT+ALT+Divide", Settings("AdxShortcut1"))
-                Assert.True(CBool(Settings("AdxShortcutEnabled1")))
+                Assert.Equal("CTRL+SHIFT+ALT+Divide", AddinSettings("AdxShortcut1"))
+                Assert.True(CBool(AddinSettings("AdxShortcutEnabled1")))
                 Assert.Equal({"English"}, offered)
-                Assert.Equal("English", Settings("Language"))
+                Assert.Equal("English", AddinSettings("Language"))
             Finally
-                Settings("AdxShortcut1") = keepShortcut
-                Settings("AdxShortcutEnabled1") = keepEnabled
-                Settings("Language") = keepLanguage
-                Settings.Save()
+                AddinSettings("AdxShortcut1") = keepShortcut
+                AddinSettings("AdxShortcutEnabled1") = keepEnabled
+                AddinSettings("Language") = keepLanguage
+                AddinSettings.Save()
                 VELBENO_Language.Load()
                 t.Addin.ShortcutAssignment()
             End Try
@@ -222,7 +222,7 @@ Public Class SettingsFormsTests
     Public Sub SettingsExportThenImportRestoresAndATamperedFileIsRefused()
         Using t As New ExcelTest()
             Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "hforms-" & Guid.NewGuid().ToString("N") & ".config")
-            Dim keep As Integer = CInt(Settings("ToolsFontSize1"))
+            Dim keep As Integer = CInt(AddinSettings("ToolsFontSize1"))
             Try
                 Dim onHub = Sub(action As Action(Of Form))
                                 t.Drive(SettingsId, "FrmGeneralSettings",
@@ -234,31 +234,31 @@ Public Class SettingsFormsTests
                 onHub(Sub(f) Press(f, "BtnExport"))
                 Assert.True(VELBENO_Settings.ValidateHMAC(file))
 
-                Settings("ToolsFontSize1") = keep + 7
+                AddinSettings("ToolsFontSize1") = keep + 7
                 onHub(Sub(f)
                           CType(f.Controls.Find("CheckImportVisualizations", True)(0), CheckBox).Checked = False
                           Press(f, "BtnImport")
                       End Sub)
-                Assert.Equal(keep, Settings("ToolsFontSize1"))
+                Assert.Equal(keep, AddinSettings("ToolsFontSize1"))
 
                 ' One value changed inside the signed part: the signature no longer fits.
                 Dim xml = IO.File.ReadAllText(file)
                 Dim stored = "<ToolsFontSize1>" & keep & "</ToolsFontSize1>"
                 Assert.Contains(stored, xml)
                 IO.File.WriteAllText(file, xml.Replace(stored, "<ToolsFontSize1>" & (keep + 1) & "</ToolsFontSize1>"))
-                Settings("ToolsFontSize1") = keep + 7
+                AddinSettings("ToolsFontSize1") = keep + 7
                 t.Dialogs.Clear()
                 onHub(Sub(f) Press(f, "BtnImport"))
                 Assert.False(VELBENO_Settings.ValidateHMAC(file))
-                Assert.Equal(keep + 7, Settings("ToolsFontSize1"))
+                Assert.Equal(keep + 7, AddinSettings("ToolsFontSize1"))
                 Assert.Single(t.Dialogs)
 
                 ' Reset (after its question) brings the stored default back.
                 onHub(Sub(f) Press(f, "BtnReset"))
-                Assert.Equal(CInt(Settings.Properties("ToolsFontSize1").DefaultValue), Settings("ToolsFontSize1"))
+                Assert.Equal(CInt(AddinSettings.Properties("ToolsFontSize1").DefaultValue), AddinSettings("ToolsFontSize1"))
             Finally
-                Settings("ToolsFontSize1") = keep
-                Settings.Save()
+                AddinSettings("ToolsFontSize1") = keep
+                AddinSettings.Save()
                 IO.File.Delete(file)
             End Try
         End Using
@@ -280,13 +280,6 @@ Public Class SettingsFormsTests
     End Sub
 
 #Region "Helpers"
-
-    ''' <summary>The add-in's My.Settings (a Friend class of PelreZo), by setting name.</summary>
-    Private Shared ReadOnly Property Settings As Configuration.ApplicationSettingsBase
-        Get
-            Return CType(GetType(AddinModule).Assembly.GetType("PelreZo.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
-        End Get
-    End Property
 
     ''' <summary>Positions and sizes to a tenth of a point: the stand-in keeps shapes' in Single.</summary>
     Private Shared Function Points(ParamArray values As Object()) As Double()
