@@ -136,12 +136,52 @@ Namespace Microsoft.Office.Interop.Excel
             Return f.Item(Index)
         End Function
 
-        ''' <summary>Refreshes from the source (ClosedXML keeps the definition) and raises SheetPivotTableUpdate.</summary>
+        ''' <summary>Refreshes from the source (ClosedXML keeps the definition), lays the cells out afresh and raises SheetPivotTableUpdate.</summary>
         Public Function RefreshTable() As Object
             m_XL.PivotCache.Refresh()
+            LayOut()
             m_Sheet.App.OnSheetPivotTableUpdate(m_Sheet, Me)
             Return True
         End Function
+
+        ''' <summary>Writes the table's cells from its source range as Excel lays out a compact table of row fields: the header
+        ''' (row caption, data field names), a row per item with its sums (an inner field's items under their outer item, one
+        ''' indent deeper), then the grand total. Items keep their order in the table; new ones follow in source order.</summary>
+        Private Sub LayOut()
+            Const Hidden = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
+            Dim src = m_XL.PivotCache.GetType().GetProperty("Source", Hidden).GetValue(m_XL.PivotCache) ' ClosedXML keeps the source to itself
+            Dim ref = src.GetType().GetProperty("Area", Hidden).GetValue(src).ToString() ' as "My Data!A1:B4"
+            Dim bang = ref.LastIndexOf("!"c)
+            Dim data = CType(m_Sheet.Range(QuoteSheet(ref.Substring(0, bang)) & ref.Substring(bang)).Value, Array)
+            Dim heads = Enumerable.Range(1, data.GetLength(1)).Select(Function(c) Convert.ToString(data.GetValue(1, c))).ToList()
+            Dim rowCols = m_XL.RowLabels.Select(Function(f) heads.IndexOf(f.SourceName) + 1).ToList()
+            Dim sumCols = m_XL.Values.Select(Function(v) heads.IndexOf(v.SourceName) + 1).ToList()
+            Dim old = TableRange1, t = old.First
+            Dim shown = Enumerable.Range(1, old.Rows.Count).Select(Function(r) Convert.ToString(CType(old.Cells(r, 1), Range).Value)).ToList()
+            Dim rows As New List(Of Object()) From {{If(m_XL.RowHeaderCaption, "Row Labels")}.Concat(m_XL.Values.Select(Function(v) If(v.CustomName, "Sum of " & v.SourceName))).ToArray()}
+            Dim indents As New List(Of Integer) From {0}
+            Dim addRow = Sub(label As Object, recs As IEnumerable(Of Integer), level As Integer)
+                             rows.Add({label}.Concat(sumCols.Select(Function(c) CObj(recs.Sum(Function(r) If(TypeOf data.GetValue(r, c) Is Double, CDbl(data.GetValue(r, c)), 0.0))))).ToArray())
+                             indents.Add(level)
+                         End Sub
+            Dim addItems As Action(Of IEnumerable(Of Integer), Integer) = Nothing
+            addItems = Sub(recs, level)
+                           If level = rowCols.Count Then Return
+                           For Each item In recs.GroupBy(Function(r) Convert.ToString(data.GetValue(r, rowCols(level)))).OrderBy(Function(g) If(shown.IndexOf(g.Key) < 0, Integer.MaxValue, shown.IndexOf(g.Key)))
+                               addRow(data.GetValue(item.First(), rowCols(level)), item, level)
+                               addItems(item, level + 1)
+                           Next
+                       End Sub
+            addItems(Enumerable.Range(2, data.GetLength(0) - 1), 0)
+            If ColumnGrand Then addRow(GrandTotalName, Enumerable.Range(2, data.GetLength(0) - 1), 0)
+            old.ClearContents() : old.IndentLevel = 0
+            Dim cells(rows.Count - 1, sumCols.Count) As Object
+            For r = 0 To rows.Count - 1
+                For c = 0 To sumCols.Count : cells(r, c) = rows(r)(c) : Next
+                CType(m_Sheet.Cells(t.R1 + r, t.C1), Range).IndentLevel = indents(r) * m_XL.RowLabelIndent
+            Next
+            CType(m_Sheet.Cells(t.R1, t.C1), Range).Resize(rows.Count, sumCols.Count + 1).Value = cells
+        End Sub
     End Class
 
     Public Class PivotCache

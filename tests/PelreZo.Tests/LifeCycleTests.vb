@@ -146,10 +146,8 @@ Public Class LifeCycleTests
             Dim series As Excel.Series = CType(chart.SeriesCollection(), Excel.SeriesCollection).Item(1)
             Assert.Equal({10.0, 20.0, 30.0}, Numbers(series.Values))
 
-            Dim pivotSheet As Excel.Worksheet = t.Book.Worksheets("Pivot")
-            pivotSheet.Range("B4").Value = 15 ' the refreshed table as Excel lays it out
-            pivotSheet.Range("B7").Value = 65
-            CType(pivotSheet.PivotTables("PT1"), Excel.PivotTable).RefreshTable()
+            CType(t.Book.Worksheets("Data"), Excel.Worksheet).Range("B2").Value = 15 ' a source value changed, then the user's refresh
+            CType(CType(t.Book.Worksheets("Pivot"), Excel.Worksheet).PivotTables("PT1"), Excel.PivotTable).RefreshTable()
             Assert.Equal({15.0, 20.0, 30.0}, Numbers(series.Values))
         End Using
     End Sub
