@@ -210,10 +210,12 @@ Partial Public Class VELBENO_ChartsMisc
                 setCell(16, "=" & middle, "")
                 setCell(17, "=IF(" & cellOf(10) & "=1," & middle & ",NA())", "")
                 setCell(18, "=IF(" & cellOf(11) & "=1," & middle & ",NA())", "")
-                ' ... and along the categories: at the line, then half a category beyond it.
+                ' ... and along the categories: at the line, then a category beyond it, where Move
+                ' and Delete take the chart to end (their count of categories and their size per
+                ' category come from the furthest of these).
                 setCell(19, "=" & cellOf(3), "")
-                setCell(20, "=" & cellOf(3) & "+0.5", "")
-                setCell(21, "=" & cellOf(3) & "+0.5", "")
+                setCell(20, "=" & cellOf(3) & "+1", "")
+                setCell(21, "=" & cellOf(3) & "+1", "")
                 VELBENO_COM.Release(xlNames.Add(vl & "_LAB_POS", xlCalcSheet.Range(cellOf(16) & ":" & cellOf(18)), VELBENO_Language.CalcSheetNamesVisible))
                 VELBENO_COM.Release(xlNames.Add(vl & "_LAB_FREE", xlCalcSheet.Range(cellOf(19) & ":" & cellOf(21)), VELBENO_Language.CalcSheetNamesVisible))
                 VELBENO_COM.Release(xlNames.Add(chartName & "_VL" & vlIndex, xlCalcSheet.Range(cellOf(0) & ":" & cellOf(21)), VELBENO_Language.CalcSheetNamesVisible))
