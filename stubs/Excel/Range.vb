@@ -363,8 +363,8 @@ Namespace Microsoft.Office.Interop.Excel
 
         Friend Function CellValue(r As Integer, c As Integer, datesAsDate As Boolean) As Object
             Try
-                Dim own As Object = Nothing
-                If App.UserFunctions.TryEvaluate(m_Sheet, XL.Cell(r, c), own) Then Return own ' an add-in function (UserFunctions.vb)
+                Dim own As XLCellValue
+                If App.UserFunctions.TryEvaluate(m_Sheet, XL.Cell(r, c), own) Then Return FromXL(own, True) ' an add-in function (UserFunctions.vb)
                 Return FromXL(XL.Cell(r, c).Value, datesAsDate)
             Catch ex As Exception When Not TypeOf ex Is OutOfMemoryException
                 ' a formula ClosedXML cannot evaluate shows as #NAME?, as in an Excel without that function
@@ -551,14 +551,19 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        ''' <summary>The displayed text of the (first) cell, formatted with its number format.</summary>
+        ''' <summary>The displayed text of the (first) cell, formatted with its number format; a formula calling an
+        ''' add-in function takes its value from there (UserFunctions.vb), as Value does.</summary>
         Public ReadOnly Property Text As Object
             Get
+                Dim cl = XL.Cell(First.R1, First.C1)
+                Dim own As XLCellValue
                 Try
-                    Return XL.Cell(First.R1, First.C1).GetFormattedString()
+                    If Not App.UserFunctions.TryEvaluate(m_Sheet, cl, own) Then Return cl.GetFormattedString()
                 Catch ex As Exception
                     Return "#NAME?"
                 End Try
+                If Not own.IsUnifiedNumber Then Return own.ToString(Globalization.CultureInfo.CurrentCulture)
+                Return New ExcelNumberFormat.NumberFormat(FormatCode(cl.Style.NumberFormat)).Format(own.GetUnifiedNumber(), Globalization.CultureInfo.CurrentCulture)
             End Get
         End Property
 

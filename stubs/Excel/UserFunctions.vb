@@ -34,12 +34,12 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         ''' <summary>When the cell's formula calls a registered function, its value worked out here.</summary>
-        Friend Function TryEvaluate(sheet As Worksheet, cell As IXLCell, ByRef value As Object) As Boolean
+        Friend Function TryEvaluate(sheet As Worksheet, cell As IXLCell, ByRef value As XLCellValue) As Boolean
             If m_Functions.Count = 0 OrElse Not cell.HasFormula Then Return False
             Dim formula = cell.FormulaA1
             Dim rewritten = Rewrite(sheet, formula)
             If rewritten = formula Then Return False
-            value = FromXL(sheet.XL.Evaluate(rewritten), True)
+            value = sheet.XL.Evaluate(rewritten)
             Return True
         End Function
 
