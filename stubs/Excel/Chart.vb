@@ -1097,9 +1097,10 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
+        ''' <summary>Horizontal labels (0 or xlHorizontal written) read xlHorizontal, as in Excel.</summary>
         Public Property Orientation As Object
             Get
-                Return m_Orientation
+                Return If(CDbl(m_Orientation) = 0, XlOrientation.xlHorizontal, m_Orientation)
             End Get
             Set(value As Object)
                 m_Orientation = value
@@ -1211,8 +1212,18 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property Formula As String = ""
         Public Property Left As Double
         Public Property Top As Double
-        Public Property Orientation As Object = XlOrientation.xlHorizontal
+        Private m_Orientation As Object = XlOrientation.xlHorizontal
         Private m_Position As XlDataLabelPosition = XlDataLabelPosition.xlLabelPositionBestFit
+
+        ''' <summary>A horizontal label (0 or xlHorizontal written) reads xlHorizontal, as in Excel.</summary>
+        Public Property Orientation As Object
+            Get
+                Return If(CDbl(m_Orientation) = 0, XlOrientation.xlHorizontal, m_Orientation)
+            End Get
+            Set(value As Object)
+                m_Orientation = value
+            End Set
+        End Property
 
         ''' <summary>Setting a position puts the label back at that position's own place (Left/Top 0 here), as Excel
         ''' drops a label's custom place when its position is set.</summary>
@@ -1549,7 +1560,16 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Public Property Orientation As XlTickLabelOrientation = XlTickLabelOrientation.xlTickLabelOrientationHorizontal
+        Private m_Orientation As XlTickLabelOrientation = XlTickLabelOrientation.xlTickLabelOrientationHorizontal
+        ''' <summary>Horizontal tick labels (0 or xlTickLabelOrientationHorizontal written) read xlTickLabelOrientationHorizontal, as in Excel.</summary>
+        Public Property Orientation As XlTickLabelOrientation
+            Get
+                Return If(m_Orientation = 0, XlTickLabelOrientation.xlTickLabelOrientationHorizontal, m_Orientation)
+            End Get
+            Set(value As XlTickLabelOrientation)
+                m_Orientation = value
+            End Set
+        End Property
         Public Property NumberFormat As String = "General"
         Public Property Offset As Integer = 100
     End Class
