@@ -179,7 +179,7 @@ Partial Public Class VELBENO_Charts
                 AddLinkedLabelSeries(ch, b, "Labels +", "_LAB_FRONT_POS", "_LAB_FRONT_VAL_PL", 15, m, XlDataLabelPosition.xlLabelPositionAbove)
                 AddLinkedLabelSeries(ch, b, "Labels -", "_LAB_FRONT_POS", "_LAB_FRONT_VAL_MN", 15, m, XlDataLabelPosition.xlLabelPositionBelow)
             End If
-            AddAxisSeries(ch, m, vertical)
+            If b.HasName("_DATA_AXIS_PLOT") Then AddAxisPlotSeries(ch, b, m, vertical, False) Else AddAxisSeries(ch, m, vertical)
 
             If vertical AndAlso ch.HasAxis(XlAxisType.xlCategory, XlAxisGroup.xlPrimary) = True Then
                 catAxis = ch.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary)
@@ -377,8 +377,9 @@ Partial Public Class VELBENO_Charts
     ''' Writes a variance-waterfall block of n + 2 rows: the back total first, one variance
     ''' (front - back) per category, the front total last. +1 front input
     ''' (_DATA_POSITIVE_INPUT), +2 back input (_DATA_NEGATIVE_INPUT), +3 axis input, +4 the bar
-    ''' values, +26 total flags (first, last and the given rows), then the waterfall columns; the
-    ''' two totals are labelled with the scenario names of their formats. Returns the row fills.
+    ''' values, +26 total flags (first, last and the given rows), then the waterfall columns, +34
+    ''' the zero baseline, one row longer (_DATA_AXIS_PLOT); the two totals are labelled with the
+    ''' scenario names of their formats. Returns the row fills.
     ''' </summary>
     Friend Shared Function WriteVarianceWaterfallData(ByVal b As ChartBlock, ByVal front As SourceData, ByVal back As SourceData, ByVal axis As SourceData, ByVal n As Integer,
                                                       ByVal extraTotals As List(Of Integer), ByVal direction As String, ByVal frontFmt As Integer, ByVal backFmt As Integer) As List(Of Color)
@@ -422,6 +423,9 @@ Partial Public Class VELBENO_Charts
             patterns.Add(If(r = 1, backPattern, If(totalRows.Contains(r), frontPattern, 0)))
         Next
         WriteWaterfallColumns(b, m, fills, patterns)
+        ' The baseline: one zero more than there are bars, as the variance charts keep it.
+        WriteValueColumn(b, 34, m + 1, Function(r) 0)
+        VELBENO_COM.Release(b.SetColumnName("_DATA_AXIS_PLOT", 34, m + 1))
         Return fills
     End Function
 

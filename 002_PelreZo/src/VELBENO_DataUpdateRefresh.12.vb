@@ -446,7 +446,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                 ser = seriesCol.Item(i)
                 Select Case ser.Name
                     Case "Axis"
-                        Dim pos() As Double = {0.5, m + 0.5}
+                        Dim pos As Object = If(b.HasName("_DATA_AXIS_PLOT"), CObj(VELBENO_Charts.AxisPlotPositions(m)), New Double() {0.5, m + 0.5})
                         If vertical Then ser.Values = pos Else ser.XValues = pos
                     Case "Bars +", "Bars -"
                         VELBENO_Charts.ColorWaterfallPoints(ser, fills, patterns, My.Settings.StyleActiveColumnLineSize1)
