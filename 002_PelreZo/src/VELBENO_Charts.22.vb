@@ -125,6 +125,17 @@ Partial Public Class VELBENO_Charts
                     VELBENO_COM.Release(SetName(b.Names, b.DataPrefix & "_DATA_FRONT" & (k + 1) & "_INPUT_PT", PivotSettingText(PtShName, PtName, If(PivotBool, fields(k), ""), grandTotal, smartSort, axisBool)))
                 End If
             Next
+            ' Layer K's label font colours (OLE, +100 + 2K) and outline flags (1 outlined, +101 + 2K),
+            ' one per label from the layer style of its slot, which Labels > Default format restores.
+            For k As Integer = 0 To 7
+                If sources(k) Is Nothing Then Continue For
+                Dim styles As List(Of Integer) = rowFormats(k)
+                Dim styleOf As Func(Of Integer, Integer) = Function(r) styles(Math.Min(r, styles.Count) - 1) + 1
+                WriteValueColumn(b, 102 + 2 * k, n, Function(r) ColorTranslator.ToOle(CType(My.Settings("StyleActiveStackedFontColor" & styleOf(r)), Color)))
+                WriteValueColumn(b, 103 + 2 * k, n, Function(r) If(CBool(My.Settings("StyleActiveStackedFontOutline" & styleOf(r))), 1, 0))
+                VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & (k + 1) & "_FONTCOLOR" & (k + 1), 102 + 2 * k, n))
+                VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & (k + 1) & "_FONTOUTLINE" & (k + 1), 103 + 2 * k, n))
+            Next
 
             Dim length As Double = n * VELBENO_Language.ChtSizeFront
             Dim stackType As XlChartType = If(isBar, XlChartType.xlBarStacked, XlChartType.xlColumnStacked)
