@@ -348,7 +348,7 @@ Partial Public Class VELBENO_Charts
             b = ChartBlock.Open(typeCode, n)
             Dim fills As List(Of Color) = WriteWaterfallData(b, front, axis, n, totalRows, constColor, colorType, formats(0), rowFormats)
             WritePivotSetting(b, "_DATA_FRONT_INPUT_PT", ptSheet, ptName, field, grandTotal, smartSort, axisBool)
-            WriteColorSetting(b, constColor.ToString, colorType, formats(0).ToString)
+            WriteColorSetting(b, constColor.ToString, colorType, formats(0).ToString, String.Join(",", rowFormats))
             AddWaterfallChart(ch, b, Dest, n, vertical, hasAxis, fills, PatternsOf(b, n))
         Catch ex As Exception
             CreationFailed(ex, ch, typeCode.ToLower)

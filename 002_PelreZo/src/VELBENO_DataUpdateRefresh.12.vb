@@ -312,17 +312,18 @@ Partial Public Class VELBENO_DataUpdateRefresh
                 Dim n As Integer = Math.Max(front.Count, axis.Count)
 
                 ' What the chart keeps: its total rows (as far as they still fall inside) and its
-                ' colour choice.
+                ' colour choice, with the slot format of each row.
                 Dim totals As List(Of Integer) = FlaggedRows(b, 26, b.Rows).Where(Function(r) r <= n).ToList()
                 totals = VELBENO_Charts.WaterfallTotalRows(totals, pivot And grandTotal, n)
                 Dim setting As List(Of String) = VELBENO_Charts.ReadColorSetting(b)
                 Dim constColor As Boolean = setting.Count > 0 AndAlso AsBool(setting(0))
                 Dim colorType As String = If(setting.Count > 1, setting(1), "Good")
                 Dim fmt As Integer = If(setting.Count > 2 AndAlso IsNumeric(setting(2)), CInt(setting(2)), 0)
+                Dim rowFormats As List(Of Integer) = If(setting.Count > 3, setting(3).Split(","c).Select(Function(f) CInt(f)).ToList(), Nothing)
 
                 b.Resize(n)
                 ClearRows(b, n + 1, b.Rows, 1, 45)
-                Dim newFills As List(Of Color) = VELBENO_Charts.WriteWaterfallData(b, front, axis, n, totals, constColor, colorType, fmt)
+                Dim newFills As List(Of Color) = VELBENO_Charts.WriteWaterfallData(b, front, axis, n, totals, constColor, colorType, fmt, rowFormats)
                 If pivot Then VELBENO_Charts.WritePivotSetting(b, "_DATA_FRONT_INPUT_PT", ptSheet, ptName, field1, grandTotal, smartSort, axisBool)
                 RelinkWaterfall(paramChart, b, n, vertical, If(pivot, axisBool, axis.Count > 0), newFills)
                 ResizeAfterRefresh(paramChart, typeCode)

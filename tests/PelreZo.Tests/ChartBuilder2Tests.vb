@@ -16,6 +16,7 @@ Public Class ChartBuilder2Tests
     Private Const VarWatVerId As String = "adxRibbonButton_5c85dd638b3948eb89fd7ab618153db7"
     Private Const AreaZeroId As String = "adxRibbonButton_13498e62e89f41ea805807c03905555b"
     Private Const AreaStandardId As String = "adxRibbonButton_1a70c7a3fa9c40d1b577b0585fc0aa66"
+    Private Const SourceId As String = "adxRibbonButton_4051fe907caf4e57b13f021d857fd5b0"
 
     Private Shared ReadOnly NaN As Double = Double.NaN
 
@@ -66,14 +67,16 @@ Public Class ChartBuilder2Tests
             ' In scenario colours (the wizard's default) each bar shows the fill of its slot's scenario.
             Dim settings = AddinSettings
             Dim fill = Function(k As Integer) Drawing.ColorTranslator.ToOle(CType(settings("StyleActiveColumnFillColor" & k), Drawing.Color))
-            Dim bars = Series(chart, "Bars +")
-            Assert.Equal({fill(1), fill(1), fill(2)}, {1, 2, 3}.Select(Function(i) CInt(CType(bars.Points(i), Excel.Point).Format.Fill.ForeColor.RGB)).ToArray())
+            Dim barFills = Function() {1, 2, 3}.Select(Function(i) CInt(CType(Series(chart, "Bars +").Points(i), Excel.Point).Format.Fill.ForeColor.RGB)).ToArray()
+            Assert.Equal({fill(1), fill(1), fill(2)}, barFills())
 
+            ' Update in the Source data pane, which joins the adjacent slots into one range.
             t.Sheet.Range("B3").Value = -5
-            VELBENO_DataUpdateRefresh.RefreshChartDataWATERFALLHORIZONTAL(chart, t.Addr("B2:B4"), Xaxis1:=t.Addr("A2:A4"))
+            t.UpdateSource(chart)
             Assert.Equal({10.0, 5.0, 35.0}, t.NameValues(prefix & "_VL0_F"))
             Assert.Equal({0.0, 5.0, 5.0}, Values(chart, "Base +"))
             Assert.Equal({10.0, 5.0, 30.0}, Values(chart, "Bars +"))
+            Assert.Equal({fill(1), fill(1), fill(2)}, barFills())
         End Using
     End Sub
 
@@ -247,6 +250,19 @@ Public Class ChartBuilder2Tests
             If charts.Count = before Then Return Nothing
             Return CType(charts.Item(charts.Count), Excel.ChartObject).Chart
         End Function
+
+        ''' <summary>Selects the chart, opens the Source data pane from the ribbon and presses its Update.</summary>
+        Public Sub UpdateSource(chart As Excel.Chart)
+            chart.ChartArea.Select()
+            Addin.GetContainer().Components.OfType(Of ObroVik.MSO.ADXExcelAppEvents)().Single().RaiseCommandBarsUpdate()
+            Assert.True(Addin.ClickControl(SourceId))
+            Dim pane As Form = Nothing, watch = Diagnostics.Stopwatch.StartNew()
+            While pane Is Nothing AndAlso watch.Elapsed.TotalSeconds < 10
+                Application.DoEvents()
+                pane = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "TaskPaneChartChangeSource" AndAlso f.Visible)
+            End While
+            CType(pane.Controls.Find("BtnUpdate", True).Single(), Button).PerformClick()
+        End Sub
 
         ''' <summary>The values of the cells a workbook name refers to; anything but a number is NaN.</summary>
         Public Function NameValues(name As String) As Double()
