@@ -374,7 +374,7 @@ Partial Public Class TaskPanechartDataLabels
 
                     End Select
 
-                    If Not xlrng Is Nothing Then
+                    If Not xlnamed Is Nothing Then
 
                         xlrng = xlnamed.RefersToRange
 

@@ -428,6 +428,8 @@ Public Class ChartJobsTests
             minus.Item(2).Font.Color = &HFF
             t.Pane(chart, LabelsId, "TaskPanechartDataLabels",
                    Sub(pane)
+                       ' Reopened, the pane shows the view mode the chart has.
+                       Assert.Equal(1, CType(t.Find(pane, "CbxViewMode"), ComboBox).SelectedIndex)
                        CType(t.Find(pane, "CbxSeries"), ComboBox).SelectedIndex = 0
                        CType(t.Find(pane, "BtnReplaceMissing"), Button).PerformClick()
                        CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
