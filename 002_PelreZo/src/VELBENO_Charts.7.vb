@@ -514,7 +514,9 @@ Partial Public Class VELBENO_Charts
     ''' <summary>
     ''' Adds an invisible label carrier series: its points sit at the label positions and its
     ''' data labels show the label values, in the data-label font of the active style. #N/A
-    ''' values draw no point and so no label.
+    ''' values draw no point and so no label. Labels left or right of their point belong to a
+    ''' horizontal chart, whose label values are the X values: they show the category name, which
+    ''' for an XY point is its X value.
     ''' </summary>
     Friend Shared Sub AddLabelSeries(ByVal ch As Excel.Chart, ByVal name As String, ByVal xRef As String, ByVal yRef As String, ByVal position As XlDataLabelPosition)
         Dim seriesCol As Excel.SeriesCollection = ch.SeriesCollection
@@ -530,8 +532,8 @@ Partial Public Class VELBENO_Charts
             ser.AxisGroup = XlAxisGroup.xlPrimary
             ser.HasDataLabels = True
             labels = ser.DataLabels
-            labels.ShowValue = True
-            labels.ShowCategoryName = False
+            labels.ShowValue = position <> XlDataLabelPosition.xlLabelPositionLeft AndAlso position <> XlDataLabelPosition.xlLabelPositionRight
+            labels.ShowCategoryName = Not labels.ShowValue
             labels.Position = position
             With labels.Font
                 .Name = My.Settings.StyleActiveFontDLabelsFont.Name

@@ -35,10 +35,13 @@ Public Class ChartBuilderTests
             t.AssertAddinChart(chart, "BAR", "_DATA_FRONT", "_DATA_BACK", "_DATA_BACK_INPUT_PT", "_VL0_B", "_LAB_BACK_VAL_MN")
             Assert.Equal({10.0, 20.0, 30.0}, Values(chart, "Front"))
             Assert.Equal({12.0, 18.0, 33.0}, Values(chart, "Back"))
+            ' The labels beside the bars read the values (their points' X), not the bars' positions (Y).
+            Assert.Equal("20", LabelText(chart, "Labels front +", 2))
 
             t.Sheet.Range("B2").Value = -5
             VELBENO_DataUpdateRefresh.RefreshChartDataBAR(chart, t.Addr("B2:B4"), Back1:=t.Addr("C2:C4"), BackBool:=True)
             Assert.Equal({-5.0, 20.0, 30.0}, Values(chart, "Front"))
+            Assert.Equal("-5", LabelText(chart, "Labels front -", 1))
         End Using
     End Sub
 
@@ -100,6 +103,10 @@ Public Class ChartBuilderTests
             If all.Item(i).Name = seriesName Then Return all.Item(i)
         Next
         Throw New Xunit.Sdk.XunitException("no series " & seriesName)
+    End Function
+
+    Private Shared Function LabelText(chart As Excel.Chart, seriesName As String, i As Integer) As String
+        Return CType(Series(chart, seriesName).Points(i), Excel.Point).DataLabel.Text
     End Function
 
     Private Shared Function Numbers(values As Object) As Double()
