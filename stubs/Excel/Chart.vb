@@ -729,8 +729,8 @@ Namespace Microsoft.Office.Interop.Excel
             Return "{" & Literal(v) & "}"
         End Function
 
-        ''' <summary>The values a reference text stands for, in order.</summary>
-        Friend Function Evaluate(text As String, Optional depth As Integer = 0) As List(Of Object)
+        ''' <summary>The values a reference text stands for, in order (with formats given, their cells' number formats).</summary>
+        Friend Function Evaluate(text As String, Optional depth As Integer = 0, Optional formats As List(Of String) = Nothing) As List(Of Object)
             Dim t = If(text, "").Trim()
             If t.Length = 0 Then Return New List(Of Object)
             If t.StartsWith("(") AndAlso t.EndsWith(")") Then t = t.Substring(1, t.Length - 2)
@@ -746,6 +746,7 @@ Namespace Microsoft.Office.Interop.Excel
                             Dim ws = r.m_Sheet
                             If PlotVisibleOnlyHides(ws, rr, cc) Then Continue For
                             res.Add(r.CellValue(rr, cc, True))
+                            If formats IsNot Nothing Then formats.Add(FormatCode(ws.XL.Cell(rr, cc).Style.NumberFormat))
                         Next
                     Next
                 Next
@@ -755,7 +756,7 @@ Namespace Microsoft.Office.Interop.Excel
             If depth < 5 Then
                 Dim wb = m_Chart.Sheet.Workbook
                 Dim n = wb.Names.Find(StripBook(t, wb))
-                If n IsNot Nothing Then Return Evaluate(CStr(n.RefersTo).Substring(1), depth + 1)
+                If n IsNot Nothing Then Return Evaluate(CStr(n.RefersTo).Substring(1), depth + 1, formats)
             End If
             Try
                 Return New List(Of Object) From {FromXL(m_Chart.Sheet.XL.Evaluate(t), True)}
@@ -1230,7 +1231,18 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property ShowCategoryName As Boolean
         Public Property ShowSeriesName As Boolean
         Public Property ShowRange As Boolean
-        Public Property NumberFormat As String = "General"
+        Private m_NumberFormat As String = "General", m_NumberFormatLinked As Boolean = True
+
+        ''' <summary>The label's own number format; setting one unlinks the label from its source cells' formats.</summary>
+        Public Property NumberFormat As String
+            Get
+                Return m_NumberFormat
+            End Get
+            Set(value As String)
+                m_NumberFormat = value
+                m_NumberFormatLinked = False
+            End Set
+        End Property
 
         ''' <summary>What the label shows: the linked cell's text, text set, or the value (and category / series name).</summary>
         Public Property Text As String
@@ -1243,8 +1255,8 @@ Namespace Microsoft.Office.Interop.Excel
                 Dim parts As New List(Of String)
                 Dim s = m_Point.Series
                 If ShowSeriesName Then parts.Add(s.Name)
-                If ShowCategoryName Then parts.Add(Convert.ToString(CType(s.XValues, Array).GetValue(m_Point.Index), Globalization.CultureInfo.CurrentCulture))
-                If ShowValue Then parts.Add(Convert.ToString(CType(s.Values, Array).GetValue(m_Point.Index), Globalization.CultureInfo.CurrentCulture))
+                If ShowCategoryName Then parts.Add(Shown(s.XValues, s.m_XRef))
+                If ShowValue Then parts.Add(Shown(s.Values, s.m_YRef))
                 Return String.Join(", ", parts)
             End Get
             Set(value As String)
@@ -1252,6 +1264,17 @@ Namespace Microsoft.Office.Interop.Excel
                 Formula = ""
             End Set
         End Property
+
+        ''' <summary>The point's value of a source, a number in its cell's number format while the label's format is
+        ''' linked (as a new label's is), else in the label's own.</summary>
+        Private Function Shown(values As Object, ref As String) As String
+            Dim formats As New List(Of String)
+            m_Point.Series.Evaluate(ref, 0, formats)
+            Dim v = CType(values, Array).GetValue(m_Point.Index)
+            If Not (TypeOf v Is Double OrElse TypeOf v Is Date) Then Return Convert.ToString(v, Globalization.CultureInfo.CurrentCulture)
+            Dim f = If(Not m_NumberFormatLinked, m_NumberFormat, If(m_Point.Index <= formats.Count, formats(m_Point.Index - 1), "General"))
+            Return New ExcelNumberFormat.NumberFormat(f).Format(v, Globalization.CultureInfo.CurrentCulture)
+        End Function
 
         Public Property Caption As String
             Get

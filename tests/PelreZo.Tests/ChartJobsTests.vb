@@ -410,6 +410,7 @@ Public Class ChartJobsTests
                        CType(t.Find(pane, "CbxCustomFormat"), ComboBox).SelectedIndex = 16
                        t.Find(pane, "TxtCustomFormat").Text = "0.0"
                        CType(t.Find(pane, "BtnApplyFormatDataLabels"), Button).PerformClick()
+                       Assert.Equal("20.0", labels.Item(2).Text)
                        CType(t.Find(pane, "CbxViewMode"), ComboBox).SelectedIndex = 1
                    End Sub)
             ' The labels show the engine's label cells, so the format goes on the point's cell.
