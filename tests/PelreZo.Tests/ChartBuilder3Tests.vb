@@ -162,11 +162,11 @@ Public Class ChartBuilder3Tests
             AddinModule.isWorking = True
             Addin.ConnectToHost(App, ObroVik.MSO.ADXOfficeHostApp.ohaExcel)
             Addin.RibbonBeforeCreate("Microsoft.Excel.Workbook")
+            Dim closer As New ModalCloser() ' closes the refusal's message box (shown in RibbonLoaded when the check ends first)
             Addin.RibbonLoaded()
             Addin.StartupComplete()
             ' The licence stand-in refuses at startup; once it has, the test lifts the licence as an
             ' accepted licence would (EnableFeatures).
-            Dim closer As New ModalCloser() ' closes the refusal's message box
             Dim watch = Diagnostics.Stopwatch.StartNew()
             While AddinModule.isWorking AndAlso watch.Elapsed.TotalSeconds < 10
                 Application.DoEvents()

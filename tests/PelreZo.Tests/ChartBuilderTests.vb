@@ -152,11 +152,11 @@ Public Class ChartBuilderTests
             AddinModule.isWorking = True
             Addin.ConnectToHost(App, ObroVik.MSO.ADXOfficeHostApp.ohaExcel)
             Addin.RibbonBeforeCreate("Microsoft.Excel.Workbook")
+            Dim closer As New ModalCloser() ' closes the refusal's message box (shown in RibbonLoaded when the check ends first)
             Addin.RibbonLoaded()
             Addin.StartupComplete()
             ' The licence stand-in refuses at startup (DisableFeatures); once that has run, the test
             ' lifts the licence itself, as an accepted licence would (EnableFeatures).
-            Dim closer As New ModalCloser() ' closes the refusal's message box
             Pump(Function() Not AddinModule.isWorking, 10)
             closer.Dispose()
             GetType(AddinModule).GetMethod("EnableFeatures", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Addin, Nothing)

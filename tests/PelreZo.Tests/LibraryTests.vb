@@ -161,8 +161,8 @@ Public Class LibraryTests
         ' The host program's window, whose handle Excel's Hwnd gives (OfficeHost sets it so).
         If host.ExcelApp IsNot Nothing Then host.ExcelApp.Hwnd = CInt(New Form().Handle)
         AddinModule.isWorking = True
-        host.Connect()
         Using closer As New ModalCloser()
+            host.Connect()
             Dim watch = Diagnostics.Stopwatch.StartNew()
             While AddinModule.isWorking AndAlso watch.Elapsed.TotalSeconds < 30
                 Application.DoEvents()

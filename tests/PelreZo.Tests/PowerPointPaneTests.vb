@@ -24,9 +24,9 @@ Public Class PowerPointPaneTests
             Dim addin = CType(host.Module, PelreZo.AddinModule)
             Try
                 PelreZo.AddinModule.isWorking = True ' as if licensed: only the refusal can switch it off
-                host.Connect()
                 ' The startup licence check refuses (with a message, closed here); then the test lets the add-in work.
                 Using closer As New ModalCloser()
+                    host.Connect()
                     Dim watch = Diagnostics.Stopwatch.StartNew()
                     While PelreZo.AddinModule.isWorking AndAlso watch.Elapsed.TotalSeconds < 30
                         System.Windows.Forms.Application.DoEvents()

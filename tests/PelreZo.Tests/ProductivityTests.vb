@@ -23,11 +23,12 @@ Public Class ProductivityTests
             AddinModule.isWorking = True
             Addin.ConnectToHost(Xl, ADXOfficeHostApp.ohaExcel)
             Addin.RibbonBeforeCreate("Microsoft.Excel.Workbook")
-            Addin.RibbonLoaded()
-            Addin.StartupComplete()
-            ' The startup licence check refuses (with a message, closed here); its result is let
-            ' through first, so that it can't switch the add-in off in the middle of a test.
+            ' The startup licence check refuses (with a message, closed here, which RibbonLoaded shows
+            ' when the check ends first); its result is let through first, so that it can't switch the
+            ' add-in off in the middle of a test.
             Using closer As New ModalCloser()
+                Addin.RibbonLoaded()
+                Addin.StartupComplete()
                 Dim watch = Diagnostics.Stopwatch.StartNew()
                 While AddinModule.isWorking AndAlso watch.Elapsed.TotalSeconds < 30
                     System.Windows.Forms.Application.DoEvents()
