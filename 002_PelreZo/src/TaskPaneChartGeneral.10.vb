@@ -227,32 +227,7 @@ Partial Public Class TaskPaneChartGeneral
             If layerSer Is Nothing Then Exit Sub
 
             Dim fill As Color, border As Color, pattern As Integer, weight As Double, linePattern As Integer, lineStyle As Integer
-            Select Case LayerStyle
-                Case 2
-                    fill = My.Settings.StyleActiveStackedFillColor2 : pattern = My.Settings.StyleActiveStackedFillPattern2 : border = My.Settings.StyleActiveStackedBorderColor2
-                    weight = My.Settings.StyleActiveStackedBorderWeight2 : linePattern = My.Settings.StyleActiveStackedBorderPattern2 : lineStyle = My.Settings.StyleActiveStackedBorderStyle2
-                Case 3
-                    fill = My.Settings.StyleActiveStackedFillColor3 : pattern = My.Settings.StyleActiveStackedFillPattern3 : border = My.Settings.StyleActiveStackedBorderColor3
-                    weight = My.Settings.StyleActiveStackedBorderWeight3 : linePattern = My.Settings.StyleActiveStackedBorderPattern3 : lineStyle = My.Settings.StyleActiveStackedBorderStyle3
-                Case 4
-                    fill = My.Settings.StyleActiveStackedFillColor4 : pattern = My.Settings.StyleActiveStackedFillPattern4 : border = My.Settings.StyleActiveStackedBorderColor4
-                    weight = My.Settings.StyleActiveStackedBorderWeight4 : linePattern = My.Settings.StyleActiveStackedBorderPattern4 : lineStyle = My.Settings.StyleActiveStackedBorderStyle4
-                Case 5
-                    fill = My.Settings.StyleActiveStackedFillColor5 : pattern = My.Settings.StyleActiveStackedFillPattern5 : border = My.Settings.StyleActiveStackedBorderColor5
-                    weight = My.Settings.StyleActiveStackedBorderWeight5 : linePattern = My.Settings.StyleActiveStackedBorderPattern5 : lineStyle = My.Settings.StyleActiveStackedBorderStyle5
-                Case 6
-                    fill = My.Settings.StyleActiveStackedFillColor6 : pattern = My.Settings.StyleActiveStackedFillPattern6 : border = My.Settings.StyleActiveStackedBorderColor6
-                    weight = My.Settings.StyleActiveStackedBorderWeight6 : linePattern = My.Settings.StyleActiveStackedBorderPattern6 : lineStyle = My.Settings.StyleActiveStackedBorderStyle6
-                Case 7
-                    fill = My.Settings.StyleActiveStackedFillColor7 : pattern = My.Settings.StyleActiveStackedFillPattern7 : border = My.Settings.StyleActiveStackedBorderColor7
-                    weight = My.Settings.StyleActiveStackedBorderWeight7 : linePattern = My.Settings.StyleActiveStackedBorderPattern7 : lineStyle = My.Settings.StyleActiveStackedBorderStyle7
-                Case 8
-                    fill = My.Settings.StyleActiveStackedFillColor8 : pattern = My.Settings.StyleActiveStackedFillPattern8 : border = My.Settings.StyleActiveStackedBorderColor8
-                    weight = My.Settings.StyleActiveStackedBorderWeight8 : linePattern = My.Settings.StyleActiveStackedBorderPattern8 : lineStyle = My.Settings.StyleActiveStackedBorderStyle8
-                Case Else
-                    fill = My.Settings.StyleActiveStackedFillColor1 : pattern = My.Settings.StyleActiveStackedFillPattern1 : border = My.Settings.StyleActiveStackedBorderColor1
-                    weight = My.Settings.StyleActiveStackedBorderWeight1 : linePattern = My.Settings.StyleActiveStackedBorderPattern1 : lineStyle = My.Settings.StyleActiveStackedBorderStyle1
-            End Select
+            VELBENO_Charts.StackedStyle(LayerStyle - 1, fill, border, pattern, weight, linePattern, lineStyle)
 
             ' Index 0 is the "all" entry: the whole layer. Point n sits at index n.
             If CbxPoint.SelectedIndex > 0 Then

@@ -130,9 +130,8 @@ Partial Public Class VELBENO_Charts
             For k As Integer = 0 To 7
                 If sources(k) Is Nothing Then Continue For
                 Dim styles As List(Of Integer) = rowFormats(k)
-                Dim styleOf As Func(Of Integer, Integer) = Function(r) styles(Math.Min(r, styles.Count) - 1) + 1
-                WriteValueColumn(b, 102 + 2 * k, n, Function(r) ColorTranslator.ToOle(CType(My.Settings("StyleActiveStackedFontColor" & styleOf(r)), Color)))
-                WriteValueColumn(b, 103 + 2 * k, n, Function(r) If(CBool(My.Settings("StyleActiveStackedFontOutline" & styleOf(r))), 1, 0))
+                WriteValueColumn(b, 102 + 2 * k, n, Function(r) ColorTranslator.ToOle(CType(My.Settings("StyleActiveStackedFontColor" & LayerStyleOf(styles, r)), Color)))
+                WriteValueColumn(b, 103 + 2 * k, n, Function(r) If(CBool(My.Settings("StyleActiveStackedFontOutline" & LayerStyleOf(styles, r))), 1, 0))
                 VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & (k + 1) & "_FONTCOLOR" & (k + 1), 102 + 2 * k, n))
                 VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & (k + 1) & "_FONTOUTLINE" & (k + 1), 103 + 2 * k, n))
             Next
@@ -153,8 +152,8 @@ Partial Public Class VELBENO_Charts
                 ser.ChartType = stackType
                 ser.Values = b.SeriesRef("_DATA_PLOT" & (k + 1))
                 If hasAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")
-                FormatColumnSeries(ser, rowFormats(k)(0))
-                FormatSlotPoints(ser, rowFormats(k))
+                FormatColumnSeries(ser, rowFormats(k)(0), AddressOf StackedStyle)
+                FormatSlotPoints(ser, rowFormats(k), Sub(pt, f) ColumnPointStyle(pt, f, AddressOf StackedStyle))
                 If group Is Nothing Then
                     Try
                         group = ser.Parent
@@ -170,6 +169,23 @@ Partial Public Class VELBENO_Charts
                 If sources(k) Is Nothing Then Continue For
                 Dim c As Integer = StackedLayerColumn(k + 1)
                 AddStackedLabels(ch, b, isBar, "Labels " & (k + 1), "_DATA_LAB_CAT", "_DATA_LAB_POS" & (k + 1), c + 5, n, XlDataLabelPosition.xlLabelPositionCenter)
+                ' Each label in the font colour and outline of its layer style, as Default format restores them.
+                ser = seriesCol.Item(seriesCol.Count)
+                Try
+                    For i As Integer = 1 To n
+                        Dim style As Integer = LayerStyleOf(rowFormats(k), i)
+                        With CType(ser.Points(i), Excel.Point).DataLabel
+                            .Font.Color = My.Settings("StyleActiveStackedFontColor" & style)
+                            If CBool(My.Settings("StyleActiveStackedFontOutline" & style)) Then
+                                .Format.TextFrame2.TextRange.Font.Glow.Color.RGB = RGB(My.Settings.StyleActiveDataLabelsOutlineColor.R, My.Settings.StyleActiveDataLabelsOutlineColor.G, My.Settings.StyleActiveDataLabelsOutlineColor.B)
+                                .Format.TextFrame2.TextRange.Font.Glow.Radius = My.Settings.StyleActiveDataLabelsOutlineRadius
+                            End If
+                        End With
+                    Next
+                Catch exLabel As Exception
+                    Log.Warn(exLabel, "Stacked label colours")
+                End Try
+                VELBENO_COM.Release(ser)
             Next
             If Not percent Then
                 AddStackedLabels(ch, b, isBar, "Totals", "_DATA_LAB_CAT", "_TOPVALS_POS", 5, n, If(isBar, XlDataLabelPosition.xlLabelPositionRight, XlDataLabelPosition.xlLabelPositionAbove))
@@ -203,6 +219,11 @@ Partial Public Class VELBENO_Charts
             If b IsNot Nothing Then b.Release()
         End Try
     End Sub
+
+    ''' <summary>The stacked layer style (1 to 8) of point r (1-based) of a layer, from its rows' slot formats.</summary>
+    Private Shared Function LayerStyleOf(ByVal rowFormats As List(Of Integer), ByVal r As Integer) As Integer
+        Return rowFormats(Math.Min(r, rowFormats.Count) - 1) + 1
+    End Function
 
     ''' <summary>
     ''' A label carrier of a stacked chart: positions from catSuffix along the categories and from

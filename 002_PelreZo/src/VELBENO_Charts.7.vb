@@ -555,9 +555,10 @@ Partial Public Class VELBENO_Charts
     ''' list the scenarios): fill pattern 0 solid, 1 white inside a coloured outline, any other the
     ''' translated pattern over white, as BulletVertical formats its bands.
     ''' </summary>
-    Friend Shared Sub FormatColumnSeries(ByVal ser As Excel.Series, ByVal fmt As Integer)
+    Friend Shared Sub FormatColumnSeries(ByVal ser As Excel.Series, ByVal fmt As Integer, Optional ByVal styleOf As ColumnStyleOf = Nothing)
         Dim fill As Color, line As Color, pattern As Integer, lineSize As Double, linePattern As Integer, lineStyle As Integer
-        ColumnStyle(fmt, fill, line, pattern, lineSize, linePattern, lineStyle)
+        If styleOf Is Nothing Then styleOf = AddressOf ColumnStyle
+        styleOf(fmt, fill, line, pattern, lineSize, linePattern, lineStyle)
         With ser.Format
             .Line.Visible = MsoTriState.msoTrue
             .Line.ForeColor.RGB = RGB(line.R, line.G, line.B)
@@ -577,6 +578,17 @@ Partial Public Class VELBENO_Charts
                     .Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
             End Select
         End With
+    End Sub
+
+    ''' <summary>A family of column styles (ColumnStyle, StackedStyle): the fill, outline and pattern of style fmt.</summary>
+    Friend Delegate Sub ColumnStyleOf(ByVal fmt As Integer, ByRef fill As Color, ByRef line As Color, ByRef pattern As Integer, ByRef lineSize As Double, ByRef linePattern As Integer, ByRef lineStyle As Integer)
+
+    ''' <summary>The stacked layer style fmt (0 to 7; anything else counts as 0), the stacked charts' column styles.</summary>
+    Friend Shared Sub StackedStyle(ByVal fmt As Integer, ByRef fill As Color, ByRef line As Color, ByRef pattern As Integer, ByRef lineSize As Double, ByRef linePattern As Integer, ByRef lineStyle As Integer)
+        Dim n As Integer = If(fmt >= 1 AndAlso fmt <= 7, fmt + 1, 1)
+        fill = CType(My.Settings("StyleActiveStackedFillColor" & n), Color) : line = CType(My.Settings("StyleActiveStackedBorderColor" & n), Color)
+        pattern = CInt(My.Settings("StyleActiveStackedFillPattern" & n)) : lineSize = CDbl(My.Settings("StyleActiveStackedBorderWeight" & n))
+        linePattern = CInt(My.Settings("StyleActiveStackedBorderPattern" & n)) : lineStyle = CInt(My.Settings("StyleActiveStackedBorderStyle" & n))
     End Sub
 
     ''' <summary>The column style of scenario fmt (0 to 3; anything else counts as 0).</summary>

@@ -204,10 +204,11 @@ Partial Public Class VELBENO_Charts
         End Try
     End Sub
 
-    ''' <summary>Gives one point the column style (outline, fill or pattern) of scenario fmt.</summary>
-    Private Shared Sub ColumnPointStyle(ByVal pt As Excel.Point, ByVal fmt As Integer)
+    ''' <summary>Gives one point the column style (outline, fill or pattern) of scenario fmt (of stacked layer style fmt with StackedStyle).</summary>
+    Private Shared Sub ColumnPointStyle(ByVal pt As Excel.Point, ByVal fmt As Integer, Optional ByVal styleOf As ColumnStyleOf = Nothing)
         Dim fill As Color, line As Color, pattern As Integer, lineSize As Double, linePattern As Integer, lineStyle As Integer
-        ColumnStyle(fmt, fill, line, pattern, lineSize, linePattern, lineStyle)
+        If styleOf Is Nothing Then styleOf = AddressOf ColumnStyle
+        styleOf(fmt, fill, line, pattern, lineSize, linePattern, lineStyle)
         pt.Format.Line.Visible = MsoTriState.msoTrue
         pt.Format.Line.ForeColor.RGB = RGB(line.R, line.G, line.B)
         pt.Format.Line.Weight = CSng(lineSize)
