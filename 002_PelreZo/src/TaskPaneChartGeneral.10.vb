@@ -226,9 +226,6 @@ Partial Public Class TaskPaneChartGeneral
             Next
             If layerSer Is Nothing Then Exit Sub
 
-            Dim fill As Color, border As Color, pattern As Integer, weight As Double, linePattern As Integer, lineStyle As Integer
-            VELBENO_Charts.StackedStyle(LayerStyle - 1, fill, border, pattern, weight, linePattern, lineStyle)
-
             ' Index 0 is the "all" entry: the whole layer. Point n sits at index n.
             If CbxPoint.SelectedIndex > 0 Then
                 pts = layerSer.Points
@@ -238,27 +235,7 @@ Partial Public Class TaskPaneChartGeneral
                 fmt = layerSer.Format
             End If
 
-            With fmt
-                .Line.Visible = MsoTriState.msoTrue
-                .Line.ForeColor.RGB = RGB(border.R, border.G, border.B)
-                .Line.Weight = CSng(weight)
-                .Line.DashStyle = VELBENO_ChartsMisc.VELBENO_ChartFormats.LinePatternTranslator(linePattern)
-                .Line.Style = VELBENO_ChartsMisc.VELBENO_ChartFormats.LineStyleTranslator(lineStyle)
-                ' Pattern 0 is solid, 1 white inside the border, any other the translated pattern
-                ' over white, as the chart builders fill their columns.
-                Select Case pattern
-                    Case 0
-                        .Fill.Solid()
-                        .Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
-                    Case 1
-                        .Fill.Solid()
-                        .Fill.ForeColor.RGB = RGB(255, 255, 255)
-                    Case Else
-                        .Fill.Patterned(VELBENO_ChartsMisc.VELBENO_ChartFormats.PatternTranslatorColumns(pattern))
-                        .Fill.BackColor.RGB = RGB(255, 255, 255)
-                        .Fill.ForeColor.RGB = RGB(fill.R, fill.G, fill.B)
-                End Select
-            End With
+            VELBENO_Charts.FormatColumn(fmt, LayerStyle - 1, AddressOf VELBENO_Charts.StackedStyle)
 
         Catch ex As Exception
             Log.Error(ex, "Error while stacked layer formatting")

@@ -456,16 +456,9 @@ Partial Public Class VELBENO_Charts
                 Dim slot As Integer = slots(i - 1)
                 If slot = 0 Then Continue For
                 pt = points.Item(i)
-                Dim color As Color, size As Double, pattern As Integer, style As Integer
-                LineStyleOf(formats(slot), color, size, pattern, style)
-                With pt.Format.Line
-                    .Visible = MsoTriState.msoTrue
-                    .ForeColor.RGB = RGB(color.R, color.G, color.B)
-                    .Weight = CSng(size)
-                    .DashStyle = VELBENO_ChartsMisc.VELBENO_ChartFormats.LinePatternTranslator(pattern)
-                    .Style = VELBENO_ChartsMisc.VELBENO_ChartFormats.LineStyleTranslator(style)
-                End With
+                FormatLine(pt.Format, formats(slot))
                 If markers(slot) Then
+                    Dim color As Color, style As Integer
                     MarkerStyleOf(markerFormats(slot), color, style)
                     pt.MarkerStyle = MarkerStyleCode(style)
                     pt.Format.Fill.Solid()

@@ -556,10 +556,17 @@ Partial Public Class VELBENO_Charts
     ''' translated pattern over white, as BulletVertical formats its bands.
     ''' </summary>
     Friend Shared Sub FormatColumnSeries(ByVal ser As Excel.Series, ByVal fmt As Integer, Optional ByVal styleOf As ColumnStyleOf = Nothing)
+        FormatColumn(ser.Format, fmt, If(styleOf, AddressOf ColumnStyle))
+    End Sub
+
+    ''' <summary>
+    ''' Gives a series' or a point's format the outline and fill of style fmt of a column style
+    ''' family: pattern 0 solid, 1 white inside the border, any other the translated pattern over white.
+    ''' </summary>
+    Friend Shared Sub FormatColumn(ByVal format As Excel.ChartFormat, ByVal fmt As Integer, ByVal styleOf As ColumnStyleOf)
         Dim fill As Color, line As Color, pattern As Integer, lineSize As Double, linePattern As Integer, lineStyle As Integer
-        If styleOf Is Nothing Then styleOf = AddressOf ColumnStyle
         styleOf(fmt, fill, line, pattern, lineSize, linePattern, lineStyle)
-        With ser.Format
+        With format
             .Line.Visible = MsoTriState.msoTrue
             .Line.ForeColor.RGB = RGB(line.R, line.G, line.B)
             .Line.Weight = CSng(lineSize)
@@ -614,39 +621,29 @@ Partial Public Class VELBENO_Charts
     ''' scenario markerFmt when markers are on.
     ''' </summary>
     Friend Shared Sub FormatLineSeries(ByVal ser As Excel.Series, ByVal fmt As Integer, ByVal markers As Boolean, ByVal markerFmt As Integer)
+        FormatLine(ser.Format, fmt)
+        If Not markers Then
+            ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleNone
+            Exit Sub
+        End If
+        Dim mColor As Color, mStyle As Integer
+        MarkerStyleOf(markerFmt, mColor, mStyle)
+        ser.MarkerStyle = MarkerStyleCode(mStyle)
+        ser.Format.Fill.Solid()
+        ser.Format.Fill.ForeColor.RGB = RGB(mColor.R, mColor.G, mColor.B)
+    End Sub
+
+    ''' <summary>Gives a series' or a point's line the line style of scenario fmt.</summary>
+    Friend Shared Sub FormatLine(ByVal format As Excel.ChartFormat, ByVal fmt As Integer)
         Dim color As Color, size As Double, pattern As Integer, style As Integer
         LineStyleOf(fmt, color, size, pattern, style)
-        With ser.Format.Line
+        With format.Line
             .Visible = MsoTriState.msoTrue
             .ForeColor.RGB = RGB(color.R, color.G, color.B)
             .Weight = CSng(size)
             .DashStyle = VELBENO_ChartsMisc.VELBENO_ChartFormats.LinePatternTranslator(pattern)
             .Style = VELBENO_ChartsMisc.VELBENO_ChartFormats.LineStyleTranslator(style)
         End With
-        If Not markers Then
-            ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleNone
-            Exit Sub
-        End If
-        Dim mColor As Color, mStyle As Integer
-        Select Case markerFmt
-            Case 1
-                mColor = My.Settings.StyleActiveMarkerColor2 : mStyle = My.Settings.StyleActiveMarkerStyle2
-            Case 2
-                mColor = My.Settings.StyleActiveMarkerColor3 : mStyle = My.Settings.StyleActiveMarkerStyle3
-            Case 3
-                mColor = My.Settings.StyleActiveMarkerColor4 : mStyle = My.Settings.StyleActiveMarkerStyle4
-            Case Else
-                mColor = My.Settings.StyleActiveMarkerColor1 : mStyle = My.Settings.StyleActiveMarkerStyle1
-        End Select
-        Select Case mStyle
-            Case 1 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleSquare
-            Case 2 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleDiamond
-            Case 3 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleTriangle
-            Case 4 : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleX
-            Case Else : ser.MarkerStyle = XlMarkerStyle.xlMarkerStyleCircle
-        End Select
-        ser.Format.Fill.Solid()
-        ser.Format.Fill.ForeColor.RGB = RGB(mColor.R, mColor.G, mColor.B)
     End Sub
 
     ''' <summary>The line colour, weight, dash pattern and line style of scenario fmt (0 to 3) in the active style.</summary>
