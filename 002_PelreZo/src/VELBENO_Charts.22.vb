@@ -125,15 +125,11 @@ Partial Public Class VELBENO_Charts
                     VELBENO_COM.Release(SetName(b.Names, b.DataPrefix & "_DATA_FRONT" & (k + 1) & "_INPUT_PT", PivotSettingText(PtShName, PtName, If(PivotBool, fields(k), ""), grandTotal, smartSort, axisBool)))
                 End If
             Next
-            ' Layer K's label font colours (OLE, +100 + 2K) and outline flags (1 outlined, +101 + 2K),
-            ' one per label from the layer style of its slot, which Labels > Default format restores.
             For k As Integer = 0 To 7
                 If sources(k) Is Nothing Then Continue For
                 Dim styles As List(Of Integer) = rowFormats(k)
-                WriteValueColumn(b, 102 + 2 * k, n, Function(r) ColorTranslator.ToOle(CType(My.Settings("StyleActiveStackedFontColor" & LayerStyleOf(styles, r)), Color)))
-                WriteValueColumn(b, 103 + 2 * k, n, Function(r) If(CBool(My.Settings("StyleActiveStackedFontOutline" & LayerStyleOf(styles, r))), 1, 0))
-                VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & (k + 1) & "_FONTCOLOR" & (k + 1), 102 + 2 * k, n))
-                VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & (k + 1) & "_FONTOUTLINE" & (k + 1), 103 + 2 * k, n))
+                WriteStackedLabelFonts(b, k + 1, 1, n, Function(r) ColorTranslator.ToOle(CType(My.Settings("StyleActiveStackedFontColor" & LayerStyleOf(styles, r)), Color)),
+                                       Function(r) If(CBool(My.Settings("StyleActiveStackedFontOutline" & LayerStyleOf(styles, r))), 1, 0))
             Next
 
             Dim length As Double = n * VELBENO_Language.ChtSizeFront
@@ -169,22 +165,8 @@ Partial Public Class VELBENO_Charts
                 If sources(k) Is Nothing Then Continue For
                 Dim c As Integer = StackedLayerColumn(k + 1)
                 AddStackedLabels(ch, b, isBar, "Labels " & (k + 1), "_DATA_LAB_CAT", "_DATA_LAB_POS" & (k + 1), c + 5, n, XlDataLabelPosition.xlLabelPositionCenter)
-                ' Each label in the font colour and outline of its layer style, as Default format restores them.
                 ser = seriesCol.Item(seriesCol.Count)
-                Try
-                    For i As Integer = 1 To n
-                        Dim style As Integer = LayerStyleOf(rowFormats(k), i)
-                        With CType(ser.Points(i), Excel.Point).DataLabel
-                            .Font.Color = My.Settings("StyleActiveStackedFontColor" & style)
-                            If CBool(My.Settings("StyleActiveStackedFontOutline" & style)) Then
-                                .Format.TextFrame2.TextRange.Font.Glow.Color.RGB = RGB(My.Settings.StyleActiveDataLabelsOutlineColor.R, My.Settings.StyleActiveDataLabelsOutlineColor.G, My.Settings.StyleActiveDataLabelsOutlineColor.B)
-                                .Format.TextFrame2.TextRange.Font.Glow.Radius = My.Settings.StyleActiveDataLabelsOutlineRadius
-                            End If
-                        End With
-                    Next
-                Catch exLabel As Exception
-                    Log.Warn(exLabel, "Stacked label colours")
-                End Try
+                FontStackedLabels(ser, b, k + 1, 1, n)
                 VELBENO_COM.Release(ser)
             Next
             If Not percent Then
@@ -217,6 +199,46 @@ Partial Public Class VELBENO_Charts
             VELBENO_COM.Release(ser) : VELBENO_COM.Release(seriesCol)
             VELBENO_COM.Release(ch)
             If b IsNot Nothing Then b.Release()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Layer K's label font colours (OLE, +100 + 2K) and outline flags (1 outlined, +101 + 2K) in
+    ''' rows fromRow to n, named for the n labels (_DATA_FRONTK_FONTCOLORK, _DATA_FRONTK_FONTOUTLINEK);
+    ''' Labels > Default format restores them.
+    ''' </summary>
+    Friend Shared Sub WriteStackedLabelFonts(ByVal b As ChartBlock, ByVal k As Integer, ByVal fromRow As Integer, ByVal n As Integer,
+                                             ByVal colorOf As Func(Of Integer, Object), ByVal outlineOf As Func(Of Integer, Object))
+        Dim cell As Excel.Range = Nothing
+        For r As Integer = fromRow To n
+            cell = b.Cell(100 + 2 * k, r) : cell.Value = colorOf(r) : VELBENO_COM.Release(cell)
+            cell = b.Cell(101 + 2 * k, r) : cell.Value = outlineOf(r) : VELBENO_COM.Release(cell)
+        Next
+        VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & k & "_FONTCOLOR" & k, 100 + 2 * k, n))
+        VELBENO_COM.Release(b.SetColumnName("_DATA_FRONT" & k & "_FONTOUTLINE" & k, 101 + 2 * k, n))
+    End Sub
+
+    ''' <summary>Gives labels fromRow to n of layer K's label series ser the font colour and outline of their cells.</summary>
+    Friend Shared Sub FontStackedLabels(ByVal ser As Excel.Series, ByVal b As ChartBlock, ByVal k As Integer, ByVal fromRow As Integer, ByVal n As Integer)
+        Dim cell As Excel.Range = Nothing
+        Try
+            For i As Integer = fromRow To n
+                With CType(ser.Points(i), Excel.Point).DataLabel
+                    cell = b.Cell(100 + 2 * k, i)
+                    .Font.Color = ColorTranslator.FromOle(CInt(cell.Value))
+                    VELBENO_COM.Release(cell)
+                    cell = b.Cell(101 + 2 * k, i)
+                    If CInt(cell.Value) = 1 Then
+                        .Format.TextFrame2.TextRange.Font.Glow.Color.RGB = RGB(My.Settings.StyleActiveDataLabelsOutlineColor.R, My.Settings.StyleActiveDataLabelsOutlineColor.G, My.Settings.StyleActiveDataLabelsOutlineColor.B)
+                        .Format.TextFrame2.TextRange.Font.Glow.Radius = My.Settings.StyleActiveDataLabelsOutlineRadius
+                    End If
+                    VELBENO_COM.Release(cell)
+                End With
+            Next
+        Catch exLabel As Exception
+            Log.Warn(exLabel, "Stacked label colours")
+        Finally
+            VELBENO_COM.Release(cell)
         End Try
     End Sub
 

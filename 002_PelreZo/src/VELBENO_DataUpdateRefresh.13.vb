@@ -387,6 +387,17 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     Next
                 End If
 
+                ' Labels a longer block adds take the font of the layer's first label, as its added segments take the layer's first format.
+                Dim fontRows(7) As Integer
+                Dim cell As Excel.Range = Nothing
+                For k As Integer = 1 To 8
+                    fontRows(k - 1) = BlockNameLength(b, "_DATA_FRONT" & k & "_FONTCOLOR" & k)
+                    If fontRows(k - 1) = 0 OrElse Not b.HasName("_VL0_" & k) Then Continue For
+                    cell = b.Cell(100 + 2 * k, 1) : Dim color As Object = cell.Value : VELBENO_COM.Release(cell)
+                    cell = b.Cell(101 + 2 * k, 1) : Dim outline As Object = cell.Value : VELBENO_COM.Release(cell)
+                    VELBENO_Charts.WriteStackedLabelFonts(b, k, fontRows(k - 1) + 1, n, Function(r) color, Function(r) outline)
+                Next
+
                 ' The baseline and the label carriers follow the new length.
                 seriesCol = paramChart.SeriesCollection
                 For i As Integer = 1 To seriesCol.Count
@@ -402,6 +413,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         VELBENO_Charts.RelinkCellLabels(ser, b, 5, n, False)
                     ElseIf serName.StartsWith("Labels ") AndAlso IsNumeric(serName.Substring(7)) Then
                         VELBENO_Charts.RelinkCellLabels(ser, b, VELBENO_Charts.StackedLayerColumn(CInt(serName.Substring(7))) + 5, n, False)
+                        If fontRows(CInt(serName.Substring(7)) - 1) > 0 Then VELBENO_Charts.FontStackedLabels(ser, b, CInt(serName.Substring(7)), fontRows(CInt(serName.Substring(7)) - 1) + 1, n)
                     End If
                     VELBENO_COM.Release(ser)
                 Next

@@ -1187,11 +1187,12 @@ Namespace Microsoft.Office.Interop.Excel
         Private ReadOnly m_Font As New Font()
         Private m_Text As String
 
-        ''' <summary>A new label shows what the series' labels show, as the label of a point added to a labelled series does.</summary>
+        ''' <summary>A new label shows what the series' labels show, in their font, as the label of a point added to a labelled series does.</summary>
         Friend Sub New(p As Point)
             m_Point = p
             Dim all = CType(p.Series.DataLabels(), DataLabels)
             ShowValue = all.ShowValue : ShowCategoryName = all.ShowCategoryName : ShowSeriesName = all.ShowSeriesName : ShowRange = all.ShowRange
+            m_Font.CopySet(all.Font)
         End Sub
 
         Public ReadOnly Property Parent As Object

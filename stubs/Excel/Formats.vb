@@ -88,6 +88,13 @@ Namespace Microsoft.Office.Interop.Excel
             End If
         End Sub
 
+        ''' <summary>Takes what was set on another chart font.</summary>
+        Friend Sub CopySet(source As Font)
+            For Each kv In source.m_Values
+                m_Values(kv.Key) = kv.Value
+            Next
+        End Sub
+
         Private Function GetCells(getter As Func(Of IXLFont, Object)) As Object
             Dim first As Object = Nothing, seen = False
             For Each p In m_Range.CellPositions()
