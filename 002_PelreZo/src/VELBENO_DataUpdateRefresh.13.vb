@@ -412,8 +412,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     ElseIf serName = "Totals" Then
                         VELBENO_Charts.RelinkCellLabels(ser, b, 5, n, False)
                     ElseIf serName.StartsWith("Labels ") AndAlso IsNumeric(serName.Substring(7)) Then
-                        VELBENO_Charts.RelinkCellLabels(ser, b, VELBENO_Charts.StackedLayerColumn(CInt(serName.Substring(7))) + 5, n, False)
-                        If fontRows(CInt(serName.Substring(7)) - 1) > 0 Then VELBENO_Charts.FontStackedLabels(ser, b, CInt(serName.Substring(7)), fontRows(CInt(serName.Substring(7)) - 1) + 1, n)
+                        Dim layer As Integer = CInt(serName.Substring(7))
+                        VELBENO_Charts.RelinkCellLabels(ser, b, VELBENO_Charts.StackedLayerColumn(layer) + 5, n, False)
+                        If fontRows(layer - 1) > 0 Then VELBENO_Charts.FontStackedLabels(ser, b, layer, fontRows(layer - 1) + 1, n)
                     End If
                     VELBENO_COM.Release(ser)
                 Next
