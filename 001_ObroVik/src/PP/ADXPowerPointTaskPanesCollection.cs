@@ -71,12 +71,12 @@ namespace ObroVik.PP
 		/// <returns>The copy of this collection.</returns>
 		public ADXPowerPointTaskPanesCollection Copy()
 		{
-			// Items are shared, not cloned. Adding each one to the copy runs OnInsertComplete,
-			// which points the item's Collection at the copy instead of this collection.
+			// Items are shared, not cloned. They are added to the copy's inner list directly, so
+			// OnInsertComplete does not run and each item's Collection still points at this collection.
 			ADXPowerPointTaskPanesCollection result = new ADXPowerPointTaskPanesCollection(this.owner);
 			foreach (ADXPowerPointTaskPanesCollectionItem item in this.List)
 			{
-				result.Add(item);
+				result.InnerList.Add(item);
 			}
 			return result;
 		}
