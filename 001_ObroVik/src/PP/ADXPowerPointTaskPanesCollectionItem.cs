@@ -575,7 +575,7 @@ namespace ObroVik.PP
 					if (splitterSize < 4) splitterSize = 4;
 
 					Log.AddMessage("ADXPowerPointTaskPanesCollectionItem.SetSplitterSize");
-					for (int i = 0; i < this.taskPaneInstances.Count; i++)
+					for (int i = 0; this.taskPaneInstances != null && i < this.taskPaneInstances.Count; i++)
 					{
 						ADXPowerPointTaskPane taskPane = taskPaneInstances[i];
 						if (taskPane != null)
@@ -697,6 +697,7 @@ namespace ObroVik.PP
 					this.useOfficeThemeForBackground = value;
 					// Existing panes are repainted at once, using either the theme color or the
 					// back color they kept from design time.
+					if (this.taskPaneInstances != null)
 					foreach (ADXPowerPointTaskPane taskPane in this.taskPaneInstances)
 					{
 						if (taskPane != null)
