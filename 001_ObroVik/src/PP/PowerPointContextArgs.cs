@@ -80,9 +80,9 @@ namespace ObroVik.PP
    }
    else
    {
-    SetHostHandleFromActiveWindow();
-    // Lookup order is active window, then protected-view caption, then document-window caption;
-    // each step runs only if the previous one found nothing.
+    hostHandle = (IntPtr)ObroVik.Extensions.WindowsAPI.GetActiveWindow(formsManager.WindowClassName);
+    // Lookup order is active window, then protected-view caption, then document-window caption,
+    // then the main program window; each step runs only if the previous one found nothing.
     if ((hostHandle == IntPtr.Zero) && (protectedWindow != null))
     {
      SetHostHandleFromMainWindow(protectedWindow.Caption);
@@ -90,6 +90,10 @@ namespace ObroVik.PP
     if ((hostHandle == IntPtr.Zero) && (window != null))
     {
      SetHostHandleFromMainWindow(window.Caption);
+    }
+    if (hostHandle == IntPtr.Zero)
+    {
+     SetHostHandleFromActiveWindow();
     }
    }
   }
