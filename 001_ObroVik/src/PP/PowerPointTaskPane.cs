@@ -706,11 +706,10 @@ namespace ObroVik.PP
 			int nLow   = WindowsAPI.LOWORD((int)wParam);
 			if (nLow == WindowNativeMethods.WM_DESTROY)
 			{
-				int nHigh  = WindowsAPI.HIWORD((int)wParam);
 				AppWindowProperty awProperty = this.fAppWindowProperty;
 				// The pane is hidden only when the destroyed child matches the window handle
-				// stored for this pane. The handle comes from the high word of wParam, as an int.
-				if (awProperty.WindowHandle == new IntPtr(nHigh))
+				// stored for this pane. The handle of the destroyed child comes from lParam.
+				if (awProperty.WindowHandle == lParam)
 				{
 					if (this.manager != null)
 					{
