@@ -79,7 +79,7 @@ namespace ObroVik.PP {
 		/// </summary>
 		public ADXPowerPointTaskPanesManager(System.ComponentModel.IContainer container) {
 			if (container != null)
-				container.Add((IComponent)this);
+				container.Add(this);
 			this.InitializeClass();
 		}
 

@@ -80,7 +80,7 @@ namespace ObroVik.PP
    }
    else
    {
-    hostHandle = (IntPtr)ObroVik.Extensions.WindowsAPI.GetActiveWindow(formsManager.WindowClassName);
+    hostHandle = ObroVik.Extensions.WindowsAPI.GetActiveWindow(formsManager.WindowClassName);
     // Lookup order is active window, then protected-view caption, then document-window caption,
     // then the main program window; each step runs only if the previous one found nothing.
     if ((hostHandle == IntPtr.Zero) && (protectedWindow != null))
@@ -99,7 +99,7 @@ namespace ObroVik.PP
   }
   private void SetHostHandleFromActiveWindow()
   {
-   hostHandle = (IntPtr)ObroVik.Extensions.WindowsAPI.GetActiveWindow(formsManager.WindowClassName);
+   hostHandle = ObroVik.Extensions.WindowsAPI.GetActiveWindow(formsManager.WindowClassName);
    if (hostHandle == IntPtr.Zero)
    {
     Log.AddMessage("ActiveWindow is not PowerPoint");
