@@ -593,8 +593,7 @@ namespace ObroVik.PP {
 		/// so this never returns null for an absent path.
 		/// </summary>
 		internal static RegistryKey AdxRegistryKey() {
-			RegistryKey retRegKey = Registry.CurrentUser.CreateSubKey("Software").CreateSubKey("Microsoft").CreateSubKey("Office").CreateSubKey("PowerPoint").CreateSubKey("AddIns").CreateSubKey(Globals.ADXPPForm);
-			return retRegKey;
+			return Registry.CurrentUser.CreateSubKey("Software").CreateSubKey("Microsoft").CreateSubKey("Office").CreateSubKey("PowerPoint").CreateSubKey("AddIns").CreateSubKey(Globals.ADXPPForm);
 		}
 
 		/// <summary>
@@ -604,8 +603,7 @@ namespace ObroVik.PP {
 			if (this.AddinModule != null) {
 				RegistryKey AddinKey = AddinModuleWrapper.GetRegistryKey(this.AddinModule);
 				if (AddinKey != null) {
-					RegistryKey RegKey = AddinKey.CreateSubKey(Globals.ADXPPForm);
-					return RegKey;
+					return AddinKey.CreateSubKey(Globals.ADXPPForm);
 				}
 			}
 			return null;
@@ -908,8 +906,7 @@ namespace ObroVik.PP {
 						RegionForm.AdxPPHide(true);
 					}
 					if (adx.DisableItem) {
-						ADXPowerPointTaskPanesCollectionItem item = RegionForm.Item;
-						item.Enabled = false;
+						RegionForm.Item.Enabled = false;
 					}
 				}
 			}

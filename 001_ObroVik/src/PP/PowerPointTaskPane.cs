@@ -703,8 +703,7 @@ namespace ObroVik.PP
 		{
 			// For WM_PARENTNOTIFY, the low word of wParam carries the child message. Only a
 			// destroy notification is handled here.
-			int nLow   = WindowsAPI.LOWORD((int)wParam);
-			if (nLow == WindowNativeMethods.WM_DESTROY)
+			if (WindowsAPI.LOWORD((int)wParam) == WindowNativeMethods.WM_DESTROY)
 			{
 				AppWindowProperty awProperty = this.fAppWindowProperty;
 				// The pane is hidden only when the destroyed child matches the window handle
@@ -745,8 +744,7 @@ namespace ObroVik.PP
 				bool result = true;
 				try
 				{
-					bool cancel = false;
-					using (ADXSplitterMoveEventArgs args = new ADXSplitterMoveEventArgs(newSize, cancel))
+					using (ADXSplitterMoveEventArgs args = new ADXSplitterMoveEventArgs(newSize, false))
 					{
 						using (ADXEventRaising raising = new ADXEventRaising("ADXSplitterMove", EventOptions.LockRegionState))
 						{
@@ -953,8 +951,7 @@ namespace ObroVik.PP
 			{
 				if (this.Item != null)
 				{
-					int state = (int)this.Item.DefaultRegionState;
-					return (AdxInternalRegionState)state;
+					return (AdxInternalRegionState)(int)this.Item.DefaultRegionState;
 				}
 				return base.DefaultRegionState;
 			}
