@@ -833,13 +833,13 @@ namespace ObroVik.PP
 		
 		internal void SetAppWindowProperty(PowerPointContextArgs ContextArguments, ref AppWindowProperty appWindowProperty)
 		{
-			AdxItemType ai = FormsManager.GetAdxItemType(this);
+			AdxItemType itemType = FormsManager.GetAdxItemType(this);
 			// For an Unknown item type, nothing in appWindowProperty is changed.
-			if (ai != AdxItemType.Unknown)
+			if (itemType != AdxItemType.Unknown)
 			{
 				appWindowProperty.HostHandle = ContextArguments.HostHandle;
-				appWindowProperty.ItemType = (int)ai;
-				appWindowProperty.WindowHandle = Utils.GetAppWindowHandle((int)FormsManager.PowerPointVersion, ai, ContextArguments.HostHandle);
+				appWindowProperty.ItemType = (int)itemType;
+				appWindowProperty.WindowHandle = Utils.GetAppWindowHandle((int)FormsManager.PowerPointVersion, itemType, ContextArguments.HostHandle);
 				appWindowProperty.Offset = 0;
 				appWindowProperty.Layout = (int)FormsManager.GetAdxLayout(this, (AdxItemType)appWindowProperty.ItemType);
 				appWindowProperty.ContainerType = 0;

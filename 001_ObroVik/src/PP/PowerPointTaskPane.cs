@@ -383,14 +383,14 @@ namespace ObroVik.PP
 			// non-zero.
 			if (((this.Item.AllowedDropPositions & AllowedDropPosition) == AllowedDropPosition))
 			{
-				AdxItemType addinType = AdxItemType.PPMain; 
+				AdxItemType itemType = AdxItemType.PPMain; 
 				IntPtr hMain = this.fAppWindowProperty.WindowHandle;					
 				if (!hMain.Equals(IntPtr.Zero))
 				{
 					AdxDragItemParams dp = new AdxDragItemParams();
 					dp.Disabled = false;
 					dp.DragLayout = dragWindowLayouts;
-					dp.ItemType = addinType;
+					dp.ItemType = itemType;
 					dp.ItemHandle = hMain;
 					dp.Reserved = IntPtr.Zero;
 					ADragItems.Add(dp);
@@ -645,9 +645,9 @@ namespace ObroVik.PP
 			hShow = Utils.FindAnyChildWindow(hShow, String.Empty, "mdiClass", false);
 			if (!hShow.Equals(IntPtr.Zero))
 			{					
-				IntPtr hANet = Utils.FindAnyChildWindow(hShow, String.Empty, "PPTFrameClass", true);
-				if (!hANet.Equals(IntPtr.Zero))
-					hShow = Utils.FindAnyChildWindow(hANet, String.Empty, "mdiClass", true);
+				IntPtr hFrame = Utils.FindAnyChildWindow(hShow, String.Empty, "PPTFrameClass", true);
+				if (!hFrame.Equals(IntPtr.Zero))
+					hShow = Utils.FindAnyChildWindow(hFrame, String.Empty, "mdiClass", true);
 			}
 			if (!hShow.Equals(IntPtr.Zero))
 			{					
