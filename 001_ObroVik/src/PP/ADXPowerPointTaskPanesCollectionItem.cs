@@ -251,7 +251,7 @@ namespace ObroVik.PP
 			{
 				if (!DesignMode)
 				{
-					if (this.PowerPointVersion < 14)
+					if (this.PowerPointVersion < (int)ADXPowerPointVersion.v2010)
 					{
 						if (taskPaneInstances.Count > 0)
 						{

@@ -654,7 +654,7 @@ namespace ObroVik.PP
 				// Hosts above version 14 expose the native object model straight on the MDI
 				// client. Older hosts need the child pane whose class is "paneClassDC" and whose
 				// text is "slide".
-				if (this.HostVersion > 14)
+				if (this.HostVersion > (int)ADXPowerPointVersion.v2010)
 					result = WindowsAPI.GetAccessibleObjectFromHandle(hShow, WindowNativeMethods.OBJID_NATIVEOM);
 				else
 					WindowsAPI.EnumChildWindows(hShow, delegate(IntPtr hwnd, int lParam)
@@ -677,7 +677,7 @@ namespace ObroVik.PP
 		internal override bool AdxLockWindowUpdate(IntPtr HwndLock) 
 		{
 			// Hosts of version 14 and above skip the window-update lock and report success.
-			if(this.HostVersion < 14)
+			if(this.HostVersion < (int)ADXPowerPointVersion.v2010)
 				return WindowsAPI.APILockWindowUpdate(HwndLock);
 			else
 				return true;
