@@ -951,7 +951,7 @@ namespace ObroVik.PP
 			{
 				if (this.Item != null)
 				{
-					return (AdxInternalRegionState)(int)this.Item.DefaultRegionState;
+					return (AdxInternalRegionState)this.Item.DefaultRegionState;
 				}
 				return base.DefaultRegionState;
 			}
