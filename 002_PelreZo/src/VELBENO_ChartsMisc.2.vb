@@ -25,11 +25,11 @@ Partial Public Class VELBENO_Formatting
 
         Dim wbs As Microsoft.Office.Interop.Excel.Workbook = Nothing
 
-        Dim shShape As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim activeSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
         Dim SelctObj As Object = Nothing
 
-        Dim wsst As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim calcSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
         Dim sers As Microsoft.Office.Interop.Excel.SeriesCollection = Nothing
 
@@ -37,7 +37,7 @@ Partial Public Class VELBENO_Formatting
 
         Dim chtX As Microsoft.Office.Interop.Excel.Chart = Nothing
 
-        Dim shshs As Microsoft.Office.Interop.Excel.Shapes = Nothing
+        Dim chartShapes As Microsoft.Office.Interop.Excel.Shapes = Nothing
 
         Dim shpx As Microsoft.Office.Interop.Excel.Shape = Nothing
 
@@ -45,7 +45,7 @@ Partial Public Class VELBENO_Formatting
 
         Dim pa As Microsoft.Office.Interop.Excel.PlotArea = Nothing
 
-        Dim nnm As Microsoft.Office.Interop.Excel.Names = Nothing
+        Dim workbookNames As Microsoft.Office.Interop.Excel.Names = Nothing
 
         Dim nm As Microsoft.Office.Interop.Excel.Name = Nothing
 
@@ -59,18 +59,18 @@ Partial Public Class VELBENO_Formatting
         Try
 
             wbs = xla.ActiveWorkbook
-            nnm = wbs.Names
-            shShape = xla.ActiveSheet
+            workbookNames = wbs.Names
+            activeSheet = xla.ActiveSheet
             SelctObj = xla.Selection
 
             ' A workbook without the calc sheet makes Worksheets() throw. That is logged here, and
             ' the method then ends without touching the chart.
             Try
-                wsst = wbs.Worksheets(VELBENO_Language.CalcSheetName)
+                calcSheet = wbs.Worksheets(VELBENO_Language.CalcSheetName)
             Catch ex As Exception
                 Log.Error(ex, "Error during cutting off outlier on chart. There is no chart data worksheet.")
             End Try
-            If wsst Is Nothing Then
+            If calcSheet Is Nothing Then
                 Exit Sub
             End If
 
@@ -85,9 +85,9 @@ Partial Public Class VELBENO_Formatting
                     chtX = pa.Parent
                 End If
 
-                shshs = chtX.Shapes
-                If shshs.Item(1) IsNot Nothing Then
-                    shpx = shshs.Item(1)
+                chartShapes = chtX.Shapes
+                If chartShapes.Item(1) IsNot Nothing Then
+                    shpx = chartShapes.Item(1)
                 Else
                     Exit Sub
                 End If
@@ -95,22 +95,22 @@ Partial Public Class VELBENO_Formatting
                 ' chart type between the second "_" and "#". The part before "#" is the base for
                 ' the workbook names.
                 If Left(shpx.Name, VELBENO_Language.PrefixCht.Length) = VELBENO_Language.PrefixCht Then
-                    Dim nm1 As Integer = shpx.Name.IndexOf("_", shpx.Name.IndexOf("_") + 1)
-                    Dim nm2 As Integer = shpx.Name.IndexOf("#")
-                    Dim nml As Integer = nm2 - nm1 - 1
+                    Dim secondUnderscorePos As Integer = shpx.Name.IndexOf("_", shpx.Name.IndexOf("_") + 1)
+                    Dim hashPos As Integer = shpx.Name.IndexOf("#")
+                    Dim typeLength As Integer = hashPos - secondUnderscorePos - 1
                     ' IndexOf is 0-based and Mid is 1-based, hence +2. For "p_x_VARIANCEHORREL#3":
                     ' second "_" at 3, "#" at 18, length 18-3-1=14, Mid from 5 gives
                     ' "VARIANCEHORREL". A name without "#" makes Left/Mid throw, which the outer
                     ' Catch logs.
-                    ChartMainType = Mid(shpx.Name, nm1 + 2, nml)
-                    Dim afn As String = Replace(Left(shpx.Name, nm2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix, 1, -1,
+                    ChartMainType = Mid(shpx.Name, secondUnderscorePos + 2, typeLength)
+                    Dim baseName As String = Replace(Left(shpx.Name, hashPos), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix, 1, -1,
                                                 CompareMethod.Binary)
                     ' Other chart types are ignored without a message.
                     If ChartMainType = "VARIANCEHORREL" Or ChartMainType = "VARIANCEVERREL" Then
                         If Pos = True Then
-                            nm = nnm.Item(afn & "_DATA_POSSWITCH", Type.Missing, Type.Missing)
+                            nm = workbookNames.Item(baseName & "_DATA_POSSWITCH", Type.Missing, Type.Missing)
                         Else
-                            nm = nnm.Item(afn & "_DATA_NEGSWITCH", Type.Missing, Type.Missing)
+                            nm = workbookNames.Item(baseName & "_DATA_NEGSWITCH", Type.Missing, Type.Missing)
                         End If
 
                         rng = nm.RefersToRange
@@ -152,17 +152,17 @@ Partial Public Class VELBENO_Formatting
             VELBENO_COM.Release(rng1)
             VELBENO_COM.Release(rng)
             VELBENO_COM.Release(nm)
-            VELBENO_COM.Release(nnm)
+            VELBENO_COM.Release(workbookNames)
             VELBENO_COM.Release(pa)
             VELBENO_COM.Release(ca)
             VELBENO_COM.Release(shpx)
-            VELBENO_COM.Release(shshs)
+            VELBENO_COM.Release(chartShapes)
             VELBENO_COM.Release(chtX)
             VELBENO_COM.Release(ChartGroup)
             VELBENO_COM.Release(sers)
-            VELBENO_COM.Release(wsst)
+            VELBENO_COM.Release(calcSheet)
             VELBENO_COM.Release(SelctObj)
-            VELBENO_COM.Release(shShape)
+            VELBENO_COM.Release(activeSheet)
             VELBENO_COM.Release(wbs)
         End Try
     End Sub
@@ -178,11 +178,11 @@ Partial Public Class VELBENO_Formatting
 
         Dim wbs As Microsoft.Office.Interop.Excel.Workbook = Nothing
 
-        Dim shShape As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim activeSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
         Dim SelctObj As Object = Nothing
 
-        Dim wsst As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim calcSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
         Dim sers As Microsoft.Office.Interop.Excel.SeriesCollection = Nothing
 
@@ -190,7 +190,7 @@ Partial Public Class VELBENO_Formatting
 
         Dim chtX As Microsoft.Office.Interop.Excel.Chart = Nothing
 
-        Dim shshs As Microsoft.Office.Interop.Excel.Shapes = Nothing
+        Dim chartShapes As Microsoft.Office.Interop.Excel.Shapes = Nothing
 
         Dim shpx As Microsoft.Office.Interop.Excel.Shape = Nothing
 
@@ -198,7 +198,7 @@ Partial Public Class VELBENO_Formatting
 
         Dim pa As Microsoft.Office.Interop.Excel.PlotArea = Nothing
 
-        Dim nnm As Microsoft.Office.Interop.Excel.Names = Nothing
+        Dim workbookNames As Microsoft.Office.Interop.Excel.Names = Nothing
 
         Dim nm As Microsoft.Office.Interop.Excel.Name = Nothing
 
@@ -212,17 +212,17 @@ Partial Public Class VELBENO_Formatting
         Try
 
             wbs = xla.ActiveWorkbook
-            nnm = wbs.Names
-            shShape = xla.ActiveSheet
+            workbookNames = wbs.Names
+            activeSheet = xla.ActiveSheet
             SelctObj = xla.Selection
 
             Try
-                wsst = wbs.Worksheets(VELBENO_Language.CalcSheetName)
+                calcSheet = wbs.Worksheets(VELBENO_Language.CalcSheetName)
             Catch ex As Exception
                 Log.Error(ex, "Error during making column cumulative on chart. There is no chart data worksheet.")
             End Try
             ' Same early exit as in CuttingOutliers when the calc sheet is missing.
-            If wsst Is Nothing Then
+            If calcSheet Is Nothing Then
                 Exit Sub
             End If
 
@@ -235,20 +235,20 @@ Partial Public Class VELBENO_Formatting
                     chtX = pa.Parent
                 End If
 
-                shshs = chtX.Shapes
-                If shshs.Item(1) IsNot Nothing Then
-                    shpx = shshs.Item(1)
+                chartShapes = chtX.Shapes
+                If chartShapes.Item(1) IsNot Nothing Then
+                    shpx = chartShapes.Item(1)
                 Else
                     Exit Sub
                 End If
                 If Left(shpx.Name, VELBENO_Language.PrefixCht.Length) = VELBENO_Language.PrefixCht Then
                     ' Same name parsing as in CuttingOutliers: the type is the text between the
                     ' second "_" and "#".
-                    Dim nm1 As Integer = shpx.Name.IndexOf("_", shpx.Name.IndexOf("_") + 1)
-                    Dim nm2 As Integer = shpx.Name.IndexOf("#")
-                    Dim nml As Integer = nm2 - nm1 - 1
-                    ChartMainType = Mid(shpx.Name, nm1 + 2, nml)
-                    Dim afn As String = Replace(Left(shpx.Name, nm2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix, 1, -1,
+                    Dim secondUnderscorePos As Integer = shpx.Name.IndexOf("_", shpx.Name.IndexOf("_") + 1)
+                    Dim hashPos As Integer = shpx.Name.IndexOf("#")
+                    Dim typeLength As Integer = hashPos - secondUnderscorePos - 1
+                    ChartMainType = Mid(shpx.Name, secondUnderscorePos + 2, typeLength)
+                    Dim baseName As String = Replace(Left(shpx.Name, hashPos), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix, 1, -1,
                                                 CompareMethod.Binary)
                     ' Only the four waterfall variants have a _PILLARCHK range. Other types fall
                     ' through with no message.
@@ -259,7 +259,7 @@ Partial Public Class VELBENO_Formatting
                         If ID = 0 Then
                             MsgBox(VELBENO_Language.MsgCannotMakeCumulative, vbInformation, VELBENO_Language.MsgBoxTITLE)
                         Else
-                            nm = nnm.Item(afn & "_PILLARCHK", Type.Missing, Type.Missing)
+                            nm = workbookNames.Item(baseName & "_PILLARCHK", Type.Missing, Type.Missing)
                             rng = nm.RefersToRange
                             rng1 = rng.Item(ID, Type.Missing)
                             ' The displayed text is compared case-sensitively with "X". A
@@ -284,17 +284,17 @@ Partial Public Class VELBENO_Formatting
             VELBENO_COM.Release(rng1)
             VELBENO_COM.Release(rng)
             VELBENO_COM.Release(nm)
-            VELBENO_COM.Release(nnm)
+            VELBENO_COM.Release(workbookNames)
             VELBENO_COM.Release(pa)
             VELBENO_COM.Release(ca)
             VELBENO_COM.Release(shpx)
-            VELBENO_COM.Release(shshs)
+            VELBENO_COM.Release(chartShapes)
             VELBENO_COM.Release(chtX)
             VELBENO_COM.Release(ChartGroup)
             VELBENO_COM.Release(sers)
-            VELBENO_COM.Release(wsst)
+            VELBENO_COM.Release(calcSheet)
             VELBENO_COM.Release(SelctObj)
-            VELBENO_COM.Release(shShape)
+            VELBENO_COM.Release(activeSheet)
             VELBENO_COM.Release(wbs)
         End Try
 
