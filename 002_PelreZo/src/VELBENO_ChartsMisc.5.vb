@@ -129,17 +129,17 @@ Partial Public Class VELBENO_ChartsMisc
                         Dim Name_no As String = shape_name_conv2 & "_VL" & VL_index & "_NO"
                         ' The five helper series of one variance line, matched by exact name when
                         ' series are deleted.
-                        Dim xxx As New List(Of String)()
-                        Dim xxx_1 As String = "Variance line " & VL_index & ".1 HOR"
-                        Dim xxx_2 As String = "Variance line " & VL_index & ".2 HOR"
-                        Dim xxx_3 As String = "Variance line " & VL_index & ".3 VER"
-                        Dim xxx_4 As String = "Variance line " & VL_index & ".4 VER"
-                        Dim xxx_5 As String = "Variance line " & VL_index & ".5 LAB"
-                        xxx.Add(xxx_1)
-                        xxx.Add(xxx_2)
-                        xxx.Add(xxx_3)
-                        xxx.Add(xxx_4)
-                        xxx.Add(xxx_5)
+                        Dim varianceLineSeriesNames As New List(Of String)()
+                        Dim seriesName1 As String = "Variance line " & VL_index & ".1 HOR"
+                        Dim seriesName2 As String = "Variance line " & VL_index & ".2 HOR"
+                        Dim seriesName3 As String = "Variance line " & VL_index & ".3 VER"
+                        Dim seriesName4 As String = "Variance line " & VL_index & ".4 VER"
+                        Dim seriesName5 As String = "Variance line " & VL_index & ".5 LAB"
+                        varianceLineSeriesNames.Add(seriesName1)
+                        varianceLineSeriesNames.Add(seriesName2)
+                        varianceLineSeriesNames.Add(seriesName3)
+                        varianceLineSeriesNames.Add(seriesName4)
+                        varianceLineSeriesNames.Add(seriesName5)
                         Dim arraysize As Double
                         Dim name_of_chart As String = sercount_text2
                         ' Largest category extent found across all series. It starts at 0, and
@@ -592,7 +592,7 @@ Partial Public Class VELBENO_ChartsMisc
                             ' shifts down the indexes of the series after it. A forward walk would
                             ' skip whichever series moves into the freed index.
                             objSeries = objSeriesCol.Item(i)
-                            If xxx.Contains(objSeries.Name) Then
+                            If varianceLineSeriesNames.Contains(objSeries.Name) Then
                                 objSeries.Delete()
                             End If
                             objSeries = Nothing
