@@ -287,9 +287,9 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' also change format of corresponding input cell if appropriate and set it to General (0)
                                 If ChartType = "VARIANCEHORREL" Or ChartType = "VARIANCEVERREL" Then
                                     ra2 = nc.RefersToRange
-                                    Dim lirafo As Integer
-                                    For lirafo = ra2.Count To 1 Step -1
-                                        ra3 = ra2.Item(lirafo)
+                                    Dim cellIndex As Integer
+                                    For cellIndex = ra2.Count To 1 Step -1
+                                        ra3 = ra2.Item(cellIndex)
                                         ' The input cell is emptied before the new format is
                                         ' applied, so no earlier entry stays under it.
                                         ra3.Value = vbNullString
@@ -367,9 +367,9 @@ Partial Public Class VELBENO_ChartsMisc
 
                                 If ChartType = "VARIANCEHORREL" Or ChartType = "VARIANCEVERREL" Then
                                     ra2 = nc.RefersToRange
-                                    Dim lirafo As Integer
-                                    For lirafo = ra2.Count To 1 Step -1
-                                        ra3 = ra2.Item(lirafo)
+                                    Dim cellIndex As Integer
+                                    For cellIndex = ra2.Count To 1 Step -1
+                                        ra3 = ra2.Item(cellIndex)
                                         ra3.Value = vbNullString
                                         ra3.NumberFormatLocal = RelativeFormatID  ' formats it with the right thousand separator and 0 decimals,
                                         ' since local format corresponds to locale of origin file. If file is moved to another locale,
