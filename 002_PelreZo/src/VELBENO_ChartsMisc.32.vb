@@ -84,23 +84,23 @@ Partial Public Class VELBENO_Resize
                     If err Then Exit Sub
                     Dim text = SHAPE.Name
 
-                    Dim gridriGerade, posGerade, ChartType As Integer
+                    Dim typeLength, secondUnderscorePos, hashPos As Integer
                     Dim sName, geklammert As String
-                    ' The chart kind is read from the first inner shape's name. ChartType holds
-                    ' the 0-based position of "#", and posGerade holds the position of the second
+                    ' The chart kind is read from the first inner shape's name. hashPos holds
+                    ' the 0-based position of "#", and secondUnderscorePos holds the position of the second
                     ' "_". sName is the text between them. For "A_B_COLUMN#1": "#" is at 10 and
                     ' the second "_" at 3. The length is 10 - 3 - 1 = 6, and Mid from 1-based
                     ' position 5 gives "COLUMN".
-                    ChartType = SHAPE.Name.IndexOf("#")
+                    hashPos = SHAPE.Name.IndexOf("#")
                     ' A name with fewer than two underscores or no "#" gives -1 from IndexOf. It
                     ' then yields a start or length that Mid rejects, and the outer handler logs
                     ' the error.
-                    posGerade = SHAPE.Name.IndexOf("_", SHAPE.Name.IndexOf("_") + 1)
-                    gridriGerade = ChartType - posGerade - 1
-                    sName = Mid(SHAPE.Name, posGerade + 2, gridriGerade)
+                    secondUnderscorePos = SHAPE.Name.IndexOf("_", SHAPE.Name.IndexOf("_") + 1)
+                    typeLength = hashPos - secondUnderscorePos - 1
+                    sName = Mid(SHAPE.Name, secondUnderscorePos + 2, typeLength)
                     ' geklammert is the single character right after "#". For "A_B_COLUMN#1", Left
                     ' keeps 12 characters and Right keeps "1".
-                    geklammert = Strings.Right(Strings.Left(SHAPE.Name, ChartType + 2), 1)
+                    geklammert = Strings.Right(Strings.Left(SHAPE.Name, hashPos + 2), 1)
                     Dim count, contentsize, contentsize_page, value As Double
                     Dim withBAR, withROW, withFOOTNOTE, withX_Connection As Boolean
                     withBAR = False
@@ -655,15 +655,15 @@ Partial Public Class VELBENO_Resize
                         SHAPE = SHAPES.Item(1)
                         Dim text = SHAPE.Name
 
-                        Dim gridriGerade, posGerade, ChartType As Integer
+                        Dim typeLength, secondUnderscorePos, hashPos As Integer
                         Dim sName, geklammert As String
                         ' Same name parsing as the single-chart path: sName lies between the
                         ' second "_" and "#", and geklammert is the character after "#".
-                        ChartType = SHAPE.Name.IndexOf("#")
-                        posGerade = SHAPE.Name.IndexOf("_", SHAPE.Name.IndexOf("_") + 1)
-                        gridriGerade = ChartType - posGerade - 1
-                        sName = Mid(SHAPE.Name, posGerade + 2, gridriGerade)
-                        geklammert = Strings.Right(Strings.Left(SHAPE.Name, ChartType + 2), 1)
+                        hashPos = SHAPE.Name.IndexOf("#")
+                        secondUnderscorePos = SHAPE.Name.IndexOf("_", SHAPE.Name.IndexOf("_") + 1)
+                        typeLength = hashPos - secondUnderscorePos - 1
+                        sName = Mid(SHAPE.Name, secondUnderscorePos + 2, typeLength)
+                        geklammert = Strings.Right(Strings.Left(SHAPE.Name, hashPos + 2), 1)
                         Dim count, contentsize, contentsize_page, value As Double
                         Dim withBAR, withROW, withFOOTNOTE, withX_Connection As Boolean
                         ' In VB a local declared inside a loop without an initializer keeps its
