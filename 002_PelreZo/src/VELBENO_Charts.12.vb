@@ -295,7 +295,7 @@ Partial Public Class VELBENO_Charts
 #Region "Standard"
 
     ''' <summary>xlAreaStacked (76), which the Excel stand-in's XlChartType does not list.</summary>
-    Private Shared ReadOnly AreaStacked As XlChartType = CType(76, XlChartType)
+    Private Shared ReadOnly AreaStacked As XlChartType = XlChartType.xlAreaStacked
 
     ''' <summary>
     ''' Writes a standard variance-area block: +1/+2/+3 front, back and axis inputs
