@@ -411,12 +411,12 @@ Partial Public Class VELBENO_ChartsMisc
                     Dim FirstHashSign As Integer
                     FirstHashSign = SelectedChartObjectText.IndexOf("#")
 
-                    Dim SecondHashChar As Integer
-                    SecondHashChar = SelectedChartObjectText.IndexOf("_", SelectedChartObjectText.IndexOf("_") + 1)
+                    Dim SecondUnderscorePos As Integer
+                    SecondUnderscorePos = SelectedChartObjectText.IndexOf("_", SelectedChartObjectText.IndexOf("_") + 1)
 
 
                     Dim Countertest As String
-                    Countertest = Mid(SelectedChartObjectText, SecondHashChar + 2, FirstHashSign - SecondHashChar - 1)
+                    Countertest = Mid(SelectedChartObjectText, SecondUnderscorePos + 2, FirstHashSign - SecondUnderscorePos - 1)
 
                     Dim SelectChartObjectTextReplaced As String
                     SelectChartObjectTextReplaced = Replace(Left(SelectedChartObjectText, FirstHashSign), PrefixCht, Prefix, 1, -1)
