@@ -207,8 +207,8 @@ Partial Public Class VELBENO_ChartsMisc
                         Dim AxlType As String = Mid(Shp.Name, I1 + 2, LenType)
                         Dim LastChar = Right(Left(Shp.Name, I2 + 2), 1)
 
-                        Dim ActCol As String = Replace(Left(Shp.Name, I2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix)
-                        ActCol = String.Concat(ActCol, "_DATA_AXIS_CHECK")
+                        Dim AxisCheckName As String = Replace(Left(Shp.Name, I2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix)
+                        AxisCheckName = String.Concat(AxisCheckName, "_DATA_AXIS_CHECK")
 
                         Dim ValueSet = 0
                         If Show = True Then ValueSet = 1
@@ -218,7 +218,7 @@ Partial Public Class VELBENO_ChartsMisc
                             Try
                                 ' A missing name is swallowed here and leaves xLname as Nothing,
                                 ' which turns the change into a no-op.
-                                xLname = xlNames.Item(ActCol)
+                                xLname = xlNames.Item(AxisCheckName)
                             Catch ex As Exception
                             End Try
                             If xLname IsNot Nothing Then
@@ -236,7 +236,7 @@ Partial Public Class VELBENO_ChartsMisc
                         Else
                             'Change just the selected point
                             Try
-                                xLname = xlNames.Item(ActCol)
+                                xLname = xlNames.Item(AxisCheckName)
                             Catch ex As Exception
                             End Try
                             If xLname IsNot Nothing Then
