@@ -64,7 +64,7 @@ Partial Public Class VELBENO_ChartsMisc
                         xlChart = DirectCast(PlotArea.Parent, Excel.Chart)
                     End If
 
-                    chartShapes = DirectCast(xlChart.Shapes, Excel.Shapes)
+                    chartShapes = xlChart.Shapes
 
                     xlSeriesCol = xlChart.SeriesCollection(Missing.Value)
 
