@@ -242,13 +242,13 @@ Partial Public Class VELBENO_Charts
             ColumnStyle(If(r <= rowFormats.Count, rowFormats(r - 1), 0), fill, line, pattern, lineSize, linePattern, lineStyle)
             fills.Add(fill) : lines.Add(line) : patterns.Add(pattern) : linePatterns.Add(linePattern) : lineStyles.Add(lineStyle)
         Next
-        Dim fillValues() As Func(Of Integer, Object) = {Function(r) 0, Function(r) CInt(255), Function(r) CInt(fills(r - 1).R), Function(r) CInt(fills(r - 1).G), Function(r) CInt(fills(r - 1).B), Function(r) patterns(r - 1)}
+        Dim fillValues() As Func(Of Integer, Object) = {Function(r) 0, Function(r) 255, Function(r) CInt(fills(r - 1).R), Function(r) CInt(fills(r - 1).G), Function(r) CInt(fills(r - 1).B), Function(r) patterns(r - 1)}
         Dim fillTags() As String = {"C", "A", "R", "G", "B", "P"}
         For i As Integer = 0 To 5
             WriteValueColumn(b, fillOffset + i, count, fillValues(i))
             VELBENO_COM.Release(b.SetColumnName(baseName & fillTags(i), fillOffset + i, count))
         Next
-        Dim lineValues() As Func(Of Integer, Object) = {Function(r) CInt(255), Function(r) CInt(lines(r - 1).R), Function(r) CInt(lines(r - 1).G), Function(r) CInt(lines(r - 1).B), Function(r) linePatterns(r - 1), Function(r) lineStyles(r - 1)}
+        Dim lineValues() As Func(Of Integer, Object) = {Function(r) 255, Function(r) CInt(lines(r - 1).R), Function(r) CInt(lines(r - 1).G), Function(r) CInt(lines(r - 1).B), Function(r) linePatterns(r - 1), Function(r) lineStyles(r - 1)}
         Dim lineTags() As String = {"A", "R", "G", "B", "LP", "LS"}
         For i As Integer = 0 To 5
             WriteValueColumn(b, lineOffset + i, count, lineValues(i))

@@ -317,7 +317,7 @@ Partial Public Class VELBENO_Charts
             fills.Add(fill) : lines.Add(line) : patterns.Add(pattern) : linePatterns.Add(linePattern) : lineStyles.Add(lineStyle)
         Next
         WriteValueColumn(b, fillOffset, count, Function(r) 0)
-        WriteValueColumn(b, fillOffset + 1, count, Function(r) CInt(255))
+        WriteValueColumn(b, fillOffset + 1, count, Function(r) 255)
         WriteValueColumn(b, fillOffset + 2, count, Function(r) CInt(fills(r - 1).R))
         WriteValueColumn(b, fillOffset + 3, count, Function(r) CInt(fills(r - 1).G))
         WriteValueColumn(b, fillOffset + 4, count, Function(r) CInt(fills(r - 1).B))
@@ -326,7 +326,7 @@ Partial Public Class VELBENO_Charts
         For i As Integer = 0 To 5
             VELBENO_COM.Release(b.SetColumnName(baseName & fillTags(i), fillOffset + i, count))
         Next
-        WriteValueColumn(b, lineOffset, count, Function(r) CInt(255))
+        WriteValueColumn(b, lineOffset, count, Function(r) 255)
         WriteValueColumn(b, lineOffset + 1, count, Function(r) CInt(lines(r - 1).R))
         WriteValueColumn(b, lineOffset + 2, count, Function(r) CInt(lines(r - 1).G))
         WriteValueColumn(b, lineOffset + 3, count, Function(r) CInt(lines(r - 1).B))
