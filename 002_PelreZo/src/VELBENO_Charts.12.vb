@@ -294,9 +294,6 @@ Partial Public Class VELBENO_Charts
 
 #Region "Standard"
 
-    ''' <summary>xlAreaStacked (76), which the Excel stand-in's XlChartType does not list.</summary>
-    Private Shared ReadOnly AreaStacked As XlChartType = XlChartType.xlAreaStacked
-
     ''' <summary>
     ''' Writes a standard variance-area block: +1/+2/+3 front, back and axis inputs
     ''' (_DATA_POSITIVE_INPUT, _DATA_NEGATIVE_INPUT, _DATA_AXIS_INPUT), +4/+5 the two lines
@@ -386,14 +383,14 @@ Partial Public Class VELBENO_Charts
             WritePivotSetting(b, "_DATA_NEGATIVE_INPUT_PT", ptSheet, ptName, fieldBack, grandTotal, smartSort, axisBool)
 
             Dim length As Double = n * VELBENO_Language.ChtSizeFront
-            ch = AddBlockChart(b, Dest, "1S", length, VELBENO_Language.ChtHeight, AreaStacked)
+            ch = AddBlockChart(b, Dest, "1S", length, VELBENO_Language.ChtHeight, XlChartType.xlAreaStacked)
             seriesCol = ch.SeriesCollection
             ' Stacked areas: the lower line (shown only as the colour under the chart), then the
             ' gap to the higher one in the colour of the variance's direction.
             For Each part As String In {"_DATA_AREA_BASE", "_DATA_AREA_POS", "_DATA_AREA_NEG"}
                 ser = seriesCol.NewSeries
                 ser.Name = If(part.EndsWith("BASE"), "Base", If(part.EndsWith("POS"), "Positive", "Negative"))
-                ser.ChartType = AreaStacked
+                ser.ChartType = XlChartType.xlAreaStacked
                 ser.Values = b.SeriesRef(part)
                 If hasAxis Then ser.XValues = b.SeriesRef("_DATA_AXIS")
                 ser.Format.Line.Visible = MsoTriState.msoFalse
