@@ -105,8 +105,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
 
                 ' An empty ID skips all loading. The controls enabled above stay enabled, and
                 ' Finally still clears the flag.
-                Dim mySrc22 As String = ExtractVL_ID(CStr(CbxIndex.SelectedItem))
-                If mySrc22 = "" Then
+                Dim varLineId As String = ExtractVL_ID(CStr(CbxIndex.SelectedItem))
+                If varLineId = "" Then
                 Else
                     Select Case chartType
                         Case "COLUMN", "BAR", "TORNADO", "FOOTHOR", "FOOTVER", "WATERFALLHOR", "WATERFALLVER", "VARIANCEWATHOR", "VARIANCEWATVER"
@@ -126,8 +126,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 xlNmSeriesAddrS = xlNames.Item(SrcVal2)
                                 xlNmRngSeriesAddrS = xlNmSeriesAddrS.RefersToRange
 
-                                SrcValF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST_VAL"
-                                SrcValS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND_VAL"
+                                SrcValF = xlShapeFrontName & "_VL" & varLineId & "_FIRST_VAL"
+                                SrcValS = xlShapeFrontName & "_VL" & varLineId & "_SECOND_VAL"
                                 xlNameRng0 = xlNames.Item(SrcValF)
                                 xlNameRng1 = xlNames.Item(SrcValS)
                                 xlNmRng0 = xlNameRng0.RefersToRange
@@ -159,8 +159,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 xlNmSeriesAddrS = xlNames.Item(SrcVal2)
                                 xlNmRngSeriesAddrS = xlNmSeriesAddrS.RefersToRange
 
-                                SrcValF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST_VAL"
-                                SrcValS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND_VAL"
+                                SrcValF = xlShapeFrontName & "_VL" & varLineId & "_FIRST_VAL"
+                                SrcValS = xlShapeFrontName & "_VL" & varLineId & "_SECOND_VAL"
                                 xlNameRng0 = xlNames.Item(SrcValF)
                                 xlNameRng1 = xlNames.Item(SrcValS)
                                 xlNmRng0 = xlNameRng0.RefersToRange
@@ -405,7 +405,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 factor = 0.5
                             End If
 
-                            SrcIndexF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST" 'name=Variance_Line_VL1_FIRST
+                            SrcIndexF = xlShapeFrontName & "_VL" & varLineId & "_FIRST" 'name=Variance_Line_VL1_FIRST
                             xlNameRng = xlNames.Item(SrcIndexF)
                             xlRng = xlNameRng.RefersToRange
 
@@ -416,7 +416,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                             xlRng = Nothing
                             xlNameRng = Nothing
 
-                            SrcIndexS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND" 'name=Variance_Line_VL1_SECOND
+                            SrcIndexS = xlShapeFrontName & "_VL" & varLineId & "_SECOND" 'name=Variance_Line_VL1_SECOND
                             xlNameRng = xlNames.Item(SrcIndexS)
                             xlRng = xlNameRng.RefersToRange
                             CbxSecondPoint.SelectedIndex = xlRng.Value - 1 + factor 'always range now, not name
@@ -426,8 +426,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                         ' For LINE and STEP the point lists are not rebuilt here. Only the series
                         ' and the stored positions are selected.
                         Case "LINE", "STEP"
-                            SrcValF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST_VAL"
-                            SrcValS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND_VAL"
+                            SrcValF = xlShapeFrontName & "_VL" & varLineId & "_FIRST_VAL"
+                            SrcValS = xlShapeFrontName & "_VL" & varLineId & "_SECOND_VAL"
                             xlNameRng0 = xlNames.Item(SrcValF)
                             xlNameRng1 = xlNames.Item(SrcValS)
                             xlNmRng0 = xlNameRng0.RefersToRange
@@ -480,14 +480,14 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                             CbxSeriesFirst.Enabled = True
                             CbxSeriesSecond.Enabled = True
 
-                            SrcIndexF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST"
+                            SrcIndexF = xlShapeFrontName & "_VL" & varLineId & "_FIRST"
                             xlNameRng = xlNames.Item(SrcIndexF)
                             xlRng = xlNameRng.RefersToRange
                             CbxFirstPoint.SelectedIndex = xlRng.Value - 1
                             xlRng = Nothing
                             xlNameRng = Nothing
 
-                            SrcIndexS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND"
+                            SrcIndexS = xlShapeFrontName & "_VL" & varLineId & "_SECOND"
                             xlNameRng = xlNames.Item(SrcIndexS)
                             xlRng = xlNameRng.RefersToRange
                             CbxSecondPoint.SelectedIndex = xlRng.Value - 1
@@ -495,8 +495,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                             xlNameRng = Nothing
 
                         Case "STACKEDHORSTD", "STACKEDVERSTD"
-                            SrcValF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST_VAL"
-                            SrcValS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND_VAL"
+                            SrcValF = xlShapeFrontName & "_VL" & varLineId & "_FIRST_VAL"
+                            SrcValS = xlShapeFrontName & "_VL" & varLineId & "_SECOND_VAL"
                             xlNameRng0 = xlNames.Item(SrcValF)
                             xlNameRng1 = xlNames.Item(SrcValS)
                             xlNmRng0 = xlNameRng0.RefersToRange
@@ -560,14 +560,14 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                             CbxSeriesFirst.Enabled = True
                             CbxSeriesSecond.Enabled = True
 
-                            SrcIndexF = xlShapeFrontName & "_VL" & mySrc22 & "_FIRST"
+                            SrcIndexF = xlShapeFrontName & "_VL" & varLineId & "_FIRST"
                             xlNameRng = xlNames.Item(SrcIndexF)
                             xlRng = xlNameRng.RefersToRange
                             CbxFirstPoint.SelectedIndex = xlRng.Value - 1
                             xlRng = Nothing
                             xlNameRng = Nothing
 
-                            SrcIndexS = xlShapeFrontName & "_VL" & mySrc22 & "_SECOND"
+                            SrcIndexS = xlShapeFrontName & "_VL" & varLineId & "_SECOND"
                             xlNameRng = xlNames.Item(SrcIndexS)
                             xlRng = xlNameRng.RefersToRange
                             CbxSecondPoint.SelectedIndex = xlRng.Value - 1
