@@ -50,14 +50,14 @@ Partial Public Class TaskPanechartDataLabels
 
                     Dim shapename As String = xlshape.Name
 
-                    Dim test1 As Integer = xlshape.Name.IndexOf("_", xlshape.Name.IndexOf("_") + 1)
+                    Dim startPos As Integer = xlshape.Name.IndexOf("_", xlshape.Name.IndexOf("_") + 1)
 
-                    Dim test2 As Integer = xlshape.Name.IndexOf("#")
+                    Dim endPos As Integer = xlshape.Name.IndexOf("#")
 
                     ' The prefix is the shape name up to the first "#", with PrefixCht swapped for
                     ' Prefix. For example, "ABC#7" gives "ABC". If the name has no "#", Substring
                     ' throws and the Catch below logs it.
-                    Dim prefix As String = Replace(xlshape.Name.Substring(0, test2), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix)
+                    Dim prefix As String = Replace(xlshape.Name.Substring(0, endPos), VELBENO_Language.PrefixCht, VELBENO_Language.Prefix)
 
                     Dim namedrange As String = ""   ' Name representing named range refers to data points
                     Dim pointscount As Integer = 0  ' Number of data points of relevant series
