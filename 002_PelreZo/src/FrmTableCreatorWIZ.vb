@@ -47,8 +47,8 @@ Partial Public Class FrmTableCreatorWIZ
             xlBook = xlApp.ActiveWorkbook
             Dim bookname As String = xlBook.Name
             'SetForegroundWindow - automaticaly brings focus
-            Dim ethProcesses As Process() = Process.GetProcessesByName("excel")
-            For Each p As Process In ethProcesses
+            Dim excelProcesses As Process() = Process.GetProcessesByName("excel")
+            For Each p As Process In excelProcesses
 
                 ' LastIndexOf returns -1 when there is no slash, so the +1 makes Substring start
                 ' at 0 and keep the whole name. For example, Book1.xlsx matches unchanged.
