@@ -142,8 +142,8 @@ Partial Public Class FrmResize
     Friend Shared Sub FillSize(widthBox As TextBox, heightBox As TextBox)
         Dim charts = SelectedChartObjects()
         If charts.Count = 0 Then Exit Sub
-        widthBox.Text = Math.Round(CDbl(charts(0).Width), 2).ToString(CultureInfo.CurrentCulture)
-        heightBox.Text = Math.Round(CDbl(charts(0).Height), 2).ToString(CultureInfo.CurrentCulture)
+        widthBox.Text = Math.Round(charts(0).Width, 2).ToString(CultureInfo.CurrentCulture)
+        heightBox.Text = Math.Round(charts(0).Height, 2).ToString(CultureInfo.CurrentCulture)
     End Sub
 
     ''' <summary>The active cell, as the first guess for where the charts go.</summary>

@@ -428,7 +428,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_LAB_FRONT_VAL_PL").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), "0", CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, "0", RowCountQuery))
                                                 ' RowCount keeps the largest count over all selected
                                                 ' charts and series, so the shared list covers the
                                                 ' longest one.
@@ -444,7 +444,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_LAB_BACK_VAL_PL").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), "1", CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, "1", RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -457,7 +457,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_1").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), VELBENO_Language.TPSeriesLineName1, CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, VELBENO_Language.TPSeriesLineName1, RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -470,7 +470,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_2").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), VELBENO_Language.TPSeriesLineName2, CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, VELBENO_Language.TPSeriesLineName2, RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -483,7 +483,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_3").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), VELBENO_Language.TPSeriesLineName3, CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, VELBENO_Language.TPSeriesLineName3, RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -496,7 +496,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_4").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), VELBENO_Language.TPSeriesLineName4, CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, VELBENO_Language.TPSeriesLineName4, RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -509,7 +509,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_5").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), VELBENO_Language.TPSeriesLineName5, CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, VELBENO_Language.TPSeriesLineName5, RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -522,7 +522,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_6").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), VELBENO_Language.TPSeriesLineName6, CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, VELBENO_Language.TPSeriesLineName6, RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -539,7 +539,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_F").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), "0", CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, "0", RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
@@ -552,7 +552,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 Rng1 = Names.Item(ShapeNameReplaced & "_VL0_B").RefersToRange
                                                 RngText = Rng1.Cells
                                                 RowCountQuery = RngText.Count
-                                                GlobalChartsList.Add(Tuple.Create(CStr(Ch1.Name), "1", CInt(RowCountQuery)))
+                                                GlobalChartsList.Add(Tuple.Create(Ch1.Name, "1", RowCountQuery))
                                                 If RowCountQuery > RowCount Then
                                                     RowCount = RowCountQuery
                                                 End If
