@@ -200,8 +200,7 @@ Partial Public Class FrmTable
 
         Dim myfontstyle As FontStyle = boldfont Or italicfont Or underlinefont Or strikefont
         ' A new Font is created on every call and is not disposed here.
-        Dim myfont As Font = New Font(Name, Size, myfontstyle)
-        Return myfont
+        Return New Font(Name, Size, myfontstyle)
     End Function
 #End Region
 

@@ -497,8 +497,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
             Dim format As String = cell.NumberFormat.ToString()
             ' TEXT applies the cell's own number format to the raw value, which gives the
             ' formatted text without reading the cell's display.
-            Dim formattedValue As String = excelApp.WorksheetFunction.Text(Value, format)
-            Return formattedValue
+            Return excelApp.WorksheetFunction.Text(Value, format)
         Catch ex As Exception
             ' Any failure while formatting falls back to the cell's displayed text.
             Return cell.Text.ToString()
