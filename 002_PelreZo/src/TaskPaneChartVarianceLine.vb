@@ -1121,7 +1121,7 @@ Partial Public Class TaskPaneChartVarianceLine
 
                         ' Excel returns error cells from Range.Value as Int32 codes, and Contains
                         ' compares with Equals. These entries must stay Integer to match.
-                        Dim TheValuesAreNotTheSame As Object() =
+                        Dim ErrorValues As Object() =
                             {
                                 -2146826246, 'NA
                                 -2146826281, 'Div0
@@ -1258,7 +1258,7 @@ Partial Public Class TaskPaneChartVarianceLine
                                     ' same point's negative label is shown instead. Example: if
                                     ' point 4's _VAL_PL cell holds #N/A, the item reads "(4) "
                                     ' followed by the text of the _VAL_MN cell.
-                                    If TheValuesAreNotTheSame.Contains(TopRightObjValue) Or TopRightObjValue Is Nothing Or (TypeOf TopRightObjValue Is String AndAlso TopRightObjValue.ToString().Trim().Equals("")) Then
+                                    If ErrorValues.Contains(TopRightObjValue) Or TopRightObjValue Is Nothing Or (TypeOf TopRightObjValue Is String AndAlso TopRightObjValue.ToString().Trim().Equals("")) Then
                                         TopRight = GetFormattedTextFromCell(TopRightLabel1, xlApp)
                                     Else
                                         TopRight = GetFormattedTextFromCell(rng1, xlApp)
