@@ -2,7 +2,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Issue 16: chart jobs on engines that exist (jobs 50-57, 59, 61-63, 65-67, 69-71, 73, 77,
+''' Chart jobs on engines that exist (jobs 50-57, 59, 61-63, 65-67, 69-71, 73, 77,
 ''' 80, 81, 87), each from its ribbon or context-menu control or pane button, on charts built by
 ''' the add-in's own builders, with the add-in connected to a stand-in Excel as OfficeHost
 ''' connects it and the licence lifted by the test. Sheet: categories A2:A4, numbers B2:B4

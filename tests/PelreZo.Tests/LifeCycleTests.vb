@@ -2,7 +2,7 @@ Imports ObroVik.MSO
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
-''' Issue 17: the add-in's life cycle under the stand-in Excel connected as OfficeHost connects it
+''' The add-in's life cycle under the stand-in Excel connected as OfficeHost connects it
 ''' (jobs 1-8), its worksheet functions through formulas (117-119) and the jobs the application
 ''' events start (120-123), raised as OfficeHost raises them.
 ''' </summary>

@@ -3,7 +3,7 @@ Imports PowerPoint = Microsoft.Office.Interop.PowerPoint
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Issue 13: the scale and resize dialogs (jobs 49, 58, 60), the chart start pane (64), the
+''' The scale and resize dialogs (jobs 49, 58, 60), the chart start pane (64), the
 ''' PowerPoint connection pane (104), the settings hub with its editors, shortcuts, language,
 ''' export/import and reset (108-113), and the welcome screen. Each runs from the control the user
 ''' clicks, with AddinModule connected to a stand-in as OfficeHost connects it and the licence
