@@ -777,7 +777,7 @@ Namespace Microsoft.Office.Interop.Excel
             Return t
         End Function
 
-        Private Shared Function ToArray1(list As List(Of Object)) As Object
+        Private Shared Function OneBasedArray(list As List(Of Object)) As Object
             Dim arr = Array.CreateInstance(GetType(Object), {Math.Max(list.Count, 0)}, {1})
             For i = 0 To list.Count - 1
                 arr.SetValue(list(i), i + 1)
@@ -788,7 +788,7 @@ Namespace Microsoft.Office.Interop.Excel
         ''' <summary>A 1-based array of the values; set a Range, "=Sheet1!$A$1:$A$3", "=Book.xlsx!Name", an array or a number.</summary>
         Public Property Values As Object
             Get
-                Return ToArray1(Evaluate(m_YRef))
+                Return OneBasedArray(Evaluate(m_YRef))
             End Get
             Set(value As Object)
                 m_YRef = RefText(value)
@@ -800,9 +800,9 @@ Namespace Microsoft.Office.Interop.Excel
             Get
                 If m_XRef.Length = 0 Then
                     Dim n = Evaluate(m_YRef).Count
-                    Return ToArray1(Enumerable.Range(1, n).Select(Function(i) CObj(CDbl(i))).ToList())
+                    Return OneBasedArray(Enumerable.Range(1, n).Select(Function(i) CObj(CDbl(i))).ToList())
                 End If
-                Return ToArray1(Evaluate(m_XRef))
+                Return OneBasedArray(Evaluate(m_XRef))
             End Get
             Set(value As Object)
                 m_XRef = RefText(value)
