@@ -252,9 +252,9 @@ Namespace Microsoft.Office.Interop.Excel
                         Dim p = s.Split(":"c)
                         Return New Range(m_Sheet, New XlArea(CInt(p(0).Replace("$", "")), a.C1, CInt(p(p.Length - 1).Replace("$", "")), a.C2), RangeMode.Rows)
                     Case Else
-                        Dim sub1 As XlArea
-                        If Not TryParseArea(s, sub1) Then Throw New COMException("Invalid cell reference '" & s & "'.")
-                        Return New Range(m_Sheet, New XlArea(a.R1 + sub1.R1 - 1, a.C1 + sub1.C1 - 1, a.R1 + sub1.R2 - 1, a.C1 + sub1.C2 - 1))
+                        Dim relative As XlArea
+                        If Not TryParseArea(s, relative) Then Throw New COMException("Invalid cell reference '" & s & "'.")
+                        Return New Range(m_Sheet, New XlArea(a.R1 + relative.R1 - 1, a.C1 + relative.C1 - 1, a.R1 + relative.R2 - 1, a.C1 + relative.C2 - 1))
                 End Select
             End If
             Dim i As Integer = CInt(RowIndex)
