@@ -40,7 +40,7 @@ Public Class AddinHost
         End Select
         If String.IsNullOrEmpty(addinPath) Then addinPath = Path.Combine(Path.GetDirectoryName(GetType(AddinHost).Assembly.Location), "PelreZo.dll")
         Dim asm = Assembly.LoadFrom(Path.GetFullPath(addinPath))
-        [Module] = CType(Activator.CreateInstance(FindProgId(asm, AddinProgId)), ADXAddinModule)
+        [Module] = CType(Activator.CreateInstance(FindClassByProgId(asm, AddinProgId)), ADXAddinModule)
         If XlApp IsNot Nothing Then XllModule = LoadXll(asm)
         ExcelEvents = Components(Of ADXExcelAppEvents)().FirstOrDefault()
         PowerPointEvents = Components(Of ADXPowerPointAppEvents)().FirstOrDefault()
@@ -70,7 +70,7 @@ Public Class AddinHost
     End Function
 
     ''' <summary>The class registered under the ProgId, as COM would find it.</summary>
-    Private Shared Function FindProgId(asm As Assembly, progId As String) As Type
+    Private Shared Function FindClassByProgId(asm As Assembly, progId As String) As Type
         Dim types As Type()
         Try
             types = asm.GetTypes()
