@@ -2,7 +2,7 @@ Imports System.IO
 Imports NLog
 
 ''' <summary>
-''' The settings hub behind the ribbon's Settings button (job 108). The menu on the left shows one
+''' The settings hub behind the ribbon's Settings button. The menu on the left shows one
 ''' page at a time in PanelContent: the style editors of the active style (FrmChtScenarios,
 ''' FrmChtFontSize, FrmChtStacked, FrmChtVariancesAbsolute/Relative, FrmChtComments, FrmTable,
 ''' FrmToolNotes), the shortcut editor FrmShortcuts, or the General page with the language, the
@@ -231,7 +231,7 @@ Partial Public Class FrmGeneralSettings
     End Function
 
     ''' <summary>
-    ''' Job 111, export: every shortcut, productivity and visualization setting goes to the chosen
+    ''' Export: every shortcut, productivity and visualization setting goes to the chosen
     ''' .config file, signed so that an import can tell a tampered file.
     ''' </summary>
     Private Sub BtnExport_Click(sender As Object, e As EventArgs) Handles BtnExport.Click
@@ -272,7 +272,7 @@ Partial Public Class FrmGeneralSettings
     End Sub
 
     ''' <summary>
-    ''' Job 111, import: the file must be an absolute path to an existing .config file whose
+    ''' Import: the file must be an absolute path to an existing .config file whose
     ''' signature (VELBENO_Settings.ValidateHMAC) matches; after the user confirms the parts ticked,
     ''' they are read into My.Settings. When some settings could not be read, the user chooses to
     ''' keep what was read or to drop it all. Imported visualizations close the hub, whose open
@@ -401,7 +401,7 @@ Partial Public Class FrmGeneralSettings
         MsgBox(VELBENO_Language.MsgSettingsCannotOpenSettingsLogs1 & folder & VELBENO_Language.MsgSettingsCannotOpenSettingsLogs2, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
     End Sub
 
-    ''' <summary>Job 110: after the user confirms, VELBENO_Settings.ResetToDefault (it reports the outcome).</summary>
+    ''' <summary>After the user confirms, VELBENO_Settings.ResetToDefault (it reports the outcome).</summary>
     Private Sub BtnReset_Click(sender As Object, e As EventArgs) Handles BtnReset.Click
         Log.InfoExtended("BEG", "BtnReset_Click")
         Try

@@ -2,7 +2,7 @@ Imports NLog
 Imports ObroVik.XL
 
 ''' <summary>
-''' The chart start pane ("PelreZo.TaskPaneChartStart" in TaskPanesManagerChart, job 64). The
+''' The chart start pane ("PelreZo.TaskPaneChartStart" in TaskPanesManagerChart). The
 ''' add-in shows it when an add-in chart gets selected and My.Settings.ChartsShowTaskPaneSTART is
 ''' on (CheckSel_TP_START_ContextMenu_show); the Back buttons of the other chart panes return to
 ''' it. Each of its buttons opens one chart pane through VELBENOTaskPaneShow, which hides this one.

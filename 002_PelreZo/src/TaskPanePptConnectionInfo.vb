@@ -3,7 +3,7 @@ Imports ObroVik.PP
 
 ''' <summary>
 ''' PowerPoint pane with the link information of the selected picture ("Check connection
-''' information", job 104): the tags the link was written with (ID, Location, File name, Sheet,
+''' information"): the tags the link was written with (ID, Location, File name, Sheet,
 ''' Source, User, Last update, Origin). WindowSelectionChange keeps it on the selected picture
 ''' through UpdateConnectionInfo.
 ''' </summary>

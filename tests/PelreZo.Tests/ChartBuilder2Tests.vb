@@ -2,7 +2,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Jobs 40 to 43: the waterfall, variance, variance-waterfall and variance-area wizards, opened
+''' The waterfall, variance, variance-waterfall and variance-area wizards, opened
 ''' from the ribbon as OfficeHost opens them (behind the licence, which the test lifts itself),
 ''' filled in on a sheet the test fills and created through their Create button. Then the
 ''' variances and running totals the chart shows, and a refresh after the source changed.

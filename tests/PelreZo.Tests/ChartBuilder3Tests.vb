@@ -2,7 +2,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Jobs 44, 45 and 47: the football-field, stacked and tornado wizards, opened from the ribbon as
+''' The football-field, stacked and tornado wizards, opened from the ribbon as
 ''' OfficeHost opens them (behind the licence, which the test lifts itself), filled in on a sheet
 ''' the test fills and created through their Create button; then the chart's series and a refresh
 ''' after the source changed. Also the old single-page line creator.

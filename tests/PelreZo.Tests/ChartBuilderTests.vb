@@ -2,7 +2,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Jobs 37, 38, 39 and 46: the column, line, step and bar wizards, opened from the ribbon as
+''' The column, line, step and bar wizards, opened from the ribbon as
 ''' OfficeHost opens them (behind the licence, which the test lifts itself), fill in on a sheet
 ''' the test fills and create through their Create button. Then the chart, its engine block and
 ''' names, and a refresh after the source changed.

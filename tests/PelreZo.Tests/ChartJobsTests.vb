@@ -2,8 +2,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Chart jobs on engines that exist (jobs 50-57, 59, 61-63, 65-67, 69-71, 73, 77,
-''' 80, 81, 87), each from its ribbon or context-menu control or pane button, on charts built by
+''' Chart jobs on engines that exist, each from its ribbon or context-menu control or pane button, on charts built by
 ''' the add-in's own builders, with the add-in connected to a stand-in Excel as OfficeHost
 ''' connects it and the licence lifted by the test. Sheet: categories A2:A4, numbers B2:B4
 ''' (10, 20, 30) and C2:C4 (100, 200, 300).
@@ -47,7 +46,7 @@ Public Class ChartJobsTests
             Assert.NotEmpty(t.Dialogs)
             Assert.Equal("", Marker(small).AlternativeText)
 
-            ' Jobs 52 and 54: both in R1, then "unify all groups": one unit spans as many
+            ' Both in R1, then "unify all groups": one unit spans as many
             ' points on each chart, so with equal plot heights both share one maximum, which
             ' covers the bigger chart's data.
             For Each c In {small, big}
@@ -75,7 +74,7 @@ Public Class ChartJobsTests
             Assert.Equal(Max(big), Max(small))
             Assert.Equal(0.0, Axis(small).MinimumScale)
 
-            ' Job 53: the group goes; job 50: the scale is automatic again.
+            ' The group goes; the scale is automatic again.
             small.ChartArea.Select()
             t.Click(RemoveGroupId)
             Assert.Equal("", Marker(small).AlternativeText)
@@ -168,7 +167,7 @@ Public Class ChartJobsTests
         Using t As New JobsTest()
             Dim small = t.ColumnChart("E6", "B2:B4"), big = t.ColumnChart("M6", "C2:C4")
             Dim smallObj As Excel.ChartObject = small.Parent
-            ' Job 56: the chart covers the range the user picks.
+            ' The chart covers the range the user picks.
             small.ChartArea.Select()
             t.App.InputBoxHandler = Function(prompt, title, dflt, type) t.Sheet.Range("B10:D14")
             t.Click(CopyToRangeId)
@@ -177,11 +176,11 @@ Public Class ChartJobsTests
             Assert.Equal(CDbl(target.Top), smallObj.Top, 2)
             Assert.Equal(CDbl(target.Width), smallObj.Width, 2)
             Assert.Equal(CDbl(target.Height), smallObj.Height, 2)
-            ' Job 57: the size is shown.
+            ' The size is shown.
             small.ChartArea.Select()
             t.Click(CheckSizeId)
             Assert.Contains(t.Dialogs, Function(d) d.Contains(CStr(smallObj.Width)))
-            ' Job 59: back to the style's size.
+            ' Back to the style's size.
             small.ChartArea.Select()
             t.Click(ResizeDefaultId)
             Assert.NotEqual(CDbl(target.Width), smallObj.Width, 2)
@@ -193,7 +192,7 @@ Public Class ChartJobsTests
             t.Click(ResizeDefaultId)
             Assert.Equal(smallObj.Width, bigObj.Width, 2)
 
-            ' Jobs 61-63: all add-in charts; those of the selected chart's group; those of R1.
+            ' Select all add-in charts; those of the selected chart's group; those of R1.
             t.Sheet.Range("A1").Select()
             t.Click(SelectAllId)
             Assert.Equal(2, SelectedCount(t))
@@ -252,7 +251,7 @@ Public Class ChartJobsTests
                 chart.ChartArea.Select()
                 t.Click(ExportPdfId)
                 Assert.Empty(IO.Directory.GetFiles(dir))
-                ' Job 80: PDF of the chart, then of a range; job 81: JPG of the chart.
+                ' PDF of the chart, then of a range; JPG of the chart.
                 t.App.SaveAsFilenameHandler = Function(init, filter, title) IO.Path.Combine(dir, "chart.pdf")
                 chart.ChartArea.Select()
                 t.Click(ExportPdfId)
@@ -271,7 +270,7 @@ Public Class ChartJobsTests
                 IO.Directory.Delete(dir, True)
             End Try
 
-            ' Job 87: comments line up at the top of the highest one.
+            ' Comments line up at the top of the highest one.
             t.Sheet.Range("D3").Select()
             t.Click(CommentId)
             t.Sheet.Range("G9").Select()
@@ -286,7 +285,7 @@ Public Class ChartJobsTests
     <Fact>
     Public Sub FormattingPaneScenarioVarianceAndLayers()
         Using t As New JobsTest()
-            ' Jobs 66-67 on a column chart (type COLUMN): scenario 2 on the second column, "good" on the third.
+            ' Scenario and Good/Bad on a column chart (type COLUMN): scenario 2 on the second column, "good" on the third.
             Dim column = t.ColumnChart("E6", "B2:B4")
             t.Pane(column, FormatId, "TaskPaneChartGeneral",
                    Sub(pane)
@@ -304,7 +303,7 @@ Public Class ChartJobsTests
                 Assert.Equal(Drawing.ColorTranslator.ToOle(color2), CType(front.Points(2), Excel.Point).Format.Fill.ForeColor.RGB)
             End If
 
-            ' Jobs 66-67 on an absolute variance chart: "bad", then "good" on the second point (300 - 200 > 0, so
+            ' Good/Bad on an absolute variance chart: "bad", then "good" on the second point (300 - 200 > 0, so
             ' the Positive series draws it); the point and its _DATA_POSITIVE_HIGHLIGHT cells take each colour.
             Dim variance = t.Build(Sub() VELBENO_Charts.VarianceHorizontalAbsolute(t.Addr("E30"), t.Addr("C2:C4"), 0, "", "", "", "", t.Addr("B2:B4"), "", "", "",
                                                                                   0, 0, 0, 1, 0, 0, 0, t.Addr("A2:A4"), "", "", "", False, "", "", "", "", False, False, False))
@@ -326,7 +325,7 @@ Public Class ChartJobsTests
                 Assert.Equal({Drawing.ColorTranslator.ToOle(bad), Drawing.ColorTranslator.ToOle(good)}, fills)
             End If
 
-            ' Job 71 on stacked columns: layer labels after the last stack, the top line hidden.
+            ' Stacked columns: layer labels after the last stack, the top line hidden.
             ' Layer k's ranges are slots 4(k-1) to 4(k-1)+3, as the stacked wizard passes them.
             Dim layers = Enumerable.Repeat("", 24).ToArray(), formats(23) As Integer
             layers(0) = t.Addr("B2:B4") : layers(4) = t.Addr("C2:C4") : formats(4) = 1
@@ -360,7 +359,7 @@ Public Class ChartJobsTests
     <Fact>
     Public Sub FormattingPaneOutliersAndCumulative()
         Using t As New JobsTest()
-            ' Job 69 on a relative variance chart: positive outliers cut at 10 % on point 2.
+            ' Outliers on a relative variance chart: positive outliers cut at 10 % on point 2.
             Dim variance = t.Build(Sub() VELBENO_Charts.VarianceHorizontalRelative(t.Addr("M6"), t.Addr("C2:C4"), 0, "", "", "", "", t.Addr("B2:B4"), "", "", "",
                                                                                   0, 0, 0, 1, 0, 0, 0, t.Addr("A2:A4"), "", "", "", False, "", "", "", "", False, False, False))
             t.Pane(variance, FormatId, "TaskPaneChartGeneral",
@@ -377,7 +376,7 @@ Public Class ChartJobsTests
             Assert.Equal(10.0, CDbl(t.NamedRange(variance, "_DATA_POSITIVE").Cells(2, 1).Value))
             Assert.Equal(900.0, CDbl(t.NamedRange(variance, "_LAB_FRONT_CALC").Cells(2, 1).Value))
 
-            ' Job 70 on a waterfall: the second bar becomes a cumulative pillar.
+            ' Cumulative on a waterfall: the second bar becomes a cumulative pillar.
             Dim waterfall = t.Build(Sub() VELBENO_Charts.WaterfallHorizontal(t.Addr("E30"), t.Addr("B2:B4"), 0, CStr(False), False, "", New List(Of Integer), False, False, "", "", "",
                                                                             0, 0, 0, t.Addr("A2:A4"), "", "", "", False, "", "", "", False, False, False))
             t.Pane(waterfall, FormatId, "TaskPaneChartGeneral",

@@ -281,7 +281,7 @@ Public Class LibraryTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 88, 90, 91, 93-95: the first start creates the personal library beside the add-in; the
+    ''' The first start creates the personal library beside the add-in; the
     ''' ribbon's Library opens it; a folder and a range are added, the range is inserted back, its
     ''' name, note and tags edited, found by search and removed.
     ''' </summary>
@@ -383,7 +383,7 @@ Public Class LibraryTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 82-85, 99: with PowerPoint running, Excel's "As linked image" pastes the selected range on
+    ''' With PowerPoint running, Excel's "As linked image" pastes the selected range on
     ''' the active slide with tags pointing at the saved workbook, its sheet and a name on the range;
     ''' the workbook then guards its pending link on close. In PowerPoint, "Refresh selected image"
     ''' replaces the picture from the changed source; with the source file gone it says so.
@@ -475,7 +475,7 @@ Public Class LibraryTests
         End Using
     End Sub
     ''' <summary>
-    ''' Jobs 91, 93: the workbook, a shape, the selection as an image and an external image file go
+    ''' The workbook, a shape, the selection as an image and an external image file go
     ''' into the Excel library; each is inserted back: the workbook as a new workbook with the cells,
     ''' the shape with its name and size, the pictures as pictures of the sheet.
     ''' </summary>
@@ -550,7 +550,7 @@ Public Class LibraryTests
         End Using
     End Sub
     ''' <summary>
-    ''' Jobs 89, 90, 92, 93: the PowerPoint ribbon's Library opens the PowerPoint library; the
+    ''' The PowerPoint ribbon's Library opens the PowerPoint library; the
     ''' presentation, a slide, a shape, a picture and an external image go in; the slide and the
     ''' shape are inserted back into the presentation with their content.
     ''' </summary>
@@ -617,7 +617,7 @@ Public Class LibraryTests
         End Using
     End Sub
     ''' <summary>
-    ''' Jobs 96-98: a new shared library is created (and logged into), disconnected, connected again
+    ''' A new shared library is created (and logged into), disconnected, connected again
     ''' from its file where a wrong password is refused and the right one logs in; the admin adds a
     ''' user; an item exported from the personal library is imported into the shared one.
     ''' </summary>
@@ -723,7 +723,7 @@ Public Class LibraryTests
         End Using
     End Sub
     ''' <summary>
-    ''' Jobs 82, 84, 100, 103-105: Excel exports two linked pictures and a plain one, and removes the
+    ''' Excel exports two linked pictures and a plain one, and removes the
     ''' links of another workbook. In PowerPoint the refresh manager lists the linked pictures and
     ''' refreshes the checked ones; the connection info shows a picture's link; "Delete connection"
     ''' strips its tags; "Open the source Excel file" opens the closed workbook at the linked range.

@@ -2,15 +2,15 @@ Imports ObroVik.MSO
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
-''' The add-in's life cycle under the stand-in Excel connected as OfficeHost connects it
-''' (jobs 1-8), its worksheet functions through formulas (117-119) and the jobs the application
-''' events start (120-123), raised as OfficeHost raises them.
+''' The add-in's life cycle under the stand-in Excel connected as OfficeHost connects it,
+''' its worksheet functions through formulas and the jobs the application
+''' events start, raised as OfficeHost raises them.
 ''' </summary>
 Public Class LifeCycleTests
 
     Private Shared ReadOnly DllFolder As String = IO.Path.GetDirectoryName(GetType(AddinModule).Assembly.Location)
 
-    ''' <summary>Jobs 1-8: start, a failing handler (OnError) and shutdown run through, and nothing is logged as an error.</summary>
+    ''' <summary>Start, a failing handler (OnError) and shutdown run through, and nothing is logged as an error.</summary>
     <Fact>
     Public Sub StartErrorHookAndShutdownRunThroughWithoutErrors()
         Dim mark = MarkLog()
@@ -30,7 +30,7 @@ Public Class LifeCycleTests
         Assert.DoesNotContain("|ERROR|", log)
     End Sub
 
-    ''' <summary>Job 1 in a clean profile: the first start writes the settings file and copies the personal libraries; the next start finds both.</summary>
+    ''' <summary>In a clean profile: the first start writes the settings file and copies the personal libraries; the next start finds both.</summary>
     <Fact>
     Public Sub FirstStartCreatesSettingsAndLibrariesAndTheNextFindsThem()
         Dim settings = AddinSettings
@@ -68,7 +68,7 @@ Public Class LifeCycleTests
         Assert.Equal(stamp, IO.File.GetLastWriteTime(excelLibrary))
     End Sub
 
-    ''' <summary>Job 123: each CommandBarsUpdate reads the active style's chart sizes into the cache the builders use.</summary>
+    ''' <summary>Each CommandBarsUpdate reads the active style's chart sizes into the cache the builders use.</summary>
     <Fact>
     Public Sub CommandBarsUpdateRefreshesTheStyleSizeCache()
         Dim settings = AddinSettings
@@ -87,7 +87,7 @@ Public Class LifeCycleTests
     End Sub
 
     ''' <summary>
-    ''' Job 122: after an add-in chart is deleted, the next CommandBarsUpdate removes its names and
+    ''' After an add-in chart is deleted, the next CommandBarsUpdate removes its names and
     ''' engine rows; when the last one goes, the engine sheet and every add-in name go too.
     ''' </summary>
     <Fact>
@@ -117,7 +117,7 @@ Public Class LifeCycleTests
         End Using
     End Sub
 
-    ''' <summary>Job 121: a renamed pivot table is found on WorkbookActivate and the chart names that read it follow.</summary>
+    ''' <summary>A renamed pivot table is found on WorkbookActivate and the chart names that read it follow.</summary>
     <Fact>
     Public Sub RenamedPivotIsFollowedByTheChartNamesOnWorkbookActivate()
         Using t As New Started(PivotBook())
@@ -136,7 +136,7 @@ Public Class LifeCycleTests
         End Using
     End Sub
 
-    ''' <summary>Job 120: when its pivot table is refreshed, a chart made from it reads the new values.</summary>
+    ''' <summary>When its pivot table is refreshed, a chart made from it reads the new values.</summary>
     <Fact>
     Public Sub PivotUpdateRefreshesTheChartMadeFromIt()
         Using t As New Started(PivotBook())

@@ -10,7 +10,7 @@ Imports Office = Microsoft.Office.Core
 Public Class PowerPointPaneTests
 
     ''' <summary>
-    ''' Job 104: with a linked picture selected, the source-info button shows the connection info pane,
+    ''' With a linked picture selected, the source-info button shows the connection info pane,
     ''' docked, holding the picture's link tags. The pane is made when the presentation's window activates.
     ''' </summary>
     <Fact>

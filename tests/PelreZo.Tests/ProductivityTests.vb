@@ -3,7 +3,7 @@ Imports ObroVik.MSO
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
-''' The Structure, Formatting and Productivity commands (jobs 9-36, VELBENO_Productivity) through
+''' The Structure, Formatting and Productivity commands (VELBENO_Productivity) through
 ''' their ribbon buttons, on the stand-in Excel the add-in is connected to as OfficeHost connects it.
 ''' The licence stand-in refuses, so each test starts behind the check: it sets isWorking and turns
 ''' on the ribbon, as EnableFeatures does after a licence passed.

@@ -3,9 +3,9 @@ Imports PowerPoint = Microsoft.Office.Interop.PowerPoint
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The scale and resize dialogs (jobs 49, 58, 60), the chart start pane (64), the
-''' PowerPoint connection pane (104), the settings hub with its editors, shortcuts, language,
-''' export/import and reset (108-113), and the welcome screen. Each runs from the control the user
+''' The scale and resize dialogs, the chart start pane, the
+''' PowerPoint connection pane, the settings hub with its editors, shortcuts, language,
+''' export/import and reset, and the welcome screen. Each runs from the control the user
 ''' clicks, with AddinModule connected to a stand-in as OfficeHost connects it and the licence
 ''' check lifted by the test; the dialog is driven through its controls while it is open.
 ''' </summary>
