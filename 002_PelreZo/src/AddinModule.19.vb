@@ -72,8 +72,8 @@ Partial Public Class AddinModule
         If isWorking Then
             Try
                 If VELBENO_Language.IsFormLoadedVELBENO Then Exit Try
-                Dim frmVariance As New FrmChtCreatorFootballWIZ("VERTICAL")
-                frmVariance.ShowDialog()
+                Dim frmFootball As New FrmChtCreatorFootballWIZ("VERTICAL")
+                frmFootball.ShowDialog()
             Catch ex As Exception
                 Log.Error(ex, "Error while showing football vertical chart userform - shortcut")
             End Try
