@@ -25,7 +25,7 @@ Partial Public Class AddinModule
         Dim curPlotArea As Excel.PlotArea = Nothing
         Dim curChart As Excel.Chart = Nothing
         Dim curShapes As Excel.Shapes = Nothing
-        Dim sd As Excel.Shape = Nothing
+        Dim firstShape As Excel.Shape = Nothing
 
         Try
             curSel = ExcelApp.Selection
@@ -54,10 +54,10 @@ Partial Public Class AddinModule
                     ' the inner Catch hides the pane. Only the chart's first shape is ever
                     ' checked.
                     If curShapes.Item(1) IsNot Nothing Then
-                        sd = curShapes.Item(1)
-                        Dim strShapeNameCheck = sd.Name
-                        Dim shapeNameIdentifier = sd.Name.IndexOf("_", sd.Name.IndexOf("_") + 1)
-                        Dim shapeNameCounter = sd.Name.IndexOf("#")
+                        firstShape = curShapes.Item(1)
+                        Dim strShapeNameCheck = firstShape.Name
+                        Dim shapeNameIdentifier = firstShape.Name.IndexOf("_", firstShape.Name.IndexOf("_") + 1)
+                        Dim shapeNameCounter = firstShape.Name.IndexOf("#")
 
                         ' A chart whose first shape lacks the prefix is treated as not belonging
                         ' to the add-in, and the pane is closed.
@@ -70,7 +70,7 @@ Partial Public Class AddinModule
                                 ' name abcd#7, IndexOf gives 4, so Left keeps abcd and the search
                                 ' text becomes abcd_VL. A name without "#" gives -1, Left throws,
                                 ' and the inner Catch hides the pane.
-                                Dim varlinename = Left(sd.Name, shapeNameCounter) & "_VL"
+                                Dim varlinename = Left(firstShape.Name, shapeNameCounter) & "_VL"
 
                                 ' Workbook Names is 1-based. With no names the loop never runs,
                                 ' the count stays 0 and the message is shown.
@@ -153,7 +153,7 @@ Partial Public Class AddinModule
         Finally
             ' Objects are released child first, in reverse order of acquisition. This runs on
             ' every exit path, including Exit Try and exceptions.
-            VELBENO_COM.Release(sd)
+            VELBENO_COM.Release(firstShape)
             VELBENO_COM.Release(curShapes)
             VELBENO_COM.Release(curChart)
             VELBENO_COM.Release(curPlotArea)
