@@ -236,8 +236,8 @@ Partial Public Class AddinModule
                         If shapes.Count > 0 Then
                             shape1 = shapes.Item(1)
                             If Left(shape1.Name, VELBENO_Language.PrefixCht.Length) = VELBENO_Language.PrefixCht Then
-                                Dim ixx As Integer = shape1.Name.IndexOf("#")
-                                Dim prefshort As String = Left(shape1.Name, ixx)
+                                Dim hashIndex As Integer = shape1.Name.IndexOf("#")
+                                Dim prefshort As String = Left(shape1.Name, hashIndex)
 
                                 prefCharts.Add(prefshort)
 
