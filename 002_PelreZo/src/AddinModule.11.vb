@@ -482,8 +482,8 @@ Partial Public Class AddinModule
             Try
                 ' The owner handle comes from Excel's main window, so the form stays in front of
                 ' the workbook instead of falling behind it.
-                Dim hwndg As IntPtr = CType(ExcelApp.Hwnd, IntPtr)
-                Dim excelWindow = New WindowWrapper(hwndg)
+                Dim excelWindowHandle As IntPtr = CType(ExcelApp.Hwnd, IntPtr)
+                Dim excelWindow = New WindowWrapper(excelWindowHandle)
 
                 ' A new form is built only when none exists yet or the last one was closed.
                 ' Closing a form opened with Show disposes it, so IsDisposed catches the window
