@@ -69,7 +69,7 @@ Partial Public Class AddinModule
           End Try
 
           Try
-            Shape = CType(Shapes.Item(1), Shape)
+            Shape = Shapes.Item(1)
             If Not Shape.Name.Contains(PrefixCht) Then
               stat_flag = True
             Else
@@ -117,7 +117,7 @@ Partial Public Class AddinModule
                     cht = shr.Chart
                     Shapes = CType(cht, _Chart).Shapes
                     Try
-                      Shape = CType(Shapes.Item(1), Shape)
+                      Shape = Shapes.Item(1)
                       If Not Shape.Name.Contains(PrefixCht) Then
                         stat_flag = True
                       Else
@@ -292,7 +292,7 @@ GraphTypeChart:
             End If
             Shapes = CType(Cht, _Chart).Shapes
             Try
-              Shape = CType(Shapes.Item(1), Shape)
+              Shape = Shapes.Item(1)
               If Not Shape.Name.Contains(PrefixCht) Then
                 MsgBox(VELBENO_Language.MsgThisOnlyWorksWithVELBENOCharts, MsgBoxStyle.Information, MsgBoxTITLE)
                 stat_flag = True
@@ -335,7 +335,7 @@ GraphTypeChart:
             Cht = shr.Chart
             Shapes = CType(Cht, _Chart).Shapes
             Try
-              Shape = CType(Shapes.Item(1), Shape)
+              Shape = Shapes.Item(1)
               If Not Shape.Name.Contains(PrefixCht) Then
                 MsgBox(VELBENO_Language.MsgThisOnlyWorksWithVELBENOCharts, MsgBoxStyle.Information, MsgBoxTITLE)
                 stat_flag = True
