@@ -8,7 +8,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property Style3ColumnLineColor1() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style3ColumnLineColor1"),Object)
+                Dim color_default As Object = Me("Style3ColumnLineColor1")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -25,7 +25,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("166, 166, 166")>  _
         Public Property Style3ColumnLineColor2() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style3ColumnLineColor2"),Object)
+                Dim color_default As Object = Me("Style3ColumnLineColor2")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -42,7 +42,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property Style3ColumnLineColor3() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style3ColumnLineColor3"),Object)
+                Dim color_default As Object = Me("Style3ColumnLineColor3")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -59,7 +59,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property Style3ColumnLineColor4() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style3ColumnLineColor4"),Object)
+                Dim color_default As Object = Me("Style3ColumnLineColor4")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -76,7 +76,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property Style4ColumnLineColor1() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style4ColumnLineColor1"),Object)
+                Dim color_default As Object = Me("Style4ColumnLineColor1")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -93,7 +93,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("166, 166, 166")>  _
         Public Property Style4ColumnLineColor2() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style4ColumnLineColor2"),Object)
+                Dim color_default As Object = Me("Style4ColumnLineColor2")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -110,7 +110,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property Style4ColumnLineColor3() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style4ColumnLineColor3"),Object)
+                Dim color_default As Object = Me("Style4ColumnLineColor3")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -127,7 +127,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property Style4ColumnLineColor4() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("Style4ColumnLineColor4"),Object)
+                Dim color_default As Object = Me("Style4ColumnLineColor4")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -144,7 +144,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property StyleActiveColumnLineColor1() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("StyleActiveColumnLineColor1"),Object)
+                Dim color_default As Object = Me("StyleActiveColumnLineColor1")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -161,7 +161,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("166, 166, 166")>  _
         Public Property StyleActiveColumnLineColor2() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("StyleActiveColumnLineColor2"),Object)
+                Dim color_default As Object = Me("StyleActiveColumnLineColor2")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -178,7 +178,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property StyleActiveColumnLineColor3() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("StyleActiveColumnLineColor3"),Object)
+                Dim color_default As Object = Me("StyleActiveColumnLineColor3")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
@@ -195,7 +195,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("64, 64, 64")>  _
         Public Property StyleActiveColumnLineColor4() As Global.System.Drawing.Color
             Get
-                Dim color_default As Object = CType(Me("StyleActiveColumnLineColor4"),Object)
+                Dim color_default As Object = Me("StyleActiveColumnLineColor4")
                 If (color_default Is Nothing) Then
                     Return Color.Empty
                 Else
