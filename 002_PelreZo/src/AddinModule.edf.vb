@@ -247,7 +247,7 @@ Partial Public Class AddinModule
                 Next 'Worksheet...
 
                 Dim nameList As New List(Of String)
-                Dim NamesforDeletion2 As New List(Of String)
+                Dim namesToKeep As New List(Of String)
 
                 ' The names left in nameList belong to no live chart. Matching is by substring, so
                 ' a name is kept if any live prefix appears anywhere in it.
@@ -260,12 +260,12 @@ Partial Public Class AddinModule
                 For Each item In prefCharts
                     For Each item2 In nameList
                         If item2.Contains(item) Then
-                            NamesforDeletion2.Add(item2)
+                            namesToKeep.Add(item2)
                         End If
                     Next
                 Next
 
-                For Each item In NamesforDeletion2
+                For Each item In namesToKeep
                     If nameList.Contains(item) Then
                         nameList.Remove(item)
                     End If
