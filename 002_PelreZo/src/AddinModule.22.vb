@@ -499,8 +499,8 @@ CLEAN_UP_EXIT:
     End Sub
 
     Private Sub AdxRibbonButton17_OnClick(sender As Object, control As IRibbonControl, pressed As Boolean)
-        Dim x As New TestControlWinform
-        x.ShowDialog()
+        Dim testForm As New TestControlWinform
+        testForm.ShowDialog()
     End Sub
 
 End Class
