@@ -59,7 +59,7 @@ Partial Public Class AddinModule
 
                 ' Type 2 is ppSelectionShapes. Text, slide or empty selections skip straight to
                 ' the summary.
-                If SEL.Type = 2 Then                                                              '<<< tylko jesli SHAPE
+                If SEL.Type = PowerPoint.PpSelectionType.ppSelectionShapes Then                                                              '<<< tylko jesli SHAPE
 
                     RNG = SEL.ShapeRange
 
@@ -269,7 +269,7 @@ CLEAN_UP_EXIT:
                     SEL = WND.Selection
 
 
-                    If SEL.Type = 2 Then 'tylko jesli SHAPE
+                    If SEL.Type = PowerPoint.PpSelectionType.ppSelectionShapes Then 'tylko jesli SHAPE
 
                         RNG = SEL.ShapeRange
                         ' The connection info pane only describes one tagged shape.
