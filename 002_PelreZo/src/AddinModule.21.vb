@@ -290,10 +290,10 @@ Partial Public Class AddinModule
                                     If Not xAppNew Is Nothing Then
                                         ' -4143 is Excel's normal window state, so a minimised or
                                         ' maximised window is restored before activation.
-                                        xAppNew.WindowState = Microsoft.Office.Interop.Excel.XlWindowState.xlNormal
+                                        xAppNew.WindowState = Excel.XlWindowState.xlNormal
                                     End If
                                     If Not xApp Is Nothing Then
-                                        xApp.WindowState = Microsoft.Office.Interop.Excel.XlWindowState.xlNormal
+                                        xApp.WindowState = Excel.XlWindowState.xlNormal
                                     End If
 
                                     ' Activating the book brings it in front after the sheet and

@@ -59,7 +59,7 @@ Partial Public Class AddinModule
 
                 ' Type 2 is ppSelectionShapes. Text, slide or empty selections skip straight to
                 ' the summary.
-                If SEL.Type = PowerPoint.PpSelectionType.ppSelectionShapes Then                                                              '<<< tylko jesli SHAPE
+                If SEL.Type = PowerPoint.PpSelectionType.ppSelectionShapes Then                   '<<< tylko jesli SHAPE
 
                     RNG = SEL.ShapeRange
 
