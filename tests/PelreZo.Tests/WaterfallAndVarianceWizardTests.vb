@@ -8,7 +8,7 @@ Imports System.Windows.Forms
 ''' variances and running totals the chart shows, and a refresh after the source changed.
 ''' Sheet: categories A2:A4 (Jan, Feb, Mar), front B2:B4 (10, 20, 30), back C2:C4 (12, 18, 33).
 ''' </summary>
-Public Class ChartBuilder2Tests
+Public Class WaterfallAndVarianceWizardTests
 
     Private Const VarAbsId As String = "adxRibbonButton_8da9308204e94e4ebec0bf7023e3c5c2"
     Private Const VarRelVerId As String = "adxRibbonButton_8c4f00431cf34c72a89191f263bc2223"

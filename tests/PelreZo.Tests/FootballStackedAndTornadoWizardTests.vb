@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ''' the test fills and created through their Create button; then the chart's series and a refresh
 ''' after the source changed. Also the old single-page line creator.
 ''' </summary>
-Public Class ChartBuilder3Tests
+Public Class FootballStackedAndTornadoWizardTests
 
     Private Const FootballHorId As String = "adxRibbonButton_f0a552618e8248b89c02062b93c65c1e"
     Private Const FootballVerId As String = "adxRibbonButton_dfbef6121bc248518281fd813de12303"
