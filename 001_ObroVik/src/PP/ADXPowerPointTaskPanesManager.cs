@@ -185,7 +185,7 @@ namespace ObroVik.PP {
 		private void CreatePowerPointEvents() {
 			Log.AddMessage("CreatePowerPointEvents");
 			this.powerPointApplicationEventsImpl = new PowerPointApplicationEvents(this);
-			this.powerPointApplicationConnector = new ConnectionPointConnector(this.powerPointApplicationEventsImpl, this.PowerPointApplication.Object, new Guid("914934C2-5A91-11CF-8700-00AA0060263B"));
+			this.powerPointApplicationConnector = new ConnectionPointConnector(this.powerPointApplicationEventsImpl, this.PowerPointApplication.Object, new Guid(RequestedInterfaces.PowerPointAppEventsID));
 		}
 		private void DisposePowerPointEvents() {
 			Log.AddMessage("DisposePowerPointEvents");
@@ -314,7 +314,7 @@ namespace ObroVik.PP {
 		private void CreateAddinModuleEvents() {
 			Log.AddMessage("CreateAddinModuleEvents");
 			this.addinModuleEvents = new AddinEvents(this);
-			this.addinModuleConnector = new ConnectionPointConnector(this.addinModuleEvents, this.AddinModuleWrapper.AddinModuleObj, new Guid("441D6D15-71C6-43f7-89AF-B56EA1516DAE"));
+			this.addinModuleConnector = new ConnectionPointConnector(this.addinModuleEvents, this.AddinModuleWrapper.AddinModuleObj, new Guid(RequestedInterfaces.AddinEventsID));
 		}
 
 		private void DisposeAddinModuleEvents() {
