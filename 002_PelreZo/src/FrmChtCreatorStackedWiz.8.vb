@@ -123,10 +123,10 @@ Partial Public Class FrmChtCreatorStackedWiz
             VELBENO_CalculationSheet.Create()
             xlApp.ScreenUpdating = False
 
-            Dim percent As Boolean = CStr(ChartTypeName).EndsWith("100")
+            Dim percent As Boolean = ChartTypeName.EndsWith("100")
             Dim axis() As String = {"", "", "", ""}
             If Not RadioPivot.Checked Then axis = {TxtXaxis1.Text, TxtXaxis2.Text, TxtXaxis3.Text, TxtXaxis4.Text}
-            If CStr(ChartTypeName).StartsWith("VERTICAL") Then
+            If ChartTypeName.StartsWith("VERTICAL") Then
                 VELBENO_Charts.StackedVertical(TxtDest.Text, layers, formats, layerLabels, axis(0), axis(1), axis(2), axis(3), percent, CheckTotalValues.Checked,
                                                CheckTopLine.Checked, CheckTopLineMarker.Checked, RadioTopLineMarkerLeft.Checked, CheckTopLineLabel.Checked, RadioLayerLabelsLeft.Checked,
                                                RadioPivot.Checked, pivotSheet, pivotName, fields, CheckGrandTotal.Checked, CheckSmartSort.Checked, CheckAxisPivot.Checked)
