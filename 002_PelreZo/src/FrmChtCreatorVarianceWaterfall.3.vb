@@ -20,7 +20,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
             If String.IsNullOrEmpty(address) Then Continue For
             Try
                 Dim rng As Excel.Range = xlApp.Range(address)
-                pointCount = Math.Max(pointCount, CInt(rng.Count))
+                pointCount = Math.Max(pointCount, rng.Count)
                 VELBENO_COM.Release(rng)
             Catch ex As Exception
                 ' Not a range address: it adds no points.
