@@ -81,10 +81,10 @@ Partial Public Class FrmChtCreatorLine
         ' leaves the constructor.
         Try
             'Control dimensions
-            PanelFront.Size = New Size(PanelFront.Width, 85)
+            PanelFront.Size = New Size(PanelFront.Width, PanelFolded)
             ' Panel heights are fixed pixel values and are not scaled. Only the form height below
             ' depends on the factor.
-            PanelBack.Size = New Size(PanelBack.Width, 85)
+            PanelBack.Size = New Size(PanelBack.Width, PanelFolded)
             PanelSettings.Size = New Size(PanelSettings.Width, 55)
 
             ' At a factor of 1.25 this gives 1 + (-0.25 / 10) = 0.975, so the height is 345 *

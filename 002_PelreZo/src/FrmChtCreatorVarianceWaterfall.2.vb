@@ -111,10 +111,10 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
 
 
             'ADJUST PANEL SIZE SO IT APPEARS COMPLETELY
-            PanelFront.Size = New Size(PanelFront.Width, 85)
+            PanelFront.Size = New Size(PanelFront.Width, PanelFolded)
             ' Panel heights are fixed pixel values and are not scaled by FontFactor.
-            PanelBack.Size = New Size(PanelBack.Width, 85)
-            PanelCumTot.Size = New Size(PanelCumTot.Width, 55)
+            PanelBack.Size = New Size(PanelBack.Width, PanelFolded)
+            PanelCumTot.Size = New Size(PanelCumTot.Width, CumTotFolded)
 
             'adjust userform height
             Dim Factor As Double = 1
