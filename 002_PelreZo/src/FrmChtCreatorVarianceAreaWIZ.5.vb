@@ -17,8 +17,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
 
             ' Front and back lists get the same fields in the same order. An empty field list
             ' leaves both combos empty.
-            Dim i As Integer = DataColumns.Count
-            For cyc As Integer = 1 To i
+            For cyc As Integer = 1 To DataColumns.Count
                 CbxDataFrontColumnName.Items.Add(DataColumns(cyc - 1))
                 CbxDataBackColumnName.Items.Add(DataColumns(cyc - 1))
             Next
