@@ -261,8 +261,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfallWIZ
         Try
             wrkb = app.ActiveWorkbook
             Dim activeBookName As String = wrkb.Name
-            Dim pr As Process() = Process.GetProcessesByName("excel")
-            For Each p As Process In pr
+            For Each p As Process In Process.GetProcessesByName("excel")
                 ' The form is hidden while the user picks cells, so the Excel window showing the
                 ' active workbook is brought forward. With no "/" in the name, LastIndexOf gives
                 ' -1 and the whole name is matched.
