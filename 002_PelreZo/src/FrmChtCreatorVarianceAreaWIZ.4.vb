@@ -39,90 +39,90 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                 ' This pre-check runs before the calculation sheet is created or screen updating
                 ' is turned off. Each non-empty box is counted whether or not its checkbox is
                 ' ticked.
-                Dim frontcellndat1 As Integer = 0
-                Dim frontcellndat2 As Integer = 0
-                Dim backcellndat As Integer = 0
-                Dim dazcellndat As Integer = 0
+                Dim frontCellCount As Integer = 0
+                Dim axisCellCount As Integer = 0
+                Dim backCellCount As Integer = 0
+                Dim maxValueCellCount As Integer = 0
 
                 If TxtFront1.Text <> "" Then
                     ' An unqualified address resolves against the active sheet. An address Excel
                     ' cannot resolve throws, and the Catch logs it without drawing a chart.
                     xlRange = xlApp.Range(TxtFront1.Text)
-                    frontcellndat1 = frontcellndat1 + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtFront2.Text <> "" Then
                     xlRange = xlApp.Range(TxtFront2.Text)
-                    frontcellndat1 = frontcellndat1 + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtFront3.Text <> "" Then
                     xlRange = xlApp.Range(TxtFront3.Text)
-                    frontcellndat1 = frontcellndat1 + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtFront4.Text <> "" Then
                     xlRange = xlApp.Range(TxtFront4.Text)
-                    frontcellndat1 = frontcellndat1 + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtBack1.Text <> "" Then
                     xlRange = xlApp.Range(TxtBack1.Text)
-                    backcellndat = backcellndat + xlRange.Count
+                    backCellCount = backCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtBack2.Text <> "" Then
                     xlRange = xlApp.Range(TxtBack2.Text)
-                    backcellndat = backcellndat + xlRange.Count
+                    backCellCount = backCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtBack3.Text <> "" Then
                     xlRange = xlApp.Range(TxtBack3.Text)
-                    backcellndat = backcellndat + xlRange.Count
+                    backCellCount = backCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtBack4.Text <> "" Then
                     xlRange = xlApp.Range(TxtBack4.Text)
-                    backcellndat = backcellndat + xlRange.Count
+                    backCellCount = backCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
-                dazcellndat = Math.Max(frontcellndat1, backcellndat)
+                maxValueCellCount = Math.Max(frontCellCount, backCellCount)
 
                 If TxtXaxis1.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis1.Text)
-                    frontcellndat2 = frontcellndat2 + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtXaxis2.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis2.Text)
-                    frontcellndat2 = frontcellndat2 + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtXaxis3.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis3.Text)
-                    frontcellndat2 = frontcellndat2 + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtXaxis4.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis4.Text)
-                    frontcellndat2 = frontcellndat2 + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 ' The axis may not hold more cells than the larger of the two value totals.
                 ' Example: front 12 cells, back 10 and axis 13 is rejected; an axis of 12 passes.
-                If frontcellndat2 > dazcellndat Then
+                If axisCellCount > maxValueCellCount Then
                     MsgBox(VELBENO_Language.MsgStandardAxisTooLong, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     Exit Try
                 End If
