@@ -77,62 +77,62 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
             ' rejected.
             If RadioPivot.Checked = False Then
 
-                Dim vFC As Integer = 0
-                Dim vXA As Integer = 0
+                Dim frontCellCount As Integer = 0
+                Dim axisCellCount As Integer = 0
 
                 'FRONT
                 If TxtFront1.Text <> "" Then
                     ' An address Excel cannot resolve throws here; the Catch below logs it and no
                     ' chart is created.
                     xlRange = xlApp.Range(TxtFront1.Text)
-                    vFC = vFC + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtFront2.Text <> "" Then
                     xlRange = xlApp.Range(TxtFront2.Text)
-                    vFC = vFC + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtFront3.Text <> "" Then
                     xlRange = xlApp.Range(TxtFront3.Text)
-                    vFC = vFC + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtFront4.Text <> "" Then
                     xlRange = xlApp.Range(TxtFront4.Text)
-                    vFC = vFC + xlRange.Count
+                    frontCellCount = frontCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 'AXIS
                 If TxtXaxis1.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis1.Text)
-                    vXA = vXA + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtXaxis2.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis2.Text)
-                    vXA = vXA + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtXaxis3.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis3.Text)
-                    vXA = vXA + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
                 If TxtXaxis4.Text <> "" Then
                     xlRange = xlApp.Range(TxtXaxis4.Text)
-                    vXA = vXA + xlRange.Count
+                    axisCellCount = axisCellCount + xlRange.Count
                     xlRange = Nothing
                 End If
 
-                If vXA > vFC Then
+                If axisCellCount > frontCellCount Then
                     MsgBox(VELBENO_Language.MsgStandardAxisTooLong, vbInformation + vbOKOnly, VELBENO_Language.MsgBoxTITLE)
                     Exit Sub
                 End If
