@@ -26,7 +26,7 @@ Partial Public Class FrmChtCreatorFootballWIZ
         Dim TestAreas As Excel.Areas = Nothing
         Dim TestColumns As Excel.Range = Nothing
         Dim TestRows As Excel.Range = Nothing
-        Dim Xcount As Excel.WorksheetFunction = ThisApp.WorksheetFunction
+        Dim wsFunction As Excel.WorksheetFunction = ThisApp.WorksheetFunction
         Dim Message As String = ""
         Try
             If textbox = "" Then
@@ -49,7 +49,7 @@ Partial Public Class FrmChtCreatorFootballWIZ
                 TestCells = TestRange.Cells
                 For Res As Integer = 1 To TestCells.Count
                     TestCell = TestRange.Item(Res)
-                    If Xcount.IsText(TestCell.Value) Then
+                    If wsFunction.IsText(TestCell.Value) Then
                         Message = VELBENO_Language.MsgTextCheck
                         Exit Try
                     End If
@@ -89,7 +89,7 @@ Partial Public Class FrmChtCreatorFootballWIZ
             VELBENO_COM.Release(TestColumns)
             VELBENO_COM.Release(TestAreas)
             VELBENO_COM.Release(TestRange)
-            VELBENO_COM.Release(Xcount)
+            VELBENO_COM.Release(wsFunction)
         End Try
 
         If Message <> "" Then

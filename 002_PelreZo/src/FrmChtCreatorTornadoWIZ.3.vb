@@ -23,7 +23,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
         Dim ThisApp As Excel.Application = AddinModule.CurrentInstance.ExcelApp
         Dim TestRange As Excel.Range = Nothing
         Dim Xra As Excel.Range = Nothing
-        Dim Xcount As Excel.WorksheetFunction = ThisApp.WorksheetFunction
+        Dim wsFunction As Excel.WorksheetFunction = ThisApp.WorksheetFunction
         Dim TestAreas As Excel.Areas = Nothing
         Dim TestColumns As Excel.Range = Nothing
         Dim TestRows As Excel.Range = Nothing
@@ -40,7 +40,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 VELBENO_COM.Release(TestColumns)
                 VELBENO_COM.Release(TestAreas)
                 VELBENO_COM.Release(TestRange)
-                VELBENO_COM.Release(Xcount)
+                VELBENO_COM.Release(wsFunction)
                 Chk = True
                 Return False
             End If
@@ -55,7 +55,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 VELBENO_COM.Release(TestColumns)
                 VELBENO_COM.Release(TestAreas)
                 VELBENO_COM.Release(TestRange)
-                VELBENO_COM.Release(Xcount)
+                VELBENO_COM.Release(wsFunction)
                 Chk = True
                 Return False
             End If
@@ -72,7 +72,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                     VELBENO_COM.Release(TestColumns)
                     VELBENO_COM.Release(TestAreas)
                     VELBENO_COM.Release(TestRange)
-                    VELBENO_COM.Release(Xcount)
+                    VELBENO_COM.Release(wsFunction)
                     Chk = True
                     Return False
                 End If
@@ -86,7 +86,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                     Dim TestDataFormat As Excel.Range = TestRange.Item(Res)
 
                     ' One text cell rejects the whole series.
-                    If Xcount.IsText(TestDataFormat.Value) Then
+                    If wsFunction.IsText(TestDataFormat.Value) Then
                         MsgBox(VELBENO_Language.MsgTextCheck, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                         'Release COM Objects
                         VELBENO_COM.Release(TestDataFormat)
@@ -95,7 +95,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                         VELBENO_COM.Release(TestColumns)
                         VELBENO_COM.Release(TestAreas)
                         VELBENO_COM.Release(TestRange)
-                        VELBENO_COM.Release(Xcount)
+                        VELBENO_COM.Release(wsFunction)
                         Chk = True
                         Return False
                     End If
@@ -117,7 +117,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                     VELBENO_COM.Release(TestColumns)
                     VELBENO_COM.Release(TestAreas)
                     VELBENO_COM.Release(TestRange)
-                    VELBENO_COM.Release(Xcount)
+                    VELBENO_COM.Release(wsFunction)
                     Chk = True
                     Return False
                 End If
@@ -137,7 +137,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                         VELBENO_COM.Release(TestColumns)
                         VELBENO_COM.Release(TestAreas)
                         VELBENO_COM.Release(TestRange)
-                        VELBENO_COM.Release(Xcount)
+                        VELBENO_COM.Release(wsFunction)
                         Chk = True
                         Return False
                     End If
@@ -154,7 +154,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                         VELBENO_COM.Release(TestColumns)
                         VELBENO_COM.Release(TestAreas)
                         VELBENO_COM.Release(TestRange)
-                        VELBENO_COM.Release(Xcount)
+                        VELBENO_COM.Release(wsFunction)
                         Chk = True
                         Return False
                     End If
@@ -173,7 +173,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                     VELBENO_COM.Release(TestColumns)
                     VELBENO_COM.Release(TestAreas)
                     VELBENO_COM.Release(TestRange)
-                    VELBENO_COM.Release(Xcount)
+                    VELBENO_COM.Release(wsFunction)
                     Chk = True
                     Return False
                 End If
@@ -189,7 +189,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
             VELBENO_COM.Release(TestColumns)
             VELBENO_COM.Release(TestAreas)
             VELBENO_COM.Release(TestRange)
-            VELBENO_COM.Release(Xcount)
+            VELBENO_COM.Release(wsFunction)
 
         End Try
 
