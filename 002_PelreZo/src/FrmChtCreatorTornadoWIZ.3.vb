@@ -22,7 +22,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
 
         Dim ThisApp As Excel.Application = AddinModule.CurrentInstance.ExcelApp
         Dim TestRange As Excel.Range = Nothing
-        Dim Xra As Excel.Range = Nothing
+        Dim TestCells As Excel.Range = Nothing
         Dim wsFunction As Excel.WorksheetFunction = ThisApp.WorksheetFunction
         Dim TestAreas As Excel.Areas = Nothing
         Dim TestColumns As Excel.Range = Nothing
@@ -35,7 +35,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
             If textbox = "" And combobox = "DEST" Then
                 MsgBox(VELBENO_Language.MsgTextDEST, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                 'Release COM Objects
-                VELBENO_COM.Release(Xra)
+                VELBENO_COM.Release(TestCells)
                 VELBENO_COM.Release(TestRows)
                 VELBENO_COM.Release(TestColumns)
                 VELBENO_COM.Release(TestAreas)
@@ -50,7 +50,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
             If textbox = "" And combobox <> "X" Then
                 MsgBox(VELBENO_Language.MsgTextBoxEmpty, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                 'Release COM Objects
-                VELBENO_COM.Release(Xra)
+                VELBENO_COM.Release(TestCells)
                 VELBENO_COM.Release(TestRows)
                 VELBENO_COM.Release(TestColumns)
                 VELBENO_COM.Release(TestAreas)
@@ -67,7 +67,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 If TypeName(TestRange) <> "Range" Then
                     MsgBox(VELBENO_Language.MsgRangeCheck, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     'Release COM Objects
-                    VELBENO_COM.Release(Xra)
+                    VELBENO_COM.Release(TestCells)
                     VELBENO_COM.Release(TestRows)
                     VELBENO_COM.Release(TestColumns)
                     VELBENO_COM.Release(TestAreas)
@@ -81,8 +81,8 @@ Partial Public Class FrmChtCreatorTornadoWIZ
             'Check for text in range
             If combobox <> "DEST" And combobox <> "X" And combobox <> "TOP" Then
 
-                Xra = TestRange.Cells
-                For Res = 1 To Xra.Count
+                TestCells = TestRange.Cells
+                For Res = 1 To TestCells.Count
                     Dim TestDataFormat As Excel.Range = TestRange.Item(Res)
 
                     ' One text cell rejects the whole series.
@@ -90,7 +90,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                         MsgBox(VELBENO_Language.MsgTextCheck, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                         'Release COM Objects
                         VELBENO_COM.Release(TestDataFormat)
-                        VELBENO_COM.Release(Xra)
+                        VELBENO_COM.Release(TestCells)
                         VELBENO_COM.Release(TestRows)
                         VELBENO_COM.Release(TestColumns)
                         VELBENO_COM.Release(TestAreas)
@@ -112,7 +112,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 If TestAreas.Count > 1 Then
                     MsgBox(VELBENO_Language.MsgTextBoxArea, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     'Release COM Objects
-                    VELBENO_COM.Release(Xra)
+                    VELBENO_COM.Release(TestCells)
                     VELBENO_COM.Release(TestRows)
                     VELBENO_COM.Release(TestColumns)
                     VELBENO_COM.Release(TestAreas)
@@ -132,7 +132,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                     If TestColumns.Count > 1 Or TestRows.Count > 1 Then
                         MsgBox(VELBENO_Language.MsgTextBoxColRow, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                         'Release COM objects
-                        VELBENO_COM.Release(Xra)
+                        VELBENO_COM.Release(TestCells)
                         VELBENO_COM.Release(TestRows)
                         VELBENO_COM.Release(TestColumns)
                         VELBENO_COM.Release(TestAreas)
@@ -149,7 +149,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                     ' and A1:C10 fails. Destination cells use Or above, so they must be one cell.
                     If TestColumns.Count > 1 And TestRows.Count > 1 Then
                         MsgBox(VELBENO_Language.MsgTextBoxColRow, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
-                        VELBENO_COM.Release(Xra)
+                        VELBENO_COM.Release(TestCells)
                         VELBENO_COM.Release(TestRows)
                         VELBENO_COM.Release(TestColumns)
                         VELBENO_COM.Release(TestAreas)
@@ -168,7 +168,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 If combobox = "" Then
                     MsgBox(VELBENO_Language.MsgFormatCheck, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     'Release COM Objects
-                    VELBENO_COM.Release(Xra)
+                    VELBENO_COM.Release(TestCells)
                     VELBENO_COM.Release(TestRows)
                     VELBENO_COM.Release(TestColumns)
                     VELBENO_COM.Release(TestAreas)
@@ -184,7 +184,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
             IsValid = False
         Finally
             'Release COM objects
-            VELBENO_COM.Release(Xra)
+            VELBENO_COM.Release(TestCells)
             VELBENO_COM.Release(TestRows)
             VELBENO_COM.Release(TestColumns)
             VELBENO_COM.Release(TestAreas)
