@@ -48,83 +48,83 @@ Partial Class FrmChtCreatorVarianceWIZ
 
             'Check for limit (binding contexts)
             If Me.RadioPivot.Checked = False Then
-                Dim iFr As Int32 = 0
-                Dim iBa As Int32 = 0
+                Dim frontCellCount As Int32 = 0
+                Dim backCellCount As Int32 = 0
                 Dim iVa As Int32 = 0
-                Dim iAx As Int32 = 0
+                Dim axisCellCount As Int32 = 0
 
                 If Me.TxtFront1.Text <> "" Then
                     ' An address Excel cannot parse makes Range throw. That lands in the Catch, so
                     ' the click ends with only a log entry.
                     TmpRange = appExcel.Range(Me.TxtFront1.Text)
-                    iFr += TmpRange.Count
+                    frontCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtFront2.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtFront2.Text)
-                    iFr += TmpRange.Count
+                    frontCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtFront3.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtFront3.Text)
-                    iFr += TmpRange.Count
+                    frontCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtFront4.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtFront4.Text)
-                    iFr += TmpRange.Count
+                    frontCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
 
                 If Me.TxtBack1.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtBack1.Text)
-                    iBa += TmpRange.Count
+                    backCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtBack2.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtBack2.Text)
-                    iBa += TmpRange.Count
+                    backCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtBack3.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtBack3.Text)
-                    iBa += TmpRange.Count
+                    backCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtBack4.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtBack4.Text)
-                    iBa += TmpRange.Count
+                    backCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
 
                 ' The axis may be as long as the longer of the two series. For example, 12 front
                 ' cells and 10 back cells allow up to 12 axis cells.
-                Dim iSta As Int32 = Math.Max(iFr, iBa)
+                Dim maxValueCellCount As Int32 = Math.Max(frontCellCount, backCellCount)
 
                 If Me.TxtXaxis1.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtXaxis1.Text)
-                    iAx += TmpRange.Count
+                    axisCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtXaxis2.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtXaxis2.Text)
-                    iAx += TmpRange.Count
+                    axisCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtXaxis3.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtXaxis3.Text)
-                    iAx += TmpRange.Count
+                    axisCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
                 If Me.TxtXaxis4.Text <> "" Then
                     TmpRange = appExcel.Range(Me.TxtXaxis4.Text)
-                    iAx += TmpRange.Count
+                    axisCellCount += TmpRange.Count
                     TmpRange = Nothing
                 End If
 
                 ' An axis equal to or shorter than the longer series passes. Axis boxes left empty
                 ' add zero.
-                If iAx > iSta Then
+                If axisCellCount > maxValueCellCount Then
                     MsgBox(VELBENO_Language.MsgStandardAxisTooLong, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     Exit Try
                 End If
