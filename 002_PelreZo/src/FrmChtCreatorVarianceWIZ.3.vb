@@ -239,14 +239,14 @@ Partial Class FrmChtCreatorVarianceWIZ
                 ' it passes. Each Range and Cells object is set to Nothing right after use, so
                 ' Finally only has leftovers when an exception interrupts a step.
                 TmpCells = TmpRange.Cells
-                Dim iyF1 As Int32 = TmpCells.Count
+                Dim frontCellTotal As Int32 = TmpCells.Count
                 TmpCells = Nothing
                 TmpRange = Nothing
 
                 If Me.CheckFront2.Checked Then
                     TmpRange = appExcel.Range(Me.TxtFront2.Text)
                     TmpCells = TmpRange.Cells
-                    iyF1 += TmpCells.Count
+                    frontCellTotal += TmpCells.Count
                     TmpCells = Nothing
                     TmpRange = Nothing
                 End If
@@ -254,7 +254,7 @@ Partial Class FrmChtCreatorVarianceWIZ
                 If Me.CheckFront3.Checked Then
                     TmpRange = appExcel.Range(Me.TxtFront3.Text)
                     TmpCells = TmpRange.Cells
-                    iyF1 += TmpCells.Count
+                    frontCellTotal += TmpCells.Count
                     TmpCells = Nothing
                     TmpRange = Nothing
                 End If
@@ -262,21 +262,21 @@ Partial Class FrmChtCreatorVarianceWIZ
                 If Me.CheckFront4.Checked Then
                     TmpRange = appExcel.Range(Me.TxtFront4.Text)
                     TmpCells = TmpRange.Cells
-                    iyF1 += TmpCells.Count
+                    frontCellTotal += TmpCells.Count
                     TmpCells = Nothing
                     TmpRange = Nothing
                 End If
 
                 TmpRange = appExcel.Range(Me.TxtBack1.Text)
                 TmpCells = TmpRange.Cells
-                Dim iyB1 As Int32 = TmpCells.Count
+                Dim backCellTotal As Int32 = TmpCells.Count
                 TmpCells = Nothing
                 TmpRange = Nothing
 
                 If Me.CheckBack2.Checked Then
                     TmpRange = appExcel.Range(Me.TxtBack2.Text)
                     TmpCells = TmpRange.Cells
-                    iyB1 += TmpCells.Count
+                    backCellTotal += TmpCells.Count
                     TmpCells = Nothing
                     TmpRange = Nothing
                 End If
@@ -284,7 +284,7 @@ Partial Class FrmChtCreatorVarianceWIZ
                 If Me.CheckBack3.Checked Then
                     TmpRange = appExcel.Range(Me.TxtBack3.Text)
                     TmpCells = TmpRange.Cells
-                    iyB1 += TmpCells.Count
+                    backCellTotal += TmpCells.Count
                     TmpCells = Nothing
                     TmpRange = Nothing
                 End If
@@ -292,13 +292,13 @@ Partial Class FrmChtCreatorVarianceWIZ
                 If Me.CheckBack4.Checked Then
                     TmpRange = appExcel.Range(Me.TxtBack4.Text)
                     TmpCells = TmpRange.Cells
-                    iyB1 += TmpCells.Count
+                    backCellTotal += TmpCells.Count
                     TmpCells = Nothing
                     TmpRange = Nothing
                 End If
 
                 ' Unlike the axis check above, this one compares the totals for exact equality.
-                If iyF1 <> iyB1 Then
+                If frontCellTotal <> backCellTotal Then
                     MsgBox(VELBENO_Language.MsgTextBoxNotEqualVarCellsNumber, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     Chk = True
                     Exit Try
