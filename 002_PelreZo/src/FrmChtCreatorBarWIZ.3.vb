@@ -29,26 +29,26 @@ Partial Public Class FrmChtCreatorBarWIZ
                 ' length, and the axis total may not exceed it. For example, front ranges of 10
                 ' and 5 cells give 15 and a back range gives 12, so the limit is 15 and axis
                 ' ranges of 16 cells are refused.
-                Dim TestRowS As Integer = 0
-                Dim TestRowG As Integer = 0
-                Dim TestRowC As Integer = 0
-                Dim TestDimX As Integer = 0
+                Dim frontCellCount As Integer = 0
+                Dim backCellCount As Integer = 0
+                Dim maxValueCellCount As Integer = 0
+                Dim axisCellCount As Integer = 0
                 ' An address that Excel cannot parse raises an exception here. The Catch below
                 ' logs it and shows no message box.
-                If TxtFront1.Text <> "" Then currentRg = xlApp.Range(TxtFront1.Text) : TestRowS = TestRowS + currentRg.Count : currentRg = Nothing
-                If TxtFront2.Text <> "" Then currentRg = xlApp.Range(TxtFront2.Text) : TestRowS = TestRowS + currentRg.Count : currentRg = Nothing
-                If TxtFront3.Text <> "" Then currentRg = xlApp.Range(TxtFront3.Text) : TestRowS = TestRowS + currentRg.Count : currentRg = Nothing
-                If TxtFront4.Text <> "" Then currentRg = xlApp.Range(TxtFront4.Text) : TestRowS = TestRowS + currentRg.Count : currentRg = Nothing
-                If TxtBack1.Text <> "" Then currentRg = xlApp.Range(TxtBack1.Text) : TestRowG = TestRowG + currentRg.Count : currentRg = Nothing
-                If TxtBack2.Text <> "" Then currentRg = xlApp.Range(TxtBack2.Text) : TestRowG = TestRowG + currentRg.Count : currentRg = Nothing
-                If TxtBack3.Text <> "" Then currentRg = xlApp.Range(TxtBack3.Text) : TestRowG = TestRowG + currentRg.Count : currentRg = Nothing
-                If TxtBack4.Text <> "" Then currentRg = xlApp.Range(TxtBack4.Text) : TestRowG = TestRowG + currentRg.Count : currentRg = Nothing
-                TestRowC = Math.Max(TestRowS, TestRowG)
-                If TxtXaxis1.Text <> "" Then currentRg = xlApp.Range(TxtXaxis1.Text) : TestDimX = TestDimX + currentRg.Count : currentRg = Nothing
-                If TxtXaxis2.Text <> "" Then currentRg = xlApp.Range(TxtXaxis2.Text) : TestDimX = TestDimX + currentRg.Count : currentRg = Nothing
-                If TxtXaxis3.Text <> "" Then currentRg = xlApp.Range(TxtXaxis3.Text) : TestDimX = TestDimX + currentRg.Count : currentRg = Nothing
-                If TxtXaxis4.Text <> "" Then currentRg = xlApp.Range(TxtXaxis4.Text) : TestDimX = TestDimX + currentRg.Count : currentRg = Nothing
-                If TestDimX > TestRowC Then
+                If TxtFront1.Text <> "" Then currentRg = xlApp.Range(TxtFront1.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
+                If TxtFront2.Text <> "" Then currentRg = xlApp.Range(TxtFront2.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
+                If TxtFront3.Text <> "" Then currentRg = xlApp.Range(TxtFront3.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
+                If TxtFront4.Text <> "" Then currentRg = xlApp.Range(TxtFront4.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
+                If TxtBack1.Text <> "" Then currentRg = xlApp.Range(TxtBack1.Text) : backCellCount = backCellCount + currentRg.Count : currentRg = Nothing
+                If TxtBack2.Text <> "" Then currentRg = xlApp.Range(TxtBack2.Text) : backCellCount = backCellCount + currentRg.Count : currentRg = Nothing
+                If TxtBack3.Text <> "" Then currentRg = xlApp.Range(TxtBack3.Text) : backCellCount = backCellCount + currentRg.Count : currentRg = Nothing
+                If TxtBack4.Text <> "" Then currentRg = xlApp.Range(TxtBack4.Text) : backCellCount = backCellCount + currentRg.Count : currentRg = Nothing
+                maxValueCellCount = Math.Max(frontCellCount, backCellCount)
+                If TxtXaxis1.Text <> "" Then currentRg = xlApp.Range(TxtXaxis1.Text) : axisCellCount = axisCellCount + currentRg.Count : currentRg = Nothing
+                If TxtXaxis2.Text <> "" Then currentRg = xlApp.Range(TxtXaxis2.Text) : axisCellCount = axisCellCount + currentRg.Count : currentRg = Nothing
+                If TxtXaxis3.Text <> "" Then currentRg = xlApp.Range(TxtXaxis3.Text) : axisCellCount = axisCellCount + currentRg.Count : currentRg = Nothing
+                If TxtXaxis4.Text <> "" Then currentRg = xlApp.Range(TxtXaxis4.Text) : axisCellCount = axisCellCount + currentRg.Count : currentRg = Nothing
+                If axisCellCount > maxValueCellCount Then
                     MsgBox(MsgStandardAxisTooLong, vbInformation, MsgBoxTITLE) : GoTo ErrorHandler
                 End If
             End If
