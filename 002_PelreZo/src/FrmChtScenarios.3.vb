@@ -23,12 +23,12 @@ Partial Public Class FrmChtScenarios
             ' all anti-aliased the same way. Turning it off changes how the overlap between
             ' outline and fill looks.
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-            Dim DegbugPen As New Pen(Color.Black, 2)
-            DegbugPen.DashStyle = Drawing2D.DashStyle.Solid
+            Dim baselinePen As New Pen(Color.Black, 2)
+            baselinePen.DashStyle = Drawing2D.DashStyle.Solid
             ' The baseline is 220 px long. Data points run from Pos.X + 20 to Pos.X + 200, leaving
             ' 20 px of axis on each side.
             Dim Pt As New Point(Pos.X + 220, Pos.Y)
-            g.DrawLine(DegbugPen, Pos, Pt)
+            g.DrawLine(baselinePen, Pos, Pt)
             ' These label texts must match the Y offsets of Pt1..Pt5 (50, 70, 60, 80, 110 px above
             ' Pos.Y) and of the label positions further down. Changing a text without changing its
             ' offsets makes the label disagree with the plotted height.
@@ -1002,7 +1002,7 @@ Partial Public Class FrmChtScenarios
             MarkerBrush.Dispose()
             LinePen.Dispose()
             LinesPen.Dispose()
-            DegbugPen.Dispose()
+            baselinePen.Dispose()
             ydFont.Dispose()
             ydBrush.Dispose()
             xlFont.Dispose()
