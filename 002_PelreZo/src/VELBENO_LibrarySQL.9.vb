@@ -55,7 +55,7 @@ Partial Public Class VELBENO_LibrarySQL
                 ' flag below is still set to True.
                 If shape.Type <> Microsoft.Office.Core.MsoShapeType.msoPicture Then
 
-                    pres = CType(app.Presentations, Microsoft.Office.Interop.PowerPoint.Presentations)
+                    pres = app.Presentations
                     VELBENO_Language.TaskPaneVisibilityPPT = False
                     ' msoTrue opens the new presentation in a window. The window is fetched below
                     ' only so it can be released.
@@ -206,7 +206,7 @@ Partial Public Class VELBENO_LibrarySQL
                 End If
 
                 If shape.Type = Microsoft.Office.Core.MsoShapeType.msoPicture Then
-                    pres = CType(app.Presentations, Microsoft.Office.Interop.PowerPoint.Presentations)
+                    pres = app.Presentations
                     VELBENO_Language.TaskPaneVisibilityPPT = False
                     presen = pres.Add(MsoTriState.msoTrue)
                     wins = presen.Windows
@@ -348,7 +348,7 @@ Partial Public Class VELBENO_LibrarySQL
                     Exit Sub
                 End If
 
-                pres2 = CType(app.Presentations, Microsoft.Office.Interop.PowerPoint.Presentations)
+                pres2 = app.Presentations
                 ' The library file is opened without a window, so the user never sees it. It is
                 ' closed again once the shape has been copied.
                 presen2 = pres2.Open(tempFile, MsoTriState.msoFalse, MsoTriState.msoFalse, MsoTriState.msoFalse)
@@ -455,7 +455,7 @@ Partial Public Class VELBENO_LibrarySQL
                     Exit Sub
                 End If
 
-                pres2 = CType(app.Presentations, Microsoft.Office.Interop.PowerPoint.Presentations)
+                pres2 = app.Presentations
                 presen2 = pres2.Open(tempFile, MsoTriState.msoFalse, MsoTriState.msoFalse, MsoTriState.msoFalse)
                 slides2 = presen2.Slides
                 ' Like the shape items, a stored slide is always slide 1 of its file.
@@ -546,7 +546,7 @@ Partial Public Class VELBENO_LibrarySQL
                     Exit Sub
                 End If
 
-                pres = CType(app.Presentations, Microsoft.Office.Interop.PowerPoint.Presentations)
+                pres = app.Presentations
                 ' It opens with a window and stays open for the user. Only the COM references are
                 ' released in Finally.
                 presen = pres.Open(tempFile, MsoTriState.msoFalse, MsoTriState.msoFalse, MsoTriState.msoTrue)
