@@ -216,9 +216,9 @@ Public Class VELBENO_Mailing
                 Dim myRange As String = ""
                 ' The last used cell of the new sheet bounds the whole block of header, rows and
                 ' footer. closeRange from A1 to that cell is what gets exported or pictured.
-                xStrta = CType(xlShD.Range("A1").SpecialCells(XlCellType.xlCellTypeLastCell), Microsoft.Office.Interop.Excel.Range)
+                xStrta = xlShD.Range("A1").SpecialCells(XlCellType.xlCellTypeLastCell)
                 myRange = xStrta.Address()
-                closeRange = CType(xlShD.Range("A1:" & myRange), Microsoft.Office.Interop.Excel.Range)
+                closeRange = xlShD.Range("A1:" & myRange)
 
                 ' SendingType selects the output: "XLSX", "PDF", "BODY" or "ATTACHMENT". Any other
                 ' value builds no file and sends with an empty FullFileName.
