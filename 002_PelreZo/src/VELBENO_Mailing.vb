@@ -101,7 +101,7 @@ Public Class VELBENO_Mailing
         Dim outlookCells As Microsoft.Office.Interop.Excel.Range = Nothing
         Dim outlookCell As Microsoft.Office.Interop.Excel.Range = Nothing
         Dim outlookRngH As Microsoft.Office.Interop.Excel.Range = Nothing
-        Dim xStrta As Microsoft.Office.Interop.Excel.Range = Nothing
+        Dim lastCell As Microsoft.Office.Interop.Excel.Range = Nothing
         Dim closeRange As Microsoft.Office.Interop.Excel.Range = Nothing
 
         Dim chartArea As Microsoft.Office.Interop.Excel.ChartObjects = Nothing
@@ -216,8 +216,8 @@ Public Class VELBENO_Mailing
                 Dim myRange As String = ""
                 ' The last used cell of the new sheet bounds the whole block of header, rows and
                 ' footer. closeRange from A1 to that cell is what gets exported or pictured.
-                xStrta = xlShD.Range("A1").SpecialCells(XlCellType.xlCellTypeLastCell)
-                myRange = xStrta.Address()
+                lastCell = xlShD.Range("A1").SpecialCells(XlCellType.xlCellTypeLastCell)
+                myRange = lastCell.Address()
                 closeRange = xlShD.Range("A1:" & myRange)
 
                 ' SendingType selects the output: "XLSX", "PDF", "BODY" or "ATTACHMENT". Any other
@@ -427,7 +427,7 @@ Public Class VELBENO_Mailing
             Release(chartX)
             Release(chartAreaX)
             Release(chartArea)
-            Release(xStrta)
+            Release(lastCell)
             Release(closeRange)
             Release(outlookRngH)
             Release(outlookCell)
