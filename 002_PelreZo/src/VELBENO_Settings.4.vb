@@ -342,13 +342,13 @@ Friend Class WorkbookRangeStateManager
         Dim rangeCorner As Microsoft.Office.Interop.Excel.Range = Nothing
         ' The name column alone decides the last row, so trailing rows with values but no name are
         ' not read.
-        Dim firstDrijftijdColumn As Integer = CInt(VELBENO_Language.CalcSheetFirstColumn - 4)
+        Dim nameColumn As Integer = CInt(VELBENO_Language.CalcSheetFirstColumn - 4)
         Try
             columnrange = ws.Rows
             ' The full row count of the sheet, so the xlUp search starts from the bottom of the
             ' grid.
             Dim nMaxTotalRows As Integer = columnrange.Count
-            oneColRange = ws.Cells(nMaxTotalRows, firstDrijftijdColumn)
+            oneColRange = ws.Cells(nMaxTotalRows, nameColumn)
             rangeCorner = oneColRange.End(Microsoft.Office.Interop.Excel.XlDirection.xlUp)
             Dim nLastRow As Integer = rangeCorner.Row
             ' End(xlUp) stops at row 1 both when row 1 holds a value and when the whole column is
