@@ -33,7 +33,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
         Dim scale As Double = 0
         ' Nothing for a Double is 0, so any positive count replaces the starting value.
         Dim maxPoints As Double = Nothing
-        Dim LabWartCount As Double
+        Dim labelValue As Double
         ' Nothing for a Boolean is False. Only a ".5 LAB" series name sets this flag.
         Dim bolBerechnetLabWart As Boolean = Nothing
         Try
@@ -110,9 +110,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                         ' not counted. Assigning a non-numeric category to the
                                         ' Double throws. The Catch then ends this series' scan and
                                         ' keeps the maximum found so far.
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -137,9 +137,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.Values) To UBound(serie.Values)
-                                        LabWartCount = serie.Values(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.Values(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -191,9 +191,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.XValues) To UBound(serie.XValues)
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -230,13 +230,13 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                     ElseIf serie.Name.Contains("Axis support") Then
                                         ' Support series values are compared at a tenth of their
                                         ' size.
-                                        LabWartCount = serie.XValues(Z) / 10
+                                        labelValue = serie.XValues(Z) / 10
                                     Else
-                                        LabWartCount = serie.XValues(Z)
+                                        labelValue = serie.XValues(Z)
                                     End If
-                                    If IsNumeric(LabWartCount) Then
-                                        If LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                    If IsNumeric(labelValue) Then
+                                        If labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     End If
                                 Next
@@ -248,9 +248,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.XValues) To UBound(serie.XValues)
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -289,9 +289,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.XValues) To UBound(serie.XValues)
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -333,9 +333,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                 If serie.Formula.Contains("LAB_FREE") Then
                                     Try
                                         For Z = LBound(serie.Values) To UBound(serie.Values)
-                                            LabWartCount = serie.Values(Z)
-                                            If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                                maxPoints = LabWartCount
+                                            labelValue = serie.Values(Z)
+                                            If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                                maxPoints = labelValue
                                             End If
                                         Next
                                     Catch exception As Exception
@@ -370,9 +370,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.XValues) To UBound(serie.XValues)
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -392,9 +392,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.Values) To UBound(serie.Values)
-                                        LabWartCount = serie.Values(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.Values(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -434,9 +434,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.Values) To UBound(serie.Values)
-                                        LabWartCount = serie.Values(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.Values(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -490,9 +490,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.XValues) To UBound(serie.XValues)
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -513,9 +513,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.Values) To UBound(serie.Values)
-                                        LabWartCount = serie.Values(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.Values(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -566,9 +566,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             If serie.Formula.Contains("LAB_FREE") Then
                                 Try
                                     For Z = LBound(serie.XValues) To UBound(serie.XValues)
-                                        LabWartCount = serie.XValues(Z)
-                                        If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                            maxPoints = LabWartCount
+                                        labelValue = serie.XValues(Z)
+                                        If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                            maxPoints = labelValue
                                         End If
                                     Next
                                 Catch exception As Exception
@@ -610,9 +610,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                 If serie.Formula.Contains("LAB_FREE") Then
                                     Try
                                         For Z = LBound(serie.Values) To UBound(serie.Values)
-                                            LabWartCount = serie.Values(Z)
-                                            If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                                maxPoints = LabWartCount
+                                            labelValue = serie.Values(Z)
+                                            If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                                maxPoints = labelValue
                                             End If
                                         Next
                                     Catch exception As Exception
@@ -663,8 +663,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                         End If
                                         points = Nothing
                                     End If
-                                    If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                        maxPoints = LabWartCount
+                                    If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                        maxPoints = labelValue
                                     End If
                                 Next
                             Catch ex As Exception
@@ -693,8 +693,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                         End If
                                         points = Nothing
                                     End If
-                                    If IsNumeric(LabWartCount) And LabWartCount > maxPoints Then
-                                        maxPoints = LabWartCount
+                                    If IsNumeric(labelValue) And labelValue > maxPoints Then
+                                        maxPoints = labelValue
                                     End If
                                 Next
                             Catch ex As Exception
@@ -722,8 +722,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                         End If
                                         points = Nothing
                                     End If
-                                    If IsNumeric(LabWartCount) AndAlso LabWartCount > maxPoints Then
-                                        maxPoints = LabWartCount
+                                    If IsNumeric(labelValue) AndAlso labelValue > maxPoints Then
+                                        maxPoints = labelValue
                                     End If
                                 Next
                             Catch ex As Exception
@@ -751,8 +751,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                         End If
                                         points = Nothing
                                     End If
-                                    If IsNumeric(LabWartCount) AndAlso LabWartCount > maxPoints Then
-                                        maxPoints = LabWartCount
+                                    If IsNumeric(labelValue) AndAlso labelValue > maxPoints Then
+                                        maxPoints = labelValue
                                     End If
                                 Next
                             Catch ex As Exception
@@ -774,9 +774,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                 ' Only series named with "X axis" contribute. Every other series
                                 ' in these two types is ignored.
                                 If serie.Name.Contains("X axis") Then
-                                    LabWartCount = UBound(serie.XValues)
-                                    If LabWartCount > maxPoints Then
-                                        maxPoints = LabWartCount
+                                    labelValue = UBound(serie.XValues)
+                                    If labelValue > maxPoints Then
+                                        maxPoints = labelValue
                                     End If
                                 End If
 
