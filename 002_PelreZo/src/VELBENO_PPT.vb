@@ -1363,15 +1363,15 @@ Public Class VELBENO_PPT
     ''' </summary>
     Private Shared Function GetChartsWithGuid(ws As Excel.Worksheet, guid As String) As List(Of Excel.Chart)
         Dim list As New List(Of Excel.Chart)
-        Dim Cshs As Excel.ChartObjects = Nothing
-        Dim cspe As Excel.ChartObject = Nothing
+        Dim chartObjects As Excel.ChartObjects = Nothing
+        Dim chartObject As Excel.ChartObject = Nothing
         Dim cht As Excel.Chart = Nothing
 
         Try
-            Cshs = ws.ChartObjects
-            For i As Integer = 1 To Cshs.Count
-                cspe = Cshs.Item(i)
-                cht = cspe.Chart
+            chartObjects = ws.ChartObjects
+            For i As Integer = 1 To chartObjects.Count
+                chartObject = chartObjects.Item(i)
+                cht = chartObject.Chart
 
                 ' Check internal shape to confirm (Double Lock)
                 If HasInternalShape(cht, guid) Then
@@ -1379,11 +1379,11 @@ Public Class VELBENO_PPT
                 Else
                     VELBENO_COM.Release(cht)
                 End If
-                VELBENO_COM.Release(cspe)
+                VELBENO_COM.Release(chartObject)
             Next
         Finally
-            VELBENO_COM.Release(cspe)
-            VELBENO_COM.Release(Cshs)
+            VELBENO_COM.Release(chartObject)
+            VELBENO_COM.Release(chartObjects)
         End Try
 
         Return list
