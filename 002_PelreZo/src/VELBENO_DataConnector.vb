@@ -1032,34 +1032,34 @@ Public Class VELBENO_DataConnector
             lii.Add(New LastIndexItem(entry, data.Count - 1))
         Next
 
-        Dim o As Integer = 1
-        Dim h As Integer = 0
+        Dim previousLevel As Integer = 1
+        Dim level As Integer = 0
         ' Loop through the items list from the end to the beginning
         For i = data.Count - 1 To 0 Step -1
-            h = data(i).Level 'Handin new value
+            level = data(i).Level 'Handin new value
             'If current entry is level 1 and new entry is anything else, then update parent
-            If Not h = 1 And h > o Then
+            If Not level = 1 And level > previousLevel Then
                 ' Stepping backwards from a parent level into a deeper child block records the
                 ' last child's position as the spot where that block's parent will land.
-                lii.Item(h - 2).Index = i
+                lii.Item(level - 2).Index = i
             End If
             ' The level number dropped, so the item at i is the parent of the block just passed.
             ' Adjacent swaps bubble it forward to the recorded index, shifting its children one
             ' step towards the front.
-            If h < o Then 'Higher hand-in old - lower we are climbing up again.
-                For j = i To lii(h - 1).Index - 1
+            If level < previousLevel Then 'Higher hand-in old - lower we are climbing up again.
+                For j = i To lii(level - 1).Index - 1
                     SwapItems(data, j, j + 1)
                 Next
                 ' The next parent of this level must land just before the one that was moved.
-                lii.Item(h - 1).Index = i - 1
+                lii.Item(level - 1).Index = i - 1
             End If
             'If new entry remains level 1, Update list item to reflect position
-            If h = 1 And o = 1 Then
+            If level = 1 And previousLevel = 1 Then
                 ' A level 1 item that directly follows another level 1 item stays where it is, and
                 ' the next level 1 parent must land just before it.
-                lii.Item(h - 1).Index = i - 1
+                lii.Item(level - 1).Index = i - 1
             End If
-            o = h
+            previousLevel = level
         Next
         Return data
     End Function
