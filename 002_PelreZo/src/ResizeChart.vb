@@ -483,8 +483,8 @@ Public Class ResizeChart
                                 oXlChartArea = .ChartArea
                                 ' The width per row stays constant: 300 pt wide at oldSize 10 is
                                 ' 30 pt per row, so newSize 12 gives 360 pt.
-                                Dim ab As Double = oXlChartArea.Width / oldSize
-                                oXlChartArea.Width = ab * newSize
+                                Dim widthPerRow As Double = oXlChartArea.Width / oldSize
+                                oXlChartArea.Width = widthPerRow * newSize
                                 ' The plot area is set after the chart area width, so it is sized
                                 ' from the new width. It is pushed 10 pt past the top-left edge
                                 ' and made twice the chart area's size.
