@@ -574,16 +574,16 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         ' that cell and to every added row. When the count did not grow, at most
                         ' that one cell is touched.
                         xlRng32 = xlNameFrontVal.RefersToRange : xlRng35 = xlRng32.Item(xlRngCount) : NumFormat = CStr(xlRng35.NumberFormat) : xlRng35 = Nothing
-                        For ZZa As Int32 = xlRngCount To FrontSize
-                            xlRng30 = xlRng32.Item(ZZa) : xlRng30.NumberFormat = NumFormat : xlRng30 = Nothing
-                        Next ZZa
+                        For labelRow As Int32 = xlRngCount To FrontSize
+                            xlRng30 = xlRng32.Item(labelRow) : xlRng30.NumberFormat = NumFormat : xlRng30 = Nothing
+                        Next labelRow
                         xlRng32 = Nothing
                     End If
                     If Not xlNameBackVal Is Nothing Then
                         xlRng32 = xlNameBackVal.RefersToRange : xlRng35 = xlRng32.Item(xlRngCount) : NumFormat = CStr(xlRng35.NumberFormat) : xlRng35 = Nothing
-                        For ZZa As Int32 = xlRngCount To FrontSize
-                            xlRng30 = xlRng32.Item(ZZa) : xlRng30.NumberFormat = NumFormat : xlRng30 = Nothing
-                        Next ZZa
+                        For labelRow As Int32 = xlRngCount To FrontSize
+                            xlRng30 = xlRng32.Item(labelRow) : xlRng30.NumberFormat = NumFormat : xlRng30 = Nothing
+                        Next labelRow
                         xlRng32 = Nothing
                     End If
 
