@@ -1452,8 +1452,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         ' The number format of the template row is copied to every row from
                         ' the template to the new last item. When the item count shrank, the
                         ' loop does not run.
-                        For rne = PositiveCount To RefersAmount1
-                            HelperRange = FirstRef.Item(rne, Reflection.Missing.Value)
+                        For labelRow = PositiveCount To RefersAmount1
+                            HelperRange = FirstRef.Item(labelRow, Reflection.Missing.Value)
                             HelperRange.NumberFormat = RangeNumberFormat
                             HelperRange = Nothing
                         Next
@@ -1465,8 +1465,8 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         FullColumnRef = FirstRef.Item(PositiveCount, Reflection.Missing.Value)
                         RangeNumberFormat = CStr(FullColumnRef.NumberFormat)
                         FullColumnRef = Nothing
-                        For rne = PositiveCount To RefersAmount1
-                            HelperRange = FirstRef.Item(rne, Reflection.Missing.Value)
+                        For labelRow = PositiveCount To RefersAmount1
+                            HelperRange = FirstRef.Item(labelRow, Reflection.Missing.Value)
                             HelperRange.NumberFormat = RangeNumberFormat
                             HelperRange = Nothing
                         Next
