@@ -42,7 +42,7 @@ Namespace Microsoft.Office.Interop.PowerPoint
         ''' <summary>Adds an AutoShape (msoShapeRectangle: "Rectangle N"), as the host or a test draws one.</summary>
         Public Function AddShape(Type As MsoAutoShapeType, Left As Single, Top As Single, Width As Single, Height As Single) As Shape
             m_Slide.Owner()
-            If CInt(Type) <> MsoAutoShapeType.msoShapeRectangle Then Throw New COMException("Shapes.AddShape : this stand-in draws rectangles only (type " & CInt(Type) & ").")
+            If Type <> MsoAutoShapeType.msoShapeRectangle Then Throw New COMException("Shapes.AddShape : this stand-in draws rectangles only (type " & CInt(Type) & ").")
             Dim shp As New Shape(m_Slide, MsoShapeTypeAutoShape) With {.m_Left = Left, .m_Top = Top, .m_Width = Width, .m_Height = Height}
             shp.m_Name = "Rectangle " & (shp.m_Id - 1)
             m_Slide.m_Shapes.Add(shp)
