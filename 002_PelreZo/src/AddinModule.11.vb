@@ -519,8 +519,9 @@ Partial Public Class AddinModule
                 ' CheckChart gates every scale action. When it returns False the handler does
                 ' nothing further and shows nothing itself.
                 If CheckChart() = True Then
-                    Dim frmScaleChange As New FrmScaleChange
-                    frmScaleChange.ShowDialog()
+                    Using frmScaleChange As New FrmScaleChange
+                        frmScaleChange.ShowDialog()
+                    End Using
                 End If
 
             Catch ex As Exception

@@ -381,8 +381,9 @@ Partial Public Class AddinModule
                 If (CheckChart()) Then
                     ' ShowDialog is modal, so this handler, and its END log entry, waits until the
                     ' form is closed.
-                    Dim newForm1 As New FrmResize
-                    newForm1.ShowDialog()
+                    Using newForm1 As New FrmResize
+                        newForm1.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize button")
@@ -418,8 +419,9 @@ Partial Public Class AddinModule
             Try
                 If (CheckChart()) Then
                     ' Modal like the resize form, so END is logged only after the dialog closes.
-                    Dim newForm3 As New FrmResizeStackLeft
-                    newForm3.ShowDialog()
+                    Using newForm3 As New FrmResizeStackLeft
+                        newForm3.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize align/stack left button")
@@ -437,8 +439,9 @@ Partial Public Class AddinModule
             Try
                 If (CheckChart()) Then
                     ' Modal like the resize form, so END is logged only after the dialog closes.
-                    Dim newForm2 As New FrmResizeStackTop
-                    newForm2.ShowDialog()
+                    Using newForm2 As New FrmResizeStackTop
+                        newForm2.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize align/stack top button")
@@ -456,8 +459,9 @@ Partial Public Class AddinModule
             Try
                 If (CheckChart()) Then
                     ' Modal like the resize form, so END is logged only after the dialog closes.
-                    Dim newForm4 As New FrmResizeStack
-                    newForm4.ShowDialog()
+                    Using newForm4 As New FrmResizeStack
+                        newForm4.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize stack grid button")

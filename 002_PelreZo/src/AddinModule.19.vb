@@ -143,8 +143,9 @@ Partial Public Class AddinModule
                 ' The dialog opens only when CheckChart returns True. A False result ends the
                 ' handler with no error logged and no dialog shown.
                 If CheckChart() Then
-                    Dim frmScaleChange As New FrmScaleChange
-                    frmScaleChange.ShowDialog()
+                    Using frmScaleChange As New FrmScaleChange
+                        frmScaleChange.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart scale change shortcut")
@@ -492,10 +493,11 @@ Partial Public Class AddinModule
                 ' only when CheckChart returns True.
                 If VELBENO_Language.IsFormLoadedVELBENO Then Exit Try
                 If CheckChart() Then
-                    Dim frmResize As New FrmResize
-                    ' ShowDialog blocks until the user closes the resize form, so the END line
-                    ' marks the dialog's closing rather than the key press.
-                    frmResize.ShowDialog()
+                    Using frmResize As New FrmResize
+                        ' ShowDialog blocks until the user closes the resize form, so the END line
+                        ' marks the dialog's closing rather than the key press.
+                        frmResize.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize shortcut")
@@ -522,11 +524,12 @@ Partial Public Class AddinModule
             Try
                 If VELBENO_Language.IsFormLoadedVELBENO Then Exit Try
                 If CheckChart() Then
-                    Dim frmResizeLeft As New FrmResizeStackLeft
-                    ' Modal like the other dialogs. A new FrmResizeStackLeft is built on each
-                    ' press, so no state carries over between shortcut uses unless the form keeps
-                    ' it elsewhere.
-                    frmResizeLeft.ShowDialog()
+                    Using frmResizeLeft As New FrmResizeStackLeft
+                        ' Modal like the other dialogs. A new FrmResizeStackLeft is built on each
+                        ' press, so no state carries over between shortcut uses unless the form keeps
+                        ' it elsewhere.
+                        frmResizeLeft.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize align/stack left shortcut")
@@ -541,8 +544,9 @@ Partial Public Class AddinModule
             Try
                 If VELBENO_Language.IsFormLoadedVELBENO Then Exit Try
                 If CheckChart() Then
-                    Dim frmResizeTop As New FrmResizeStackTop
-                    frmResizeTop.ShowDialog()
+                    Using frmResizeTop As New FrmResizeStackTop
+                        frmResizeTop.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize align/stack top shortcut")
@@ -557,10 +561,11 @@ Partial Public Class AddinModule
             Try
                 If VELBENO_Language.IsFormLoadedVELBENO Then Exit Try
                 If CheckChart() Then
-                    Dim frmResGrid As New FrmResizeStack
-                    ' Grid stacking uses FrmResizeStack. The left and top variants use their own
-                    ' forms, each with the same gating and logging.
-                    frmResGrid.ShowDialog()
+                    Using frmResGrid As New FrmResizeStack
+                        ' Grid stacking uses FrmResizeStack. The left and top variants use their own
+                        ' forms, each with the same gating and logging.
+                        frmResGrid.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize stack grid shortcut")
