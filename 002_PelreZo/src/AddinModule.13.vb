@@ -321,6 +321,7 @@ Partial Public Class AddinModule
                 ' click. Settings remain visible only as far as FrmGeneralSettings itself
                 ' saves them.
                 settingsForm.ShowDialog()
+                settingsForm.Dispose()
             Catch ex As Exception
                 Log.Error(ex, "Error inside settings button event.")
             End Try
@@ -358,6 +359,7 @@ Partial Public Class AddinModule
                     ' closes. A fresh form is built on every click, so no values carry over
                     ' from an earlier opening.
                     scaleChangeForm.ShowDialog()
+                    scaleChangeForm.Dispose()
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart scale change CONTEXT MENU button")
@@ -403,9 +405,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("")
             Catch ex As Exception
-                ' This and the remaining context-menu handlers log only the message text and
-                ' not the exception. Their entries show that a click failed but not why.
-                Log.Error("Error inside chart scale group remove CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group remove CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleGroupRemove_OnClick")
         End If
@@ -421,7 +421,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.AutoScaleGroupsNEW()
             Catch ex As Exception
-                Log.Error("Error inside chart scale group auto CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group auto CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleGroupAuto_OnClick")
         End If
@@ -437,7 +437,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R1")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 1 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 1 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative1_OnClick")
         End If
@@ -449,7 +449,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R2")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 2 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 2 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative2_OnClick")
         End If
@@ -461,7 +461,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R3")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 3 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 3 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative3_OnClick")
         End If
@@ -473,7 +473,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R4")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 4 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 4 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative4_OnClick")
         End If
@@ -485,7 +485,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R5")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 5 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 5 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative5_OnClick")
         End If
@@ -497,7 +497,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R6")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 6 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 6 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative6_OnClick")
         End If
@@ -509,7 +509,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R7")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 7 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 7 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative7_OnClick")
         End If
@@ -521,7 +521,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R8")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 8 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 8 relative CONTEXT MENU button")
             End Try
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative8_OnClick")
         End If
