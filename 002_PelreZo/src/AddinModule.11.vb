@@ -581,7 +581,7 @@ Partial Public Class AddinModule
                 End If
 
             Catch ex As Exception
-                Log.Error("Error in AdxRBtnScaleRelative1_OnClick")
+                Log.Error(ex, "Error in AdxRBtnScaleRelative1_OnClick")
             End Try
 
             Log.InfoExtended("END")
@@ -598,7 +598,7 @@ Partial Public Class AddinModule
                 End If
 
             Catch ex As Exception
-                Log.Error("Error in AdxRBtnScaleRelative2_OnClick")
+                Log.Error(ex, "Error in AdxRBtnScaleRelative2_OnClick")
             End Try
 
             Log.InfoExtended("END")

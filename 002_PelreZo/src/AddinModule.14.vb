@@ -36,7 +36,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R9")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 9 relative CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 9 relative CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleRelative9_OnClick")
@@ -54,7 +54,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F1")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 1 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 1 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed1_OnClick")
@@ -68,7 +68,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F2")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 2 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 2 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed2_OnClick")
@@ -82,7 +82,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F3")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 3 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 3 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed3_OnClick")
@@ -96,7 +96,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F4")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 4 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 4 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed4_OnClick")
@@ -110,7 +110,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F5")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 5 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 5 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed5_OnClick")
@@ -124,7 +124,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F6")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 6 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 6 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed6_OnClick")
@@ -138,7 +138,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F7")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 7 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 7 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed7_OnClick")
@@ -152,7 +152,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F8")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 8 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 8 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed8_OnClick")
@@ -166,7 +166,7 @@ Partial Public Class AddinModule
             Try
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F9")
             Catch ex As Exception
-                Log.Error("Error inside chart scale group 9 Fixed CONTEXT MENU button")
+                Log.Error(ex, "Error inside chart scale group 9 Fixed CONTEXT MENU button")
             End Try
 
             Log.InfoExtended("END", "AdxRContextButtonScaleFixed9_OnClick")
@@ -237,10 +237,11 @@ Partial Public Class AddinModule
             Try
 
                 If CheckChart() Then
-                    Dim forma As New FrmResize
-                    ' ShowDialog is modal, so the END entry below is written only after the form
-                    ' closes.
-                    forma.ShowDialog()
+                    Using forma As New FrmResize
+                        ' ShowDialog is modal, so the END entry below is written only after the form
+                        ' closes.
+                        forma.ShowDialog()
+                    End Using
                 End If
 
 
@@ -278,8 +279,9 @@ Partial Public Class AddinModule
             Try
 
                 If CheckChart() Then
-                    Dim forma As New FrmResizeStackLeft
-                    forma.ShowDialog()
+                    Using forma As New FrmResizeStackLeft
+                        forma.ShowDialog()
+                    End Using
                 End If
 
 
@@ -298,8 +300,9 @@ Partial Public Class AddinModule
             Try
 
                 If CheckChart() Then
-                    Dim forma As New FrmResizeStackTop
-                    forma.ShowDialog()
+                    Using forma As New FrmResizeStackTop
+                        forma.ShowDialog()
+                    End Using
                 End If
 
 
@@ -318,8 +321,9 @@ Partial Public Class AddinModule
             Try
 
                 If CheckChart() Then
-                    Dim forma As New FrmResizeStack
-                    forma.ShowDialog()
+                    Using forma As New FrmResizeStack
+                        forma.ShowDialog()
+                    End Using
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error inside chart resize stack grid CONTEXT MENU button")

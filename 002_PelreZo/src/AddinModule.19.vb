@@ -189,7 +189,7 @@ Partial Public Class AddinModule
                 ' nothing changes when it returns False.
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R1")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 1 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 1 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut134_Action")
         End If
@@ -201,7 +201,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F1")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 1 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 1 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut135_Action")
         End If
@@ -213,7 +213,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R2")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 2 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 2 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut136_Action")
         End If
@@ -225,7 +225,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F2")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 2 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 2 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut137_Action")
         End If
@@ -237,7 +237,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R3")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 3 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 3 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut138_Action")
         End If
@@ -249,7 +249,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F3")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 3 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 3 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut139_Action")
         End If
@@ -261,7 +261,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R4")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 4 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 4 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut140_Action")
         End If
@@ -273,7 +273,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F4")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 4 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 4 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut141_Action")
         End If
@@ -285,7 +285,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R5")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 5 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 5 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut142_Action")
         End If
@@ -297,7 +297,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F5")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 5 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 5 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut143_Action")
         End If
@@ -309,7 +309,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R6")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 6 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 6 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut144_Action")
         End If
@@ -321,7 +321,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F6")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 6 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 6 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut145_Action")
         End If
@@ -333,7 +333,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R7")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 7 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 7 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut146_Action")
         End If
@@ -345,7 +345,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F7")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 7 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 7 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut147_Action")
         End If
@@ -357,7 +357,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R8")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 8 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 8 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut148_Action")
         End If
@@ -369,7 +369,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F8")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 8 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 8 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut149_Action")
         End If
@@ -381,7 +381,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("R9")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Relative 9 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Relative 9 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut150_Action")
         End If
@@ -393,7 +393,7 @@ Partial Public Class AddinModule
             Try
                 If CheckChart() Then VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("F9")
             Catch ex As Exception
-                Log.Error("Error in ChangeScaleGroup Fixed 9 shortcut")
+                Log.Error(ex, "Error in ChangeScaleGroup Fixed 9 shortcut")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut151_Action")
         End If
@@ -407,7 +407,7 @@ Partial Public Class AddinModule
                 ' ChangeScaleGroup is reached whatever is currently selected.
                 VELBENO_ChartsMisc.VELBENO_Scale.ChangeScaleGroup("")
             Catch ex As Exception
-                Log.Error("Error in AdxRemoveScaleGroup")
+                Log.Error(ex, "Error in AdxRemoveScaleGroup")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut152_Action")
         End If
@@ -421,7 +421,7 @@ Partial Public Class AddinModule
                 ' empty or unsuitable selection is left to that routine.
                 VELBENO_ChartsMisc.VELBENO_Scale.AutoScaleGroupsNEW()
             Catch ex As Exception
-                Log.Error("Error in AdxScaleGroups")
+                Log.Error(ex, "Error in AdxScaleGroups")
             End Try
             Log.InfoExtended("END", "AdxKeyboardShortcut153_Action")
         End If
