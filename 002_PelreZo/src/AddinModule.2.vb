@@ -210,8 +210,12 @@ Partial Public Class AddinModule
                     Dim ActiveCOMAddIns As String = "COM Add-ins: "
                     Dim AddInList() As String
                     If COMadds IsNot Nothing Then
-                        AddInList = COMadds.GetSubKeyNames()
-                        ActiveCOMAddIns += String.Join(" | ", AddInList)
+                        Try
+                            AddInList = COMadds.GetSubKeyNames()
+                            ActiveCOMAddIns += String.Join(" | ", AddInList)
+                        Finally
+                            COMadds.Close()
+                        End Try
                     End If
 
                     ' Build the info block
