@@ -212,7 +212,7 @@ Partial Public Class AddinModule
                 ' first hide all other taskpanes
                 HideTP()
                 VELBENO_Language.TaskPaneVisibility = True
-                If TaskPaneChartStart.Enabled And TaskPaneChartStart.TaskPaneInstance.Visible Then TaskPaneChartStart.TaskPaneInstance.Hide()
+                If TaskPaneChartStart.Enabled AndAlso TaskPaneChartStart.TaskPaneInstance IsNot Nothing AndAlso TaskPaneChartStart.TaskPaneInstance.Visible Then TaskPaneChartStart.TaskPaneInstance.Hide()
             Catch ex As Exception
                 Log.Error(ex, "Error showing library task pane - shortcut")
             End Try
@@ -270,10 +270,10 @@ Partial Public Class AddinModule
                 VELBENO_Language.TaskPaneVisibilityPPT = False
                 ' True hides only the connection info pane. False hides the refresh pane as well.
                 If LeaveRefreshTP Then
-                    If TaskPanePptConnectionInfo.Enabled And TaskPanePptConnectionInfo.TaskPaneInstance.Visible Then TaskPanePptConnectionInfo.TaskPaneInstance.Hide()
+                    If TaskPanePptConnectionInfo.Enabled AndAlso TaskPanePptConnectionInfo.TaskPaneInstance IsNot Nothing AndAlso TaskPanePptConnectionInfo.TaskPaneInstance.Visible Then TaskPanePptConnectionInfo.TaskPaneInstance.Hide()
                 Else
-                    If TaskPanePptConnectionInfo.Enabled And TaskPanePptConnectionInfo.TaskPaneInstance.Visible Then TaskPanePptConnectionInfo.TaskPaneInstance.Hide()
-                    If TaskPanePptManagerRefresh.Enabled And TaskPanePptManagerRefresh.TaskPaneInstance.Visible Then TaskPanePptManagerRefresh.TaskPaneInstance.Hide()
+                    If TaskPanePptConnectionInfo.Enabled AndAlso TaskPanePptConnectionInfo.TaskPaneInstance IsNot Nothing AndAlso TaskPanePptConnectionInfo.TaskPaneInstance.Visible Then TaskPanePptConnectionInfo.TaskPaneInstance.Hide()
+                    If TaskPanePptManagerRefresh.Enabled AndAlso TaskPanePptManagerRefresh.TaskPaneInstance IsNot Nothing AndAlso TaskPanePptManagerRefresh.TaskPaneInstance.Visible Then TaskPanePptManagerRefresh.TaskPaneInstance.Hide()
                 End If
             Catch ex As Exception
                 Log.Error(ex, "Error while closing PPT taskpanes")

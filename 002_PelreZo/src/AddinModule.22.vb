@@ -262,9 +262,7 @@ CLEAN_UP_EXIT:
             Dim TAG As PowerPoint.Tags = Nothing
 
             Try
-                ' And evaluates both operands, so the TaskPaneInstance cast is made even when the
-                ' pane is disabled.
-                If TaskPanePptConnectionInfo.Enabled And CType(TaskPanePptConnectionInfo.TaskPaneInstance, ObroVik.Extensions.ADXForm).Visible Then
+                If TaskPanePptConnectionInfo.Enabled AndAlso TaskPanePptConnectionInfo.TaskPaneInstance IsNot Nothing AndAlso CType(TaskPanePptConnectionInfo.TaskPaneInstance, ObroVik.Extensions.ADXForm).Visible Then
                     WND = PowerPointApp.ActiveWindow
                     SEL = WND.Selection
 
