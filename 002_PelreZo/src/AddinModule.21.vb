@@ -130,6 +130,8 @@ Partial Public Class AddinModule
                                 ' A new Excel instance is created when the running one could not
                                 ' be reached or could not open the file.
                                 xAppNew = New Microsoft.Office.Interop.Excel.ApplicationClass()
+                                VELBENO_COM.Release(xBook)
+                                xBook = Nothing
                                 xBooks = xAppNew.Workbooks
                                 For i = xBooks.Count To 1 Step -1
                                     xBook = xBooks.Item(i)
@@ -338,6 +340,7 @@ Partial Public Class AddinModule
                 VELBENO_COM.Release(xBook)
                 VELBENO_COM.Release(xBooks)
                 VELBENO_COM.Release(xAppNew)
+                VELBENO_COM.Release(xApp)
 
             End Try
         End If
@@ -377,6 +380,8 @@ Partial Public Class AddinModule
                     Else
                         MsgBox(VELBENO_Language.MsgPowerPointNotCreatedWith, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                     End If
+                    VELBENO_COM.Release(pptTags)
+                    VELBENO_COM.Release(pptShape)
                     pptTags = Nothing
                     pptShape = Nothing
                 End If
@@ -431,6 +436,8 @@ Partial Public Class AddinModule
                                 Next
                                 NbImagesUnlinked += 1
                             End If
+                            VELBENO_COM.Release(pptTags)
+                            VELBENO_COM.Release(pptShape)
                             pptTags = Nothing
                             pptShape = Nothing
                         Next
@@ -460,6 +467,8 @@ Partial Public Class AddinModule
                             ' block releases them.
                             Exit Try
                         End If
+                        VELBENO_COM.Release(pptTags)
+                        VELBENO_COM.Release(pptShape)
                         pptTags = Nothing
                         pptShape = Nothing
                     End If
