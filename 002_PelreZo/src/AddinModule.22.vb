@@ -135,7 +135,14 @@ Partial Public Class AddinModule
                                 passedNumber += 1
 
                             End If
+                            VELBENO_COM.Release(SLIDE_ACTIVE)
+                            SLIDE_ACTIVE = Nothing
+                            VELBENO_COM.Release(VIEW)
+                            VIEW = Nothing
+                            SHP_MAIN = Nothing
+                            VELBENO_COM.Release(Tag)
                             Tag = Nothing
+                            VELBENO_COM.Release(SHP)
                             SHP = Nothing
                         Next
                     Else
@@ -282,7 +289,9 @@ CLEAN_UP_EXIT:
                             Else
                                 HidePptTP(True)
                             End If
+                            VELBENO_COM.Release(TAG)
                             TAG = Nothing
+                            VELBENO_COM.Release(SHP)
                             SHP = Nothing
                         End If
                     Else
