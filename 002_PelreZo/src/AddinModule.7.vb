@@ -262,6 +262,7 @@ GraphTypeChart:
     Dim wb As Workbook = Nothing, sel As Object = Nothing
     Dim nms As Names = Nothing, chtArea As ChartArea = Nothing, plotArea As PlotArea = Nothing
     Dim Shapes As Shapes = Nothing, Shape As Shape = Nothing, Cht As Chart = Nothing, cht_obj As ChartObject = Nothing
+    Dim actCht As Chart = Nothing
     Dim shRng As ShapeRange = Nothing, shr As Object = Nothing
     Dim stat_flag As Boolean = True
     Dim end_sel_check As Boolean = False
@@ -278,7 +279,8 @@ GraphTypeChart:
       ' A non-null ActiveChart means the user is inside a chart, so the selection is its chart
       ' area, plot area or an element of it. Otherwise the selection is checked as a set of
       ' shapes.
-      If wizApp.ActiveChart IsNot Nothing Then
+      actCht = wizApp.ActiveChart
+      If actCht IsNot Nothing Then
 
         Select Case TypeName(sel)
           Case "ChartArea", "PlotArea"
@@ -384,6 +386,7 @@ LoopEnd:
       VELBENO_COM.Release(chtArea)
       VELBENO_COM.Release(plotArea)
       VELBENO_COM.Release(nms)
+      VELBENO_COM.Release(actCht)
       VELBENO_COM.Release(sel)
       VELBENO_COM.Release(wb)
       '***************************************
