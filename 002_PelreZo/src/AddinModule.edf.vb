@@ -62,7 +62,7 @@ Partial Public Class AddinModule
         Try
             PivotsNow.Clear()
             workbook = ExcelApp.ActiveWorkbook
-            sheets = workbook.Sheets
+            sheets = workbook.Worksheets
             For j As Integer = sheets.Count To 1 Step -1
                 sheet = sheets(j)
                 Try
@@ -92,7 +92,7 @@ Partial Public Class AddinModule
                 PivotsPrevious = New List(Of String)(PivotsNow)
                 ' FirstOrDefault gives Nothing when no name disappeared, and VB compares Nothing
                 ' as equal to "", so the formula update is skipped.
-                If pivotNameOld <> "" And pivotNameNew <> pivotNameOld Then
+                If pivotNameOld <> "" And pivotNameNew <> "" And pivotNameNew <> pivotNameOld Then
                     'Pokreni update svih formula
                     names = workbook.Names
                     ' The brackets keep the match to whole names: "[PT2]" does not match inside
@@ -191,6 +191,10 @@ Partial Public Class AddinModule
                 If Not IsNothing(chartObjects2) Then
                     chartShapeCount = chartShapeCount + chartObjects2.Count
                 End If
+                VELBENO_COM.Release(chartObjects2)
+                chartObjects2 = Nothing
+                VELBENO_COM.Release(ws2)
+                ws2 = Nothing
             Next
 
             ' With no charts left on any worksheet, the helper calc sheet and every name starting
@@ -202,10 +206,15 @@ Partial Public Class AddinModule
                         ' Alerts are off only around Delete, so Excel does not ask for
                         ' confirmation.
                         app.DisplayAlerts = False
-                        ws3.Visible = Excel.XlSheetVisibility.xlSheetVisible
-                        ws3.Delete()
-                        app.DisplayAlerts = True
+                        Try
+                            ws3.Visible = Excel.XlSheetVisibility.xlSheetVisible
+                            ws3.Delete()
+                        Finally
+                            app.DisplayAlerts = True
+                        End Try
                     End If
+                    VELBENO_COM.Release(ws3)
+                    ws3 = Nothing
                 Next
                 If IsNothing(ws) Then
                     ' The loop runs backwards because deleting a name shifts the indexes of the
@@ -243,7 +252,19 @@ Partial Public Class AddinModule
 
                             End If
                         End If ' >0
+                        VELBENO_COM.Release(shape1)
+                        shape1 = Nothing
+                        VELBENO_COM.Release(shapes)
+                        shapes = Nothing
+                        VELBENO_COM.Release(chart)
+                        chart = Nothing
+                        VELBENO_COM.Release(chartObject)
+                        chartObject = Nothing
                     Next 'ChartObject
+                    VELBENO_COM.Release(chartObjects)
+                    chartObjects = Nothing
+                    VELBENO_COM.Release(ws1)
+                    ws1 = Nothing
                 Next 'Worksheet...
 
                 Dim nameList As New List(Of String)
@@ -307,7 +328,7 @@ Partial Public Class AddinModule
             End If
 
         Catch ex As Exception
-
+            Log.Error(ex, "Error chart event - ChartDeleteEventNEW")
         Finally
             VELBENO_Language.isSpecialProcedureOn = False
             VELBENO_COM.Release(rng)
@@ -318,6 +339,7 @@ Partial Public Class AddinModule
             VELBENO_COM.Release(name)
             VELBENO_COM.Release(names)
             VELBENO_COM.Release(ws)
+            VELBENO_COM.Release(ws3)
             VELBENO_COM.Release(chartObjects2)
             VELBENO_COM.Release(ws2)
             VELBENO_COM.Release(chartObjects)
@@ -475,7 +497,7 @@ Partial Public Class AddinModule
                     Catch ex As Exception
                         TheRangeIsChart = True
                     End Try
-                    If (ShapeRanges.Count > DrawingObjectCount And ((TaskPaneDataLabels.Enabled = True _
+                    If TheRangeIsChart = False AndAlso (ShapeRanges.Count > DrawingObjectCount And ((TaskPaneDataLabels.Enabled = True _
                         And TaskPaneDataLabels.TaskPaneInstance.Visible = True) Or ((TaskPaneGeneral.Enabled = True _
                         And TaskPaneGeneral.TaskPaneInstance.Visible = True)))) Then
                         HideTP()
