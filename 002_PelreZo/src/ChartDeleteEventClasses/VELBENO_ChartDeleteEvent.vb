@@ -45,6 +45,8 @@ Public Class CustomShapes
                 ' usable after the shapes are gone.
                 Dim MyCustomShape As New CustomShape(shp)
                 MyCustomShapes.Add(MyCustomShape)
+                VELBENO_COM.Release(shp)
+                shp = Nothing
             Next
         Catch ex As Exception
 
@@ -84,7 +86,9 @@ Public Class CustomShapes
                     shp = Nothing
                 Next
                 VELBENO_COM.Release(shps)
+                shps = Nothing
                 VELBENO_COM.Release(sht)
+                sht = Nothing
             Next
         Catch ex As Exception
 
@@ -175,6 +179,7 @@ Public Class CustomNames
                 nm = nms.Item(i)
                 Dim MyCustomName As New CustomName(nm)
                 MyCustomNames.Add(MyCustomName)
+                VELBENO_COM.Release(nm)
                 nm = Nothing
             Next
         Catch ex As Exception
