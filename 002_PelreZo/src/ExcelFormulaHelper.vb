@@ -1,7 +1,7 @@
 Public Class ExcelFormulaHelper
     Public Shared Function RemoveArgumentSafely(formula As String, argToRemove As String) As String
-        ' The \b anchors stop a partial match, so removing A1 leaves A10 untouched.
-        Dim regexPattern As String = "\b" & System.Text.RegularExpressions.Regex.Escape(argToRemove) & "\b"
+        ' The word-character lookarounds stop a partial match, so removing A1 leaves A10 untouched.
+        Dim regexPattern As String = "(?<!\w)" & System.Text.RegularExpressions.Regex.Escape(argToRemove) & "(?!\w)"
         Dim result As String = System.Text.RegularExpressions.Regex.Replace(formula, regexPattern, "")
         ' "SUM(A1,B1,C1)" without B1 becomes "SUM(A1,,C1)", which collapses to "SUM(A1,C1)".
         result = System.Text.RegularExpressions.Regex.Replace(result, "([,;])\s*[,;]+", "$1")
