@@ -334,6 +334,7 @@ Partial Public Class FrmChtComments
 
             'fill the rounded rectangle path on the graphics canvas
             graph.FillPath(MyBrush, MyPath)
+            MyPath.Dispose()
         Catch ex As Exception
             Log.Error(ex, "Error while filling rounded rectangle")
         End Try
