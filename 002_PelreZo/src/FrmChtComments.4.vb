@@ -9,8 +9,8 @@ Partial Public Class FrmChtComments
     ''' <summary>
     ''' Copies the dialog's current control values into user-settings preset number Style (0 to 4)
     ''' and saves them. Any other value matches no Case, so nothing is assigned, but Save still runs
-    ''' and writes whatever the settings already held. Exceptions never reach the caller. They are
-    ''' only logged, so a failed save gives the user no sign.
+    ''' and writes whatever the settings already held. Exceptions are logged and passed on to the
+    ''' caller, which reports the failed save.
     ''' </summary>
     Private Sub SettingsSave(ByVal Style As Integer)
         Try
@@ -154,9 +154,9 @@ Partial Public Class FrmChtComments
             ' this preset. It is reached only if every conversion above succeeded.
             My.Settings.Save()
         Catch ex As Exception
-            ' Logs the exception, including its stack trace, and the method then returns normally,
-            ' as if the save had completed.
+            ' Logs the exception, including its stack trace, and passes it on to the caller.
             Log.Error(ex, "Error while savings settings")
+            Throw
         End Try
     End Sub
 
