@@ -126,6 +126,7 @@ Partial Public Class FrmChtComments
             My.Settings.Save()
         Catch ex As Exception
             Log.Error(ex, "Error while saving settings active")
+            Throw
         End Try
     End Sub
 
@@ -147,8 +148,8 @@ Partial Public Class FrmChtComments
             SettingsSave(VELBENO_Language.CurrentStyle)
             SettingsSaveActive(VELBENO_Language.CurrentStyle)
 
-            ' Shown whenever SettingsSave returns without throwing. Errors inside
-            ' SettingsSaveActive are caught there and never reach this Catch.
+            ' Shown whenever SettingsSave and SettingsSaveActive return without throwing. Errors
+            ' inside SettingsSaveActive are logged there and passed on to this Catch.
             MsgBox(VELBENO_Language.MsgSettingsSaveSuccess, vbInformation, VELBENO_Language.MsgBoxTITLE)
         Catch ex As Exception
             Log.Error(ex, "Error in BtnSave_Click event")
