@@ -307,7 +307,7 @@ Partial Public Class FrmChtCreatorBarWIZ
             End If
 
             'Return only address
-            textbox.Text = "'" + ws.Name + "'" & "!" & Range.Address
+            textbox.Text = "'" + ws.Name.Replace("'", "''") + "'" & "!" & Range.Address
         Catch ex As Exception
 
         Finally

@@ -604,7 +604,7 @@ Partial Public Class FrmChtCreatorLineWIZ
 
             ' The sheet name is wrapped in quotes so that names with spaces still parse. With the
             ' default absolute address this gives, for example, 'Sales 2'!$A$1:$A$10.
-            textbox.Text = "'" & ws.Name & "'!" & rg.Address
+            textbox.Text = "'" & ws.Name.Replace("'", "''") & "'!" & rg.Address
 
         Catch ex As Exception
         Finally

@@ -623,7 +623,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
             ' The result looks like 'Sheet1'!$A$1:$A$10. It carries the sheet name but not the
             ' workbook name.
-            textbox.Text = "'" & wSheet.Name & "'" & "!" & destRng.Address
+            textbox.Text = "'" & wSheet.Name.Replace("'", "''") & "'" & "!" & destRng.Address
 
         Catch ex As Exception
         Finally

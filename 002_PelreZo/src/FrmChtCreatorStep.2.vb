@@ -334,7 +334,7 @@ Partial Public Class FrmChtCreatorStep
 
             ' The sheet name is quoted so names with spaces still parse. Address uses absolute A1
             ' style by default, giving for example 'Data'!$B$2:$B$13.
-            textbox.Text = "'" & xlSheet.Name & "'!" &
+            textbox.Text = "'" & xlSheet.Name.Replace("'", "''") & "'!" &
                 xlRng.Address(, , Microsoft.Office.Interop.Excel.XlReferenceStyle.xlA1, )
             Return False
         Catch ex As Exception

@@ -601,7 +601,7 @@ Partial Public Class FrmChtCreatorStepWIZ
 
             ' Address defaults to absolute form, giving text like 'Sheet1'!$A$1:$A$20. The sheet
             ' name is always wrapped in quotes.
-            textbox.Text = "'" & xlWorksheet.Name & "'!" & rngRange.Address
+            textbox.Text = "'" & xlWorksheet.Name.Replace("'", "''") & "'!" & rngRange.Address
         Catch
         Finally
             Release(rngRows)

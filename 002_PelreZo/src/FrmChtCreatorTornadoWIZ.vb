@@ -322,7 +322,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
 
             ' The sheet name is quoted so names with spaces still form a valid reference. Address
             ' is absolute by default, for example 'Sheet 1'!$A$1:$A$10.
-            textbox.Text = "'" & xlSheet.Name & "'!" & xlRange.Address
+            textbox.Text = "'" & xlSheet.Name.Replace("'", "''") & "'!" & xlRange.Address
 
         Catch ex As Exception
         Finally

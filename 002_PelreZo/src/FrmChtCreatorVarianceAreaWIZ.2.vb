@@ -346,7 +346,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
 
             ' Produces a reference such as 'Data'!$A$1:$A$10; Address() with no arguments gives
             ' absolute row and column.
-            textbox.Text = "'" & XlSourceSheet.Name & "'" & "!" & XlSourceRange.Address()
+            textbox.Text = "'" & XlSourceSheet.Name.Replace("'", "''") & "'" & "!" & XlSourceRange.Address()
 
         Catch
 

@@ -314,7 +314,7 @@ Partial Public Class FrmChtCreatorVarianceWIZ
             End If
             ' The sheet name is quoted so names with spaces still parse. Address defaults to
             ' absolute references, giving e.g. 'Sheet 1'!$B$2:$B$13.
-            txtTarget.Text = "'" & ws.Name & "'!" & userRng.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
+            txtTarget.Text = "'" & ws.Name.Replace("'", "''") & "'!" & userRng.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
         Catch
         Finally
             VELBENO_COM.Release(rows)

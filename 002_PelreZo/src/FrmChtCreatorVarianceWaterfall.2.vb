@@ -376,7 +376,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
             ' The sheet name is quoted so that names with spaces or punctuation still form a valid
             ' reference. Address defaults to absolute form, giving e.g. 'Sales Q1'!$B$2:$B$9. The
             ' workbook name is not part of the stored text.
-            textbox.Text = "'" & xlWs.Name & "'!" & KeyCells.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
+            textbox.Text = "'" & xlWs.Name.Replace("'", "''") & "'!" & KeyCells.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
         Catch ex As Exception
 
         Finally

@@ -327,7 +327,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfallWIZ
             End If
 
             ' Quoting the sheet name keeps names with spaces valid, e.g. 'Sales 2'!$A$1:$A$10.
-            textbox.Text = "'" & wksh.Name & "'" & "!" & rng.Address()
+            textbox.Text = "'" & wksh.Name.Replace("'", "''") & "'" & "!" & rng.Address()
 
         Catch
 

@@ -79,7 +79,7 @@ Partial Public Class FrmTableCreator
 
             ' The sheet name is wrapped in quotes so names with spaces still form a valid
             ' reference, for example 'Sheet1'!$B$3.
-            TxtDest.Text = "'" & xlWsDest.Name & "'!" & xlDest.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
+            TxtDest.Text = "'" & xlWsDest.Name.Replace("'", "''") & "'!" & xlDest.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
 
         Catch ex As Exception
             Log.Error(ex, "Error in BtnDestAdd_Click event")

@@ -121,7 +121,7 @@ Partial Public Class FrmTableCreatorWIZ
             ' The sheet name is always quoted so names with spaces still parse. For example, sheet
             ' Q1 Plan with cell B3 gives 'Q1 Plan'!$B$3, because Address defaults to absolute
             ' references.
-            textbox.Text = ("'" & xlSheet.Name & "'" & "!" & xlRangeInput.Address(, , Excel.XlReferenceStyle.xlA1))
+            textbox.Text = ("'" & xlSheet.Name.Replace("'", "''") & "'" & "!" & xlRangeInput.Address(, , Excel.XlReferenceStyle.xlA1))
 
         Catch ex As Exception
 

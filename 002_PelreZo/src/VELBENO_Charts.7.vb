@@ -201,7 +201,7 @@ Partial Public Class VELBENO_Charts
         ''' the series follows the name when a refresh re-points it.
         ''' </summary>
         Public Function SeriesRef(ByVal suffix As String) As String
-            Return "='" & Sheet.Name & "'!" & DataPrefix & suffix
+            Return "='" & Sheet.Name.Replace("'", "''") & "'!" & DataPrefix & suffix
         End Function
 
         Public Sub Release()
@@ -262,7 +262,7 @@ Partial Public Class VELBENO_Charts
                 For i As Integer = 1 To rngCells.Count
                     cell = rng(i)
                     ws = cell.Worksheet
-                    links.Add("'" & ws.Name & "'!" & cell.Address(1, 1, XlReferenceStyle.xlA1))
+                    links.Add("'" & ws.Name.Replace("'", "''") & "'!" & cell.Address(1, 1, XlReferenceStyle.xlA1))
                     VELBENO_COM.Release(ws) : VELBENO_COM.Release(cell)
                 Next
                 VELBENO_COM.Release(rngCells) : VELBENO_COM.Release(rng)

@@ -230,7 +230,7 @@ Partial Public Class VELBENO_ChartsMisc
                 ' The series, referring to the names through the chart's sheet.
                 xlChartSheet = CType(CType(xlChart.Parent, Excel.ChartObject).Parent, Excel.Worksheet)
                 Dim refOf = Function(suffix As String) As String
-                                Return "='" & xlChartSheet.Name & "'!" & vl & suffix
+                                Return "='" & xlChartSheet.Name.Replace("'", "''") & "'!" & vl & suffix
                             End Function
                 Dim posColor, negColor As Color
                 Select Case LblIncr

@@ -588,7 +588,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             Dim rngFormulaSheetF As String = xlRefSheet.Name
                             ' The sheet name is quoted so names with spaces still form a valid
                             ' reference. Address returns the absolute form by default.
-                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF & "'!" & rngColAll.Address
+                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF.Replace("'", "''") & "'!" & rngColAll.Address
                             count += 1
                             ' Per-cell references are cleared on each pass, so after an exception
                             ' the Finally block only has the last one still held.
@@ -601,7 +601,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngFront2(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetF As String = xlRefSheet.Name
-                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF & "'!" & rngColAll.Address
+                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF.Replace("'", "''") & "'!" & rngColAll.Address
                             count += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -612,7 +612,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngFront3(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetF As String = xlRefSheet.Name
-                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF & "'!" & rngColAll.Address
+                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF.Replace("'", "''") & "'!" & rngColAll.Address
                             count += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -623,7 +623,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngFront4(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetF As String = xlRefSheet.Name
-                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF & "'!" & rngColAll.Address
+                            RngFormulaF(count - 1) = "'" & rngFormulaSheetF.Replace("'", "''") & "'!" & rngColAll.Address
                             count += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -637,7 +637,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngBack1(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetB As String = xlRefSheet.Name
-                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB & "'!" & rngColAll.Address
+                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB.Replace("'", "''") & "'!" & rngColAll.Address
                             count2 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -649,7 +649,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngBack2(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetB As String = xlRefSheet.Name
-                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB & "'!" & rngColAll.Address
+                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB.Replace("'", "''") & "'!" & rngColAll.Address
                             count2 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -661,7 +661,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngBack3(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetB As String = xlRefSheet.Name
-                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB & "'!" & rngColAll.Address
+                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB.Replace("'", "''") & "'!" & rngColAll.Address
                             count2 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -673,7 +673,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngBack4(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetB As String = xlRefSheet.Name
-                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB & "'!" & rngColAll.Address
+                            RngFormulaB(count2 - 1) = "'" & rngFormulaSheetB.Replace("'", "''") & "'!" & rngColAll.Address
                             count2 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -688,7 +688,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngAxis1(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetAxis As String = xlRefSheet.Name
-                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis & "'!" & rngColAll.Address
+                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis.Replace("'", "''") & "'!" & rngColAll.Address
                             count3 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -700,7 +700,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngAxis2(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetAxis As String = xlRefSheet.Name
-                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis & "'!" & rngColAll.Address
+                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis.Replace("'", "''") & "'!" & rngColAll.Address
                             count3 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -712,7 +712,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngAxis3(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetAxis As String = xlRefSheet.Name
-                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis & "'!" & rngColAll.Address
+                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis.Replace("'", "''") & "'!" & rngColAll.Address
                             count3 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing
@@ -724,7 +724,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             rngColAll = rngAxis4(i)
                             xlRefSheet = rngColAll.Worksheet
                             Dim rngFormulaSheetAxis As String = xlRefSheet.Name
-                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis & "'!" & rngColAll.Address
+                            RngFormulaAxis(count3 - 1) = "'" & rngFormulaSheetAxis.Replace("'", "''") & "'!" & rngColAll.Address
                             count3 += 1
                             rngColAll = Nothing
                             xlRefSheet = Nothing

@@ -752,7 +752,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA1FRONT(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrFrontLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrFrontLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -764,7 +764,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA2FRONT(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrFrontLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrFrontLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -776,7 +776,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA3FRONT(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrFrontLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrFrontLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -788,7 +788,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA4FRONT(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrFrontLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrFrontLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -808,7 +808,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA1BACK(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrBackLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrBackLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -820,7 +820,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA2BACK(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrBackLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrBackLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -832,7 +832,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA3BACK(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrBackLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrBackLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -844,7 +844,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA4BACK(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrBackLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrBackLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -864,7 +864,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA1AXIS(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrAXISLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrAXISLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -876,7 +876,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA2AXIS(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrAXISLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrAXISLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -888,7 +888,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA3AXIS(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrAXISLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrAXISLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing
@@ -900,7 +900,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlRngTempFror = rgSourceDATA4AXIS(data)
                             xlSheetData = xlRngTempFror.Worksheet
                             Dim TabName As String = xlSheetData.Name
-                            strarrAXISLink(RowIndex - 1) = "'" & TabName & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
+                            strarrAXISLink(RowIndex - 1) = "'" & TabName.Replace("'", "''") & "'" & "!" & xlRngTempFror.Address(1, 1, Excel.XlReferenceStyle.xlA1)
                             RowIndex += 1
                             xlRngTempFror = Nothing
                             xlSheetData = Nothing

@@ -674,7 +674,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             Dim FrontSheetName1 As String = SourceSheet.Name
                             ' The address gets the quoted sheet name and Excel's default
                             ' absolute form. Example: sheet Data, cell C4 gives 'Data'!$C$4.
-                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName1 & "'!" & SourceCell.Address
+                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName1.Replace("'", "''") & "'!" & SourceCell.Address
                             FrontArrayPointer = FrontArrayPointer + 1
                             ' Reset on each pass so that Finally only sees a cell left from an
                             ' iteration an exception interrupted.
@@ -688,7 +688,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFront2.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim FrontSheetName2 As String = SourceSheet.Name
-                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName2 & "'!" & SourceCell.Address
+                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName2.Replace("'", "''") & "'!" & SourceCell.Address
                             FrontArrayPointer = FrontArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -700,7 +700,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFront3.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim FrontSheetName3 As String = SourceSheet.Name
-                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName3 & "'!" & SourceCell.Address
+                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName3.Replace("'", "''") & "'!" & SourceCell.Address
                             FrontArrayPointer = FrontArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -712,7 +712,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFront4.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim FrontSheetName4 As String = SourceSheet.Name
-                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName4 & "'!" & SourceCell.Address
+                            FrontArray(FrontArrayPointer - 1) = "'" & FrontSheetName4.Replace("'", "''") & "'!" & SourceCell.Address
                             FrontArrayPointer = FrontArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -727,7 +727,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeBack1.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim BackSheetName1 As String = SourceSheet.Name
-                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName1 & "'!" & SourceCell.Address
+                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName1.Replace("'", "''") & "'!" & SourceCell.Address
                             BackArrayPointer = BackArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -739,7 +739,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeBack2.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim BackSheetName2 As String = SourceSheet.Name
-                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName2 & "'!" & SourceCell.Address
+                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName2.Replace("'", "''") & "'!" & SourceCell.Address
                             BackArrayPointer = BackArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -751,7 +751,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeBack3.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim BackSheetName3 As String = SourceSheet.Name
-                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName3 & "'!" & SourceCell.Address
+                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName3.Replace("'", "''") & "'!" & SourceCell.Address
                             BackArrayPointer = BackArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -763,7 +763,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeBack4.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim BackSheetName4 As String = SourceSheet.Name
-                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName4 & "'!" & SourceCell.Address
+                            BackArray(BackArrayPointer - 1) = "'" & BackSheetName4.Replace("'", "''") & "'!" & SourceCell.Address
                             BackArrayPointer = BackArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -778,7 +778,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFrontAxis1.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim AxisSheetName1 As String = SourceSheet.Name
-                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName1 & "'!" & SourceCell.Address
+                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName1.Replace("'", "''") & "'!" & SourceCell.Address
                             AxisArrayPointer = AxisArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -790,7 +790,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFrontAxis2.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim AxisSheetName2 As String = SourceSheet.Name
-                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName2 & "'!" & SourceCell.Address
+                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName2.Replace("'", "''") & "'!" & SourceCell.Address
                             AxisArrayPointer = AxisArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -802,7 +802,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFrontAxis3.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim AxisSheetName3 As String = SourceSheet.Name
-                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName3 & "'!" & SourceCell.Address
+                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName3.Replace("'", "''") & "'!" & SourceCell.Address
                             AxisArrayPointer = AxisArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing
@@ -814,7 +814,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             SourceCell = CType(CalcRangeFrontAxis4.Item(k), XL.Range)
                             SourceSheet = SourceCell.Worksheet
                             Dim AxisSheetName4 As String = SourceSheet.Name
-                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName4 & "'!" & SourceCell.Address
+                            AxisArray(AxisArrayPointer - 1) = "'" & AxisSheetName4.Replace("'", "''") & "'!" & SourceCell.Address
                             AxisArrayPointer = AxisArrayPointer + 1
                             SourceCell = Nothing
                             SourceSheet = Nothing

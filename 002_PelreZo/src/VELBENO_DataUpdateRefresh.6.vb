@@ -782,7 +782,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
 
                             ' Address with default arguments is absolute, so each entry reads
                             ' 'Sheet'!$A$1. It is spliced verbatim into the helper formulas below.
-                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             FrontDataCellsBuffer = FrontDataCellsBuffer + 1
 
@@ -797,7 +797,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressF As String = wsStage.Name
 
-                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             FrontDataCellsBuffer = FrontDataCellsBuffer + 1
 
@@ -812,7 +812,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressF As String = wsStage.Name
 
-                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             FrontDataCellsBuffer = FrontDataCellsBuffer + 1
 
@@ -827,7 +827,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressF As String = wsStage.Name
 
-                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            FrontDataCells(FrontDataCellsBuffer - 1) = "'" & wsDataAddressF.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             FrontDataCellsBuffer = FrontDataCellsBuffer + 1
 
@@ -846,7 +846,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressB As String = wsStage.Name
 
-                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             BackDataCellsBuffer = BackDataCellsBuffer + 1
 
@@ -861,7 +861,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressB As String = wsStage.Name
 
-                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             BackDataCellsBuffer = BackDataCellsBuffer + 1
 
@@ -876,7 +876,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressB As String = wsStage.Name
 
-                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             BackDataCellsBuffer = BackDataCellsBuffer + 1
 
@@ -891,7 +891,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressB As String = wsStage.Name
 
-                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            BackDataCells(BackDataCellsBuffer - 1) = "'" & wsDataAddressB.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             BackDataCellsBuffer = BackDataCellsBuffer + 1
 
@@ -910,7 +910,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressA As String = wsStage.Name
 
-                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             AxisCellsBuffer = AxisCellsBuffer + 1
 
@@ -925,7 +925,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressA As String = wsStage.Name
 
-                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             AxisCellsBuffer = AxisCellsBuffer + 1
 
@@ -940,7 +940,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressA As String = wsStage.Name
 
-                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             AxisCellsBuffer = AxisCellsBuffer + 1
 
@@ -955,7 +955,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             wsStage = SourceCell.Worksheet
                             Dim wsDataAddressA As String = wsStage.Name
 
-                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
+                            AxisCells(AxisCellsBuffer - 1) = "'" & wsDataAddressA.Replace("'", "''") & "'!" & SourceCell.Address(, , XlReferenceStyle.xlA1)
 
                             AxisCellsBuffer = AxisCellsBuffer + 1
 

@@ -746,7 +746,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             ' Each entry is a sheet-qualified absolute address used inside the
                             ' mirror formulas. Index i-1 holds the i-th cell, counting across
                             ' Front1..Front4 in order.
-                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsLeftIncrease = LabelsLeftIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -757,7 +757,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeFront2.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsLeftIncrease = LabelsLeftIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -768,7 +768,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeFront3.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsLeftIncrease = LabelsLeftIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -779,7 +779,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeFront4.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsLeft(LabelsLeftIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsLeftIncrease = LabelsLeftIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -794,7 +794,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeBack1.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsRightIncrease = LabelsRightIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -805,7 +805,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeBack2.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsRightIncrease = LabelsRightIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -816,7 +816,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeBack3.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsRightIncrease = LabelsRightIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -827,7 +827,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeBack4.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsRight(LabelsRightIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsRightIncrease = LabelsRightIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -842,7 +842,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeAxis1.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsMiddleIncrease = LabelsMiddleIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -853,7 +853,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeAxis2.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsMiddleIncrease = LabelsMiddleIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -864,7 +864,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeAxis3.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsMiddleIncrease = LabelsMiddleIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing
@@ -875,7 +875,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             CurrentCell = RangeAxis4.Item(secSerie, Reflection.Missing.Value)
                             DatafieldSelPath_WS = CurrentCell.Worksheet
                             Dim nameSheet As String = DatafieldSelPath_WS.Name
-                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet & "'!" & CurrentCell.Address
+                            LabelsMiddle(LabelsMiddleIncrease - 1) = "'" & nameSheet.Replace("'", "''") & "'!" & CurrentCell.Address
                             LabelsMiddleIncrease = LabelsMiddleIncrease + 1
                             CurrentCell = Nothing
                             DatafieldSelPath_WS = Nothing

@@ -711,7 +711,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngPos.Count
                             XLRngCell = CType(XLRngChartFrontP1(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C1ArrayK = C1ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -722,7 +722,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngNeg.Count
                             XLRngCell = CType(XLRngChartFrontP2(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C1ArrayK = C1ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -733,7 +733,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDat.Count
                             XLRngCell = CType(XLRngChartFrontP3(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C1ArrayK = C1ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -744,7 +744,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngVal.Count
                             XLRngCell = CType(XLRngChartFrontP4(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C1Array(C1ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C1ArrayK = C1ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -757,7 +757,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDatAxisInput.Count
                             XLRngCell = CType(XLRngChartBack1(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C2ArrayK = C2ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -768,7 +768,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDatAxisCheck.Count
                             XLRngCell = CType(XLRngChartBack2(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C2ArrayK = C2ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -779,7 +779,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngAxisVal.Count
                             XLRngCell = CType(XLRngChartBack3(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C2ArrayK = C2ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -790,7 +790,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngBack.Count
                             XLRngCell = CType(XLRngChartBack4(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C2Array(C2ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C2ArrayK = C2ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -804,7 +804,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDataScaleMin.Count
                             XLRngCell = CType(XLRngChartAxis1(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C11ArrayK = C11ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -815,7 +815,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDataScaleMax.Count
                             XLRngCell = CType(XLRngChartAxis2(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C11ArrayK = C11ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -826,7 +826,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDataScaleMinEdit.Count
                             XLRngCell = CType(XLRngChartAxis3(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C11ArrayK = C11ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
@@ -837,7 +837,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         For i1 As Integer = 1 To XLRngDataScaleMaxEdit.Count
                             XLRngCell = CType(XLRngChartAxis4(i1, Type.Missing), Microsoft.Office.Interop.Excel.Range)
                             XLWsChart = XLRngCell.Worksheet : Dim XLWsChartName As String = XLWsChart.Name
-                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName & "'" & "!" & XLRngCell.Address(, , 1)
+                            C11Array(C11ArrayK - 1) = "'" & XLWsChartName.Replace("'", "''") & "'" & "!" & XLRngCell.Address(, , 1)
                             C11ArrayK = C11ArrayK + 1
 
                             XLRngCell = Nothing : XLWsChart = Nothing
