@@ -34,7 +34,7 @@ Partial Public Class FrmChtCreatorBarWIZ
                 Dim maxValueCellCount As Integer = 0
                 Dim axisCellCount As Integer = 0
                 ' An address that Excel cannot parse raises an exception here. The Catch below
-                ' logs it and shows no message box.
+                ' logs it and shows a message box.
                 If TxtFront1.Text <> "" Then currentRg = xlApp.Range(TxtFront1.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
                 If TxtFront2.Text <> "" Then currentRg = xlApp.Range(TxtFront2.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
                 If TxtFront3.Text <> "" Then currentRg = xlApp.Range(TxtFront3.Text) : frontCellCount = frontCellCount + currentRg.Count : currentRg = Nothing
@@ -99,6 +99,7 @@ Partial Public Class FrmChtCreatorBarWIZ
             End If
         Catch ex As Exception
             Log.Error(ex, "Exception during bar chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             ' Each GoTo leaves the Try block, so this Finally runs on every path, early exits
             ' included. Screen updating is therefore always turned back on.

@@ -47,7 +47,7 @@ Partial Public Class FrmChtCreatorColumnWIZ
                 ' is non-empty, whether or not its checkbox is ticked.
                 If TxtFront1.Text <> "" Then
                     ' An address Excel cannot parse makes XL.Range throw. That lands in the Catch
-                    ' below, where it is only logged and no message is shown.
+                    ' below, where it is logged and a message is shown.
                     testRng = XL.Range(TxtFront1.Text)
                     lenFront1 = testRng.Count
                     testRng = Nothing
@@ -247,6 +247,7 @@ Partial Public Class FrmChtCreatorColumnWIZ
             End If
         Catch ex As Exception
             Log.Error(ex, "Exception during column chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             ' This block also runs after each Exit Sub inside the Try. Every early return
             ' therefore restores screen updating, clears both flags and releases the COM

@@ -221,6 +221,7 @@ Partial Public Class FrmChtCreatorFootballWIZ
 
         Catch ex As Exception
             Log.Error(ex, "Exception during football chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             VELBENO_Language.isSpecialProcedureOn = False
             ThisApp.ScreenUpdating = True

@@ -54,7 +54,7 @@ Partial Public Class FrmChtCreatorLineWIZ
 
                 ' Counting looks only at whether the text box is empty; the CheckLine boxes play
                 ' no part here. Each non-empty address is resolved with Range. An address Excel
-                ' can't resolve throws, and the run ends in the Catch with only a log entry.
+                ' can't resolve throws, and the run ends in the Catch with a message.
                 If Not TxtLine11.Text = "" Then
                     Rng = myXL.Range(TxtLine11.Text)
                     Cnt1 = Cnt1 + Rng.Count : Rng = Nothing
@@ -1015,9 +1015,10 @@ Partial Public Class FrmChtCreatorLineWIZ
             '-----------------------------------------------------------------------------------------
 
         Catch ex As Exception
-            ' Any exception is logged and swallowed here, including an unresolvable range address
-            ' or a missing pivot name part. This handler shows the user no message.
+            ' Any exception is logged here and the user is shown a message, including an
+            ' unresolvable range address or a missing pivot name part.
             Log.Error(ex, "Exception during line chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             ' This block runs after every Exit Try as well as after an exception.
             VELBENO_Language.isSpecialProcedureOn = False

@@ -138,6 +138,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
             Log.Error(ex, "Exception during stacked chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             VELBENO_Language.isSpecialProcedureOn = False
             xlApp.ScreenUpdating = True

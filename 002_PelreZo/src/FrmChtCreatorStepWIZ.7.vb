@@ -46,7 +46,7 @@ Partial Public Class FrmChtCreatorStepWIZ
                 Dim rowCountXAxis As Integer = 0
                 If Not TxtLine11.Text = "" Then
                     ' App.Range parses the address text. Text that Excel cannot resolve throws,
-                    ' and the catch below only logs it.
+                    ' and the catch below logs it and shows a message.
                     Rng = App.Range(TxtLine11.Text)
                     rowCount11 = rowCount11 + Rng.Count
                     ' Rng is cleared after each use, so Finally holds a live reference only if a
@@ -263,7 +263,7 @@ Partial Public Class FrmChtCreatorStepWIZ
                     ' The pattern is non-greedy, so each bracketed part is captured on its own.
                     ' The text "[A] x [B]" gives Tbl11 = "A" and Tbl12 = "B", rather than one
                     ' match "A] x [B". With fewer than two bracketed parts, Matches(1) throws and
-                    ' the handler ends in the catch with no message. Bracketed parts beyond the
+                    ' the handler ends in the catch with a message. Bracketed parts beyond the
                     ' second are ignored.
                     Dim Matches As MatchCollection = Regex.Matches(CbxDataPivotName.Text, Pattern)
                     Dim Tbl11 As String = Matches(0).Groups(1).Value
@@ -1182,9 +1182,10 @@ Partial Public Class FrmChtCreatorStepWIZ
             End If
 
         Catch ex As Exception
-            ' Any failure is only logged and no message box is shown. This includes an address
+            ' Any failure is logged and a message box is shown. This includes an address
             ' Excel cannot resolve and a pivot name with fewer than two bracketed parts.
             Log.Error(ex, "Exception during line chart creation.")
+            VB.MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             ' These resets run on every exit, including each Exit Sub and each logged exception. A
             ' check that stops early therefore still leaves screen updating on and Chk False.

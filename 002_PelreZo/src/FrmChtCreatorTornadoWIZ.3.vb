@@ -273,7 +273,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 Dim AxisCounter As Integer = 0
 
                 ' Counting reads every filled text box, ticked or not, and runs before DataCheck.
-                ' A bad address throws here and lands in the Catch with no message.
+                ' A bad address throws here and lands in the Catch, which shows a message.
                 If Not TxtFront1.Text = "" Then
                     TestRange = ThisApp.Range(TxtFront1.Text)
                     LeftCounter += TestRange.Count   'Add Number of Counts to the counter 
@@ -466,6 +466,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
 
         Catch ex As Exception
             Log.Error(ex, "Exception during column chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             VELBENO_Language.isSpecialProcedureOn = False
             ThisApp.ScreenUpdating = True

@@ -778,6 +778,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
 
         Catch ex As Exception
             Log.Error(ex, "Exception during column chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
 
         Finally
             VELBENO_Language.isSpecialProcedureOn = False

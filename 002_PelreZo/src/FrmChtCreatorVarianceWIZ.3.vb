@@ -55,7 +55,7 @@ Partial Class FrmChtCreatorVarianceWIZ
 
                 If Me.TxtFront1.Text <> "" Then
                     ' An address Excel cannot parse makes Range throw. That lands in the Catch, so
-                    ' the click ends with only a log entry.
+                    ' the click ends with a log entry and a message.
                     TmpRange = appExcel.Range(Me.TxtFront1.Text)
                     frontCellCount += TmpRange.Count
                     TmpRange = Nothing
@@ -168,8 +168,8 @@ Partial Class FrmChtCreatorVarianceWIZ
                 ' Each "[...]" group is captured lazily, so a match stops at the first closing
                 ' bracket. The first group is the workbook name and the second is the sheet name.
                 ' For example, "[Book1.xlsx][Sheet1]Pivot" gives "Book1.xlsx" and "Sheet1". With
-                ' fewer than two bracketed groups, RegMatches(1) throws, and the Catch below only
-                ' logs it.
+                ' fewer than two bracketed groups, RegMatches(1) throws, and the Catch below logs
+                ' it and shows a message.
                 Dim RegExVar As String = "\[(.*?)\]"
                 Dim RegMatches As System.Text.RegularExpressions.MatchCollection = System.Text.RegularExpressions.Regex.Matches(Me.CbxDataPivotName.Text, RegExVar)
                 Dim PivotWBName As String = RegMatches(0).Groups(1).Value
@@ -321,6 +321,7 @@ Partial Class FrmChtCreatorVarianceWIZ
             End If
         Catch ex As Exception
             Log.Error(ex, "Exception during column chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             VELBENO_Language.isSpecialProcedureOn = False
 

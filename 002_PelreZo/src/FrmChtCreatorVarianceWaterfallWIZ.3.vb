@@ -40,7 +40,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfallWIZ
                 Dim countAxis As Integer = 0
                 ' These counts include every non-empty text box, whatever the state of the Check
                 ' boxes; a blank box adds zero. An address that Excel cannot resolve throws into
-                ' the Catch, which only logs it.
+                ' the Catch, which logs it and shows a message.
                 If Not (TxtFront1.Text = "") Then
                     xlRng = xlApp.Range(TxtFront1.Text)
                     countFrontDax += xlRng.Count
@@ -367,8 +367,9 @@ Partial Public Class FrmChtCreatorVarianceWaterfallWIZ
             End If
         Catch ex As Exception
             ' Failures here, including an unresolvable address or a pivot name with fewer than two
-            ' bracketed parts, end with a log entry and no message.
+            ' bracketed parts, end with a log entry and a message.
             Log.Error(ex, "Exception during column chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             VELBENO_Language.isSpecialProcedureOn = False
             xlApp.ScreenUpdating = True

@@ -336,6 +336,7 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
 
         Catch ex As Exception
             Log.Error(ex, "Exception during column chart creation.")
+            MsgBox(VELBENO_Language.MsgChartCreationError, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
         Finally
             ' This block restores global state on every path, including each early Exit Sub and
             ' any exception.
