@@ -180,6 +180,7 @@ Partial Class FrmChtCreatorColumnWIZ
                 If proc.MainWindowTitle.Contains(wbName.Substring(wbName.LastIndexOf("/") + 1)) Then
                     SetForegroundWindow(proc.MainWindowHandle)
                 End If
+                proc.Dispose()
             Next
             Me.Visible = False
             If destination Then
@@ -220,7 +221,7 @@ Partial Class FrmChtCreatorColumnWIZ
                 VELBENO_COM.Release(wb)
                 Return True
             End If
-            txtBox.Text = "'" & ws.Name & "'!" & rng.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
+            txtBox.Text = "'" & ws.Name.Replace("'", "''") & "'!" & rng.Address(ReferenceStyle:=Excel.XlReferenceStyle.xlA1)
         Catch ex As Exception
         Finally
             VELBENO_COM.Release(rngRows)
