@@ -210,7 +210,7 @@ Partial Public Class FrmChtCreatorFootballWIZ
             If destination Then
                 ' Type 8 makes Excel return a Range, and the current text is offered as the
                 ' default. On Cancel Excel returns False, which cannot be assigned to rng. That
-                ' exception lands in the empty Catch, so textbox keeps its old value.
+                ' exception lands in the InvalidCastException Catch, so textbox keeps its old value.
                 rng = xlapp.InputBox(VELBENO_Language.MsgColumnInputBoxDest, VELBENO_Language.MsgBoxTITLE, textbox.Text,,,,, 8)
             Else
                 rng = xlapp.InputBox(VELBENO_Language.MsgColumnInputBox, VELBENO_Language.MsgBoxTITLE, textbox.Text,,,,, 8)
@@ -256,11 +256,13 @@ Partial Public Class FrmChtCreatorFootballWIZ
                 End If
                 ' The sheet name is quoted so that names containing spaces still form a valid
                 ' reference.
-                textbox.Text = "'" & xlsht.Name & "'!" & rng.Address
+                textbox.Text = "'" & xlsht.Name.Replace("'", "''") & "'!" & rng.Address
             End If
 
-        Catch
-            'do nothing
+        Catch ex As InvalidCastException
+            'input box cancelled, do nothing
+        Catch ex As Exception
+            Log.Error(ex, "Error in ClickEvents")
         Finally
             Release(Rows)
             Release(Columns)
