@@ -224,12 +224,13 @@ Partial Public Class FrmChtCreatorLine
     Private Sub ToolTip1_Popup(ByVal sender As Object, ByVal e As PopupEventArgs) Handles ToolTip1.Popup
         Try
             'Create new size for the ToolTip1 based on the size of the image in the resx file
-            Dim tooltip As Bitmap = My.Resources.ColumnTp1
-            Dim width As Integer = tooltip.Width
-            Dim height As Integer = tooltip.Height
-            ' Two pixels are added for a one-pixel border on each side. A 300x200 image gives a
-            ' 302x202 tooltip, matching the (1, 1) draw offset below.
-            e.ToolTipSize = New Size(width + 2, height + 2)
+            Using tooltip As Bitmap = My.Resources.ColumnTp1
+                Dim width As Integer = tooltip.Width
+                Dim height As Integer = tooltip.Height
+                ' Two pixels are added for a one-pixel border on each side. A 300x200 image gives a
+                ' 302x202 tooltip, matching the (1, 1) draw offset below.
+                e.ToolTipSize = New Size(width + 2, height + 2)
+            End Using
         Catch ex As Exception
             Log.Error(ex, "Error in ToolTip1_Popup event")
         End Try
@@ -238,11 +239,12 @@ Partial Public Class FrmChtCreatorLine
     Private Sub ToolTip1_Draw(ByVal sender As Object, ByVal e As DrawToolTipEventArgs) Handles ToolTip1.Draw
         Try
             'Paint ToolTip1 using the image from the resx file
-            Dim tooltip As Image = My.Resources.ColumnTp1
-            ' The background and border are drawn first so the image ends up on top of them.
-            e.DrawBackground()
-            e.DrawBorder()
-            e.Graphics.DrawImage(tooltip, 1, 1)
+            Using tooltip As Image = My.Resources.ColumnTp1
+                ' The background and border are drawn first so the image ends up on top of them.
+                e.DrawBackground()
+                e.DrawBorder()
+                e.Graphics.DrawImage(tooltip, 1, 1)
+            End Using
         Catch ex As Exception
             Log.Error(ex, "Error in Tooltip1_Draw event")
         End Try
@@ -274,6 +276,7 @@ Partial Public Class FrmChtCreatorLine
                 If p.MainWindowTitle.Contains(FullPath.Substring(FullPath.LastIndexOf("/") + 1)) Then
                     SetForegroundWindow(p.MainWindowHandle)
                 End If
+                p.Dispose()
             Next
             ' The dialog is hidden so cells can be clicked. The Finally block always shows it
             ' again.
@@ -331,7 +334,7 @@ Partial Public Class FrmChtCreatorLine
 
             ' The sheet name is quoted so names with spaces still parse. Address uses absolute A1
             ' style by default, giving for example 'Data'!$B$2:$B$13.
-            textbox.Text = "'" & xlSheet.Name & "'!" &
+            textbox.Text = "'" & xlSheet.Name.Replace("'", "''") & "'!" &
                 xlRng.Address(, , Microsoft.Office.Interop.Excel.XlReferenceStyle.xlA1, )
             Return False
         Catch ex As Exception

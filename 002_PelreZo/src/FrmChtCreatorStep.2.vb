@@ -227,12 +227,13 @@ Partial Public Class FrmChtCreatorStep
     Private Sub ToolTip1_Popup(ByVal sender As Object, ByVal e As PopupEventArgs) Handles ToolTip1.Popup
         Try
             'Create new size for the ToolTip1 based on the size of the image in the resx file
-            Dim tooltip As Bitmap = My.Resources.ColumnTp1
-            Dim width As Integer = tooltip.Width
-            Dim height As Integer = tooltip.Height
-            ' Two pixels are added for a one-pixel border on each side. A 300x200 image gives a
-            ' 302x202 tooltip, matching the (1, 1) draw offset below.
-            e.ToolTipSize = New Size(width + 2, height + 2)
+            Using tooltip As Bitmap = My.Resources.ColumnTp1
+                Dim width As Integer = tooltip.Width
+                Dim height As Integer = tooltip.Height
+                ' Two pixels are added for a one-pixel border on each side. A 300x200 image gives a
+                ' 302x202 tooltip, matching the (1, 1) draw offset below.
+                e.ToolTipSize = New Size(width + 2, height + 2)
+            End Using
         Catch ex As Exception
             Log.Error(ex, "Error in ToolTip1_Popup event")
         End Try
@@ -241,11 +242,12 @@ Partial Public Class FrmChtCreatorStep
     Private Sub ToolTip1_Draw(ByVal sender As Object, ByVal e As DrawToolTipEventArgs) Handles ToolTip1.Draw
         Try
             'Paint ToolTip1 using the image from the resx file
-            Dim tooltip As Image = My.Resources.ColumnTp1
-            ' The background and border are drawn first so the image ends up on top of them.
-            e.DrawBackground()
-            e.DrawBorder()
-            e.Graphics.DrawImage(tooltip, 1, 1)
+            Using tooltip As Image = My.Resources.ColumnTp1
+                ' The background and border are drawn first so the image ends up on top of them.
+                e.DrawBackground()
+                e.DrawBorder()
+                e.Graphics.DrawImage(tooltip, 1, 1)
+            End Using
         Catch ex As Exception
             Log.Error(ex, "Error in Tooltip1_Draw event")
         End Try

@@ -252,13 +252,14 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
     End Sub
     Private Sub ToolTip1_Popup(sender As Object, e As PopupEventArgs) Handles ToolTip1.Popup
         Try
-            Dim pic As Bitmap = My.Resources.ColumnTp1
-            Dim picString, picHeight As Integer
-            picString = pic.Width
-            picHeight = pic.Height
-            ' The extra 2 pixels make room for the 1-pixel border on each side, matching DrawImage
-            ' at (1, 1). A 300 x 200 picture gives a 302 x 202 tooltip. picString holds the width.
-            e.ToolTipSize = New Size(picString + 2, picHeight + 2)
+            Using pic As Bitmap = My.Resources.ColumnTp1
+                Dim picString, picHeight As Integer
+                picString = pic.Width
+                picHeight = pic.Height
+                ' The extra 2 pixels make room for the 1-pixel border on each side, matching DrawImage
+                ' at (1, 1). A 300 x 200 picture gives a 302 x 202 tooltip. picString holds the width.
+                e.ToolTipSize = New Size(picString + 2, picHeight + 2)
+            End Using
         Catch ex As Exception
             log.Error(ex, "Error in ToolTip1_Popup event")
         End Try
@@ -267,13 +268,14 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
     Private Sub ToolTip1_Draw(sender As Object, e As DrawToolTipEventArgs) Handles ToolTip1.Draw
         Try
             'load pic from reesources
-            Dim pic As Image = My.Resources.ColumnTp1
-            'draw the background of tooltip
-            e.DrawBackground()
-            'draw the border
-            e.DrawBorder()
-            'fill tooltip with picture
-            e.Graphics.DrawImage(pic, 1, 1)
+            Using pic As Image = My.Resources.ColumnTp1
+                'draw the background of tooltip
+                e.DrawBackground()
+                'draw the border
+                e.DrawBorder()
+                'fill tooltip with picture
+                e.Graphics.DrawImage(pic, 1, 1)
+            End Using
         Catch ex As Exception
             log.Error(ex, "tooltip draw error")
         End Try
