@@ -57,104 +57,104 @@ Partial Public Class FrmChtCreatorLineWIZ
                 ' can't resolve throws, and the run ends in the Catch with a message.
                 If Not TxtLine11.Text = "" Then
                     Rng = myXL.Range(TxtLine11.Text)
-                    Cnt1 = Cnt1 + Rng.Count : Rng = Nothing
+                    Cnt1 = Cnt1 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine12.Text = "" Then
                     Rng = myXL.Range(TxtLine12.Text)
-                    Cnt1 = Cnt1 + Rng.Count : Rng = Nothing
+                    Cnt1 = Cnt1 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine13.Text = "" Then
                     Rng = myXL.Range(TxtLine13.Text)
-                    Cnt1 = Cnt1 + Rng.Count : Rng = Nothing
+                    Cnt1 = Cnt1 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine14.Text = "" Then
                     Rng = myXL.Range(TxtLine14.Text)
-                    Cnt1 = Cnt1 + Rng.Count : Rng = Nothing
+                    Cnt1 = Cnt1 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 If Not TxtLine21.Text = "" Then
                     Rng = myXL.Range(TxtLine21.Text)
-                    Cnt2 = Cnt2 + Rng.Count : Rng = Nothing
+                    Cnt2 = Cnt2 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine22.Text = "" Then
                     Rng = myXL.Range(TxtLine22.Text)
-                    Cnt2 = Cnt2 + Rng.Count : Rng = Nothing
+                    Cnt2 = Cnt2 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine23.Text = "" Then
                     Rng = myXL.Range(TxtLine23.Text)
-                    Cnt2 = Cnt2 + Rng.Count : Rng = Nothing
+                    Cnt2 = Cnt2 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine24.Text = "" Then
                     Rng = myXL.Range(TxtLine24.Text)
-                    Cnt2 = Cnt2 + Rng.Count : Rng = Nothing
+                    Cnt2 = Cnt2 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 If Not TxtLine31.Text = "" Then
                     Rng = myXL.Range(TxtLine31.Text)
-                    Cnt3 = Cnt3 + Rng.Count : Rng = Nothing
+                    Cnt3 = Cnt3 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine32.Text = "" Then
                     Rng = myXL.Range(TxtLine32.Text)
-                    Cnt3 = Cnt3 + Rng.Count : Rng = Nothing
+                    Cnt3 = Cnt3 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine33.Text = "" Then
                     Rng = myXL.Range(TxtLine33.Text)
-                    Cnt3 = Cnt3 + Rng.Count : Rng = Nothing
+                    Cnt3 = Cnt3 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine34.Text = "" Then
                     Rng = myXL.Range(TxtLine34.Text)
-                    Cnt3 = Cnt3 + Rng.Count : Rng = Nothing
+                    Cnt3 = Cnt3 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 If Not TxtLine41.Text = "" Then
                     Rng = myXL.Range(TxtLine41.Text)
-                    Cnt4 = Cnt4 + Rng.Count : Rng = Nothing
+                    Cnt4 = Cnt4 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine42.Text = "" Then
                     Rng = myXL.Range(TxtLine42.Text)
-                    Cnt4 = Cnt4 + Rng.Count : Rng = Nothing
+                    Cnt4 = Cnt4 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine43.Text = "" Then
                     Rng = myXL.Range(TxtLine43.Text)
-                    Cnt4 = Cnt4 + Rng.Count : Rng = Nothing
+                    Cnt4 = Cnt4 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine44.Text = "" Then
                     Rng = myXL.Range(TxtLine44.Text)
-                    Cnt4 = Cnt4 + Rng.Count : Rng = Nothing
+                    Cnt4 = Cnt4 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 If Not TxtLine51.Text = "" Then
                     Rng = myXL.Range(TxtLine51.Text)
-                    Cnt5 = Cnt5 + Rng.Count : Rng = Nothing
+                    Cnt5 = Cnt5 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine52.Text = "" Then
                     Rng = myXL.Range(TxtLine52.Text)
-                    Cnt5 = Cnt5 + Rng.Count : Rng = Nothing
+                    Cnt5 = Cnt5 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine53.Text = "" Then
                     Rng = myXL.Range(TxtLine53.Text)
-                    Cnt5 = Cnt5 + Rng.Count : Rng = Nothing
+                    Cnt5 = Cnt5 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine54.Text = "" Then
                     Rng = myXL.Range(TxtLine54.Text)
-                    Cnt5 = Cnt5 + Rng.Count : Rng = Nothing
+                    Cnt5 = Cnt5 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 If Not TxtLine61.Text = "" Then
                     Rng = myXL.Range(TxtLine61.Text)
-                    Cnt6 = Cnt6 + Rng.Count : Rng = Nothing
+                    Cnt6 = Cnt6 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine62.Text = "" Then
                     Rng = myXL.Range(TxtLine62.Text)
-                    Cnt6 = Cnt6 + Rng.Count : Rng = Nothing
+                    Cnt6 = Cnt6 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine63.Text = "" Then
                     Rng = myXL.Range(TxtLine63.Text)
-                    Cnt6 = Cnt6 + Rng.Count : Rng = Nothing
+                    Cnt6 = Cnt6 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtLine64.Text = "" Then
                     Rng = myXL.Range(TxtLine64.Text)
-                    Cnt6 = Cnt6 + Rng.Count : Rng = Nothing
+                    Cnt6 = Cnt6 + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 ' CntMax is the cell count of the longest group. Example: group 1 with A1:A10 and
@@ -164,19 +164,19 @@ Partial Public Class FrmChtCreatorLineWIZ
 
                 If Not TxtXaxis1.Text = "" Then
                     Rng = myXL.Range(TxtXaxis1.Text)
-                    CntXaxis = CntXaxis + Rng.Count : Rng = Nothing
+                    CntXaxis = CntXaxis + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtXaxis2.Text = "" Then
                     Rng = myXL.Range(TxtXaxis2.Text)
-                    CntXaxis = CntXaxis + Rng.Count : Rng = Nothing
+                    CntXaxis = CntXaxis + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtXaxis3.Text = "" Then
                     Rng = myXL.Range(TxtXaxis3.Text)
-                    CntXaxis = CntXaxis + Rng.Count : Rng = Nothing
+                    CntXaxis = CntXaxis + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
                 If Not TxtXaxis4.Text = "" Then
                     Rng = myXL.Range(TxtXaxis4.Text)
-                    CntXaxis = CntXaxis + Rng.Count : Rng = Nothing
+                    CntXaxis = CntXaxis + Rng.Count : VELBENO_COM.Release(Rng) : Rng = Nothing
                 End If
 
                 ' Only an axis strictly longer than the longest group is refused; an equal or
@@ -563,37 +563,36 @@ Partial Public Class FrmChtCreatorLineWIZ
                     End Select
                 Next i
 
-                ' A line format joins the list whenever its combo box has a selection, whether or
-                ' not that line is ticked. Slots fill in box order from the first selected one, so
-                ' a skipped selection shifts the later ones forward.
-                If Me.CbxFormatLine12.SelectedIndex >= 0 Then LineFormat1.Add(Me.CbxFormatLine12.SelectedIndex)
-                If Me.CbxFormatLine13.SelectedIndex >= 0 Then LineFormat1.Add(Me.CbxFormatLine13.SelectedIndex)
-                If Me.CbxFormatLine14.SelectedIndex >= 0 Then LineFormat1.Add(Me.CbxFormatLine14.SelectedIndex)
+                ' A line format joins the list under the same condition as its series name, so
+                ' each format slot belongs to the series in the same name slot.
+                If Me.CheckLine12.Checked And Not Me.TxtLine12.Text = "" Then LineFormat1.Add(Me.CbxFormatLine12.SelectedIndex)
+                If Me.CheckLine13.Checked And Not Me.TxtLine13.Text = "" Then LineFormat1.Add(Me.CbxFormatLine13.SelectedIndex)
+                If Me.CheckLine14.Checked And Not Me.TxtLine14.Text = "" Then LineFormat1.Add(Me.CbxFormatLine14.SelectedIndex)
 
-                If Me.CbxFormatLine21.SelectedIndex >= 0 Then LineFormat2.Add(Me.CbxFormatLine21.SelectedIndex)
-                If Me.CbxFormatLine22.SelectedIndex >= 0 Then LineFormat2.Add(Me.CbxFormatLine22.SelectedIndex)
-                If Me.CbxFormatLine23.SelectedIndex >= 0 Then LineFormat2.Add(Me.CbxFormatLine23.SelectedIndex)
-                If Me.CbxFormatLine24.SelectedIndex >= 0 Then LineFormat2.Add(Me.CbxFormatLine24.SelectedIndex)
+                If Me.CheckLine21.Checked And Not Me.TxtLine21.Text = "" Then LineFormat2.Add(Me.CbxFormatLine21.SelectedIndex)
+                If Me.CheckLine22.Checked And Not Me.TxtLine22.Text = "" Then LineFormat2.Add(Me.CbxFormatLine22.SelectedIndex)
+                If Me.CheckLine23.Checked And Not Me.TxtLine23.Text = "" Then LineFormat2.Add(Me.CbxFormatLine23.SelectedIndex)
+                If Me.CheckLine24.Checked And Not Me.TxtLine24.Text = "" Then LineFormat2.Add(Me.CbxFormatLine24.SelectedIndex)
 
-                If Me.CbxFormatLine31.SelectedIndex >= 0 Then LineFormat3.Add(Me.CbxFormatLine31.SelectedIndex)
-                If Me.CbxFormatLine32.SelectedIndex >= 0 Then LineFormat3.Add(Me.CbxFormatLine32.SelectedIndex)
-                If Me.CbxFormatLine33.SelectedIndex >= 0 Then LineFormat3.Add(Me.CbxFormatLine33.SelectedIndex)
-                If Me.CbxFormatLine34.SelectedIndex >= 0 Then LineFormat3.Add(Me.CbxFormatLine34.SelectedIndex)
+                If Me.CheckLine31.Checked And Not Me.TxtLine31.Text = "" Then LineFormat3.Add(Me.CbxFormatLine31.SelectedIndex)
+                If Me.CheckLine32.Checked And Not Me.TxtLine32.Text = "" Then LineFormat3.Add(Me.CbxFormatLine32.SelectedIndex)
+                If Me.CheckLine33.Checked And Not Me.TxtLine33.Text = "" Then LineFormat3.Add(Me.CbxFormatLine33.SelectedIndex)
+                If Me.CheckLine34.Checked And Not Me.TxtLine34.Text = "" Then LineFormat3.Add(Me.CbxFormatLine34.SelectedIndex)
 
-                If Me.CbxFormatLine41.SelectedIndex >= 0 Then LineFormat4.Add(Me.CbxFormatLine41.SelectedIndex)
-                If Me.CbxFormatLine42.SelectedIndex >= 0 Then LineFormat4.Add(Me.CbxFormatLine42.SelectedIndex)
-                If Me.CbxFormatLine43.SelectedIndex >= 0 Then LineFormat4.Add(Me.CbxFormatLine43.SelectedIndex)
-                If Me.CbxFormatLine44.SelectedIndex >= 0 Then LineFormat4.Add(Me.CbxFormatLine44.SelectedIndex)
+                If Me.CheckLine41.Checked And Not Me.TxtLine41.Text = "" Then LineFormat4.Add(Me.CbxFormatLine41.SelectedIndex)
+                If Me.CheckLine42.Checked And Not Me.TxtLine42.Text = "" Then LineFormat4.Add(Me.CbxFormatLine42.SelectedIndex)
+                If Me.CheckLine43.Checked And Not Me.TxtLine43.Text = "" Then LineFormat4.Add(Me.CbxFormatLine43.SelectedIndex)
+                If Me.CheckLine44.Checked And Not Me.TxtLine44.Text = "" Then LineFormat4.Add(Me.CbxFormatLine44.SelectedIndex)
 
-                If Me.CbxFormatLine51.SelectedIndex >= 0 Then LineFormat5.Add(Me.CbxFormatLine51.SelectedIndex)
-                If Me.CbxFormatLine52.SelectedIndex >= 0 Then LineFormat5.Add(Me.CbxFormatLine52.SelectedIndex)
-                If Me.CbxFormatLine53.SelectedIndex >= 0 Then LineFormat5.Add(Me.CbxFormatLine53.SelectedIndex)
-                If Me.CbxFormatLine54.SelectedIndex >= 0 Then LineFormat5.Add(Me.CbxFormatLine54.SelectedIndex)
+                If Me.CheckLine51.Checked And Not Me.TxtLine51.Text = "" Then LineFormat5.Add(Me.CbxFormatLine51.SelectedIndex)
+                If Me.CheckLine52.Checked And Not Me.TxtLine52.Text = "" Then LineFormat5.Add(Me.CbxFormatLine52.SelectedIndex)
+                If Me.CheckLine53.Checked And Not Me.TxtLine53.Text = "" Then LineFormat5.Add(Me.CbxFormatLine53.SelectedIndex)
+                If Me.CheckLine54.Checked And Not Me.TxtLine54.Text = "" Then LineFormat5.Add(Me.CbxFormatLine54.SelectedIndex)
 
-                If Me.CbxFormatLine61.SelectedIndex >= 0 Then LineFormat6.Add(Me.CbxFormatLine61.SelectedIndex)
-                If Me.CbxFormatLine62.SelectedIndex >= 0 Then LineFormat6.Add(Me.CbxFormatLine62.SelectedIndex)
-                If Me.CbxFormatLine63.SelectedIndex >= 0 Then LineFormat6.Add(Me.CbxFormatLine63.SelectedIndex)
-                If Me.CbxFormatLine64.SelectedIndex >= 0 Then LineFormat6.Add(Me.CbxFormatLine64.SelectedIndex)
+                If Me.CheckLine61.Checked And Not Me.TxtLine61.Text = "" Then LineFormat6.Add(Me.CbxFormatLine61.SelectedIndex)
+                If Me.CheckLine62.Checked And Not Me.TxtLine62.Text = "" Then LineFormat6.Add(Me.CbxFormatLine62.SelectedIndex)
+                If Me.CheckLine63.Checked And Not Me.TxtLine63.Text = "" Then LineFormat6.Add(Me.CbxFormatLine63.SelectedIndex)
+                If Me.CheckLine64.Checked And Not Me.TxtLine64.Text = "" Then LineFormat6.Add(Me.CbxFormatLine64.SelectedIndex)
 
                 For i As Integer = 1 To LineFormat1.Count
                     Select Case i
@@ -666,42 +665,42 @@ Partial Public Class FrmChtCreatorLineWIZ
                     End Select
                 Next i
 
-                ' Only True is ever added, so these lists record how many marker boxes are ticked,
-                ' not which ones. The loops below set the first n ChkMk flags of the group to
-                ' True. Example: ticking CheckMarkers22 and CheckMarkers24 gives ChkMk21 = True
-                ' and ChkMk22 = True, while ChkMk23 and ChkMk24 stay False.
-                If Me.CheckMarkers11.Checked = True Then CheckPt1.Add(Me.CheckMarkers11.Checked)
-                If Me.CheckMarkers12.Checked = True Then CheckPt1.Add(Me.CheckMarkers12.Checked)
-                If Me.CheckMarkers13.Checked = True Then CheckPt1.Add(Me.CheckMarkers13.Checked)
-                If Me.CheckMarkers14.Checked = True Then CheckPt1.Add(Me.CheckMarkers14.Checked)
+                ' Each kept series adds the state of its own marker box, so the ChkMk flags follow
+                ' the series slots. The first series of group 1 is always kept. Example: with
+                ' lines 21 to 24 kept, ticking CheckMarkers22 and CheckMarkers24 gives ChkMk22 =
+                ' True and ChkMk24 = True, while ChkMk21 and ChkMk23 stay False.
+                CheckPt1.Add(Me.CheckMarkers11.Checked)
+                If Me.CheckLine12.Checked And Not Me.TxtLine12.Text = "" Then CheckPt1.Add(Me.CheckMarkers12.Checked)
+                If Me.CheckLine13.Checked And Not Me.TxtLine13.Text = "" Then CheckPt1.Add(Me.CheckMarkers13.Checked)
+                If Me.CheckLine14.Checked And Not Me.TxtLine14.Text = "" Then CheckPt1.Add(Me.CheckMarkers14.Checked)
 
-                If Me.CheckMarkers21.Checked = True Then CheckPt2.Add(Me.CheckMarkers21.Checked)
-                If Me.CheckMarkers22.Checked = True Then CheckPt2.Add(Me.CheckMarkers22.Checked)
-                If Me.CheckMarkers23.Checked = True Then CheckPt2.Add(Me.CheckMarkers23.Checked)
-                If Me.CheckMarkers24.Checked = True Then CheckPt2.Add(Me.CheckMarkers24.Checked)
+                If Me.CheckLine21.Checked And Not Me.TxtLine21.Text = "" Then CheckPt2.Add(Me.CheckMarkers21.Checked)
+                If Me.CheckLine22.Checked And Not Me.TxtLine22.Text = "" Then CheckPt2.Add(Me.CheckMarkers22.Checked)
+                If Me.CheckLine23.Checked And Not Me.TxtLine23.Text = "" Then CheckPt2.Add(Me.CheckMarkers23.Checked)
+                If Me.CheckLine24.Checked And Not Me.TxtLine24.Text = "" Then CheckPt2.Add(Me.CheckMarkers24.Checked)
 
-                If Me.CheckMarkers31.Checked = True Then CheckPt3.Add(Me.CheckMarkers31.Checked)
-                If Me.CheckMarkers32.Checked = True Then CheckPt3.Add(Me.CheckMarkers32.Checked)
-                If Me.CheckMarkers33.Checked = True Then CheckPt3.Add(Me.CheckMarkers33.Checked)
-                If Me.CheckMarkers34.Checked = True Then CheckPt3.Add(Me.CheckMarkers34.Checked)
+                If Me.CheckLine31.Checked And Not Me.TxtLine31.Text = "" Then CheckPt3.Add(Me.CheckMarkers31.Checked)
+                If Me.CheckLine32.Checked And Not Me.TxtLine32.Text = "" Then CheckPt3.Add(Me.CheckMarkers32.Checked)
+                If Me.CheckLine33.Checked And Not Me.TxtLine33.Text = "" Then CheckPt3.Add(Me.CheckMarkers33.Checked)
+                If Me.CheckLine34.Checked And Not Me.TxtLine34.Text = "" Then CheckPt3.Add(Me.CheckMarkers34.Checked)
 
-                If Me.CheckMarkers41.Checked = True Then CheckPt4.Add(Me.CheckMarkers41.Checked)
-                If Me.CheckMarkers42.Checked = True Then CheckPt4.Add(Me.CheckMarkers42.Checked)
-                If Me.CheckMarkers43.Checked = True Then CheckPt4.Add(Me.CheckMarkers43.Checked)
-                If Me.CheckMarkers44.Checked = True Then CheckPt4.Add(Me.CheckMarkers44.Checked)
+                If Me.CheckLine41.Checked And Not Me.TxtLine41.Text = "" Then CheckPt4.Add(Me.CheckMarkers41.Checked)
+                If Me.CheckLine42.Checked And Not Me.TxtLine42.Text = "" Then CheckPt4.Add(Me.CheckMarkers42.Checked)
+                If Me.CheckLine43.Checked And Not Me.TxtLine43.Text = "" Then CheckPt4.Add(Me.CheckMarkers43.Checked)
+                If Me.CheckLine44.Checked And Not Me.TxtLine44.Text = "" Then CheckPt4.Add(Me.CheckMarkers44.Checked)
 
-                If Me.CheckMarkers51.Checked = True Then CheckPt5.Add(Me.CheckMarkers51.Checked)
-                If Me.CheckMarkers52.Checked = True Then CheckPt5.Add(Me.CheckMarkers52.Checked)
-                If Me.CheckMarkers53.Checked = True Then CheckPt5.Add(Me.CheckMarkers53.Checked)
-                If Me.CheckMarkers54.Checked = True Then CheckPt5.Add(Me.CheckMarkers54.Checked)
+                If Me.CheckLine51.Checked And Not Me.TxtLine51.Text = "" Then CheckPt5.Add(Me.CheckMarkers51.Checked)
+                If Me.CheckLine52.Checked And Not Me.TxtLine52.Text = "" Then CheckPt5.Add(Me.CheckMarkers52.Checked)
+                If Me.CheckLine53.Checked And Not Me.TxtLine53.Text = "" Then CheckPt5.Add(Me.CheckMarkers53.Checked)
+                If Me.CheckLine54.Checked And Not Me.TxtLine54.Text = "" Then CheckPt5.Add(Me.CheckMarkers54.Checked)
 
-                If Me.CheckMarkers61.Checked = True Then CheckPt6.Add(Me.CheckMarkers61.Checked)
-                If Me.CheckMarkers62.Checked = True Then CheckPt6.Add(Me.CheckMarkers62.Checked)
-                If Me.CheckMarkers63.Checked = True Then CheckPt6.Add(Me.CheckMarkers63.Checked)
-                If Me.CheckMarkers64.Checked = True Then CheckPt6.Add(Me.CheckMarkers64.Checked)
+                If Me.CheckLine61.Checked And Not Me.TxtLine61.Text = "" Then CheckPt6.Add(Me.CheckMarkers61.Checked)
+                If Me.CheckLine62.Checked And Not Me.TxtLine62.Text = "" Then CheckPt6.Add(Me.CheckMarkers62.Checked)
+                If Me.CheckLine63.Checked And Not Me.TxtLine63.Text = "" Then CheckPt6.Add(Me.CheckMarkers63.Checked)
+                If Me.CheckLine64.Checked And Not Me.TxtLine64.Text = "" Then CheckPt6.Add(Me.CheckMarkers64.Checked)
 
-                ' After this loop, a group with k ticked marker boxes has True in its first k
-                ' ChkMk slots and False after them.
+                ' After this loop, each ChkMk slot holds the marker box state of the series in the
+                ' same slot, and slots beyond the kept series stay False.
                 For i As Integer = 1 To CheckPt1.Count
                     Select Case i
                         Case 1
@@ -775,43 +774,43 @@ Partial Public Class FrmChtCreatorLineWIZ
                     End Select
                 Next i
 
-                ' Marker formats are also taken by selection alone, independent of the
-                ' CheckMarkers boxes, and compacted in box order.
-                If Me.CbxFormatMarkers11.SelectedIndex >= 0 Then PatFormat1.Add(Me.CbxFormatMarkers11.SelectedIndex)
-                If Me.CbxFormatMarkers12.SelectedIndex >= 0 Then PatFormat1.Add(Me.CbxFormatMarkers12.SelectedIndex)
-                If Me.CbxFormatMarkers13.SelectedIndex >= 0 Then PatFormat1.Add(Me.CbxFormatMarkers13.SelectedIndex)
-                If Me.CbxFormatMarkers14.SelectedIndex >= 0 Then PatFormat1.Add(Me.CbxFormatMarkers14.SelectedIndex)
+                ' Marker formats follow the series slots in the same way; a kept series without a
+                ' selection adds -1, which the fallback further down replaces.
+                PatFormat1.Add(Me.CbxFormatMarkers11.SelectedIndex)
+                If Me.CheckLine12.Checked And Not Me.TxtLine12.Text = "" Then PatFormat1.Add(Me.CbxFormatMarkers12.SelectedIndex)
+                If Me.CheckLine13.Checked And Not Me.TxtLine13.Text = "" Then PatFormat1.Add(Me.CbxFormatMarkers13.SelectedIndex)
+                If Me.CheckLine14.Checked And Not Me.TxtLine14.Text = "" Then PatFormat1.Add(Me.CbxFormatMarkers14.SelectedIndex)
 
-                If Me.CbxFormatMarkers21.SelectedIndex >= 0 Then PatFormat2.Add(Me.CbxFormatMarkers21.SelectedIndex)
-                If Me.CbxFormatMarkers22.SelectedIndex >= 0 Then PatFormat2.Add(Me.CbxFormatMarkers22.SelectedIndex)
-                If Me.CbxFormatMarkers23.SelectedIndex >= 0 Then PatFormat2.Add(Me.CbxFormatMarkers23.SelectedIndex)
-                If Me.CbxFormatMarkers24.SelectedIndex >= 0 Then PatFormat2.Add(Me.CbxFormatMarkers24.SelectedIndex)
+                If Me.CheckLine21.Checked And Not Me.TxtLine21.Text = "" Then PatFormat2.Add(Me.CbxFormatMarkers21.SelectedIndex)
+                If Me.CheckLine22.Checked And Not Me.TxtLine22.Text = "" Then PatFormat2.Add(Me.CbxFormatMarkers22.SelectedIndex)
+                If Me.CheckLine23.Checked And Not Me.TxtLine23.Text = "" Then PatFormat2.Add(Me.CbxFormatMarkers23.SelectedIndex)
+                If Me.CheckLine24.Checked And Not Me.TxtLine24.Text = "" Then PatFormat2.Add(Me.CbxFormatMarkers24.SelectedIndex)
 
-                If Me.CbxFormatMarkers31.SelectedIndex >= 0 Then PatFormat3.Add(Me.CbxFormatMarkers31.SelectedIndex)
-                If Me.CbxFormatMarkers32.SelectedIndex >= 0 Then PatFormat3.Add(Me.CbxFormatMarkers32.SelectedIndex)
-                If Me.CbxFormatMarkers33.SelectedIndex >= 0 Then PatFormat3.Add(Me.CbxFormatMarkers33.SelectedIndex)
-                If Me.CbxFormatMarkers34.SelectedIndex >= 0 Then PatFormat3.Add(Me.CbxFormatMarkers34.SelectedIndex)
+                If Me.CheckLine31.Checked And Not Me.TxtLine31.Text = "" Then PatFormat3.Add(Me.CbxFormatMarkers31.SelectedIndex)
+                If Me.CheckLine32.Checked And Not Me.TxtLine32.Text = "" Then PatFormat3.Add(Me.CbxFormatMarkers32.SelectedIndex)
+                If Me.CheckLine33.Checked And Not Me.TxtLine33.Text = "" Then PatFormat3.Add(Me.CbxFormatMarkers33.SelectedIndex)
+                If Me.CheckLine34.Checked And Not Me.TxtLine34.Text = "" Then PatFormat3.Add(Me.CbxFormatMarkers34.SelectedIndex)
 
-                If Me.CbxFormatMarkers41.SelectedIndex >= 0 Then PatFormat4.Add(Me.CbxFormatMarkers41.SelectedIndex)
-                If Me.CbxFormatMarkers42.SelectedIndex >= 0 Then PatFormat4.Add(Me.CbxFormatMarkers42.SelectedIndex)
-                If Me.CbxFormatMarkers43.SelectedIndex >= 0 Then PatFormat4.Add(Me.CbxFormatMarkers43.SelectedIndex)
-                If Me.CbxFormatMarkers44.SelectedIndex >= 0 Then PatFormat4.Add(Me.CbxFormatMarkers44.SelectedIndex)
+                If Me.CheckLine41.Checked And Not Me.TxtLine41.Text = "" Then PatFormat4.Add(Me.CbxFormatMarkers41.SelectedIndex)
+                If Me.CheckLine42.Checked And Not Me.TxtLine42.Text = "" Then PatFormat4.Add(Me.CbxFormatMarkers42.SelectedIndex)
+                If Me.CheckLine43.Checked And Not Me.TxtLine43.Text = "" Then PatFormat4.Add(Me.CbxFormatMarkers43.SelectedIndex)
+                If Me.CheckLine44.Checked And Not Me.TxtLine44.Text = "" Then PatFormat4.Add(Me.CbxFormatMarkers44.SelectedIndex)
 
-                If Me.CbxFormatMarkers51.SelectedIndex >= 0 Then PatFormat5.Add(Me.CbxFormatMarkers51.SelectedIndex)
-                If Me.CbxFormatMarkers52.SelectedIndex >= 0 Then PatFormat5.Add(Me.CbxFormatMarkers52.SelectedIndex)
-                If Me.CbxFormatMarkers53.SelectedIndex >= 0 Then PatFormat5.Add(Me.CbxFormatMarkers53.SelectedIndex)
-                If Me.CbxFormatMarkers54.SelectedIndex >= 0 Then PatFormat5.Add(Me.CbxFormatMarkers54.SelectedIndex)
+                If Me.CheckLine51.Checked And Not Me.TxtLine51.Text = "" Then PatFormat5.Add(Me.CbxFormatMarkers51.SelectedIndex)
+                If Me.CheckLine52.Checked And Not Me.TxtLine52.Text = "" Then PatFormat5.Add(Me.CbxFormatMarkers52.SelectedIndex)
+                If Me.CheckLine53.Checked And Not Me.TxtLine53.Text = "" Then PatFormat5.Add(Me.CbxFormatMarkers53.SelectedIndex)
+                If Me.CheckLine54.Checked And Not Me.TxtLine54.Text = "" Then PatFormat5.Add(Me.CbxFormatMarkers54.SelectedIndex)
 
-                If Me.CbxFormatMarkers61.SelectedIndex >= 0 Then PatFormat6.Add(Me.CbxFormatMarkers61.SelectedIndex)
-                If Me.CbxFormatMarkers62.SelectedIndex >= 0 Then PatFormat6.Add(Me.CbxFormatMarkers62.SelectedIndex)
-                If Me.CbxFormatMarkers63.SelectedIndex >= 0 Then PatFormat6.Add(Me.CbxFormatMarkers63.SelectedIndex)
-                If Me.CbxFormatMarkers64.SelectedIndex >= 0 Then PatFormat6.Add(Me.CbxFormatMarkers64.SelectedIndex)
+                If Me.CheckLine61.Checked And Not Me.TxtLine61.Text = "" Then PatFormat6.Add(Me.CbxFormatMarkers61.SelectedIndex)
+                If Me.CheckLine62.Checked And Not Me.TxtLine62.Text = "" Then PatFormat6.Add(Me.CbxFormatMarkers62.SelectedIndex)
+                If Me.CheckLine63.Checked And Not Me.TxtLine63.Text = "" Then PatFormat6.Add(Me.CbxFormatMarkers63.SelectedIndex)
+                If Me.CheckLine64.Checked And Not Me.TxtLine64.Text = "" Then PatFormat6.Add(Me.CbxFormatMarkers64.SelectedIndex)
 
                 ' The loop starts at 0, so Case 0 first sets all four marker formats of the group
                 ' to -1, meaning "none chosen". Cases 1 to n then overwrite only as many slots as
-                ' the list holds. Example: if only CbxFormatMarkers23 has a selection, at index 5,
-                ' then PatFmt21 = 5 and PatFmt22 to PatFmt24 stay -1. The fallback further down
-                ' tests for exactly this -1.
+                ' the list holds. Example: with lines 21 and 22 kept and only CbxFormatMarkers22
+                ' selected, at index 2, PatFmt22 = 2 while PatFmt21, PatFmt23 and PatFmt24 stay -1.
+                ' The fallback further down tests for exactly this -1.
                 For i As Integer = 0 To PatFormat1.Count
                     Select Case i
                         Case 0
@@ -1025,8 +1024,8 @@ Partial Public Class FrmChtCreatorLineWIZ
             'error management results
             myXL.ScreenUpdating = True
             ' Chk is set True only on the pivot-in-selection exit. Resetting it here means it is
-            ' False whenever this method returns. Rng is set to Nothing after each use in the
-            ' counting code, and is released here on every path.
+            ' False whenever this method returns. Rng is released and set to Nothing after each
+            ' use in the counting code, and is released here on every path.
             VELBENO_COM.Release(Rng) : VELBENO_COM.Release(myWs) : VELBENO_COM.Release(myWb) : Chk = False
         End Try
 
