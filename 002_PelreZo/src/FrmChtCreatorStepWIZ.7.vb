@@ -759,40 +759,38 @@ Partial Public Class FrmChtCreatorStepWIZ
                     Next i
 
                     'Formats
-                    If CbxFormatLine12.SelectedIndex >= 0 Then lstFormats1.Add(CbxFormatLine12.SelectedIndex)
-                    If CbxFormatLine13.SelectedIndex >= 0 Then lstFormats1.Add(CbxFormatLine13.SelectedIndex)
-                    If CbxFormatLine14.SelectedIndex >= 0 Then lstFormats1.Add(CbxFormatLine14.SelectedIndex)
+                    If CheckLine12.Checked And TxtLine12.Text <> "" Then lstFormats1.Add(CbxFormatLine12.SelectedIndex)
+                    If CheckLine13.Checked And TxtLine13.Text <> "" Then lstFormats1.Add(CbxFormatLine13.SelectedIndex)
+                    If CheckLine14.Checked And TxtLine14.Text <> "" Then lstFormats1.Add(CbxFormatLine14.SelectedIndex)
 
-                    If CbxFormatLine21.SelectedIndex >= 0 Then lstFormats2.Add(CbxFormatLine21.SelectedIndex)
-                    If CbxFormatLine22.SelectedIndex >= 0 Then lstFormats2.Add(CbxFormatLine22.SelectedIndex)
-                    If CbxFormatLine23.SelectedIndex >= 0 Then lstFormats2.Add(CbxFormatLine23.SelectedIndex)
-                    If CbxFormatLine24.SelectedIndex >= 0 Then lstFormats2.Add(CbxFormatLine24.SelectedIndex)
+                    If CheckLine21.Checked And TxtLine21.Text <> "" Then lstFormats2.Add(CbxFormatLine21.SelectedIndex)
+                    If CheckLine22.Checked And TxtLine22.Text <> "" Then lstFormats2.Add(CbxFormatLine22.SelectedIndex)
+                    If CheckLine23.Checked And TxtLine23.Text <> "" Then lstFormats2.Add(CbxFormatLine23.SelectedIndex)
+                    If CheckLine24.Checked And TxtLine24.Text <> "" Then lstFormats2.Add(CbxFormatLine24.SelectedIndex)
 
-                    If CbxFormatLine31.SelectedIndex >= 0 Then lstFormats3.Add(CbxFormatLine31.SelectedIndex)
-                    If CbxFormatLine32.SelectedIndex >= 0 Then lstFormats3.Add(CbxFormatLine32.SelectedIndex)
-                    If CbxFormatLine33.SelectedIndex >= 0 Then lstFormats3.Add(CbxFormatLine33.SelectedIndex)
-                    If CbxFormatLine34.SelectedIndex >= 0 Then lstFormats3.Add(CbxFormatLine34.SelectedIndex)
+                    If CheckLine31.Checked And TxtLine31.Text <> "" Then lstFormats3.Add(CbxFormatLine31.SelectedIndex)
+                    If CheckLine32.Checked And TxtLine32.Text <> "" Then lstFormats3.Add(CbxFormatLine32.SelectedIndex)
+                    If CheckLine33.Checked And TxtLine33.Text <> "" Then lstFormats3.Add(CbxFormatLine33.SelectedIndex)
+                    If CheckLine34.Checked And TxtLine34.Text <> "" Then lstFormats3.Add(CbxFormatLine34.SelectedIndex)
 
-                    If CbxFormatLine41.SelectedIndex >= 0 Then lstFormats4.Add(CbxFormatLine41.SelectedIndex)
-                    If CbxFormatLine42.SelectedIndex >= 0 Then lstFormats4.Add(CbxFormatLine42.SelectedIndex)
-                    If CbxFormatLine43.SelectedIndex >= 0 Then lstFormats4.Add(CbxFormatLine43.SelectedIndex)
-                    If CbxFormatLine44.SelectedIndex >= 0 Then lstFormats4.Add(CbxFormatLine44.SelectedIndex)
+                    If CheckLine41.Checked And TxtLine41.Text <> "" Then lstFormats4.Add(CbxFormatLine41.SelectedIndex)
+                    If CheckLine42.Checked And TxtLine42.Text <> "" Then lstFormats4.Add(CbxFormatLine42.SelectedIndex)
+                    If CheckLine43.Checked And TxtLine43.Text <> "" Then lstFormats4.Add(CbxFormatLine43.SelectedIndex)
+                    If CheckLine44.Checked And TxtLine44.Text <> "" Then lstFormats4.Add(CbxFormatLine44.SelectedIndex)
 
-                    If CbxFormatLine51.SelectedIndex >= 0 Then lstFormats5.Add(CbxFormatLine51.SelectedIndex)
-                    If CbxFormatLine52.SelectedIndex >= 0 Then lstFormats5.Add(CbxFormatLine52.SelectedIndex)
-                    If CbxFormatLine53.SelectedIndex >= 0 Then lstFormats5.Add(CbxFormatLine53.SelectedIndex)
-                    If CbxFormatLine54.SelectedIndex >= 0 Then lstFormats5.Add(CbxFormatLine54.SelectedIndex)
+                    If CheckLine51.Checked And TxtLine51.Text <> "" Then lstFormats5.Add(CbxFormatLine51.SelectedIndex)
+                    If CheckLine52.Checked And TxtLine52.Text <> "" Then lstFormats5.Add(CbxFormatLine52.SelectedIndex)
+                    If CheckLine53.Checked And TxtLine53.Text <> "" Then lstFormats5.Add(CbxFormatLine53.SelectedIndex)
+                    If CheckLine54.Checked And TxtLine54.Text <> "" Then lstFormats5.Add(CbxFormatLine54.SelectedIndex)
 
-                    If CbxFormatLine61.SelectedIndex >= 0 Then lstFormats6.Add(CbxFormatLine61.SelectedIndex)
-                    If CbxFormatLine62.SelectedIndex >= 0 Then lstFormats6.Add(CbxFormatLine62.SelectedIndex)
-                    If CbxFormatLine63.SelectedIndex >= 0 Then lstFormats6.Add(CbxFormatLine63.SelectedIndex)
-                    If CbxFormatLine64.SelectedIndex >= 0 Then lstFormats6.Add(CbxFormatLine64.SelectedIndex)
+                    If CheckLine61.Checked And TxtLine61.Text <> "" Then lstFormats6.Add(CbxFormatLine61.SelectedIndex)
+                    If CheckLine62.Checked And TxtLine62.Text <> "" Then lstFormats6.Add(CbxFormatLine62.SelectedIndex)
+                    If CheckLine63.Checked And TxtLine63.Text <> "" Then lstFormats6.Add(CbxFormatLine63.SelectedIndex)
+                    If CheckLine64.Checked And TxtLine64.Text <> "" Then lstFormats6.Add(CbxFormatLine64.SelectedIndex)
 
-                    ' Number formats close up by their own rule: any selection counts, whether or
-                    ' not the line's checkbox is ticked. The count of filled format slots can
-                    ' therefore differ from the count of filled range slots. Format slots the list
-                    ' does not reach stay 0. CbxFormatLine11 is not in this list and is passed
-                    ' directly.
+                    ' Number formats close up under the same rule as the ranges, so each format
+                    ' slot belongs to the range in the same slot. Format slots the list does not
+                    ' reach stay 0. CbxFormatLine11 is not in this list and is passed directly.
                     For i As Integer = 1 To lstFormats1.Count
                         Select Case i
                             Case 1
@@ -865,40 +863,40 @@ Partial Public Class FrmChtCreatorStepWIZ
                     Next i
 
                     'Marker check
-                    If CheckMarkers11.Checked Then lstMarkers1.Add(CheckMarkers11.Checked)
-                    If CheckMarkers12.Checked Then lstMarkers1.Add(CheckMarkers12.Checked)
-                    If CheckMarkers13.Checked Then lstMarkers1.Add(CheckMarkers13.Checked)
-                    If CheckMarkers14.Checked Then lstMarkers1.Add(CheckMarkers14.Checked)
+                    lstMarkers1.Add(CheckMarkers11.Checked)
+                    If CheckLine12.Checked And TxtLine12.Text <> "" Then lstMarkers1.Add(CheckMarkers12.Checked)
+                    If CheckLine13.Checked And TxtLine13.Text <> "" Then lstMarkers1.Add(CheckMarkers13.Checked)
+                    If CheckLine14.Checked And TxtLine14.Text <> "" Then lstMarkers1.Add(CheckMarkers14.Checked)
 
-                    If CheckMarkers21.Checked Then lstMarkers2.Add(CheckMarkers21.Checked)
-                    If CheckMarkers22.Checked Then lstMarkers2.Add(CheckMarkers22.Checked)
-                    If CheckMarkers23.Checked Then lstMarkers2.Add(CheckMarkers23.Checked)
-                    If CheckMarkers24.Checked Then lstMarkers2.Add(CheckMarkers24.Checked)
+                    If CheckLine21.Checked And TxtLine21.Text <> "" Then lstMarkers2.Add(CheckMarkers21.Checked)
+                    If CheckLine22.Checked And TxtLine22.Text <> "" Then lstMarkers2.Add(CheckMarkers22.Checked)
+                    If CheckLine23.Checked And TxtLine23.Text <> "" Then lstMarkers2.Add(CheckMarkers23.Checked)
+                    If CheckLine24.Checked And TxtLine24.Text <> "" Then lstMarkers2.Add(CheckMarkers24.Checked)
 
-                    If CheckMarkers31.Checked Then lstMarkers3.Add(CheckMarkers31.Checked)
-                    If CheckMarkers32.Checked Then lstMarkers3.Add(CheckMarkers32.Checked)
-                    If CheckMarkers33.Checked Then lstMarkers3.Add(CheckMarkers33.Checked)
-                    If CheckMarkers34.Checked Then lstMarkers3.Add(CheckMarkers34.Checked)
+                    If CheckLine31.Checked And TxtLine31.Text <> "" Then lstMarkers3.Add(CheckMarkers31.Checked)
+                    If CheckLine32.Checked And TxtLine32.Text <> "" Then lstMarkers3.Add(CheckMarkers32.Checked)
+                    If CheckLine33.Checked And TxtLine33.Text <> "" Then lstMarkers3.Add(CheckMarkers33.Checked)
+                    If CheckLine34.Checked And TxtLine34.Text <> "" Then lstMarkers3.Add(CheckMarkers34.Checked)
 
-                    If CheckMarkers41.Checked Then lstMarkers4.Add(CheckMarkers41.Checked)
-                    If CheckMarkers42.Checked Then lstMarkers4.Add(CheckMarkers42.Checked)
-                    If CheckMarkers43.Checked Then lstMarkers4.Add(CheckMarkers43.Checked)
-                    If CheckMarkers44.Checked Then lstMarkers4.Add(CheckMarkers44.Checked)
+                    If CheckLine41.Checked And TxtLine41.Text <> "" Then lstMarkers4.Add(CheckMarkers41.Checked)
+                    If CheckLine42.Checked And TxtLine42.Text <> "" Then lstMarkers4.Add(CheckMarkers42.Checked)
+                    If CheckLine43.Checked And TxtLine43.Text <> "" Then lstMarkers4.Add(CheckMarkers43.Checked)
+                    If CheckLine44.Checked And TxtLine44.Text <> "" Then lstMarkers4.Add(CheckMarkers44.Checked)
 
-                    If CheckMarkers51.Checked Then lstMarkers5.Add(CheckMarkers51.Checked)
-                    If CheckMarkers52.Checked Then lstMarkers5.Add(CheckMarkers52.Checked)
-                    If CheckMarkers53.Checked Then lstMarkers5.Add(CheckMarkers53.Checked)
-                    If CheckMarkers54.Checked Then lstMarkers5.Add(CheckMarkers54.Checked)
+                    If CheckLine51.Checked And TxtLine51.Text <> "" Then lstMarkers5.Add(CheckMarkers51.Checked)
+                    If CheckLine52.Checked And TxtLine52.Text <> "" Then lstMarkers5.Add(CheckMarkers52.Checked)
+                    If CheckLine53.Checked And TxtLine53.Text <> "" Then lstMarkers5.Add(CheckMarkers53.Checked)
+                    If CheckLine54.Checked And TxtLine54.Text <> "" Then lstMarkers5.Add(CheckMarkers54.Checked)
 
-                    If CheckMarkers61.Checked Then lstMarkers6.Add(CheckMarkers61.Checked)
-                    If CheckMarkers62.Checked Then lstMarkers6.Add(CheckMarkers62.Checked)
-                    If CheckMarkers63.Checked Then lstMarkers6.Add(CheckMarkers63.Checked)
-                    If CheckMarkers64.Checked Then lstMarkers6.Add(CheckMarkers64.Checked)
+                    If CheckLine61.Checked And TxtLine61.Text <> "" Then lstMarkers6.Add(CheckMarkers61.Checked)
+                    If CheckLine62.Checked And TxtLine62.Text <> "" Then lstMarkers6.Add(CheckMarkers62.Checked)
+                    If CheckLine63.Checked And TxtLine63.Text <> "" Then lstMarkers6.Add(CheckMarkers63.Checked)
+                    If CheckLine64.Checked And TxtLine64.Text <> "" Then lstMarkers6.Add(CheckMarkers64.Checked)
 
-                    ' Only ticked boxes are added, and each one adds True, so the list only
-                    ' records how many boxes are ticked. The flags then fill from the first slot
-                    ' onward, whichever boxes were ticked. Ticking only CheckMarkers13 and
-                    ' CheckMarkers14 gives mkr11 = mkr12 = True and mkr13 = mkr14 = False.
+                    ' Each kept range adds the state of its own marker box, so the flags follow
+                    ' the range slots. The first range of group 1 is always kept. With lines 12 to
+                    ' 14 kept, ticking CheckMarkers13 and CheckMarkers14 gives mkr13 = mkr14 = True
+                    ' while mkr12 stays False.
                     For i As Integer = 1 To lstMarkers1.Count
                         Select Case i
                             Case 1
@@ -973,44 +971,44 @@ Partial Public Class FrmChtCreatorStepWIZ
                     Next i
 
                     'Marker formats
-                    If CbxFormatMarkers11.SelectedIndex >= 0 Then lstMFormats1.Add(CbxFormatMarkers11.SelectedIndex)
-                    ' Marker formats close up by selection alone, independent of the marker
-                    ' checkboxes. Unlike the range and number format lists, group 1 here starts at
-                    ' CbxFormatMarkers11.
-                    If CbxFormatMarkers12.SelectedIndex >= 0 Then lstMFormats1.Add(CbxFormatMarkers12.SelectedIndex)
-                    If CbxFormatMarkers13.SelectedIndex >= 0 Then lstMFormats1.Add(CbxFormatMarkers13.SelectedIndex)
-                    If CbxFormatMarkers14.SelectedIndex >= 0 Then lstMFormats1.Add(CbxFormatMarkers14.SelectedIndex)
+                    lstMFormats1.Add(CbxFormatMarkers11.SelectedIndex)
+                    ' Marker formats follow the range slots too; a kept range without a selection
+                    ' adds -1, which the fallback further down replaces. Unlike the range and
+                    ' number format lists, group 1 here starts at CbxFormatMarkers11.
+                    If CheckLine12.Checked And TxtLine12.Text <> "" Then lstMFormats1.Add(CbxFormatMarkers12.SelectedIndex)
+                    If CheckLine13.Checked And TxtLine13.Text <> "" Then lstMFormats1.Add(CbxFormatMarkers13.SelectedIndex)
+                    If CheckLine14.Checked And TxtLine14.Text <> "" Then lstMFormats1.Add(CbxFormatMarkers14.SelectedIndex)
 
-                    If CbxFormatMarkers21.SelectedIndex >= 0 Then lstMFormats2.Add(CbxFormatMarkers21.SelectedIndex)
-                    If CbxFormatMarkers22.SelectedIndex >= 0 Then lstMFormats2.Add(CbxFormatMarkers22.SelectedIndex)
-                    If CbxFormatMarkers23.SelectedIndex >= 0 Then lstMFormats2.Add(CbxFormatMarkers23.SelectedIndex)
-                    If CbxFormatMarkers24.SelectedIndex >= 0 Then lstMFormats2.Add(CbxFormatMarkers24.SelectedIndex)
+                    If CheckLine21.Checked And TxtLine21.Text <> "" Then lstMFormats2.Add(CbxFormatMarkers21.SelectedIndex)
+                    If CheckLine22.Checked And TxtLine22.Text <> "" Then lstMFormats2.Add(CbxFormatMarkers22.SelectedIndex)
+                    If CheckLine23.Checked And TxtLine23.Text <> "" Then lstMFormats2.Add(CbxFormatMarkers23.SelectedIndex)
+                    If CheckLine24.Checked And TxtLine24.Text <> "" Then lstMFormats2.Add(CbxFormatMarkers24.SelectedIndex)
 
-                    If CbxFormatMarkers31.SelectedIndex >= 0 Then lstMFormats3.Add(CbxFormatMarkers31.SelectedIndex)
-                    If CbxFormatMarkers32.SelectedIndex >= 0 Then lstMFormats3.Add(CbxFormatMarkers32.SelectedIndex)
-                    If CbxFormatMarkers33.SelectedIndex >= 0 Then lstMFormats3.Add(CbxFormatMarkers33.SelectedIndex)
-                    If CbxFormatMarkers34.SelectedIndex >= 0 Then lstMFormats3.Add(CbxFormatMarkers34.SelectedIndex)
+                    If CheckLine31.Checked And TxtLine31.Text <> "" Then lstMFormats3.Add(CbxFormatMarkers31.SelectedIndex)
+                    If CheckLine32.Checked And TxtLine32.Text <> "" Then lstMFormats3.Add(CbxFormatMarkers32.SelectedIndex)
+                    If CheckLine33.Checked And TxtLine33.Text <> "" Then lstMFormats3.Add(CbxFormatMarkers33.SelectedIndex)
+                    If CheckLine34.Checked And TxtLine34.Text <> "" Then lstMFormats3.Add(CbxFormatMarkers34.SelectedIndex)
 
-                    If CbxFormatMarkers41.SelectedIndex >= 0 Then lstMFormats4.Add(CbxFormatMarkers41.SelectedIndex)
-                    If CbxFormatMarkers42.SelectedIndex >= 0 Then lstMFormats4.Add(CbxFormatMarkers42.SelectedIndex)
-                    If CbxFormatMarkers43.SelectedIndex >= 0 Then lstMFormats4.Add(CbxFormatMarkers43.SelectedIndex)
-                    If CbxFormatMarkers44.SelectedIndex >= 0 Then lstMFormats4.Add(CbxFormatMarkers44.SelectedIndex)
+                    If CheckLine41.Checked And TxtLine41.Text <> "" Then lstMFormats4.Add(CbxFormatMarkers41.SelectedIndex)
+                    If CheckLine42.Checked And TxtLine42.Text <> "" Then lstMFormats4.Add(CbxFormatMarkers42.SelectedIndex)
+                    If CheckLine43.Checked And TxtLine43.Text <> "" Then lstMFormats4.Add(CbxFormatMarkers43.SelectedIndex)
+                    If CheckLine44.Checked And TxtLine44.Text <> "" Then lstMFormats4.Add(CbxFormatMarkers44.SelectedIndex)
 
-                    If CbxFormatMarkers51.SelectedIndex >= 0 Then lstMFormats5.Add(CbxFormatMarkers51.SelectedIndex)
-                    If CbxFormatMarkers52.SelectedIndex >= 0 Then lstMFormats5.Add(CbxFormatMarkers52.SelectedIndex)
-                    If CbxFormatMarkers53.SelectedIndex >= 0 Then lstMFormats5.Add(CbxFormatMarkers53.SelectedIndex)
-                    If CbxFormatMarkers54.SelectedIndex >= 0 Then lstMFormats5.Add(CbxFormatMarkers54.SelectedIndex)
+                    If CheckLine51.Checked And TxtLine51.Text <> "" Then lstMFormats5.Add(CbxFormatMarkers51.SelectedIndex)
+                    If CheckLine52.Checked And TxtLine52.Text <> "" Then lstMFormats5.Add(CbxFormatMarkers52.SelectedIndex)
+                    If CheckLine53.Checked And TxtLine53.Text <> "" Then lstMFormats5.Add(CbxFormatMarkers53.SelectedIndex)
+                    If CheckLine54.Checked And TxtLine54.Text <> "" Then lstMFormats5.Add(CbxFormatMarkers54.SelectedIndex)
 
-                    If CbxFormatMarkers61.SelectedIndex >= 0 Then lstMFormats6.Add(CbxFormatMarkers61.SelectedIndex)
-                    If CbxFormatMarkers62.SelectedIndex >= 0 Then lstMFormats6.Add(CbxFormatMarkers62.SelectedIndex)
-                    If CbxFormatMarkers63.SelectedIndex >= 0 Then lstMFormats6.Add(CbxFormatMarkers63.SelectedIndex)
-                    If CbxFormatMarkers64.SelectedIndex >= 0 Then lstMFormats6.Add(CbxFormatMarkers64.SelectedIndex)
+                    If CheckLine61.Checked And TxtLine61.Text <> "" Then lstMFormats6.Add(CbxFormatMarkers61.SelectedIndex)
+                    If CheckLine62.Checked And TxtLine62.Text <> "" Then lstMFormats6.Add(CbxFormatMarkers62.SelectedIndex)
+                    If CheckLine63.Checked And TxtLine63.Text <> "" Then lstMFormats6.Add(CbxFormatMarkers63.SelectedIndex)
+                    If CheckLine64.Checked And TxtLine64.Text <> "" Then lstMFormats6.Add(CbxFormatMarkers64.SelectedIndex)
 
                     ' The loop starts at 0 so that Case 0 first marks all four slots of the group
                     ' as -1, and cases 1 to Count then overwrite the leading slots in order. With
                     ' an empty list only Case 0 runs, and all four slots stay -1 until the
-                    ' fallback further down. Example: two selections with indexes 5 and 2 give
-                    ' fmtMkr11 = 5, fmtMkr12 = 2, and fmtMkr13 = fmtMkr14 = -1. Groups 2 to 6
+                    ' fallback further down. Example: with line 12 kept and only CbxFormatMarkers12
+                    ' selected, at index 2, fmtMkr12 = 2 and the other three stay -1. Groups 2 to 6
                     ' below use the same reset-then-fill pattern.
                     For i As Integer = 0 To lstMFormats1.Count
                         Select Case i
@@ -1170,10 +1168,10 @@ Partial Public Class FrmChtCreatorStepWIZ
                     ' Draw the desired chart.
                     VELBENO_Charts.StepChart(TxtDest.Text, TxtLine11.Text, rng12, rng13, rng14, rng21, rng22, rng23, rng24, rng31, rng32, rng33, rng34, rng41, rng42, rng43, rng44, rng51, rng52, rng53, rng54, rng61, rng62, rng63, rng64,
                                      CbxFormatLine11.SelectedIndex,
-                                      fmt12, fmt12, fmt13, fmt21, fmt22, fmt23, fmt24, fmt31, fmt32, fmt33, fmt34, fmt41, fmt42, fmt43, fmt44, fmt51, fmt52, fmt53, fmt54, fmt61, fmt62, fmt63, fmt64,
+                                      fmt12, fmt13, fmt14, fmt21, fmt22, fmt23, fmt24, fmt31, fmt32, fmt33, fmt34, fmt41, fmt42, fmt43, fmt44, fmt51, fmt52, fmt53, fmt54, fmt61, fmt62, fmt63, fmt64,
                                    mkr11, mkr12, mkr13, mkr14, mkr21, mkr22, mkr23, mkr24, mkr31, mkr32, mkr33, mkr34,
                                    mkr41, mkr42, mkr43, mkr44, mkr51, mkr52, mkr53, mkr54, mkr61, mkr62, mkr63, mkr64,
-                                   fmtMkr11, fmtMkr12, fmtMkr12, fmtMkr13, fmtMkr21, fmtMkr22, fmtMkr23, fmtMkr24, fmtMkr31, fmtMkr32, fmtMkr33, fmtMkr34,
+                                   fmtMkr11, fmtMkr12, fmtMkr13, fmtMkr14, fmtMkr21, fmtMkr22, fmtMkr23, fmtMkr24, fmtMkr31, fmtMkr32, fmtMkr33, fmtMkr34,
                                    fmtMkr41, fmtMkr42, fmtMkr43, fmtMkr44, fmtMkr51, fmtMkr52, fmtMkr53, fmtMkr54, fmtMkr61, fmtMkr62, fmtMkr63, fmtMkr64,
                                    xAxis1, xAxis2, xAxis3, xAxis4, False,
                                    "", "", "", "", "", "", "", "",
