@@ -465,12 +465,12 @@ Partial Public Class FrmChtCreatorTornadoWIZ
     Private Sub CheckTopLabel_CheckedChanged(sender As Object, e As EventArgs) Handles CheckTopLabel.CheckedChanged
         Try
             If CheckTopLabel.Checked = True Then
-                TxtLabelLeft.Enabled = True
-                TxtLabelRight.Enabled = True
-                BtnLeftAdd.Enabled = True
-                BtnRightAdd.Enabled = True
-                BtnLeftCancel.Enabled = True
-                BtnRightCancel.Enabled = True
+                TxtLabelLeft.Enabled = Not CheckPivotLabels.Checked
+                TxtLabelRight.Enabled = Not CheckPivotLabels.Checked
+                BtnLeftAdd.Enabled = Not CheckPivotLabels.Checked
+                BtnRightAdd.Enabled = Not CheckPivotLabels.Checked
+                BtnLeftCancel.Enabled = Not CheckPivotLabels.Checked
+                BtnRightCancel.Enabled = Not CheckPivotLabels.Checked
                 CheckPivotLabels.Enabled = True
             Else
                 ' The text is reset before the boxes are disabled. Re-ticking CheckTopLabel brings
@@ -531,8 +531,9 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 BtnRightAdd.Enabled = False
                 BtnRightCancel.Enabled = False
             Else
-                ' Unticking only unlocks the label rows. The ranges emptied on ticking are not
-                ' restored and must be picked again.
+                ' Unticking only unlocks the label rows, and only while top labels are on. The
+                ' ranges emptied on ticking are not restored and must be picked again.
+                If Not CheckTopLabel.Checked Then Exit Try
                 TxtLabelLeft.Enabled = True
                 BtnLeftAdd.Enabled = True
                 BtnLeftCancel.Enabled = True

@@ -214,6 +214,8 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                         CheckPivotLabels.Visible = True
                     Else
                         CheckPivotLabels.Visible = False
+                        ' A tick left from pivot mode would keep the label rows locked.
+                        CheckPivotLabels.Checked = False
                     End If
 
                 Case 5
