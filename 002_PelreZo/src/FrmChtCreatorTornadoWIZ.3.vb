@@ -277,48 +277,56 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 If Not TxtFront1.Text = "" Then
                     TestRange = ThisApp.Range(TxtFront1.Text)
                     LeftCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtFront2.Text = "" Then
                     TestRange = ThisApp.Range(TxtFront2.Text)
                     LeftCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtFront3.Text = "" Then
                     TestRange = ThisApp.Range(TxtFront3.Text)
                     LeftCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtFront4.Text = "" Then
                     TestRange = ThisApp.Range(TxtFront4.Text)
                     LeftCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtBack1.Text = "" Then
                     TestRange = ThisApp.Range(TxtBack1.Text)
                     RightCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtBack2.Text = "" Then
                     TestRange = ThisApp.Range(TxtBack2.Text)
                     RightCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtBack3.Text = "" Then
                     TestRange = ThisApp.Range(TxtBack3.Text)
                     RightCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtBack4.Text = "" Then
                     TestRange = ThisApp.Range(TxtBack4.Text)
                     RightCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
@@ -329,24 +337,28 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 If Not TxtXaxis1.Text = "" Then
                     TestRange = ThisApp.Range(TxtXaxis1.Text)
                     AxisCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtXaxis2.Text = "" Then
                     TestRange = ThisApp.Range(TxtXaxis2.Text)
                     AxisCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtXaxis3.Text = "" Then
                     TestRange = ThisApp.Range(TxtXaxis3.Text)
                     AxisCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
                 If Not TxtXaxis4.Text = "" Then
                     TestRange = ThisApp.Range(TxtXaxis4.Text)
                     AxisCounter += TestRange.Count   'Add Number of Counts to the counter 
+                    VELBENO_COM.Release(TestRange)
                     TestRange = Nothing
                 End If
 
