@@ -241,6 +241,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 If p.MainWindowTitle.Contains(xlWorkbookName.Substring(xlWorkbookName.LastIndexOf("/") + 1)) Then
                     SetForegroundWindow(p.MainWindowHandle)
                 End If
+                p.Dispose()
             Next
 
             ' The form is hidden so the user can click cells in Excel. The Finally block shows it
