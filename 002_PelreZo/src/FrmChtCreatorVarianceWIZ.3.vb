@@ -217,7 +217,7 @@ Partial Class FrmChtCreatorVarianceWIZ
                 If Me.CheckBack4.Checked Then
                     If DataCheck(Me.TxtBack4.Text, Me.CbxBack4.Text) = False Then Exit Try
                 End If
-                If Me.CheckAxis2.Checked Then
+                If Me.CheckAxis1.Checked Then
                     If DataCheck(Me.TxtXaxis1.Text, "X") = False Then Exit Try
                 End If
                 If Me.CheckAxis2.Checked Then
