@@ -242,7 +242,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfallWIZ
                         GoTo err_exit
                     End If
                 End If
-                If CheckAxis2.Checked = True Then
+                If CheckAxis1.Checked = True Then
                     If Not DataCheck(TxtXaxis1.Text, "X") Then
                         GoTo err_exit
                     End If
