@@ -104,7 +104,7 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
             End If
 
             'Add selected range to textbox
-            textbox.Text = ("'" & xlsheet.Name & "'!" & xlRange.Address(, , Excel.XlReferenceStyle.xlA1))
+            textbox.Text = ("'" & xlsheet.Name.Replace("'", "''") & "'!" & xlRange.Address(, , Excel.XlReferenceStyle.xlA1))
 
         Catch ex As Exception
 
@@ -622,7 +622,7 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
 
                     'Validation of  columns and rows count for destination range
                     If xlColumn.Count > 1 Or xlRow.Count > 1 Then
-                        MsgBox(VELBENO_Language.MsgTextBoxColRow, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
+                        MsgBox(VELBENO_Language.MsgDestBox, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
 
                         'Release all handled objects
                         VELBENO_COM.Release(xlRangeSecond)
