@@ -269,7 +269,7 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
                     End If
                 End If
 
-                If CheckAxis2.Checked = True Then
+                If CheckAxis1.Checked = True Then
                     xAxisReady = DataCheck(TxtXaxis1.Text, "X")
                     If xAxisReady = False Then
                         Exit Sub
