@@ -9,9 +9,16 @@ Partial Public Class FrmChtFontSize
     ''' above the columns, and the CAT parameters style the month labels below them.
     ''' </summary>
     Private Sub DrawChart_Column(ByVal g As Graphics, ByVal Pos As Point, ByVal FillColor As Color, ByVal FillPatternInteger As Integer, ByVal DLFontColor As Color, ByVal DLFontName As String, ByVal DLFontBold As Boolean, ByVal DLFontItalic As Boolean, ByVal DLFontUnderline As Boolean, ByVal DLFontStrike As Boolean, ByVal CATFontColor As Color, ByVal CATFontName As String, ByVal CATFontBold As Boolean, ByVal CATFontItalic As Boolean, ByVal CATFontUnderline As Boolean, ByVal CATFontStrike As Boolean)
+        Dim sf As StringFormat = Nothing
+        Dim myFontDL As Font = Nothing
+        Dim mySolidBrushDL As SolidBrush = Nothing
+        Dim myFontCAT As Font = Nothing
+        Dim mySolidBrushCAT As SolidBrush = Nothing
+        Dim p As Pen = Nothing
+        Dim b As Brush = Nothing
+        Dim myPen As Pen = Nothing
         Try
             Dim rect As Rectangle
-            Dim b As Brush
             Dim htch As HatchStyle
             ' The whole surface is cleared, not just the chart area. Pos is the left end of the
             ' baseline. Drawing reaches 148 px plus a label height above it, 5 px plus a label
@@ -135,7 +142,7 @@ Partial Public Class FrmChtFontSize
             Dim may As String = "May"
             ' With a default StringFormat, each DrawString position is the top-left corner of the
             ' text.
-            Dim sf As New StringFormat
+            sf = New StringFormat
 
             ' The result is the Or of every flag that is True. All four False gives Regular.
             Dim DLfS As FontStyle
@@ -201,11 +208,10 @@ Partial Public Class FrmChtFontSize
                 End If
             End If
 
-            Dim myFontDL As Font
             ' Both preview fonts start at 10 points and go through DPI_SetFont with the form's DPI
             ' value.
             myFontDL = DPI_SetFont(New Font(DLFontName, 10, DLfS), DPI)
-            Dim mySolidBrushDL As New SolidBrush(DLFontColor)
+            mySolidBrushDL = New SolidBrush(DLFontColor)
 
             ' Same mapping as DLfS, applied to the category flags.
             Dim CATfS As FontStyle
@@ -271,11 +277,10 @@ Partial Public Class FrmChtFontSize
                 End If
             End If
 
-            Dim myFontCAT As Font
             myFontCAT = DPI_SetFont(New Font(CATFontName, 10, CATfS), DPI)
-            Dim mySolidBrushCAT As New SolidBrush(CATFontColor)
+            mySolidBrushCAT = New SolidBrush(CATFontColor)
 
-            Dim p As New Pen(FillColor, 1)
+            p = New Pen(FillColor, 1)
 
             ' Pattern 0 fills with FillColor. Pattern 1 fills white, so only the FillColor outline
             ' shows. Any other value uses htch with FillColor on a white background.
@@ -331,24 +336,24 @@ Partial Public Class FrmChtFontSize
             g.DrawString(may, myFontCAT, mySolidBrushCAT, Pos.X + 177, Pos.Y + 5, sf)
             g.DrawString(DLmay, myFontDL, mySolidBrushDL, Pos.X + 177, Pos.Y - 128, sf)
 
-            Dim myPen As New Pen(Color.Black, 2)
+            myPen = New Pen(Color.Black, 2)
             myPen.DashStyle = Drawing2D.DashStyle.Solid
             ' The axis runs 220 px, which is 15 px past the right edge of the May column at Pos.X
             ' + 205.
             g.DrawLine(myPen, Pos, New Point(Pos.X + 220, Pos.Y))
-            myPen.Dispose()
-
-            p.Dispose()
-            b.Dispose()
-            myFontDL.Dispose()
-            mySolidBrushDL.Dispose()
-            myFontCAT.Dispose()
-            mySolidBrushCAT.Dispose()
-            sf.Dispose()
         Catch ex As Exception
             ' The exception is logged and not rethrown, so a failed preview leaves a partly drawn
-            ' chart. The Dispose calls in the Try block are skipped on that path.
+            ' chart. The Finally block still disposes whatever was created before the failure.
             Log.Error(ex, "Error while drawing column chart")
+        Finally
+            If myPen IsNot Nothing Then myPen.Dispose()
+            If p IsNot Nothing Then p.Dispose()
+            If b IsNot Nothing Then b.Dispose()
+            If myFontDL IsNot Nothing Then myFontDL.Dispose()
+            If mySolidBrushDL IsNot Nothing Then mySolidBrushDL.Dispose()
+            If myFontCAT IsNot Nothing Then myFontCAT.Dispose()
+            If mySolidBrushCAT IsNot Nothing Then mySolidBrushCAT.Dispose()
+            If sf IsNot Nothing Then sf.Dispose()
         End Try
 
     End Sub
