@@ -13,7 +13,17 @@ Partial Public Class FrmChtFontSize
     ''' MarkerPattern as 0–49.
     ''' </summary>
     Private Sub DrawChart_Line(ByVal g As Graphics, ByVal Pos As Point, ByVal LineColor As Color, ByVal LinePattern As Integer, ByVal LineStyle As Integer, ByVal MarkerColor As Color, ByVal MarkerPattern As Integer, ByVal MarkerStyle As Integer, ByVal DLFontColor As Color, ByVal DLFontName As String, ByVal DLFontBold As Boolean, ByVal DLFontItalic As Boolean, ByVal DLFontUnderline As Boolean, ByVal DLFontStrike As Boolean, ByVal CATFontColor As Color, ByVal CATFontName As String, ByVal CATFontBold As Boolean, ByVal CATFontItalic As Boolean, ByVal CATFontUnderline As Boolean, ByVal CATFontStrike As Boolean)
-        ' All drawing and the release of resources are inside one Try, so a failure anywhere in
+        Dim penHorizonShadow As Pen = Nothing
+        Dim strfmtLabel As StringFormat = Nothing
+        Dim myfontdl As System.Drawing.Font = Nothing
+        Dim myfont1 As Brush = Nothing
+        Dim myfontcat As System.Drawing.Font = Nothing
+        Dim myfont2 As Brush = Nothing
+        Dim penLine As Pen = Nothing
+        Dim penMarker As Pen = Nothing
+        Dim penMarkerBorder As Pen = Nothing
+        Dim brushMarkerPattern As Brush = Nothing
+        ' All drawing is inside one Try whose Finally releases the resources, so a failure anywhere in
         ' the preview is reported only through the log.
         Try
             ' The whole surface is wiped each call, so no part of an earlier preview survives.
@@ -25,7 +35,6 @@ Partial Public Class FrmChtFontSize
             g.SmoothingMode = SmoothingMode.AntiAlias
 
             '绘制横坐标阴影线数据标记
-            Dim penHorizonShadow As Pen
             ' The axis pen is always black, 2 px wide and solid, whatever line colour or pattern
             ' is chosen.
             penHorizonShadow = New Pen(Color.Black, 2)
@@ -54,7 +63,7 @@ Partial Public Class FrmChtFontSize
             Dim CATTemp5 As String = "May"
 
             '字体
-            Dim strfmtLabel As New StringFormat
+            strfmtLabel = New StringFormat
             '数据标签字体
             Dim fontstyleDL As FontStyle
             ' Each of the four flags adds its own FontStyle bit. The nesting covers all 16
@@ -121,10 +130,10 @@ Partial Public Class FrmChtFontSize
                 End If
             End If
             '2021年1月2日 设置字号
-            Dim myfontdl As System.Drawing.Font = VELBENO_DPI.DPI_SetFont(New Font(DLFontName, 10, fontstyleDL), DPI)
+            myfontdl = VELBENO_DPI.DPI_SetFont(New Font(DLFontName, 10, fontstyleDL), DPI)
             ' Data labels are painted in DLFontColor, which is independent of the line and marker
             ' colours.
-            Dim myfont1 As Brush = New SolidBrush(DLFontColor)
+            myfont1 = New SolidBrush(DLFontColor)
             '分类间隔标签字体
             Dim fontstyleCAT As FontStyle
             ' Month labels follow the same flag-to-style rule as the data labels, but use their
@@ -191,19 +200,17 @@ Partial Public Class FrmChtFontSize
                 End If
             End If
             '2021年1月2日 设置字号
-            Dim myfontcat As System.Drawing.Font = VELBENO_DPI.DPI_SetFont(New Font(CATFontName, 10, fontstyleCAT), DPI)
+            myfontcat = VELBENO_DPI.DPI_SetFont(New Font(CATFontName, 10, fontstyleCAT), DPI)
             ' Month labels are painted in CATFontColor.
-            Dim myfont2 As Brush = New SolidBrush(CATFontColor)
+            myfont2 = New SolidBrush(CATFontColor)
 
             '数据点标记
             '数据线
-            Dim penLine As Pen = New Pen(LineColor, 3)
+            penLine = New Pen(LineColor, 3)
             '标记边框线
-            Dim penMarker As Pen = New Pen(LineColor, 1.5)
+            penMarker = New Pen(LineColor, 1.5)
             '标记边框
-            Dim penMarkerBorder As Pen
             '标记图案
-            Dim brushMarkerPattern As Brush
             '标记图案
             '2020年12月1日 将HatchBrush输出参数由enumerator改成HatchStyle，解决在不同地区系统下，出现UI与Excel中不一致的颜色样式
             Dim markerHatchStyle As HatchStyle
@@ -1028,26 +1035,27 @@ Partial Public Class FrmChtFontSize
             g.DrawString(DLTemp4, myfontdl, myfont1, (Pos.X + 145), (Pos.Y - 105), strfmtLabel)
             g.DrawString(DLTemp5, myfontdl, myfont1, (Pos.X + 185), (Pos.Y - 135), strfmtLabel)
 
+        Catch ex As Exception
+            ' Any exception is logged and swallowed, so the caller carries on and g keeps whatever
+            ' had been drawn before the failure. The drawing statements after the failing call do
+            ' not run, but the releases below still do.
+            Log.Error(ex, "Error while drawing line chart")
+        Finally
             '资源释放
-            penMarkerBorder.Dispose()
+            If penMarkerBorder IsNot Nothing Then penMarkerBorder.Dispose()
             ' The brush is a SolidBrush or a HatchBrush depending on MarkerPattern, and is
             ' released through the Brush base in either case. Every pen, brush, font and
             ' StringFormat made in this method is released here, after the last DrawString that
             ' uses it.
-            brushMarkerPattern.Dispose()
-            penLine.Dispose()
-            penMarker.Dispose()
-            penHorizonShadow.Dispose()
-            myfontdl.Dispose()
-            myfont1.Dispose()
-            myfontcat.Dispose()
-            myfont2.Dispose()
-            strfmtLabel.Dispose()
-        Catch ex As Exception
-            ' Any exception is logged and swallowed, so the caller carries on and g keeps whatever
-            ' had been drawn before the failure. The statements after the failing call, including
-            ' the releases above, do not run.
-            Log.Error(ex, "Error while drawing line chart")
+            If brushMarkerPattern IsNot Nothing Then brushMarkerPattern.Dispose()
+            If penLine IsNot Nothing Then penLine.Dispose()
+            If penMarker IsNot Nothing Then penMarker.Dispose()
+            If penHorizonShadow IsNot Nothing Then penHorizonShadow.Dispose()
+            If myfontdl IsNot Nothing Then myfontdl.Dispose()
+            If myfont1 IsNot Nothing Then myfont1.Dispose()
+            If myfontcat IsNot Nothing Then myfontcat.Dispose()
+            If myfont2 IsNot Nothing Then myfont2.Dispose()
+            If strfmtLabel IsNot Nothing Then strfmtLabel.Dispose()
         End Try
     End Sub
 
