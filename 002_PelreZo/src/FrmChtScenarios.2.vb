@@ -18,6 +18,17 @@ Partial Public Class FrmChtScenarios
                                  DLFontColor As System.Drawing.Color, DLFontName As String, DLFontBold As Boolean, DLFontItalic As Boolean, DLFontUnderline As Boolean, DLFontStrike As Boolean,
                                  CATFontColor As System.Drawing.Color, CATFontName As String, CATFontBold As Boolean, CATFontItalic As Boolean, CATFontUnderline As Boolean, CATFontStrike As Boolean
                                  )
+        Dim MSF As Drawing.StringFormat = Nothing
+        Dim DLFont As System.Drawing.Font = Nothing
+        Dim txtBrush As Drawing.Brush = Nothing
+        Dim CATFont As System.Drawing.Font = Nothing
+        Dim txtBrush2 As Drawing.Brush = Nothing
+        Dim pen1 As Drawing.Pen = Nothing
+        Dim backBrush As Drawing.Brush = Nothing
+        Dim pen As Drawing.Pen = Nothing
+        Dim pen0 As Drawing.Pen = Nothing
+        Dim pen01 As Drawing.Pen = Nothing
+        Dim pen2 As Drawing.Pen = Nothing
         Try
             ' Clearing first means each call redraws the whole preview. If drawing fails part-way,
             ' the exception is only logged and the preview stays partly drawn.
@@ -144,7 +155,7 @@ Partial Public Class FrmChtScenarios
             Dim DL4 As String = "Apr"
             Dim DL5 As String = "May"
 
-            Dim MSF As New Drawing.StringFormat
+            MSF = New Drawing.StringFormat
 
             Dim DLFS As Drawing.FontStyle
             If DLFontBold Then
@@ -213,8 +224,8 @@ Partial Public Class FrmChtScenarios
             End If
             ' The 10-point font goes through VELBENO_DPI.DPI_SetFont with the form's DPI. Bar sizes
             ' and label offsets are fixed pixel counts that DPI does not touch.
-            Dim DLFont As System.Drawing.Font = VELBENO_DPI.DPI_SetFont(New System.Drawing.Font(DLFontName, 10, DLFS), DPI)
-            Dim txtBrush As Drawing.Brush = New System.Drawing.SolidBrush(DLFontColor)
+            DLFont = VELBENO_DPI.DPI_SetFont(New System.Drawing.Font(DLFontName, 10, DLFS), DPI)
+            txtBrush = New System.Drawing.SolidBrush(DLFontColor)
 
             Dim CATFS As Drawing.FontStyle
             If CATFontBold Then
@@ -278,12 +289,11 @@ Partial Public Class FrmChtScenarios
                     End If
                 End If
             End If
-            Dim CATFont As System.Drawing.Font = VELBENO_DPI.DPI_SetFont(New System.Drawing.Font(CATFontName, 10, CATFS), DPI)
-            Dim txtBrush2 As Drawing.Brush = New System.Drawing.SolidBrush(CATFontColor)
+            CATFont = VELBENO_DPI.DPI_SetFont(New System.Drawing.Font(CATFontName, 10, CATFS), DPI)
+            txtBrush2 = New System.Drawing.SolidBrush(CATFontColor)
 
-            Dim pen1 As Drawing.Pen = New System.Drawing.Pen(FillColor, 1)
+            pen1 = New System.Drawing.Pen(FillColor, 1)
 
-            Dim backBrush As Drawing.Brush = Nothing
             ' 0 fills with the chosen colour, 1 fills white so only the outline shows, and
             ' anything else hatches FillColor on white.
             If FillPatternInteger = 0 Then
@@ -297,9 +307,9 @@ Partial Public Class FrmChtScenarios
             ' pen (2 px) and pen0 (1 px) draw the multi-line outline styles. pen01 draws style 0's
             ' single outline, 1 px when solid and 2 px for every other pattern. A LinePattern
             ' outside 0 to 4 leaves all three pens solid and pen01 at 1 px.
-            Dim pen As Drawing.Pen = New Drawing.Pen(LineColor, 2)
-            Dim pen0 As Drawing.Pen = New Drawing.Pen(LineColor, 1)
-            Dim pen01 As Drawing.Pen = New Drawing.Pen(LineColor, 1)
+            pen = New Drawing.Pen(LineColor, 2)
+            pen0 = New Drawing.Pen(LineColor, 1)
+            pen01 = New Drawing.Pen(LineColor, 1)
             Select Case LinePattern
                 Case 0
                     pen.DashStyle = Drawing.Drawing2D.DashStyle.Solid
@@ -501,7 +511,7 @@ Partial Public Class FrmChtScenarios
                     g.DrawRectangle(pen0, rect12)
             End Select
 
-            Dim pen2 As Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.Black, 2)
+            pen2 = New System.Drawing.Pen(System.Drawing.Color.Black, 2)
             pen2.DashStyle = Drawing.Drawing2D.DashStyle.Solid
             Dim pt1 As System.Drawing.Point = Pos
             Dim pt2 As System.Drawing.Point = New System.Drawing.Point(Pos.X + 220, Pos.Y)
@@ -509,25 +519,25 @@ Partial Public Class FrmChtScenarios
             ' which all end at Pos.Y.
             g.DrawLine(pen2, pt1, pt2)
 
-            ' Each pen, brush, font and StringFormat made in this call is disposed here before
-            ' returning.
-            pen.Dispose()
-            pen0.Dispose()
-            pen01.Dispose()
-            pen2.Dispose()
-
-            pen1.Dispose()
-            backBrush.Dispose()
-            DLFont.Dispose()
-            txtBrush.Dispose()
-            CATFont.Dispose()
-            txtBrush2.Dispose()
-            MSF.Dispose()
-
         Catch ex As Exception
             ' Exceptions are logged and not rethrown, so the caller never learns that the preview
             ' failed.
             Log.Error(ex, "Error while drawing column chart")
+        Finally
+            ' Each pen, brush, font and StringFormat made in this call is disposed here before
+            ' returning, also when drawing fails.
+            If pen IsNot Nothing Then pen.Dispose()
+            If pen0 IsNot Nothing Then pen0.Dispose()
+            If pen01 IsNot Nothing Then pen01.Dispose()
+            If pen2 IsNot Nothing Then pen2.Dispose()
+
+            If pen1 IsNot Nothing Then pen1.Dispose()
+            If backBrush IsNot Nothing Then backBrush.Dispose()
+            If DLFont IsNot Nothing Then DLFont.Dispose()
+            If txtBrush IsNot Nothing Then txtBrush.Dispose()
+            If CATFont IsNot Nothing Then CATFont.Dispose()
+            If txtBrush2 IsNot Nothing Then txtBrush2.Dispose()
+            If MSF IsNot Nothing Then MSF.Dispose()
         End Try
     End Sub
 

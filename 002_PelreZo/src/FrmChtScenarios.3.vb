@@ -13,6 +13,16 @@ Partial Public Class FrmChtScenarios
                                MarkerColor As Color, MarkerPattern As Integer, MarkerStyle As Integer,
                                DLFontColor As Color, DLFontName As String, DLFontBold As Boolean, DLFontItalic As Boolean, DLFontUnderline As Boolean, DLFontStrike As Boolean,
                                CATFontColor As Color, CATFontName As String, CATFontBold As Boolean, CATFontItalic As Boolean, CATFontUnderline As Boolean, CATFontStrike As Boolean)
+        Dim baselinePen As Pen = Nothing
+        Dim sf As StringFormat = Nothing
+        Dim ydFont As Font = Nothing
+        Dim ydBrush As SolidBrush = Nothing
+        Dim xlFont As Font = Nothing
+        Dim xlBrush As SolidBrush = Nothing
+        Dim LinePen As Pen = Nothing
+        Dim LinesPen As Pen = Nothing
+        Dim MarkerPen As Pen = Nothing
+        Dim MarkerBrush As Brush = Nothing
         Try
             ' Clear must come first because everything else draws over it. It wipes the whole
             ' surface of g, not just the chart area. White is also the hatch background and the
@@ -23,7 +33,7 @@ Partial Public Class FrmChtScenarios
             ' all anti-aliased the same way. Turning it off changes how the overlap between
             ' outline and fill looks.
             g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-            Dim baselinePen As New Pen(Color.Black, 2)
+            baselinePen = New Pen(Color.Black, 2)
             baselinePen.DashStyle = Drawing2D.DashStyle.Solid
             ' The baseline is 220 px long. Data points run from Pos.X + 20 to Pos.X + 200, leaving
             ' 20 px of axis on each side.
@@ -44,7 +54,7 @@ Partial Public Class FrmChtScenarios
             Dim Cat5 As String = "May"
             ' A default StringFormat uses Near alignment on both axes. All DrawString positions
             ' below are therefore top-left corners and depend on that.
-            Dim sf As New StringFormat
+            sf = New StringFormat
             Dim style2 As FontStyle
             ' This nesting yields the bitwise Or of whichever flags are True, so any combination
             ' is possible and the test order has no effect. With all four flags False it gives
@@ -114,8 +124,8 @@ Partial Public Class FrmChtScenarios
             ' together with the form's DPI. The returned Font is the one used for the value labels
             ' and disposed at the end. New Font throws ArgumentException when the family does not
             ' support the requested style. That exception lands in the Catch below.
-            Dim ydFont As Font = VELBENO_DPI.DPI_SetFont(New Font(DLFontName, 10, style2), Me.DPI)
-            Dim ydBrush As New SolidBrush(DLFontColor)
+            ydFont = VELBENO_DPI.DPI_SetFont(New Font(DLFontName, 10, style2), Me.DPI)
+            ydBrush = New SolidBrush(DLFontColor)
             Dim style3 As FontStyle
             ' This block applies the same Or-of-flags rule as the data-label style, here for the
             ' category font.
@@ -182,15 +192,14 @@ Partial Public Class FrmChtScenarios
             End If
             ' The category font goes through the same construction and DPI path as the data-label
             ' font, also at 10 points.
-            Dim xlFont As Font = VELBENO_DPI.DPI_SetFont(New Font(CATFontName, 10, style3), Me.DPI)
-            Dim xlBrush As New SolidBrush(CATFontColor)
+            xlFont = VELBENO_DPI.DPI_SetFont(New Font(CATFontName, 10, style3), Me.DPI)
+            xlBrush = New SolidBrush(CATFontColor)
             ' The 3 px LinePen draws the single line and the thick stroke of compound styles. The
             ' 1.5 px LinesPen draws every thin stroke. Both pens use LineColor.
-            Dim LinePen As New Pen(LineColor, 3)
-            Dim LinesPen As New Pen(LineColor, 1.5)
+            LinePen = New Pen(LineColor, 3)
+            LinesPen = New Pen(LineColor, 1.5)
             ' All marker outlines use this 1 px pen in MarkerColor, whatever the fill pattern.
-            Dim MarkerPen As New Pen(MarkerColor, 1)
-            Dim MarkerBrush As Brush
+            MarkerPen = New Pen(MarkerColor, 1)
             Dim hsMarker_Pattern As Drawing2D.HatchStyle
             ' MarkerPattern values 2–49 map to hatch styles by position. Renumbering any case
             ' changes which hatch every caller's value selects. For 0, 1, negative numbers or
@@ -996,22 +1005,23 @@ Partial Public Class FrmChtScenarios
             g.DrawString(DLVal3, ydFont, ydBrush, Pos.X + 100, Pos.Y - 85, sf)
             g.DrawString(DLVal4, ydFont, ydBrush, Pos.X + 145, Pos.Y - 105, sf)
             g.DrawString(DLVal5, ydFont, ydBrush, Pos.X + 185, Pos.Y - 135, sf)
-            ' Every pen, brush, font and string format created in this method is released here.
-            ' The Graphics belongs to the caller and is left open.
-            MarkerPen.Dispose()
-            MarkerBrush.Dispose()
-            LinePen.Dispose()
-            LinesPen.Dispose()
-            baselinePen.Dispose()
-            ydFont.Dispose()
-            ydBrush.Dispose()
-            xlFont.Dispose()
-            xlBrush.Dispose()
-            sf.Dispose()
         Catch ex As Exception
             ' Any failure is logged and not rethrown. Because Clear has already run, the surface
             ' may be left partly drawn, and the caller gets no signal that it failed.
             Log.Error(ex, "Error while drawing line chart")
+        Finally
+            ' Every pen, brush, font and string format created in this method is released here,
+            ' also when drawing fails. The Graphics belongs to the caller and is left open.
+            If MarkerPen IsNot Nothing Then MarkerPen.Dispose()
+            If MarkerBrush IsNot Nothing Then MarkerBrush.Dispose()
+            If LinePen IsNot Nothing Then LinePen.Dispose()
+            If LinesPen IsNot Nothing Then LinesPen.Dispose()
+            If baselinePen IsNot Nothing Then baselinePen.Dispose()
+            If ydFont IsNot Nothing Then ydFont.Dispose()
+            If ydBrush IsNot Nothing Then ydBrush.Dispose()
+            If xlFont IsNot Nothing Then xlFont.Dispose()
+            If xlBrush IsNot Nothing Then xlBrush.Dispose()
+            If sf IsNot Nothing Then sf.Dispose()
         End Try
     End Sub
 
