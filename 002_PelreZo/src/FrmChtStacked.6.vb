@@ -1328,7 +1328,8 @@ Partial Public Class FrmChtStacked
 
         ' One font serves every label of every series. The label positions below are fixed pixel
         ' offsets and do not change with the size of this font.
-        Dim Fon As Drawing.Font = VELBENO_DPI.DPI_SetFont(New Drawing.Font(FontName, 10, FontStyle), DPI)
+        Dim FonBase As New Drawing.Font(FontName, 10, FontStyle)
+        Dim Fon As Drawing.Font = VELBENO_DPI.DPI_SetFont(FonBase, DPI)
 
         ' *** font brushes
         Dim FontBrush1 As Drawing.Brush = New Drawing.SolidBrush(FontColor1)
@@ -2764,6 +2765,9 @@ Partial Public Class FrmChtStacked
         FontBrush7.Dispose()
         FontBrush8.Dispose()
         FontBrush9.Dispose()
+        Fon.Dispose()
+        FonBase.Dispose()
+        sf.Dispose()
 
         ' Each fill brush is either a SolidBrush or a HatchBrush, and both are released through
         ' the Brush type they are declared as.
