@@ -468,39 +468,39 @@ Partial Public Class FrmChtVariancesAbsolute
         e.Handled = True
     End Sub
 
-    Private Sub CbxFillPattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFillPattern1.KeyPress
+    Private Sub CbxFillPattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFillPattern2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxLinePattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLinePattern1.KeyPress
+    Private Sub CbxLinePattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLinePattern2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxLineStyle2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLineStyle1.KeyPress
+    Private Sub CbxLineStyle2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLineStyle2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxFillPattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFillPattern1.KeyPress
+    Private Sub CbxFillPattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFillPattern3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxLinePattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLinePattern1.KeyPress
+    Private Sub CbxLinePattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLinePattern3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxLineStyle3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLineStyle1.KeyPress
+    Private Sub CbxLineStyle3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLineStyle3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxFillPattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFillPattern1.KeyPress
+    Private Sub CbxFillPattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFillPattern4.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxLinePattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLinePattern1.KeyPress
+    Private Sub CbxLinePattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLinePattern4.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxLineStyle4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLineStyle1.KeyPress
+    Private Sub CbxLineStyle4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxLineStyle4.KeyPress
         e.Handled = True
     End Sub
 
