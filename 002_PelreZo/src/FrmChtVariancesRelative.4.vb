@@ -52,7 +52,7 @@ Partial Public Class FrmChtVariancesRelative
                     My.Settings.StyleActiveVarRelMarkerScenario3Size = My.Settings.Style0VarRelMarkerScenario3Size
                     My.Settings.StyleActiveVarRelMarkerScenario4Size = My.Settings.Style0VarRelMarkerScenario4Size
 
-                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style0VarAbsAxisScenario1Color
+                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style0VarRelAxisScenario1Color
                     My.Settings.StyleActiveVarRelAxisScenario2Color = My.Settings.Style0VarRelAxisScenario2Color
                     My.Settings.StyleActiveVarRelAxisScenario3Color = My.Settings.Style0VarRelAxisScenario3Color
                     My.Settings.StyleActiveVarRelAxisScenario4Color = My.Settings.Style0VarRelAxisScenario4Color
@@ -106,7 +106,7 @@ Partial Public Class FrmChtVariancesRelative
                     My.Settings.StyleActiveVarRelMarkerScenario3Size = My.Settings.Style1VarRelMarkerScenario3Size
                     My.Settings.StyleActiveVarRelMarkerScenario4Size = My.Settings.Style1VarRelMarkerScenario4Size
 
-                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style1VarAbsAxisScenario1Color
+                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style1VarRelAxisScenario1Color
                     My.Settings.StyleActiveVarRelAxisScenario2Color = My.Settings.Style1VarRelAxisScenario2Color
                     My.Settings.StyleActiveVarRelAxisScenario3Color = My.Settings.Style1VarRelAxisScenario3Color
                     My.Settings.StyleActiveVarRelAxisScenario4Color = My.Settings.Style1VarRelAxisScenario4Color
@@ -156,7 +156,7 @@ Partial Public Class FrmChtVariancesRelative
                     My.Settings.StyleActiveVarRelMarkerScenario3Size = My.Settings.Style2VarRelMarkerScenario3Size
                     My.Settings.StyleActiveVarRelMarkerScenario4Size = My.Settings.Style2VarRelMarkerScenario4Size
 
-                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style2VarAbsAxisScenario1Color
+                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style2VarRelAxisScenario1Color
                     My.Settings.StyleActiveVarRelAxisScenario2Color = My.Settings.Style2VarRelAxisScenario2Color
                     My.Settings.StyleActiveVarRelAxisScenario3Color = My.Settings.Style2VarRelAxisScenario3Color
                     My.Settings.StyleActiveVarRelAxisScenario4Color = My.Settings.Style2VarRelAxisScenario4Color
@@ -206,7 +206,7 @@ Partial Public Class FrmChtVariancesRelative
                     My.Settings.StyleActiveVarRelMarkerScenario3Size = My.Settings.Style3VarRelMarkerScenario3Size
                     My.Settings.StyleActiveVarRelMarkerScenario4Size = My.Settings.Style3VarRelMarkerScenario4Size
 
-                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style3VarAbsAxisScenario1Color
+                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style3VarRelAxisScenario1Color
                     My.Settings.StyleActiveVarRelAxisScenario2Color = My.Settings.Style3VarRelAxisScenario2Color
                     My.Settings.StyleActiveVarRelAxisScenario3Color = My.Settings.Style3VarRelAxisScenario3Color
                     My.Settings.StyleActiveVarRelAxisScenario4Color = My.Settings.Style3VarRelAxisScenario4Color
@@ -256,7 +256,7 @@ Partial Public Class FrmChtVariancesRelative
                     My.Settings.StyleActiveVarRelMarkerScenario3Size = My.Settings.Style4VarRelMarkerScenario3Size
                     My.Settings.StyleActiveVarRelMarkerScenario4Size = My.Settings.Style4VarRelMarkerScenario4Size
 
-                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style4VarAbsAxisScenario1Color
+                    My.Settings.StyleActiveVarRelAxisScenario1Color = My.Settings.Style4VarRelAxisScenario1Color
                     My.Settings.StyleActiveVarRelAxisScenario2Color = My.Settings.Style4VarRelAxisScenario2Color
                     My.Settings.StyleActiveVarRelAxisScenario3Color = My.Settings.Style4VarRelAxisScenario3Color
                     My.Settings.StyleActiveVarRelAxisScenario4Color = My.Settings.Style4VarRelAxisScenario4Color
