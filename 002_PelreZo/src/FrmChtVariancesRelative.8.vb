@@ -345,51 +345,51 @@ Partial Public Class FrmChtVariancesRelative
         e.Handled = True
     End Sub
 
-    Private Sub CbxMarkerPattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerPattern1.KeyPress
+    Private Sub CbxMarkerPattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerPattern2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxMarkerStyle2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerStyle1.KeyPress
+    Private Sub CbxMarkerStyle2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerStyle2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxAxisLinePattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLinePattern1.KeyPress
+    Private Sub CbxAxisLinePattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLinePattern2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxAxisLineStyle2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLineStyle1.KeyPress
+    Private Sub CbxAxisLineStyle2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLineStyle2.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxMarkerPattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerPattern1.KeyPress
+    Private Sub CbxMarkerPattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerPattern3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxMarkerStyle3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerStyle1.KeyPress
+    Private Sub CbxMarkerStyle3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerStyle3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxAxisLinePattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLinePattern1.KeyPress
+    Private Sub CbxAxisLinePattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLinePattern3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxAxisLineStyle3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLineStyle1.KeyPress
+    Private Sub CbxAxisLineStyle3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLineStyle3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxMarkerPattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerPattern1.KeyPress
+    Private Sub CbxMarkerPattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerPattern4.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxMarkerStyle4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerStyle1.KeyPress
+    Private Sub CbxMarkerStyle4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxMarkerStyle4.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxAxisLinePattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLinePattern1.KeyPress
+    Private Sub CbxAxisLinePattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLinePattern4.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxAxisLineStyle4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLineStyle1.KeyPress
+    Private Sub CbxAxisLineStyle4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxAxisLineStyle4.KeyPress
         e.Handled = True
     End Sub
 #End Region
