@@ -249,6 +249,8 @@ Partial Public Class FrmLibraryExcel
 
          ' Dropping a node on itself or on empty space does nothing.
          If draggedNode Is Nothing OrElse targetNode Is Nothing OrElse draggedNode Is targetNode Then Return
+         ' Nodes from the other tree are not accepted.
+         If draggedNode.TreeView IsNot targetTreeView Then Return
 
          ' Walks up from the target so a node cannot be dropped into its own subtree, which would
          ' detach the branch from the tree.
@@ -263,6 +265,8 @@ Partial Public Class FrmLibraryExcel
          ' The node is removed before any index is worked out. GetInsertIndex and the folder count
          ' below must see the siblings without it, or a folder moved inside its own parent would
          ' be counted twice.
+         Dim originalParent As TreeNode = draggedNode.Parent
+         Dim originalIndex As Integer = draggedNode.Index
          draggedNode.Remove()
 
          Dim insertionParent As TreeNode = Nothing
@@ -313,13 +317,19 @@ Partial Public Class FrmLibraryExcel
          Dim siblingsCollection = If(insertionParent Is Nothing, targetTreeView.Nodes, insertionParent.Nodes)
 
          Dim dbPath = My.Settings.LibraryExcelPersonalPath
-         If Not LibraryConnector.isConnectionOK(True, dbPath, False, False, "EXCEL", False) Then Return
+         If Not LibraryConnector.isConnectionOK(True, dbPath, False, False, "EXCEL", False) Then
+            RestoreDraggedNode(draggedNode, originalParent, originalIndex, targetTreeView)
+            Return
+         End If
 
          Dim dbName = My.Settings.LibraryExcelPersonalName
 
          Using connection As SQLiteConnection = New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
             connection.Open()
-            If Not LibraryConnector.isLibraryOK(connection, "EXCEL") Then Return
+            If Not LibraryConnector.isLibraryOK(connection, "EXCEL") Then
+               RestoreDraggedNode(draggedNode, originalParent, originalIndex, targetTreeView)
+               Return
+            End If
 
             ' Every node under the destination parent is rewritten with its tree index k as its
             ' position, so the stored order matches the tree. Nodes that are neither folders nor
@@ -355,6 +365,8 @@ Partial Public Class FrmLibraryExcel
 
             ' Dropping a node on itself or on empty space does nothing.
             If draggedNode Is Nothing OrElse targetNode Is Nothing OrElse draggedNode Is targetNode Then Return
+            ' Nodes from the other tree are not accepted.
+            If draggedNode.TreeView IsNot targetTreeView Then Return
 
             ' Walks up from the target so a node cannot be dropped into its own subtree.
             Dim tempNode = targetNode
@@ -367,6 +379,8 @@ Partial Public Class FrmLibraryExcel
 
             ' The node is removed before any index is worked out, so positions and the folder
             ' count exclude it.
+            Dim originalParent As TreeNode = draggedNode.Parent
+            Dim originalIndex As Integer = draggedNode.Index
             draggedNode.Remove()
 
             Dim insertionParent As TreeNode = Nothing
@@ -411,13 +425,19 @@ Partial Public Class FrmLibraryExcel
             Dim siblingsCollection = If(insertionParent Is Nothing, targetTreeView.Nodes, insertionParent.Nodes)
 
             Dim dbPath = My.Settings.LibraryExcelSharedPath
-            If Not LibraryConnector.isConnectionOK(False, dbPath, False, False, "EXCEL", False) Then Return
+            If Not LibraryConnector.isConnectionOK(False, dbPath, False, False, "EXCEL", False) Then
+               RestoreDraggedNode(draggedNode, originalParent, originalIndex, targetTreeView)
+               Return
+            End If
 
             Dim dbName = My.Settings.LibraryExcelSharedName
 
             Using connection As SQLiteConnection = New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                connection.Open()
-               If Not LibraryConnector.isLibraryOK(connection, "EXCEL") Then Return
+               If Not LibraryConnector.isLibraryOK(connection, "EXCEL") Then
+                  RestoreDraggedNode(draggedNode, originalParent, originalIndex, targetTreeView)
+                  Return
+               End If
 
                ' Every node under the destination parent is rewritten with its tree index k as its
                ' position.

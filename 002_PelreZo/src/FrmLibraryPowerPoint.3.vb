@@ -270,6 +270,8 @@ Partial Public Class FrmLibraryPowerPoint
             End While
 
             ' === REMOVE DRAG NODE ===
+            Dim originalParent As TreeNode = draggedNode.Parent
+            Dim originalIndex As Integer = draggedNode.Index
             draggedNode.Remove()
 
             ' === DETERMINE PARENT & INSERT INDEX ===
@@ -332,20 +334,26 @@ Partial Public Class FrmLibraryPowerPoint
             Dim siblingNodes = If(newParentNode Is Nothing, myTreeView.Nodes, newParentNode.Nodes)
 
             ' This drop always saves to the personal library. The tree is already rearranged at
-            ' this point. If the connection or library check fails, the sub exits, so the new
-            ' order exists only on screen and the counters are not refreshed.
+            ' this point. If the connection or library check fails, the node is put back where
+            ' it was and the sub exits.
             Dim yourPath As String = My.Settings.LibraryPowerPointPersonalPath
             Dim yourIsPersonal As Boolean = True
             Dim yourMDB As String = My.Settings.LibraryPowerPointPersonalName
 
 
             ' Reconnect and check if connection is ok
-            If VELBENO_LibrarySQL.LibraryConnector.isConnectionOK(yourIsPersonal, yourPath, False, False, "POWERPOINT", False) = False Then Exit Sub
+            If VELBENO_LibrarySQL.LibraryConnector.isConnectionOK(yourIsPersonal, yourPath, False, False, "POWERPOINT", False) = False Then
+                RestoreDraggedNode(draggedNode, originalParent, originalIndex, myTreeView)
+                Exit Sub
+            End If
 
             Using Connection As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                 Connection.Open()
                 ' If there is no TblSettings, give error message and exit, else check version
-                If VELBENO_LibrarySQL.LibraryConnector.isLibraryOK(Connection, "POWERPOINT") = False Then Exit Sub
+                If VELBENO_LibrarySQL.LibraryConnector.isLibraryOK(Connection, "POWERPOINT") = False Then
+                    RestoreDraggedNode(draggedNode, originalParent, originalIndex, myTreeView)
+                    Exit Sub
+                End If
                 ' Every sibling is rewritten with its index i as position and parentID as parent.
                 ' Folders and items share one numbering, so the whole level is renumbered even
                 ' when only one node moved. A signature is saved after each single update.
@@ -403,6 +411,8 @@ Partial Public Class FrmLibraryPowerPoint
                 End While
 
                 ' === REMOVE DRAG NODE ===
+                Dim originalParent As TreeNode = draggedNode.Parent
+                Dim originalIndex As Integer = draggedNode.Index
                 draggedNode.Remove()
 
                 ' === DETERMINE PARENT & INSERT INDEX ===
@@ -451,18 +461,24 @@ Partial Public Class FrmLibraryPowerPoint
                 Dim siblingNodes = If(newParentNode Is Nothing, myTreeView.Nodes, newParentNode.Nodes)
 
                 ' This drop always saves to the shared library. If a check below fails, the
-                ' rearranged tree is left unsaved and the counters are not refreshed.
+                ' node is put back where it was and the sub exits.
                 Dim yourPath As String = My.Settings.LibraryPowerPointSharedPath
                 Dim yourIsPersonal As Boolean = False
                 Dim yourMDB As String = My.Settings.LibraryPowerPointSharedName
 
                 ' Reconnect and check if connection is ok
-                If VELBENO_LibrarySQL.LibraryConnector.isConnectionOK(yourIsPersonal, yourPath, False, False, "POWERPOINT", False) = False Then Exit Sub
+                If VELBENO_LibrarySQL.LibraryConnector.isConnectionOK(yourIsPersonal, yourPath, False, False, "POWERPOINT", False) = False Then
+                    RestoreDraggedNode(draggedNode, originalParent, originalIndex, myTreeView)
+                    Exit Sub
+                End If
 
                 Using Connection As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                     Connection.Open()
                     ' If there is no TblSettings, give error message and exit, else check version
-                    If VELBENO_LibrarySQL.LibraryConnector.isLibraryOK(Connection, "POWERPOINT") = False Then Exit Sub
+                    If VELBENO_LibrarySQL.LibraryConnector.isLibraryOK(Connection, "POWERPOINT") = False Then
+                        RestoreDraggedNode(draggedNode, originalParent, originalIndex, myTreeView)
+                        Exit Sub
+                    End If
                     For i As Integer = 0 To siblingNodes.Count - 1
                         Dim node = siblingNodes(i)
                         If TypeOf node.Tag Is VELBENO_LibrarySQL.FolderNode Then

@@ -265,6 +265,18 @@ Partial Public Class VELBENO_LibrarySQL
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Puts a dragged node back at its original parent and index.
+    ''' </summary>
+    Public Shared Sub RestoreDraggedNode(node As TreeNode, originalParent As TreeNode, originalIndex As Integer, treeView As TreeView)
+        node.Remove()
+        If originalParent Is Nothing Then
+            treeView.Nodes.Insert(originalIndex, node)
+        Else
+            originalParent.Nodes.Insert(originalIndex, node)
+        End If
+    End Sub
+
     Public Shared Sub BuildTree(parentCollection As TreeNodeCollection, folders As List(Of FolderNode), items As List(Of ItemNode), parentId As Integer)
         Try
             ' At each level folders come first, then items. A folder whose parent ID matches no
