@@ -305,11 +305,11 @@ Partial Public Class FrmLibraryExcel
 
                 DeleteItem(clickedNode, itemID, clickedNode.TreeView, connection)
                 LibraryConnector.SaveDatabaseSignature(connection)
-                ' This guards the case where the deleted node is no longer attached to a tree.
-                If clickedNode.TreeView IsNot Nothing Then
+                ' The tree captured before the delete is used, since the deleted node is no longer attached to a tree.
+                If currentTreeView IsNot Nothing Then
                     ' A delete made from search results is not reflected in the main tree, so that
                     ' tree is reloaded from the same open connection before it closes.
-                    If clickedNode.TreeView.Name = "TVSearch" Then
+                    If currentTreeView.Name = "TVSearch" Then
                         If isPersonal Then
                             LoadTreeView(TreeViewMenuPersonal, connection)
                             UpdateNodeTextWithCountRecursive(TreeViewMenuPersonal.Nodes)
@@ -482,9 +482,9 @@ Partial Public Class FrmLibraryExcel
                             ' The ordinals 0 to 14 follow the column order of the Data table
                             ' because the query uses SELECT *, so adding or reordering columns
                             ' shifts every field. GetString and GetInt32 throw on NULL, so one
-                            ' NULL in columns 0 to 12 ends the loop in the catch and keeps only
-                            ' the nodes added so far. Columns 13 and 14 use GetValue and may hold
-                            ' DBNull.
+                            ' NULL in columns 0 to 10 ends the loop in the catch and keeps only
+                            ' the nodes added so far. A NULL note or tags reads as an empty
+                            ' string. Columns 13 and 14 use GetValue and may hold DBNull.
                             Dim itemNode As New ItemNode() With {
                                 .ID = reader.GetInt32(0),
                                 .App = reader.GetString(1),
@@ -497,8 +497,8 @@ Partial Public Class FrmLibraryExcel
                                 .CreatedOn = reader.GetString(8),
                                 .ModifiedBy = reader.GetString(9),
                                 .ModifiedOn = reader.GetString(10),
-                                .Note = reader.GetString(11),
-                                .Tags = reader.GetString(12),
+                                .Note = If(reader.IsDBNull(11), "", reader.GetString(11)),
+                                .Tags = If(reader.IsDBNull(12), "", reader.GetString(12)),
                                 .FileImage = reader.GetValue(13),
                                 .FileName = reader.GetValue(14)
                             }

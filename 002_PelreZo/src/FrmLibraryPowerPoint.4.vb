@@ -550,8 +550,9 @@ Partial Public Class FrmLibraryPowerPoint
 
                         ' Columns are read by position 0 to 14, so this depends on the column
                         ' order of Data, which isLibraryOK is expected to check first. GetString
-                        ' on a NULL column throws. The outer Catch then stops the loop, and the
-                        ' nodes added so far stay in the tree.
+                        ' on a NULL column throws, except for note and tags, which read as an
+                        ' empty string. The outer Catch then stops the loop, and the nodes added
+                        ' so far stay in the tree.
                         While reader.Read()
                             ' Create the ItemNode and populate it
                             Dim newItem As New ItemNode With {
@@ -566,8 +567,8 @@ Partial Public Class FrmLibraryPowerPoint
                         .CreatedOn = reader.GetString(8),
                         .ModifiedBy = reader.GetString(9),
                         .ModifiedOn = reader.GetString(10),
-                        .Note = reader.GetString(11),
-                        .Tags = reader.GetString(12),
+                        .Note = If(reader.IsDBNull(11), "", reader.GetString(11)),
+                        .Tags = If(reader.IsDBNull(12), "", reader.GetString(12)),
                         .FileImage = reader.GetValue(13),
                         .FileName = reader.GetValue(14)
                     }
