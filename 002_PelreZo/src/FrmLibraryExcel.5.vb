@@ -14,8 +14,8 @@ Partial Public Class FrmLibraryExcel
 
     ''' <summary>
     ''' Picks a library file and either signs in silently through the saved login or shows the login
-    ''' panel. On auto-login, the checks below read the path already saved in settings, not the file
-    ''' just picked.
+    ''' panel. On auto-login, the file just picked is saved in settings before the checks below read
+    ''' it.
     ''' </summary>
     Private Sub BtnConnectToCustomLibrary_Click(sender As Object, e As EventArgs) Handles BtnConnectToCustomLibrary.Click
         Log.InfoExtended("BEG", "BtnConnectToCustomLibrary_Click")
@@ -50,6 +50,8 @@ Partial Public Class FrmLibraryExcel
 
                     ' The connection below opens whatever LibraryConnectionString holds after
                     ' isConnectionOK returns; it is not built from LibraryPath here.
+                    My.Settings.LibraryExcelSharedPath = sharedDBPath
+                    My.Settings.Save()
                     Dim LibraryPath As String = My.Settings.LibraryExcelSharedPath
                     ' Check if library source is OK
                     If Not LibraryConnector.isConnectionOK(False, LibraryPath, True, False, "EXCEL") Then Exit Try
@@ -74,8 +76,8 @@ Partial Public Class FrmLibraryExcel
                     My.Settings.LibraryExcelSharedPath = sharedDBPath
                     My.Settings.Save()
 
-                    ' An empty role matches no Case in ApplyUserPermissions, so the button states
-                    ' are left as they were.
+                    ' An empty role makes ApplyUserPermissions disable the shared-library
+                    ' controls.
                     UserRole = ""
 
                     PanelLogin.Visible = True
@@ -189,8 +191,8 @@ Partial Public Class FrmLibraryExcel
                 TSPersonalEdit.Enabled = True
             Else
 
-                ' Any other role, including "" after a failed or missing login, changes nothing.
-                ' The previous Enabled states stay in force.
+                ' Any other role, including "" after a failed or missing login, disables the
+                ' edit controls and btnUsers.
                 Select Case UserRole
 
                     Case "ADMIN"
@@ -217,14 +219,14 @@ Partial Public Class FrmLibraryExcel
                         TSPersonalAddItem.Enabled = True
                         TSPersonalRemove.Enabled = True
                         TSPersonalEdit.Enabled = True
-                    Case "READER"
+                    Case Else
                         BtnUpPersonal.Enabled = False
                         BtnDownPersonal.Enabled = False
                         BtnImportPersonal.Enabled = False
                         BtnExportPersonal.Enabled = False
-                        ' btnUsers is enabled for all three roles; only the edit controls differ
-                        ' for READER.
-                        btnUsers.Enabled = True
+                        ' READER, or no role: the edit controls are off. btnUsers is enabled for all
+                        ' three roles, so only without a role is it off too.
+                        btnUsers.Enabled = UserRole = "READER"
                         TSPersonalAddFolder.Enabled = False
                         TSPersonalDeleteFolder.Enabled = False
                         TSPersonalChangeFolderName.Enabled = False
@@ -348,7 +350,8 @@ Partial Public Class FrmLibraryExcel
                 BtnImportPersonal.Visible = False
                 BtnExportPersonal.Visible = False
                 btnUsers.Visible = False
-                ApplyUserPermissions(False)
+                ' The rights follow the library picked for the search.
+                ApplyUserPermissions(cbxSearchLibrary.SelectedIndex = 0)
             End If
 
         Catch ex As Exception
@@ -594,6 +597,7 @@ Partial Public Class FrmLibraryExcel
     ''' </summary>
     Private Sub BtnImport_Click(sender As Object, e As EventArgs) Handles BtnImport.Click
         Log.InfoExtended("BEG", "BtnImport_Click")
+        Dim keepImportFile As Boolean = False
         Try
 
             ' Liste pour stocker les IDs des éléments cochés
@@ -668,16 +672,17 @@ Partial Public Class FrmLibraryExcel
                 Next
 
             Else
+                keepImportFile = True
                 MsgBox(VELBENO_Language.LibMsgPleaseSelectItemsFirst, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
             End If
 
         Catch ex As Exception
             Log.Error(ex, "Error in BtnImport_Click event")
         Finally
-            ' Runs even when nothing was checked or the import failed. Afterwards the list still
+            ' Skipped when nothing was checked. After an import attempt the list still
             ' shows items, but the file must be opened again before another import.
             ' File.Exists("") is False, so an empty path is skipped.
-            If File.Exists(ImportFilePath) Then File.Delete(ImportFilePath)
+            If Not keepImportFile AndAlso File.Exists(ImportFilePath) Then File.Delete(ImportFilePath)
         End Try
         Log.InfoExtended("END", "BtnImport_Click")
     End Sub
