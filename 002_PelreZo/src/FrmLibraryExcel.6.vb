@@ -233,6 +233,8 @@ Partial Public Class FrmLibraryExcel
             DataGridViewUsers.Refresh()
         Catch ex As Exception
             Log.[Error](ex, "Error in btnUserSave_Click event")
+        Finally
+            isSaving = False
         End Try
         Log.InfoExtended("END")
     End Sub
