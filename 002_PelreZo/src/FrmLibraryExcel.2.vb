@@ -124,7 +124,7 @@ Partial Public Class FrmLibraryExcel
     ''' </summary>
     Private Sub FolderImageCheck(selectedNode As TreeNode)
         Try
-            TreeViewMenuPersonal.SelectedNode = selectedNode
+            selectedNode.TreeView.SelectedNode = selectedNode
             If selectedNode.Nodes.Count >= 1 And selectedNode.IsExpanded = True And TypeOf selectedNode.Tag Is FolderNode Then
                 selectedNode.ImageIndex = 1
                 selectedNode.SelectedImageIndex = 1
@@ -404,7 +404,7 @@ Partial Public Class FrmLibraryExcel
 
                 errorMessage.AppendLine(VELBENO_Language.LibMsgChangesSavedEndMsgError)
 
-                MsgBox(errorMessage, MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
+                MsgBox(errorMessage.ToString(), MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
             Else
                 MsgBox(VELBENO_Language.LibMsgChangesSavedSuccessfully, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
             End If

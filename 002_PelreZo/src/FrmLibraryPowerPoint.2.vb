@@ -98,7 +98,7 @@ Partial Public Class FrmLibraryPowerPoint
     ''' </summary>
     Private Sub FolderImageCheck(selectedNode As TreeNode)
         Try
-            Me.TreeViewMenuPersonal.SelectedNode = selectedNode 'Prevents the autocollapse at top-level when expanding nested
+            selectedNode.TreeView.SelectedNode = selectedNode 'Prevents the autocollapse at top-level when expanding nested
             If selectedNode.Nodes.Count >= 1 And selectedNode.IsExpanded = True And TypeOf selectedNode.Tag Is FolderNode Then
                 selectedNode.ImageIndex = 1
                 selectedNode.SelectedImageIndex = 1
@@ -350,7 +350,7 @@ Partial Public Class FrmLibraryPowerPoint
                 If LibBoolSaveNoteError = True Then errorMsg.AppendLine(LibMsgChangesSavedNoteError)
                 If LibBoolSaveTagsError = True Then errorMsg.AppendLine(LibMsgChangesSavedTagsError)
                 errorMsg.AppendLine(LibMsgChangesSavedEndMsgError)
-                MsgBox(errorMsg, MsgBoxStyle.Exclamation, MsgBoxTITLE)
+                MsgBox(errorMsg.ToString(), MsgBoxStyle.Exclamation, MsgBoxTITLE)
             Else
                 MsgBox(LibMsgChangesSavedSuccessfully, MsgBoxStyle.Information, MsgBoxTITLE)
             End If
