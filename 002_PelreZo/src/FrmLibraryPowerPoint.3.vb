@@ -254,7 +254,7 @@ Partial Public Class FrmLibraryPowerPoint
 
             ' GetNodeAt returns Nothing over empty space, so a drop there, or onto the node
             ' itself, changes nothing.
-            If draggedNode Is Nothing OrElse targetNode Is Nothing OrElse draggedNode Is targetNode Then
+            If draggedNode Is Nothing OrElse targetNode Is Nothing OrElse draggedNode Is targetNode OrElse draggedNode.TreeView IsNot myTreeView Then
                 Return
             End If
 
@@ -397,7 +397,7 @@ Partial Public Class FrmLibraryPowerPoint
                 ' Source Node = Get dragged node
                 Dim draggedNode As TreeNode = CType(e.Data.GetData(GetType(TreeNode)), TreeNode)
 
-                If draggedNode Is Nothing OrElse targetNode Is Nothing OrElse draggedNode Is targetNode Then
+                If draggedNode Is Nothing OrElse targetNode Is Nothing OrElse draggedNode Is targetNode OrElse draggedNode.TreeView IsNot myTreeView Then
                     Return
                 End If
 
