@@ -191,7 +191,7 @@ Partial Public Class FrmLibraryPowerPoint
             End If
 
             ' === Open OpenFileDialog ===
-            Dim ofd As New OpenFileDialog()
+            Using ofd As New OpenFileDialog()
             ofd.Title = VELBENO_Language.LibMsgImageImportDialog
             ' The filter only limits what the dialog lists. A typed file name can still bypass it,
             ' so the extension is checked again below.
@@ -268,6 +268,7 @@ Partial Public Class FrmLibraryPowerPoint
                 ' Refresh item count in nodes
                 UpdateNodeTextWithCountRecursive(clickedNode.TreeView.Nodes)
             End If
+            End Using
 
             Call MakeFormFocus()
 
@@ -283,7 +284,7 @@ Partial Public Class FrmLibraryPowerPoint
 
         Try
             ' Captured before the delete, because DeleteItem may detach clickedNode. After that,
-            ' clickedNode.TreeView can be Nothing, which is why it is tested below.
+            ' clickedNode.TreeView can be Nothing, which is why the captured tree is tested below.
             Dim treeview As TreeView = clickedNode.TreeView
             ' Stays 0 when a folder node is clicked.
             Dim itemID As Integer
@@ -333,7 +334,7 @@ Partial Public Class FrmLibraryPowerPoint
 
 
                 'refresh item count in nodes for TV search use
-                If clickedNode.TreeView IsNot Nothing AndAlso clickedNode.TreeView.Name = "TVSearch" Then
+                If treeview IsNot Nothing AndAlso treeview.Name = "TVSearch" Then
                     If sharedDB = True Then
                         LoadTreeView(TreeViewMenuPersonal, connectionLibrary)
                         UpdateNodeTextWithCountRecursive(TreeViewMenuPersonal.Nodes)
