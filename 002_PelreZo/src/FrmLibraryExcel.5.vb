@@ -242,8 +242,8 @@ Partial Public Class FrmLibraryExcel
     End Sub
 
     ''' <summary>
-    ''' Clears only the saved login, password, path and name. UserRole, loginManager and the loaded
-    ''' shared tree keep their values until the next connect or login.
+    ''' Clears the saved login, password, path and name, and resets UserRole and loginManager. The
+    ''' loaded shared tree keeps its nodes until the next connect or login.
     ''' </summary>
     Private Sub BtnLibraryDisconnect_Click(sender As Object, e As EventArgs) Handles BtnLibraryDisconnect.Click
         Log.InfoExtended("BEG", "BtnLibraryDisconnect_Click")
@@ -252,6 +252,8 @@ Partial Public Class FrmLibraryExcel
 
         Try
             HideAllPanels()
+            UserRole = ""
+            loginManager = Nothing
 
             My.Settings.LibraryExcelSharedLogin = ""
             My.Settings.LibraryExcelSharedPassword = ""

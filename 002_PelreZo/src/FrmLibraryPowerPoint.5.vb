@@ -37,6 +37,8 @@ Partial Public Class FrmLibraryPowerPoint
                     ' before the library itself is checked. A library that fails the checks below
                     ' still leaves the role's buttons enabled.
                     ApplyUserPermissions(False)
+                    My.Settings.LibraryPowerPointSharedPath = sharedDBPath
+                    My.Settings.Save()
                     Dim LibraryPath As String = My.Settings.LibraryPowerPointSharedPath
 
                     ' The connection below is built from LibraryConnectionString, not from
@@ -62,8 +64,8 @@ Partial Public Class FrmLibraryPowerPoint
                     ' The chosen path is saved before any login succeeds, so it is kept even if
                     ' the user never logs in.
                     My.Settings.Save()
-                    ' An empty role matches no Case in ApplyUserPermissions, so the controls keep
-                    ' whatever enabled state they had.
+                    ' An empty role makes ApplyUserPermissions disable the shared-library
+                    ' controls.
                     UserRole = ""
                     PanelLogin.Visible = True
                     PanelLogin.Dock = DockStyle.Fill
@@ -142,8 +144,8 @@ Partial Public Class FrmLibraryPowerPoint
     ''' <summary>
     ''' With isPersonal True every editing control is enabled whatever the role, and btnUsers is
     ''' left untouched. For the shared library ADMIN and EDITOR get the same rights. READER loses
-    ''' all editing controls but keeps btnUsers enabled. Any other role, including an empty one,
-    ''' changes nothing.
+    ''' all editing controls but keeps btnUsers enabled. An empty role disables all of them,
+    ''' btnUsers included. Any other role changes nothing.
     ''' </summary>
     Private Sub ApplyUserPermissions(isPersonal As Boolean)
         Try
@@ -184,12 +186,12 @@ Partial Public Class FrmLibraryPowerPoint
                         TSPersonalAddItem.Enabled = True
                         TSPersonalRemove.Enabled = True
                         TSPersonalEdit.Enabled = True
-                    Case "READER"
+                    Case "READER", ""
                         BtnUpPersonal.Enabled = False
                         BtnDownPersonal.Enabled = False
                         BtnImportPersonal.Enabled = False
                         BtnExportPersonal.Enabled = False
-                        btnUsers.Enabled = True
+                        btnUsers.Enabled = UserRole = "READER"
                         TSPersonalAddFolder.Enabled = False
                         TSPersonalDeleteFolder.Enabled = False
                         TSPersonalChangeFolderName.Enabled = False
@@ -212,8 +214,10 @@ Partial Public Class FrmLibraryPowerPoint
         Cursor.Current = Cursors.WaitCursor
         Try
             HideAllPanels()
-            ' Only the saved settings are cleared here. loginManager and UserRole stay as they are
-            ' in memory.
+            ' The saved settings are cleared here, and loginManager and UserRole are reset in
+            ' memory.
+            UserRole = ""
+            loginManager = Nothing
             My.Settings.LibraryPowerPointSharedLogin = ""
             My.Settings.LibraryPowerPointSharedPassword = ""
             My.Settings.LibraryPowerPointSharedPath = ""
@@ -290,8 +294,8 @@ Partial Public Class FrmLibraryPowerPoint
                 BtnImportPersonal.Visible = False
                 BtnExportPersonal.Visible = False
                 btnUsers.Visible = False
-                ' The Search tab reapplies the shared role to buttons that are hidden on it.
-                ApplyUserPermissions(False)
+                ' The Search tab applies the rights of the library picked for the search.
+                ApplyUserPermissions(cbxSearchLibrary.SelectedIndex = 0)
             End If
         Catch ex As Exception
             Log.Error(ex, "Error in TabControlLibrary_SelectedIndexChanged event")
