@@ -57,11 +57,6 @@ Partial Public Class FrmLibraryExcel
         Log.InfoExtended("BEG")
         Cursor.Current = Cursors.WaitCursor
         Try
-            ' Only the children of each top-level node are cleared; the top-level nodes stay. This
-            ' happens before validation, so the tree is emptied even when fields are missing.
-            For Each node In TreeViewMenuShared.Nodes  ' Czyszczenie drzewa przed dodaniem nowych element√≥w
-                node.Nodes.Clear()
-            Next
             ' Fields are checked trimmed, but the raw text is passed on. A password of spaces is
             ' rejected, while surrounding spaces in a valid password are kept.
             If txtNewLibLocation.Text.Trim = "" Or txtNewLibName.Text.Trim = "" Or txtNewLibUserName.Text.Trim = "" Or txtNewLibUserLogin.Text.Trim = "" Or txtNewLibUserPassword.Text.Trim = "" Then
@@ -95,6 +90,11 @@ Partial Public Class FrmLibraryExcel
                 Using connection As New SQLiteConnection(VELBENO_Language.LibraryConnectionString)
                     connection.Open()
                     If Not VELBENO_LibrarySQL.LibraryConnector.isLibraryOK(connection, "EXCEL") Then Exit Try  ' Sprawdzenie bazy czy ma 3 wymagane tabele
+                    ' Only the children of each top-level node are cleared; the top-level nodes
+                    ' stay. This happens only here, right before the tree is reloaded.
+                    For Each node In TreeViewMenuShared.Nodes  ' Czyszczenie drzewa przed dodaniem nowych element√≥w
+                        node.Nodes.Clear()
+                    Next
                     VELBENO_LibrarySQL.LoadTreeView(TreeViewMenuShared, connection)
                 End Using
                 HideAllPanels()
@@ -164,7 +164,7 @@ Partial Public Class FrmLibraryExcel
             Dim Password As String = txtAdminPassword.Text
             If Not My.Settings.LibraryExcelSharedPath = "" Then
                 loginManager = New VELBENO_LibrarySQL.LoginManager(My.Settings.LibraryExcelSharedPath, "EXCEL")
-                If loginManager.ValidateCredentials(Login, Password) Then
+                If loginManager.ValidateCredentials(Login, Password) AndAlso loginManager.CurrentUserRole = "ADMIN" Then
                     ' Pobierz rolƒô u≈ºytkownika            
                     UserRole = loginManager.CurrentUserRole
                     ' The stored path is replaced by the path the LoginManager resolved, not the

@@ -67,12 +67,6 @@ Partial Public Class FrmLibraryPowerPoint
         Cursor.Current = Cursors.WaitCursor
 
         Try
-            ' This runs before the field check, so the shared tree loses its child nodes even when
-            ' creation is refused.
-            For Each node In TreeViewMenuShared.Nodes
-                node.Nodes.Clear()
-            Next
-
             ' Only the checks use trimmed text; the untrimmed values are passed on and saved. A
             ' password made only of spaces is rejected.
             If txtNewLibLocation.Text.Trim = "" Or txtNewLibName.Text.Trim = "" Or txtNewLibUserName.Text.Trim = "" Or txtNewLibUserLogin.Text.Trim = "" Or txtNewLibUserPassword.Text.Trim = "" Then
@@ -118,6 +112,11 @@ Partial Public Class FrmLibraryPowerPoint
                     If Not LibraryConnector.isLibraryOK(Connection, "POWERPOINT") Then
                         Exit Try
                     End If
+
+                    ' The shared tree loses its child nodes only here, right before it is reloaded.
+                    For Each node In TreeViewMenuShared.Nodes
+                        node.Nodes.Clear()
+                    Next
 
                     LoadTreeView(TreeViewMenuShared, Connection)
 
@@ -209,7 +208,7 @@ Partial Public Class FrmLibraryPowerPoint
 
             loginManager = New LoginManager(My.Settings.LibraryPowerPointSharedPath, "POWERPOINT")
 
-            If loginManager.ValidateCredentials(login, password) Then
+            If loginManager.ValidateCredentials(login, password) AndAlso loginManager.CurrentUserRole = "ADMIN" Then
                 UserRole = loginManager.CurrentUserRole
 
                 ' Stores the path reported by the login manager, not the path it was created with.
@@ -217,7 +216,7 @@ Partial Public Class FrmLibraryPowerPoint
                 My.Settings.LibraryPowerPointSharedLogin = loginManager.EncryptString(login)
                 My.Settings.LibraryPowerPointSharedPassword = loginManager.EncryptString(password)
                 My.Settings.LibraryPowerPointSharedName = loginManager.CurrentUserName
-                ' Settings are saved for every valid user, not only for administrators.
+                ' Settings are saved only for administrators.
                 My.Settings.Save()
 
                 ApplyUserPermissions(False)
