@@ -529,7 +529,7 @@ Partial Class FrmLibraryPowerPoint
         '
         Me.cbxSearchItemType.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.cbxSearchItemType.FormattingEnabled = True
-        Me.cbxSearchItemType.Items.AddRange(New Object() {"Any", "Workbook", "Range", "Shape", "Image"})
+        Me.cbxSearchItemType.Items.AddRange(New Object() {"Any", "Presentation", "Slide", "Shape", "Image"})
         Me.cbxSearchItemType.Location = New System.Drawing.Point(20, 304)
         Me.cbxSearchItemType.Name = "cbxSearchItemType"
         Me.cbxSearchItemType.Size = New System.Drawing.Size(272, 23)
