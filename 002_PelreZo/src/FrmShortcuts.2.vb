@@ -40,9 +40,9 @@ Partial Public Class FrmShortcuts
 
             ' Lists every entry using the shortcut, including its first occurrence.
             For Each x In duplicateShortcutsDEVfin
-                For Each y In duplicateShortcuts
-                    If y.Contains(x) Then
-                        duplicateShortcutsDEVr.Add(y)
+                For i As Integer = 0 To duplicateShortcuts.Count - 1
+                    If duplicateShortcutsDEV(i) = x Then
+                        duplicateShortcutsDEVr.Add(duplicateShortcuts(i))
 
                     End If
                 Next
