@@ -281,14 +281,15 @@ Partial Public Class FrmTableCreator
             activeWb = xlApp.ActiveWorkbook
             rgSource = xlApp.Range(destCell)
             activeWs = rgSource.Worksheet
-            rgOff = rgSource.Offset(ctrRow, ctrCol)
+            rgOff = rgSource.Offset(ctrRow, ctrCol - 1)
             rgDest = xlApp.Range(rgSource, rgOff)
 
-            ' The scan runs from the start cell through start plus ctrRow and start plus ctrCol
-            ' inclusive. For example, from B2 with ctrRow 3 and ctrCol 2 it checks rows 2 to 5 and
-            ' columns B to D.
+            ' The scan is ctrCol columns wide and one row taller than ctrRow, for the header row
+            ' the count leaves out. For example, from B2 with ctrRow 3 and ctrCol 2 it checks rows
+            ' 2 to 5 and columns B to C.
             For i = rgSource.Row To rgSource.Row + ctrRow
-                For y = rgSource.Column To rgSource.Column + ctrCol
+                For y = rgSource.Column To rgSource.Column + ctrCol - 1
+                    Release(cellDest)
                     cellDest = activeWs.Cells(i, y)
                     If (String.IsNullOrEmpty(cellDest.Text) = False) Or (cellDest.HasFormula) Then
                         ' The flag is set when a cell has text or a formula, and the function
@@ -297,6 +298,7 @@ Partial Public Class FrmTableCreator
                         isEmpty = True
                         Exit For
                     End If
+                    Release(cellDest)
                     cellDest = Nothing
                 Next
             Next

@@ -277,15 +277,17 @@ Partial Public Class FrmTableCreatorWIZ
             excelWB = excelApp.ActiveWorkbook
             startCell = excelApp.Range(destCell)
             excelWS = startCell.Worksheet
-            ' Offset and the inclusive loops below make the scanned block one row and one column
-            ' larger than the counts; from B2 with 5 rows and 3 columns it runs over B2:E7.
-            endCell = startCell.Offset(ctrRow, ctrCol)
+            ' The scanned block is ctrCol columns wide and one row taller than ctrRow, for the
+            ' header row the caller's count leaves out; from B2 with 5 rows and 3 columns it runs
+            ' over B2:D7.
+            endCell = startCell.Offset(ctrRow, ctrCol - 1)
             wholeTableRange = excelApp.Range(startCell, endCell)
 
 
             'Iterate through every cell on the table range
             For i As Integer = startCell.Row To startCell.Row + ctrRow
-                For j As Integer = startCell.Column To startCell.Column + ctrCol
+                For j As Integer = startCell.Column To startCell.Column + ctrCol - 1
+                    VELBENO_COM.Release(singleTableCell)
                     singleTableCell = excelWS.Cells(i, j)
                     If Not String.IsNullOrEmpty(singleTableCell.Text) _
                         Or singleTableCell.HasFormula Then
@@ -296,6 +298,7 @@ Partial Public Class FrmTableCreatorWIZ
 
                         Exit For
                     End If
+                    VELBENO_COM.Release(singleTableCell)
                     singleTableCell = Nothing
                 Next
             Next
