@@ -305,12 +305,14 @@ Partial Public Class FrmTableCreatorWIZ
             Dim textBrush As New SolidBrush(e.ForeColor)
 
             ' Draw the item's text.
+            Dim itemFont As New Font(LBoxScenarios.Font.FontFamily, 11)
             e.Graphics.DrawString(LBoxScenarios.Items(e.Index).ToString(),
-                        New Font(LBoxScenarios.Font.FontFamily, 11),
+                        itemFont,
                         textBrush, e.Bounds)
 
             ' Release the brush.
             textBrush.Dispose()
+            itemFont.Dispose()
         Catch ex As Exception
             Log.Error(ex, "Error in LBoxScenarios_DrawItem event")
         End Try
@@ -347,11 +349,11 @@ Partial Public Class FrmTableCreatorWIZ
                 CheckSampleHeader.Checked = True
                 CheckSampleNumerical.Checked = True
             Else
-                PanelSampleData.Size = New Size(240, 30)
-                PanelCreate.Location = New Point(9, 45)
                 CheckSampleCategory.Checked = False
                 CheckSampleHeader.Checked = False
                 CheckSampleNumerical.Checked = False
+                PanelSampleData.Size = New Size(240, 30)
+                PanelCreate.Location = New Point(9, 45)
             End If
         Catch ex As Exception
             Log.Error(ex, "Error in CheckSampleData_CheckedChanged event")
