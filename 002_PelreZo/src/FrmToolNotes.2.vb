@@ -146,6 +146,7 @@ Partial Public Class FrmToolNotes
 
         Catch ex As Exception
             Log.Error(ex, "Error while saving settings")
+            Throw
         End Try
 
     End Sub
@@ -449,7 +450,7 @@ Partial Public Class FrmToolNotes
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         Log.InfoExtended("BEG")
 
-        ' SettingsSave logs its own exceptions inside itself, so they do not reach this Catch.
+        ' SettingsSave logs its own exceptions inside itself and then passes them on to this Catch.
         Try
             'Wait Cursor
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
