@@ -46,6 +46,7 @@ Public Class RangeMonitorCoordinator
                 End Try
             Next
         Catch ex As Exception
+            Throw
         Finally
             VELBENO_COM.Release(wbs)
         End Try
