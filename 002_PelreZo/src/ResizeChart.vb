@@ -462,7 +462,9 @@ Public Class ResizeChart
             oXlSheets = wb.Sheets
 
             For xlS = oXlSheets.Count To 1 Step -1
-                oXlCharts = CType(CType(oXlSheets.Item(xlS), Excel.Worksheet).ChartObjects(Missing.Value), Excel.ChartObjects)
+                Dim oSheetWS As Excel.Worksheet = TryCast(oXlSheets.Item(xlS), Excel.Worksheet)
+                If oSheetWS Is Nothing Then Continue For
+                oXlCharts = CType(oSheetWS.ChartObjects(Missing.Value), Excel.ChartObjects)
                 For xlC = oXlCharts.Count To 1 Step -1
                     oXlChart = CType(oXlCharts.Item(xlC), Excel.ChartObject)
 
@@ -558,7 +560,9 @@ Public Class ResizeChart
 
 
             ' Convertir chaque coefficient en chaîne et les joindre
-            Dim arrayString = "={" & String.Join(",", coefficients.Select(Function(n) n.ToString(System.Globalization.CultureInfo.InvariantCulture))) & "}"
+            Dim sep As String = ","
+            If evaluatedValue IsNot Nothing AndAlso evaluatedValue.GetType.IsArray AndAlso CType(evaluatedValue, Array).Rank = 2 AndAlso CType(evaluatedValue, Array).GetLength(0) > 1 AndAlso CType(evaluatedValue, Array).GetLength(1) = 1 Then sep = ";"
+            Dim arrayString = "={" & String.Join(sep, coefficients.Select(Function(n) n.ToString(System.Globalization.CultureInfo.InvariantCulture))) & "}"
 
             ' Mettre à jour le nom du range avec la nouvelle chaîne
             nm.RefersTo = arrayString
