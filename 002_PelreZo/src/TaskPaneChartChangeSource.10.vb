@@ -635,7 +635,7 @@ Partial Public Class TaskPaneChartChangeSource
             Next
 
             ' Sort the cells
-            parsedCells = parsedCells.OrderBy(Function(c) c.Sheet).ThenBy(Function(c) c.Column).ThenBy(Function(c) c.Row).ToList()
+            parsedCells = parsedCells.OrderBy(Function(c) c.Sheet).ThenBy(Function(c) ColumnToIndex(c.Column)).ThenBy(Function(c) c.Row).ToList()
 
             ' Group adjacent cells (both vertical and horizontal)
             Dim currentGroup As New List(Of String)()
