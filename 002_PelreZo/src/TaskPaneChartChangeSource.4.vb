@@ -179,6 +179,7 @@ Partial Public Class TaskPaneChartChangeSource
                 If proc.MainWindowTitle.Contains(name.Substring(name.LastIndexOf("/") + 1)) Then
                     WinAPI.SetForegroundWindow(proc.MainWindowHandle)
                 End If
+                proc.Dispose()
             Next
 
             If destination Then
@@ -236,7 +237,7 @@ Partial Public Class TaskPaneChartChangeSource
 
             ' Writes the sheet-qualified absolute address, for example 'Sheet1'!$B$2:$B$13. The
             ' quotes keep sheet names that contain spaces valid.
-            textbox.Text = "'" & objXLS.Name & "'" & "!" & objInRange.Address
+            textbox.Text = "'" & objXLS.Name.Replace("'", "''") & "'" & "!" & objInRange.Address
         Catch
         Finally
             VELBENO_COM.Release(objInRangeRows)
