@@ -31,6 +31,8 @@ Partial Public Class TaskPaneChartGeneral
 
             If Not paramChart Is Nothing Then
                 objChart = paramChart
+                xlWb = xlApp.ActiveWorkbook
+                objNames = xlWb.Names
                 objShapes = objChart.Shapes
                 objShape = objShapes.Item(1)
                 Dim chartname As String = objShape.Name
@@ -281,6 +283,9 @@ Partial Public Class TaskPaneChartGeneral
 
         Dim xlApp As Excel.Application = CType(AddinModule.CurrentInstance.ExcelApp, Excel.Application)
         Dim objShape As Excel.Shape = Nothing
+        Dim objShapes As Excel.Shapes = Nothing
+        Dim objChart As Excel.Chart = Nothing
+        Dim Series As Object = Nothing
 
         Dim shortname As String = ""
 
@@ -290,19 +295,23 @@ Partial Public Class TaskPaneChartGeneral
 
 
             If Not paramChart Is Nothing Then
-                objShape = paramChart.Shapes.Item(1)
+                objShapes = paramChart.Shapes
+                objShape = objShapes.Item(1)
                 Dim chartname As String = objShape.Name
                 Dim txtLength1 As Integer = objShape.Name.IndexOf("_", objShape.Name.IndexOf("_") + 1)
                 Dim txtLength As Integer = objShape.Name.IndexOf("#") - txtLength1 - 1
                 shortname = Mid(objShape.Name, txtLength1 + 2, txtLength)
             Else
-                Dim strObjType As String = TypeName(xlApp.Selection)
+                Series = xlApp.Selection
+                Dim strObjType As String = TypeName(Series)
                 '------------------------------------------------------------------------------------------------------
                 'find out whether the current selection is a chart, and proceed to do checks if yes
                 '------------------------------------------------------------------------------------------------------
                 If strObjType = "ChartArea" Or strObjType = "PlotArea" Then
 
-                    objShape = xlApp.ActiveChart.Shapes.Item(1)
+                    objChart = xlApp.ActiveChart
+                    objShapes = objChart.Shapes
+                    objShape = objShapes.Item(1)
                     Dim chartname As String = objShape.Name
                     Dim txtLength1 As Integer = objShape.Name.IndexOf("_", objShape.Name.IndexOf("_") + 1)
                     Dim txtLength As Integer = objShape.Name.IndexOf("#") - txtLength1 - 1
@@ -313,6 +322,11 @@ Partial Public Class TaskPaneChartGeneral
 
         Catch ex As Exception
             Log.[Error](ex, "Erorr during checking chart name")
+        Finally
+            VELBENO_COM.Release(objShape)
+            VELBENO_COM.Release(objShapes)
+            VELBENO_COM.Release(objChart)
+            VELBENO_COM.Release(Series)
         End Try
 
         Return shortname
@@ -446,6 +460,7 @@ Partial Public Class TaskPaneChartGeneral
                         Exit For
 
                     End If
+                    VELBENO_COM.Release(objSeries)
                     objSeries = Nothing
                 Next
             End If
