@@ -463,6 +463,14 @@ Partial Public Class TaskPaneChartGeneral
                 'Hide Waterfall options, they're never there in multi-select
                 PanelWaterfall.Visible = False
                 PanelWaterfallTOP.Visible = False
+                'Stacked panels are never there in multi-select, formatting is always shown
+                PanelStackedFormattingTOP.Visible = False
+                PanelStackedLayerLabelsTOP.Visible = False
+                PanelStackedLayerLabels.Visible = False
+                PanelStackedTopLineTOP.Visible = False
+                PanelStackedTopLine.Visible = False
+                PanelFormattingTOP.Visible = True
+                PanelFormatting.Visible = True
                 'Make sure scenario formatting buttons are always visible in multi-mode
                 PanelScenVar.Visible = False
                 ' Multi-select always shows the plain scenario buttons and never the variance
@@ -789,6 +797,8 @@ Partial Public Class TaskPaneChartGeneral
             VELBENO_COM.Release(shps)
             VELBENO_COM.Release(sht)
             VELBENO_COM.Release(rng)
+            VELBENO_COM.Release(obj)
+            VELBENO_COM.Release(shpr)
         End Try
     End Sub
 End Class
