@@ -281,6 +281,7 @@ Partial Public Class TaskPaneChartGeneral
                                                 ffinal = True
                                             End If
                                             VELBENO_Formatting.ChangeFormatting(phaseindex, CurrentSeries, ScenarioID, False, 3, ffinal, "", ch, True)
+                                            Release(phasetmp)
                                             phasetmp = Nothing
                                         Next
                                     Else
@@ -291,13 +292,23 @@ Partial Public Class TaskPaneChartGeneral
                                             ffinal = True
                                         End If
                                         VELBENO_Formatting.ChangeFormatting(pointToFormat, CurrentSeries, ScenarioID, False, 3, ffinal, "", ch, True)
+                                        Release(phasetmp)
+                                        phasetmp = Nothing
                                     End If
+                                    Release(chShape)
+                                    chShape = Nothing
+                                    Release(chShapes)
+                                    chShapes = Nothing
                                 Else
                                     VELBENO_Formatting.ChangeFormatting(pointToFormat, CurrentSeries, ScenarioID, False, 3, True, "", ch, True)
                                 End If
                             End If
                         Next
                     End If
+                    Release(ch)
+                    ch = Nothing
+                    Release(sh)
+                    sh = Nothing
                 Next
 
             Else
