@@ -101,7 +101,7 @@ Partial Public Class TaskPaneChartVarianceLine
                         ChartCode = Mid(xlShape.Name, Ind1 + 2, CodeLenght)
 
                         Select Case ChartCode
-                            Case "COLUMN", "LINE", "STEP", "WATERFALLHOR", "FOOTHOR", "BAR", "WATERFALLVER", "FOOTVER", "VARIANCEWATHOR", "VARIANCEWATVER", "STACKEDHORSTD", "STACKEDVERSTD"
+                            Case "COLUMN", "LINE", "STEP", "WATERFALLHOR", "FOOTHOR", "BAR", "WATERFALLVER", "FOOTVER", "VARIANCEWATHOR", "VARIANCEWATVER", "STACKEDHORSTD", "STACKEDVERSTD", "TORNADO"
                                 Dim Chart1 As Integer = ChartSeriesCheck()
 
                                 ' ChartSeriesCheck runs for every listed code, but only the
@@ -1230,6 +1230,7 @@ Partial Public Class TaskPaneChartVarianceLine
                                         CbxSecondPoint.Items.Add("(" & i & ") " & TopRight)
                                     End If
                                     TopRight = ""
+                                    VELBENO_COM.Release(rng1)
                                     rng1 = Nothing
                                     TopRightLabel1 = Nothing
                                 Next
@@ -1273,7 +1274,9 @@ Partial Public Class TaskPaneChartVarianceLine
                                         CbxSecondPoint.Items.Add("(" & i & ") " & TopRight)
                                     End If
                                     TopRight = ""
+                                    VELBENO_COM.Release(rng1)
                                     rng1 = Nothing
+                                    VELBENO_COM.Release(TopRightLabel1)
                                     TopRightLabel1 = Nothing
                                 Next
                         End Select
