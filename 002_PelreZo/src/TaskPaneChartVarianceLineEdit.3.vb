@@ -77,8 +77,11 @@ Partial Public Class TaskPaneChartVarianceLineEdit
 
                     End If
                 End If
+                VELBENO_COM.Release(series)
                 series = Nothing
             Next
+            VELBENO_COM.Release(seriesColl)
+            seriesColl = Nothing
 
             Dim nameList As New List(Of String)()
             ' Keeps everything before the "#" and appends "_VL". For example, a shape named
@@ -131,6 +134,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
 
                     End If
                 End If
+                VELBENO_COM.Release(WSName)
                 WSName = Nothing
             Next
             ' FOOTHOR and FOOTVER are tested first, so a chartType of 2 cannot route them into the
