@@ -188,13 +188,18 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     Else
                                         StrItemF = xlShapeFrontName & "_DATA_LAB_MN"
                                     End If
+                                    VELBENO_COM.Release(xlNmRngSeriesAddrF)
                                     xlNmRngSeriesAddrF = Nothing
-                                    xlNmRngSeriesAddrF = xlNames.Item(StrItemF).RefersToRange
+                                    xlNameRng = xlNames.Item(StrItemF)
+                                    xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                    VELBENO_COM.Release(xlNameRng)
+                                    xlNameRng = Nothing
                                     For I As Integer = 1 To FirstSeriesCountF
                                         xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                         Dim textF As String = GetFormattedTextFromCell(xlRng0, xlApp)
                                         CbxFirstPoint.Items.Add("(" & I & ") " & textF)
                                         textF = ""
+                                        VELBENO_COM.Release(xlRng0)
                                         xlRng0 = Nothing
                                         xlRngS1 = Nothing
                                     Next
@@ -203,10 +208,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     CbxSecondPoint.SelectedIndex = -1
                                     CbxSecondPoint.Items.Clear()
 
-                                    ' The variable now holds the label range assigned above, so
-                                    ' this count is that range's cell count, not the series
-                                    ' range's.
-                                    xlCellsRng = xlNmRngSeriesAddrF.Cells()
+                                    ' xlCellsRng still holds the series cells, so this count is
+                                    ' the series range's cell count.
                                     FirstSeriesCountF = xlCellsRng.Count
 
                                     If CbxSeriesSecond.SelectedIndex = 1 Then
@@ -214,13 +217,18 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     Else
                                         StrItemF = xlShapeFrontName & "_DATA_LAB_MN"
                                     End If
+                                    VELBENO_COM.Release(xlNmRngSeriesAddrF)
                                     xlNmRngSeriesAddrF = Nothing
-                                    xlNmRngSeriesAddrF = xlNames.Item(StrItemF).RefersToRange
+                                    xlNameRng = xlNames.Item(StrItemF)
+                                    xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                    VELBENO_COM.Release(xlNameRng)
+                                    xlNameRng = Nothing
                                     For I As Integer = 1 To FirstSeriesCountF
                                         xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                         Dim textF As String = GetFormattedTextFromCell(xlRng0, xlApp)
                                         CbxSecondPoint.Items.Add("(" & I & ") " & textF)
                                         textF = ""
+                                        VELBENO_COM.Release(xlRng0)
                                         xlRng0 = Nothing
                                         xlRngS1 = Nothing
                                     Next
@@ -242,13 +250,18 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     Else
                                         StrItemF = xlShapeFrontName & "_DATA_LAB_MN"
                                     End If
+                                    VELBENO_COM.Release(xlNmRngSeriesAddrF)
                                     xlNmRngSeriesAddrF = Nothing
-                                    xlNmRngSeriesAddrF = xlNames.Item(StrItemF).RefersToRange
+                                    xlNameRng = xlNames.Item(StrItemF)
+                                    xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                    VELBENO_COM.Release(xlNameRng)
+                                    xlNameRng = Nothing
                                     For I As Integer = 1 To FirstSeriesCountF
                                         xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                         Dim textF As String = GetFormattedTextFromCell(xlRng0, xlApp)
                                         CbxFirstPoint.Items.Add("(" & I & ") " & textF)
                                         textF = ""
+                                        VELBENO_COM.Release(xlRng0)
                                         xlRng0 = Nothing
                                         xlRngS1 = Nothing
                                     Next
@@ -257,6 +270,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     CbxSecondPoint.SelectedIndex = -1
                                     CbxSecondPoint.Items.Clear()
 
+                                    VELBENO_COM.Release(xlCellsRng)
                                     xlCellsRng = xlNmRngSeriesAddrS.Cells()
                                     FirstSeriesCountF = xlCellsRng.Count
 
@@ -265,13 +279,18 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     Else
                                         StrItemF = xlShapeFrontName & "_DATA_LAB_MN"
                                     End If
+                                    VELBENO_COM.Release(xlNmRngSeriesAddrF)
                                     xlNmRngSeriesAddrF = Nothing
-                                    xlNmRngSeriesAddrF = xlNames.Item(StrItemF).RefersToRange
+                                    xlNameRng = xlNames.Item(StrItemF)
+                                    xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                    VELBENO_COM.Release(xlNameRng)
+                                    xlNameRng = Nothing
                                     For I As Integer = 1 To FirstSeriesCountF
                                         xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                         Dim textF As String = GetFormattedTextFromCell(xlRng0, xlApp)
                                         CbxSecondPoint.Items.Add("(" & I & ") " & textF)
                                         textF = ""
+                                        VELBENO_COM.Release(xlRng0)
                                         xlRng0 = Nothing
                                         xlRngS1 = Nothing
                                     Next
@@ -304,10 +323,17 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 End If
                                 If Not chartType = "WATERFALLHOR" AndAlso Not chartType = "WATERFALLVER" AndAlso Not chartType = "VARIANCEWATHOR" AndAlso Not chartType = "VARIANCEWATVER" Then
                                     If chartType = "COLUMN" OrElse chartType = "BAR" Then
+                                        VELBENO_COM.Release(xlNmRngSeriesAddrF)
+                                        VELBENO_COM.Release(xlNmRngSeriesAddrS)
                                         xlNmRngSeriesAddrF = Nothing
                                         xlNmRngSeriesAddrS = Nothing
-                                        xlNmRngSeriesAddrF = xlNames.Item(StrItemF1).RefersToRange
-                                        xlNmRngSeriesAddrS = xlNames.Item(StrItemF2).RefersToRange
+                                        xlNameRng = xlNames.Item(StrItemF1)
+                                        xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                        VELBENO_COM.Release(xlNameRng)
+                                        xlNameRng = xlNames.Item(StrItemF2)
+                                        xlNmRngSeriesAddrS = xlNameRng.RefersToRange
+                                        VELBENO_COM.Release(xlNameRng)
+                                        xlNameRng = Nothing
                                         For I As Integer = 1 To FirstSeriesCountF
                                             xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                             xlRngS1 = xlNmRngSeriesAddrS.Item(I)
@@ -325,19 +351,26 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                             End If
                                             CbxFirstPoint.Items.Add("(" & I & ") " & text)
                                             text = ""
+                                            VELBENO_COM.Release(xlRng0)
+                                            VELBENO_COM.Release(xlRngS1)
                                             xlRng0 = Nothing
                                             xlRngS1 = Nothing
                                         Next
                                     End If
                                 Else
+                                    VELBENO_COM.Release(xlNmRngSeriesAddrF)
                                     xlNmRngSeriesAddrF = Nothing
-                                    xlNmRngSeriesAddrF = xlNames.Item(StrItemF1).RefersToRange
+                                    xlNameRng = xlNames.Item(StrItemF1)
+                                    xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                    VELBENO_COM.Release(xlNameRng)
+                                    xlNameRng = Nothing
 
                                     For I As Integer = 1 To FirstSeriesCountF
                                         xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                         Dim text As String = GetFormattedTextFromCell(xlRng0, xlApp)
                                         CbxFirstPoint.Items.Add("(" & I & ") " & text)
                                         text = ""
+                                        VELBENO_COM.Release(xlRng0)
                                         xlRng0 = Nothing
                                         xlRngS1 = Nothing
                                     Next
@@ -359,10 +392,17 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 End If
                                 If Not chartType = "WATERFALLHOR" AndAlso Not chartType = "WATERFALLVER" AndAlso Not chartType = "VARIANCEWATHOR" AndAlso Not chartType = "VARIANCEWATVER" Then
                                     If chartType = "COLUMN" OrElse chartType = "BAR" Then
+                                        VELBENO_COM.Release(xlNmRngSeriesAddrF)
+                                        VELBENO_COM.Release(xlNmRngSeriesAddrS)
                                         xlNmRngSeriesAddrF = Nothing
                                         xlNmRngSeriesAddrS = Nothing
-                                        xlNmRngSeriesAddrF = xlNames.Item(StrItemF1).RefersToRange
-                                        xlNmRngSeriesAddrS = xlNames.Item(StrItemF2).RefersToRange
+                                        xlNameRng = xlNames.Item(StrItemF1)
+                                        xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                        VELBENO_COM.Release(xlNameRng)
+                                        xlNameRng = xlNames.Item(StrItemF2)
+                                        xlNmRngSeriesAddrS = xlNameRng.RefersToRange
+                                        VELBENO_COM.Release(xlNameRng)
+                                        xlNameRng = Nothing
 
                                         For I As Integer = 1 To FirstSeriesCountF
                                             xlRng0 = xlNmRngSeriesAddrF.Item(I)
@@ -377,29 +417,35 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                             End If
                                             CbxSecondPoint.Items.Add("(" & I & ") " & text)
                                             text = ""
+                                            VELBENO_COM.Release(xlRng0)
+                                            VELBENO_COM.Release(xlRngS1)
                                             xlRng0 = Nothing
                                             xlRngS1 = Nothing
                                         Next
                                     End If
                                 Else
+                                    VELBENO_COM.Release(xlNmRngSeriesAddrF)
                                     xlNmRngSeriesAddrF = Nothing
-                                    xlNmRngSeriesAddrF = xlNames.Item(StrItemF1).RefersToRange
+                                    xlNameRng = xlNames.Item(StrItemF1)
+                                    xlNmRngSeriesAddrF = xlNameRng.RefersToRange
+                                    VELBENO_COM.Release(xlNameRng)
+                                    xlNameRng = Nothing
                                     For I As Integer = 1 To FirstSeriesCountF
                                         xlRng0 = xlNmRngSeriesAddrF.Item(I)
                                         Dim text As String = GetFormattedTextFromCell(xlRng0, xlApp)
                                         CbxSecondPoint.Items.Add("(" & I & ") " & text)
                                         text = ""
+                                        VELBENO_COM.Release(xlRng0)
                                         xlRng0 = Nothing
                                         xlRngS1 = Nothing
                                     Next
                                 End If
                             End If
 
-                            ' For BAR the stored position gets 0.5 added before it is assigned to
-                            ' the Integer SelectedIndex, and VB rounds a half to the nearest even
-                            ' number. For example, a stored 3 gives 2.5, which becomes index 2,
-                            ' while a stored 4 gives 3.5, which becomes index 4. Other chart types
-                            ' map a stored n straight to index n-1.
+                            ' For BAR the stored position is the point less 0.5 (as Create and
+                            ' ChangePoints write it), so adding 0.5 gives a whole index. For
+                            ' example, point 3 is stored as 2.5 and gives index 2. Other chart
+                            ' types map a stored n straight to index n-1.
                             Dim factor As Double = 0
                             If chartType = "BAR" Then
                                 factor = 0.5
