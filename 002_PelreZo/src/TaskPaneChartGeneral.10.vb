@@ -369,12 +369,11 @@ Partial Public Class TaskPaneChartGeneral
 
     Private Sub TaskPaneChartGeneral_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
         Try
-            ' The pane border is drawn on the first paint after construction or after each
-            ' before-show only.
+            ' The pane border is drawn on every repaint. FirstRun is cleared after the first paint.
+            Using pen As New Pen(Color.LightGray, 1)
+                e.Graphics.DrawRectangle(pen, New System.Drawing.Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
             If FirstRun Then
-                Using pen As New Pen(Color.LightGray, 1)
-                    e.Graphics.DrawRectangle(pen, New System.Drawing.Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
-                End Using
                 FirstRun = False
             End If
         Catch ex As Exception

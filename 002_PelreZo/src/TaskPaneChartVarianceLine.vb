@@ -1364,12 +1364,11 @@ Partial Public Class TaskPaneChartVarianceLine
 
     Private Sub TaskPaneChartVarianceLine_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
         Try
-            ' The form border is drawn only on the first paint after construction or after each
-            ' Before-show. Later repaints skip it.
+            ' The form border is drawn on every repaint. FirstRun is cleared after the first paint.
+            Using pen = New Pen(Color.LightGray, 1)
+                e.Graphics.DrawRectangle(pen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+            End Using
             If FirstRun Then
-                Using pen = New Pen(Color.LightGray, 1)
-                    e.Graphics.DrawRectangle(pen, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
-                End Using
                 FirstRun = False
             End If
         Catch ex As Exception

@@ -298,6 +298,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                             For f = 1 To ObjPts.Count
                                 CbxFirstPoint.Items.Add(f)
                             Next
+                            VELBENO_COM.Release(ObjPts)
                             ObjPts = Nothing
                         End If
 
@@ -320,6 +321,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                             For f = 1 To ObjPts.Count
                                 CbxSecondPoint.Items.Add(f)
                             Next
+                            VELBENO_COM.Release(ObjPts)
                             ObjPts = Nothing
                         End If
 
@@ -363,6 +365,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 CbxFirstPoint.Items.Add(f)
                             Next
                         End If
+                        VELBENO_COM.Release(ObjPts)
                         ObjPts = Nothing
 
                     Else
@@ -380,6 +383,7 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 CbxSecondPoint.Items.Add(f)
                             Next
                         End If
+                        VELBENO_COM.Release(ObjPts)
                         ObjPts = Nothing
 
                     End If
@@ -408,16 +412,15 @@ Partial Public Class TaskPaneChartVarianceLineEdit
     Private Sub TaskPaneChartVarianceLineEdit_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
 
         Try
-            ' The pane border is drawn only while FirstRun is True. The flag is then cleared, so
-            ' later repaints do not redraw it until FirstRun is set again.
-            If FirstRun Then
+            ' The pane border is drawn on every repaint. FirstRun is cleared after the first paint.
+            Dim borderColor As Color = Color.LightGray
+            Dim borderWidth As Integer = 1
+            Using borderPen As New Pen(borderColor, borderWidth)
+                Dim rectangle As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
+                e.Graphics.DrawRectangle(borderPen, rectangle)
+            End Using
 
-                Dim borderColor As Color = Color.LightGray
-                Dim borderWidth As Integer = 1
-                Using borderPen As New Pen(borderColor, borderWidth)
-                    Dim rectangle As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
-                    e.Graphics.DrawRectangle(borderPen, rectangle)
-                End Using
+            If FirstRun Then
 
                 FirstRun = False
 
