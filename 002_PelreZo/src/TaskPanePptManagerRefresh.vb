@@ -487,6 +487,8 @@ Partial Public Class TaskPanePptManagerRefresh
 
             ' Reset the listview
             ReleaseListViewResources()
+            lvRefresh.Items.Clear()
+            PanelLinkMulti.Visible = False
 
             If LvItems.CheckedItems.Count = 0 Then 'Show a warning if there are no shapes selected
                 MsgBox(VELBENO_Language.MsgPowerPointRefreshNoSelection, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
@@ -542,7 +544,7 @@ Partial Public Class TaskPanePptManagerRefresh
                     ' refreshed. If slides are reordered or removed afterwards, this index points
                     ' at whatever slide now has that number.
                     slideIndex = CType(lvItem.SubItems(2).Text, Integer)
-                    pptSlide = slides(slideIndex)
+                    pptSlide = slides(slideIndex - pptPresentation.PageSetup.FirstSlideNumber + 1)
                     slideShapes = pptSlide.Shapes
                     Dim UNDERSCRORE As Integer = lvItem.SubItems(1).Text.IndexOf("_")
                     shapeID = CType(lvItem.SubItems(1).Text.Substring(0, UNDERSCRORE), Integer)
@@ -1074,7 +1076,7 @@ Partial Public Class TaskPanePptManagerRefresh
                 Dim singleInfo As VELBENO_PPT.LinkTagInfo = infoList(0)
 
                 slideIndex = CType(lvItem.SubItems(2).Text, Integer)
-                pptSlide = slides(slideIndex)
+                pptSlide = slides(slideIndex - pptPresentation.PageSetup.FirstSlideNumber + 1)
                 slideShapes = pptSlide.Shapes
                 Dim UNDERSCRORE As Integer = lvItem.SubItems(1).Text.IndexOf("_")
                 Dim currentShapeID As Integer = CType(lvItem.SubItems(1).Text.Substring(0, UNDERSCRORE), Integer)
@@ -1129,6 +1131,16 @@ Partial Public Class TaskPanePptManagerRefresh
                         lvItem.SubItems(6).Text = refreshNewFileInfo(2)
                         lvItem.ImageIndex = 0
                         lvItem.Text = "OK"
+                        Dim oldInfo As List(Of VELBENO_PPT.LinkTagInfo) = TryCast(lvItem.Tag, List(Of VELBENO_PPT.LinkTagInfo))
+                        If oldInfo IsNot Nothing Then
+                            For Each infoLoop As VELBENO_PPT.LinkTagInfo In oldInfo
+                                VELBENO_COM.Release(infoLoop.ObjectCHT)
+                                infoLoop.ObjectCHT = Nothing
+                                VELBENO_COM.Release(infoLoop.ObjectWB)
+                                infoLoop.ObjectWB = Nothing
+                            Next
+                            oldInfo.Clear()
+                        End If
                         lvItem.Tag = Nothing 'Clear errors
                         shpTags = Nothing
                     End If
@@ -1206,7 +1218,7 @@ Partial Public Class TaskPanePptManagerRefresh
                 ' The row just swapped is skipped because it already carries the new path.
                 If lvItem IsNot selectedItem Then
                     Dim slideIndex As Integer = CType(lvItem.SubItems(2).Text, Integer)
-                    pptSlide = slides(slideIndex)
+                    pptSlide = slides(slideIndex - pptPresentation.PageSetup.FirstSlideNumber + 1)
                     slideShapes = pptSlide.Shapes
                     Dim UNDERSCRORE As Integer = lvItem.SubItems(1).Text.IndexOf("_")
                     Dim currentShapeID As Integer = CType(lvItem.SubItems(1).Text.Substring(0, UNDERSCRORE), Integer)
@@ -1414,7 +1426,7 @@ Partial Public Class TaskPanePptManagerRefresh
                 If lvItem.Checked = True Then
 
                     Dim slideIndex As Integer = CType(lvItem.SubItems(2).Text, Integer)
-                    pptSlide = slides(slideIndex)
+                    pptSlide = slides(slideIndex - pptPresentation.PageSetup.FirstSlideNumber + 1)
                     slideShapes = pptSlide.Shapes
                     Dim UNDERSCRORE As Integer = lvItem.SubItems(1).Text.IndexOf("_")
                     Dim shapeID As Integer = CType(lvItem.SubItems(1).Text.Substring(0, UNDERSCRORE), Integer)

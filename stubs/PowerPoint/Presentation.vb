@@ -1,4 +1,4 @@
-' Stand-in for Microsoft.Office.Interop.PowerPoint's Presentations, Presentation, Designs, Design,
+' Stand-in for Microsoft.Office.Interop.PowerPoint's Presentations, Presentation, PageSetup, Designs, Design,
 ' Master, CustomLayouts and CustomLayout (PowerPoint's open presentations and their slide design).
 ' A presentation holds its slides in memory; Open, Save, SaveAs and SaveCopyAs read and write real .pptx
 ' packages (PptxFile.vb), so files the code round-trips are read back as they were written.
@@ -85,6 +85,10 @@ Namespace Microsoft.Office.Interop.PowerPoint
             If withWindow <> MsoTriState.msoFalse Then m_Application.OpenWindow(pres)
         End Sub
 
+    End Class
+
+    Public Class PageSetup
+        Public Property FirstSlideNumber As Integer = 1
     End Class
 
     Public Class Presentation
@@ -182,6 +186,9 @@ Namespace Microsoft.Office.Interop.PowerPoint
                 Return m_SlideHeight
             End Get
         End Property
+
+        ''' <summary>Holds the number of the first slide (1 unless set).</summary>
+        Public ReadOnly Property PageSetup As New PageSetup
 
         ''' <summary>Saves to its file; a never-saved presentation goes to the Documents folder, as PowerPoint does.</summary>
         Public Sub Save()

@@ -128,10 +128,10 @@ Namespace Microsoft.Office.Interop.PowerPoint
             End Get
         End Property
 
-        ''' <summary>The number shown on the slide; slides are numbered from 1.</summary>
+        ''' <summary>The number shown on the slide; the presentation's first slide number on the first slide.</summary>
         Public ReadOnly Property SlideNumber As Integer
             Get
-                Return SlideIndex
+                Return SlideIndex + Owner().PageSetup.FirstSlideNumber - 1
             End Get
         End Property
 
