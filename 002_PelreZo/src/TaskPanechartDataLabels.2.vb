@@ -39,6 +39,7 @@ Partial Public Class TaskPanechartDataLabels
         Dim xlShapesObj As Excel.Shapes = Nothing
         Dim xlShapeObj As Excel.Shape = Nothing
         Dim xlTestRange As Excel.Range = Nothing
+        Dim xlName As Excel.Name = Nothing
         Dim xlNames As Excel.Names = Nothing
         Dim CheckFirst As String = ""
         Dim CheckLast As String = ""
@@ -86,60 +87,88 @@ Partial Public Class TaskPanechartDataLabels
                             ' A missing name, or one that is not a range, throws. The catch leaves
                             ' i unchanged. Every probe runs, so a gap does not stop later ones,
                             ' and i ends as the highest index found, at most 8.
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 2
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
 
                         Try
                             FRont1 = Front & "_VL0_3"
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 3
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
                         Try
                             FRont1 = Front & "_VL0_4"
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 4
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
                         Try
                             FRont1 = Front & "_VL0_5"
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 5
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
                         Try
                             FRont1 = Front & "_VL0_6"
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 6
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
                         Try
                             FRont1 = Front & "_VL0_7"
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 7
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
                         Try
                             FRont1 = Front & "_VL0_8"
-                            xlTestRange = xlNames.Item(FRont1).RefersToRange
+                            xlName = xlNames.Item(FRont1)
+                            xlTestRange = xlName.RefersToRange
                             i = 8
-                            xlTestRange = Nothing
                         Catch ex As Exception
+                        Finally
+                            VELBENO_COM.Release(xlTestRange)
                             xlTestRange = Nothing
+                            VELBENO_COM.Release(xlName)
+                            xlName = Nothing
                         End Try
                         NumberOfSeries = i
                     Else
