@@ -29,6 +29,7 @@ Partial Public Class TaskPanechartDataLabels
         Dim ExcelShapes As ExcelInterop.Shapes = Nothing
         Dim ExcelShape As ExcelInterop.Shape = Nothing
         Dim ExcelRange As ExcelInterop.Range = Nothing
+        Dim ExcelName As ExcelInterop.Name = Nothing
         Visible = VELBENO_Language.TaskPaneVisibility
 
 
@@ -209,47 +210,67 @@ Partial Public Class TaskPanechartDataLabels
                     ' and later ones are still probed.
                     Try
                         NewCell = SelectedShapeName & "_VL0_2"
-                        ExcelRange = ExcelWBNames.Item(NewCell).RefersToRange
+                        ExcelName = ExcelWBNames.Item(NewCell)
+                        ExcelRange = ExcelName.RefersToRange
                         SeriesDict.Add(2, VELBENO_Language.TPSeriesLineName2)
-                        ExcelRange = Nothing
                     Catch ex As Exception
+                    Finally
+                        VELBENO_COM.Release(ExcelRange)
                         ExcelRange = Nothing
+                        VELBENO_COM.Release(ExcelName)
+                        ExcelName = Nothing
                     End Try
 
                     Try
                         NewCell = SelectedShapeName & "_VL0_3"
-                        ExcelRange = ExcelWBNames.Item(NewCell).RefersToRange
+                        ExcelName = ExcelWBNames.Item(NewCell)
+                        ExcelRange = ExcelName.RefersToRange
                         SeriesDict.Add(3, VELBENO_Language.TPSeriesLineName3)
-                        ExcelRange = Nothing
                     Catch ex As Exception
+                    Finally
+                        VELBENO_COM.Release(ExcelRange)
                         ExcelRange = Nothing
+                        VELBENO_COM.Release(ExcelName)
+                        ExcelName = Nothing
                     End Try
 
                     Try
                         NewCell = SelectedShapeName & "_VL0_4"
-                        ExcelRange = ExcelWBNames.Item(NewCell).RefersToRange
+                        ExcelName = ExcelWBNames.Item(NewCell)
+                        ExcelRange = ExcelName.RefersToRange
                         SeriesDict.Add(4, VELBENO_Language.TPSeriesLineName4)
-                        ExcelRange = Nothing
                     Catch ex As Exception
+                    Finally
+                        VELBENO_COM.Release(ExcelRange)
                         ExcelRange = Nothing
+                        VELBENO_COM.Release(ExcelName)
+                        ExcelName = Nothing
                     End Try
 
                     Try
                         NewCell = SelectedShapeName & "_VL0_5"
-                        ExcelRange = ExcelWBNames.Item(NewCell).RefersToRange
+                        ExcelName = ExcelWBNames.Item(NewCell)
+                        ExcelRange = ExcelName.RefersToRange
                         SeriesDict.Add(5, VELBENO_Language.TPSeriesLineName5)
-                        ExcelRange = Nothing
                     Catch ex As Exception
+                    Finally
+                        VELBENO_COM.Release(ExcelRange)
                         ExcelRange = Nothing
+                        VELBENO_COM.Release(ExcelName)
+                        ExcelName = Nothing
                     End Try
 
                     Try
                         NewCell = SelectedShapeName & "_VL0_6"
-                        ExcelRange = ExcelWBNames.Item(NewCell).RefersToRange
+                        ExcelName = ExcelWBNames.Item(NewCell)
+                        ExcelRange = ExcelName.RefersToRange
                         SeriesDict.Add(6, VELBENO_Language.TPSeriesLineName6)
-                        ExcelRange = Nothing
                     Catch ex As Exception
+                    Finally
+                        VELBENO_COM.Release(ExcelRange)
                         ExcelRange = Nothing
+                        VELBENO_COM.Release(ExcelName)
+                        ExcelName = Nothing
                     End Try
 
                     '20230306 - Added regarding the Line Chart
