@@ -36,6 +36,7 @@ Public Class VELBENO_CalculationSheet
             If xlBook.ProtectWindows Or xlBook.ProtectStructure Then
                 MsgBox(VELBENO_Language.MsgCalcSheetProtected, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                 VELBENO_COM.Release(Sheets) : VELBENO_COM.Release(xlBook)
+                Sheets = Nothing : xlBook = Nothing
                 Exit Sub
             End If
 
@@ -144,6 +145,7 @@ Public Class VELBENO_CalculationSheet
             Log.Error(ex, "Error while checking if active sheet is protected.")
         Finally
             VELBENO_COM.Release(xlWS)
+            VELBENO_COM.Release(Sheets)
         End Try
         Return SheetsAreProtected
     End Function
