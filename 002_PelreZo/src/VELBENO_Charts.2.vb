@@ -654,6 +654,7 @@ Partial Public Class VELBENO_Charts
             End If
             ' ======================================================= 
             ' Actual Series
+            If Actual <> "" Then
             TheSeries4 = IB.NewSeries
             With TheSeries4
                 .Values = ActualBoName
@@ -682,6 +683,7 @@ Partial Public Class VELBENO_Charts
                         .Format.Fill.ForeColor.RGB = RGB(ColorActual.R, ColorActual.G, ColorActual.B)
                 End Select
             End With
+            End If
             ' ======================================================= 
             ' Target Series -- NOT ON AXIS 2
             If Target <> "" Then
@@ -717,7 +719,7 @@ Partial Public Class VELBENO_Charts
             End If
             ' ======================================================= 
             ' Variance Positive Series
-            If PlotVar = True Then
+            If PlotVar = True AndAlso Actual <> "" Then
                 TheSeries6 = IB.NewSeries
                 With TheSeries6
                     .Values = ActualVarPlusBoName
@@ -749,7 +751,7 @@ Partial Public Class VELBENO_Charts
             End If
             ' ======================================================== 
             ' Variance Negative Series 
-            If PlotVar = True Then
+            If PlotVar = True AndAlso Target <> "" Then
                 TheSeries7 = IB.NewSeries
                 With TheSeries7
                     .Values = ActualVarMinBoName
@@ -781,6 +783,7 @@ Partial Public Class VELBENO_Charts
             End If
             ' ========================================================= 
             ' Blank Series
+            If Target <> "" Then
             TheSeries8 = IB.NewSeries
             With TheSeries8
                 .Values = TargetBoName
@@ -809,6 +812,7 @@ Partial Public Class VELBENO_Charts
                         .Format.Fill.ForeColor.RGB = RGB(ColorActual.R, ColorActual.G, ColorActual.B)
                 End Select
             End With
+            End If
             ' Target Marker Series
             If Target <> "" Then
                 If PlotMarker = True Then
