@@ -737,6 +737,7 @@ Partial Public Class VELBENO_Charts
 
             Dim xlSeriesAW As Excel.Series
 
+            If Not Actual = "" Then
             xlSActual = xlSeriesCollection.NewSeries
 
             xlSeriesAW = xlSActual
@@ -768,6 +769,7 @@ Partial Public Class VELBENO_Charts
             End Select
 
             xlSeriesAW = Nothing
+            End If
 
             ' TARGET
 
@@ -818,9 +820,9 @@ Partial Public Class VELBENO_Charts
 
             Dim xlSeriesVpP As Excel.Series
 
-            ' Positive and Negative are added only when PlotVar is set. They use patternV2 and
-            ' patternV1 respectively.
-            If PlotVar = True Then
+            ' Positive and Negative are added only when PlotVar is set and Actual, respectively
+            ' Target, is given. They use patternV2 and patternV1 respectively.
+            If PlotVar = True AndAlso Not Actual = "" Then
 
                 xlSVarP = xlSeriesCollection.NewSeries
 
@@ -860,7 +862,7 @@ Partial Public Class VELBENO_Charts
 
             Dim xlSeriesVpN As Excel.Series
 
-            If PlotVar = True Then
+            If PlotVar = True AndAlso Not Target = "" Then
 
                 xlSVarN = xlSeriesCollection.NewSeries
 
@@ -900,8 +902,9 @@ Partial Public Class VELBENO_Charts
 
             Dim xlSeriesBW As Excel.Series
 
-            ' The Blank series is always added. It plots the min(actual, target) rows and reuses
-            ' the Actual pattern and colour.
+            ' The Blank series is added when Target is given. It plots the min(actual, target) rows
+            ' and reuses the Actual pattern and colour.
+            If Not Target = "" Then
             xlSBlank = xlSeriesCollection.NewSeries
 
             xlSeriesBW = xlSBlank
@@ -933,6 +936,7 @@ Partial Public Class VELBENO_Charts
             End Select
 
             xlSeriesBW = Nothing
+            End If
 
             If Not Target = "" Then
 
