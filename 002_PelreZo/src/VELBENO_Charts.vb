@@ -35,6 +35,10 @@ Partial Public Class VELBENO_Charts
                     Exit Sub
                 End If
                 iCount += xlChtObjs.Count
+                VELBENO_COM.Release(xlChtObjs)
+                xlChtObjs = Nothing
+                VELBENO_COM.Release(xlWksTmp)
+                xlWksTmp = Nothing
             Next idx
 
             If iCount = 0 Then
@@ -44,22 +48,28 @@ Partial Public Class VELBENO_Charts
                     If xlWksEngine.Name = VELBENO_Language.CalcSheetName Then
                         ' Turns off Excel's delete confirmation prompt for this one deletion.
                         xlApp.DisplayAlerts = False
-                        xlWksEngine.Visible = True
-                        xlWksEngine.Delete()
-                        xlApp.DisplayAlerts = True
+                        Try
+                            xlWksEngine.Visible = True
+                            xlWksEngine.Delete()
+                        Finally
+                            xlApp.DisplayAlerts = True
+                        End Try
 
                         ' Runs backwards so deleting a name does not shift the ones still to be
                         ' visited.
                         For j As Integer = xlNames.Count To 1 Step -1
-                            If xlNames.Item(j) IsNot Nothing Then
-                                xlNameTmp = xlNames.Item(j)
+                            xlNameTmp = xlNames.Item(j)
+                            If xlNameTmp IsNot Nothing Then
                                 If xlNameTmp IsNot Nothing And Left(xlNameTmp.Name, VELBENO_Language.Prefix.Length) = VELBENO_Language.Prefix Then
                                     xlNameTmp.Delete()
                                 End If
                             End If
+                            VELBENO_COM.Release(xlNameTmp)
                             xlNameTmp = Nothing
                         Next j
                     End If
+                    VELBENO_COM.Release(xlWksEngine)
+                    xlWksEngine = Nothing
                 Next idx
             End If
 

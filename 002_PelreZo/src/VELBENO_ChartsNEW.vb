@@ -43,6 +43,10 @@ Partial Public Class VELBENO_ChartsNEW
                 ' longer valid and the whole clean-up is skipped.
                 If IsNothing(xlCharts) Then Exit Sub
                 chartCount += xlCharts.Count
+                VELBENO_COM.Release(xlCharts)
+                xlCharts = Nothing
+                VELBENO_COM.Release(xlSheet)
+                xlSheet = Nothing
             Next
 
             'if not, clean-up names' manager with prefix and also remove _chartsNEW hidden sheet
@@ -55,27 +59,33 @@ Partial Public Class VELBENO_ChartsNEW
                         ' Suppresses Excel's delete-confirmation prompt so Delete runs without
                         ' user input.
                         xlApp.DisplayAlerts = False
-                        xlHiddenSheet.Visible = XlSheetVisibility.xlSheetVisible 'unhide prior to delete
-                        xlHiddenSheet.Delete() ' Clear chart setting in hidden setting sheet 
-                        xlApp.DisplayAlerts = True
+                        Try
+                            xlHiddenSheet.Visible = XlSheetVisibility.xlSheetVisible 'unhide prior to delete
+                            xlHiddenSheet.Delete() ' Clear chart setting in hidden setting sheet 
+                        Finally
+                            xlApp.DisplayAlerts = True
+                        End Try
 
                         'delete also names manager items
                         Dim xlNamesCount = xlNames.Count
                         ' Walk backwards because deleting a name shifts the indices of the
                         ' names after it.
                         For ii As Integer = xlNamesCount To 1 Step -1
-                            If xlNames.Item(ii) IsNot Nothing Then
-                                xlName = xlNames.Item(ii)
+                            xlName = xlNames.Item(ii)
+                            If xlName IsNot Nothing Then
                                 If xlName IsNot Nothing And Left(xlName.Name, VELBENO_Language.Prefix.Length) = VELBENO_Language.Prefix Then
                                     xlName.Delete()
                                 End If
                             End If
+                            VELBENO_COM.Release(xlName)
                             xlName = Nothing
                         Next
 
                         ' Stops after the first sheet with the calculation sheet's name.
                         Exit For
                     End If
+                    VELBENO_COM.Release(xlHiddenSheet)
+                    xlHiddenSheet = Nothing
                 Next
             End If
 
