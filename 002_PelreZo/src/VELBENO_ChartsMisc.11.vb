@@ -140,9 +140,11 @@ Partial Public Class VELBENO_ChartsMisc
                             Case Else
                         End Select
                     Else
-                        MsgBox(
-                            VELBENO_Language.MsgYouHaveNotSelectedChart,
-                            MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
+                        If Unify = False Then
+                            MsgBox(
+                                VELBENO_Language.MsgYouHaveNotSelectedChart,
+                                MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
+                        End If
                     End If
                 Else : objtShpRng = Objt.ShapeRange
                     objtCA = Nothing
