@@ -128,10 +128,12 @@ Partial Public Class VELBENO_ChartsMisc
                                 If chart.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary) = False Then chart.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary) = True
                                 valueAxis = chart.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
                             Case Else
+                                valueAxis = Nothing
                         End Select
 
                         ' A zero span makes the Double ratio infinite. That never beats h or w, so
                         ' such a chart does not set the shared ratio.
+                        If valueAxis IsNot Nothing Then
                         Dim ScaleW As Double = valueAxis.MaximumScale - valueAxis.MinimumScale
                         valueAxis.Delete()
 
@@ -144,6 +146,7 @@ Partial Public Class VELBENO_ChartsMisc
                             Case "BAR", "VARIANCEVERABS", "VARIANCEVERREL", "WATERFALLVER", "VARIANCEWATVER", "FOOTVER", "TORNADO", "STACKEDVERSTD"
                                 If plotArea.InsideWidth / ScaleW < w Then w = plotArea.InsideWidth / ScaleW
                         End Select
+                        End If
                     Else
                         ' Any non-chart shape in the selection stops the whole command at this
                         ' point.
