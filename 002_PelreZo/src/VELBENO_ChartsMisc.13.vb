@@ -91,18 +91,26 @@ Partial Public Class VELBENO_ChartsMisc
                                     Case 9
                                         scale_list(8).Add(Tuple.Create(kpi, chartobject_xl.Name, prefx))
                                 End Select
-                                shapex_xl = Nothing
                             End If
                         Catch ex As Exception
                         End Try
+                        VELBENO_COM.Release(shapex_xl)
+                        shapex_xl = Nothing
+                        VELBENO_COM.Release(plotarea)
+                        plotarea = Nothing
+                        VELBENO_COM.Release(shapes_xl)
                         shapes_xl = Nothing
+                        VELBENO_COM.Release(chart_xl)
                         chart_xl = Nothing
+                        VELBENO_COM.Release(chartobject_xl)
                         chartobject_xl = Nothing
                     Next
                     For Each scale_group_list As List(Of Tuple(Of String, String, String)) In scale_list
                         If scale_group_list.Count > 0 Then
                             Dim pa_actual_height As Double = 0
                             Dim pa_actual_width As Double = 0
+                            maxhorizonal_ts = 100000000
+                            maxvertical_ts = 100000000
                             For Each chart_scale As Tuple(Of String, String, String) In scale_group_list
                                 chartobject_xl = charts_xl.Item(CStr(chart_scale.Item2))
                                 chart_xl = chartobject_xl.Chart
@@ -166,7 +174,11 @@ Partial Public Class VELBENO_ChartsMisc
                                             End If
                                     End Select
                                 End If
+                                VELBENO_COM.Release(smaxref) : VELBENO_COM.Release(sminref) : VELBENO_COM.Release(max) : VELBENO_COM.Release(min) : VELBENO_COM.Release(axis) : VELBENO_COM.Release(plotarea)
+                                smaxref = Nothing : sminref = Nothing : max = Nothing : min = Nothing : axis = Nothing : plotarea = Nothing
+                                VELBENO_COM.Release(chart_xl)
                                 chart_xl = Nothing
+                                VELBENO_COM.Release(chartobject_xl)
                                 chartobject_xl = Nothing
                             Next
                             For Each chart_scale As Tuple(Of String, String, String) In scale_group_list
@@ -221,8 +233,13 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' The axis is removed again after its bounds are fixed, as in the
                                 ' measuring pass.
                                 If axis IsNot Nothing Then axis.Delete()
+                                VELBENO_COM.Release(axis)
+                                axis = Nothing
+                                VELBENO_COM.Release(plotarea)
                                 plotarea = Nothing
+                                VELBENO_COM.Release(chart_xl)
                                 chart_xl = Nothing
+                                VELBENO_COM.Release(chartobject_xl)
                                 chartobject_xl = Nothing
                             Next
                         End If
