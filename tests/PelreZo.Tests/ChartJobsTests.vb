@@ -217,6 +217,8 @@ Public Class ChartJobsTests
             Assert.False(t.Control(ContextUnifyId).Visible)
             Assert.True(t.Control(ContextSizeCheckId).Visible)
             Assert.Equal(VELBENO_Language.ShortcutDisabledText, CType(t.Control(ContextResetId), ObroVik.MSO.ADXRibbonButton).ScreenTip)
+            ' The scale-group buttons' screen tip is their shortcut too: the description goes to the super tip.
+            Assert.Equal(VELBENO_Language.ShortcutDisabledText, CType(t.Control(ContextRelative1Id), ObroVik.MSO.ADXRibbonButton).ScreenTip)
             ' With the reset shortcut (132) set and on, its tip names the keys.
             Dim oldKeys = AddinSettings("AdxShortcut132"), oldOn = AddinSettings("AdxShortcutEnabled132")
             Try
