@@ -136,6 +136,24 @@ Public Class LifeCycleTests
         End Using
     End Sub
 
+    ''' <summary>A deleted pivot table (another one left) leaves the chart names that read it as they were on WorkbookActivate.</summary>
+    <Fact>
+    Public Sub DeletedPivotLeavesTheChartNamesAsTheyWere()
+        Using t As New Started(PivotBook(True))
+            AddHandler t.App.WorkbookActivate, Sub(wb) t.Events.RaiseWorkbookActivate(wb)
+            Dim chart = PivotColumnChart(t)
+            Dim other As Excel.Workbook = t.App.Workbooks.Add()
+            t.Book.Activate() ' the pivot tables are noted
+            Dim input As Excel.Name = t.Book.Names.Item(BlockNames(t.Book, chart).Single(Function(n) n.EndsWith("_DATA_FRONT_INPUT_PT")))
+            Dim before = CStr(input.RefersTo)
+
+            CType(t.Book.Worksheets("Pivot"), Excel.Worksheet).Delete() ' PT1 goes, PT2 stays
+            other.Activate()
+            t.Book.Activate()
+            Assert.Equal(before, CStr(input.RefersTo))
+        End Using
+    End Sub
+
     ''' <summary>When its pivot table is refreshed, a chart made from it reads the new values.</summary>
     <Fact>
     Public Sub PivotUpdateRefreshesTheChartMadeFromIt()
@@ -188,8 +206,9 @@ Public Class LifeCycleTests
         Return res.ToArray()
     End Function
 
-    ''' <summary>A book with a Data sheet and, on sheet Pivot, the pivot table PT1 (Month by Sum of Sales) with the cells Excel shows for it.</summary>
-    Private Shared Function PivotBook() As String
+    ''' <summary>A book with a Data sheet and, on sheet Pivot, the pivot table PT1 (Month by Sum of Sales) with the cells Excel shows for it;
+    ''' with second, also PT2 on sheet Pivot2.</summary>
+    Private Shared Function PivotBook(Optional second As Boolean = False) As String
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".xlsx")
         Using wb As New ClosedXML.Excel.XLWorkbook()
             Dim data = wb.AddWorksheet("Data")
@@ -209,6 +228,11 @@ Public Class LifeCycleTests
             Dim pt = pivot.PivotTables.Add("PT1", pivot.Cell(3, 1), data.Range("A1:B4"))
             pt.RowLabels.Add("Month")
             pt.Values.Add("Sales", "Sum of Sales")
+            If second Then
+                Dim pt2 = wb.AddWorksheet("Pivot2").PivotTables.Add("PT2", wb.Worksheet("Pivot2").Cell(3, 1), data.Range("A1:B4"))
+                pt2.RowLabels.Add("Month")
+                pt2.Values.Add("Sales", "Sum of Sales")
+            End If
             wb.SaveAs(file)
         End Using
         Return file
