@@ -92,6 +92,48 @@ Public Class ChartBuilderTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LineWizardGivesMarkersToTheSlotWhoseBoxIsTicked()
+        Using t As New ChartTest()
+            ' Line 2 joins two slots; only the second has markers, in scenario 2.
+            Dim chart = t.CreateThrough(LineId, {"TxtLine11=" & t.Addr("B2:B4"), "CbxFormatLine11=0", "CbxFormatMarkers11=0",
+                                                 "CheckLine21", "TxtLine21=" & t.Addr("C2:C3"), "CbxFormatLine21=0", "CheckLine22", "TxtLine22=" & t.Addr("C4"), "CbxFormatLine22=0",
+                                                 "CheckMarkers22", "CbxFormatMarkers22=1", "TxtDest=" & t.Addr("D2")})
+            Dim line2 = Series(chart, "Line 2")
+            Assert.Equal(Excel.XlMarkerStyle.xlMarkerStyleNone, line2.MarkerStyle)
+            Dim markerColor = Drawing.ColorTranslator.ToOle(CType(AddinSettings("StyleActiveMarkerColor2"), Drawing.Color))
+            Assert.Equal(markerColor, CInt(CType(line2.Points(3), Excel.Point).Format.Fill.ForeColor.RGB))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StepWizardGivesEachSlotItsOwnLineFormat()
+        Using t As New ChartTest()
+            ' Line 1 joins three slots; the third is in scenario 2. A step draws each value twice,
+            ' so points 5 and 6 are the third slot's.
+            Dim chart = t.CreateThrough(StepId, {"TxtLine11=" & t.Addr("B2"), "CbxFormatLine11=0", "CbxFormatMarkers11=0", "CheckLine12", "TxtLine12=" & t.Addr("B3"), "CbxFormatLine12=0",
+                                                 "CheckLine13", "TxtLine13=" & t.Addr("B4"), "CbxFormatLine13=1", "TxtXaxis1=" & t.Addr("A2:A4"), "CheckAxis1", "TxtDest=" & t.Addr("D2")})
+            Dim lineColor = Drawing.ColorTranslator.ToOle(CType(AddinSettings("StyleActiveLineColor2"), Drawing.Color))
+            Assert.Equal(lineColor, CInt(CType(Series(chart, "Line 1").Points(5), Excel.Point).Format.Line.ForeColor.RGB))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BarWizardPicksARangeOnASheetWithAQuoteInItsName()
+        Using t As New ChartTest()
+            t.Sheet.Name = "Bob's"
+            ' The range picker is Excel's InputBox(Type:=8); the stand-in answers with B2:B4.
+            t.App.InputBoxHandler = Function(prompt, title, dflt, type) t.Sheet.Range("B2:B4")
+            Using form As New FrmChtCreatorBarWIZ()
+                form.Show()
+                CType(form.Controls.Find("BtnFrontAdd1", True).Single(), Button).PerformClick()
+                Dim picked As Excel.Range = t.App.Range(form.Controls.Find("TxtFront1", True).Single().Text)
+                Assert.Equal("Bob's", picked.Worksheet.Name)
+                Assert.Equal("$B$2:$B$4", picked.Address())
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>The values of the series of that name, as numbers.</summary>
     Private Shared Function Values(chart As Excel.Chart, seriesName As String) As Double()
         Return Numbers(Series(chart, seriesName).Values)
