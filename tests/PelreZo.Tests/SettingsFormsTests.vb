@@ -219,6 +219,30 @@ Public Class SettingsFormsTests
     End Sub
 
     <Fact>
+    Public Sub RelativeVarianceSaveActivatesItsOwnAxisColour()
+        Using t As New ExcelTest()
+            Dim keys = {"Style" & VELBENO_Language.CurrentStyle & "VarRelAxisScenario1Color", "StyleActiveVarRelAxisScenario1Color"}
+            Dim kept = keys.Select(Function(k) AddinSettings(k)).ToArray()
+            Dim picked = Drawing.Color.FromArgb(1, 2, 3)
+            Try
+                t.Drive(SettingsId, "FrmGeneralSettings",
+                        Sub(f)
+                            Press(f, "BtnMenuVariancesRelative")
+                            f.Controls.Find("BtnAxisColor1", True).Single().BackColor = picked
+                            Press(f, "BtnStyleSave")
+                        End Sub)
+                ' The relative preset's own scenario 1 axis colour becomes the active one.
+                Assert.Equal(picked.ToArgb(), CType(AddinSettings("StyleActiveVarRelAxisScenario1Color"), Drawing.Color).ToArgb())
+            Finally
+                For i As Integer = 0 To 1
+                    AddinSettings(keys(i)) = kept(i)
+                Next
+                AddinSettings.Save()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsExportThenImportRestoresAndATamperedFileIsRefused()
         Using t As New ExcelTest()
             Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "hforms-" & Guid.NewGuid().ToString("N") & ".config")
