@@ -373,6 +373,8 @@ Public Class LibraryTests
                 ClickNode(frm, "TVSearch", found)
                 Menu(frm, "TSPersonalRemove")
                 Assert.Empty(Query(libFile, "SELECT ItemID FROM Data"))
+                ' The personal tree is reloaded, so its folder no longer shows the item.
+                Assert.Empty(tv.Nodes(0).Nodes(0).Nodes)
                 frm.Close()
             Finally
                 Console.WriteLine(String.Join(ControlChars.Lf, d.Seen))
@@ -608,6 +610,12 @@ Public Class LibraryTests
                 Dim inserted = copy.Shapes(copy.Shapes.Count)
                 Assert.Equal({120.0F, 40.0F}, {inserted.Width, inserted.Height})
                 Assert.Equal("badge", inserted.Tags("KIND"))
+
+                ' Search by type finds the slide only.
+                Press(frm, "btnSearchOpen")
+                Member(Of ComboBox)(frm, "cbxSearchItemType").SelectedItem = "Slide"
+                Press(frm, "btnSearch")
+                Assert.Equal("Title slide", Assert.Single(Member(Of TreeView)(frm, "TVSearch").Nodes.Cast(Of TreeNode)()).Text)
                 frm.Close()
             Finally
                 Console.WriteLine(String.Join(ControlChars.Lf, d.Seen))
