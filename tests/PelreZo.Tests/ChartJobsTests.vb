@@ -490,6 +490,11 @@ Public Class ChartJobsTests
                 values.Add(CDbl(v))
             Next
             Assert.Equal({10.0, 20.0, 30.0, 40.0}, values.ToArray())
+
+            ' Data in a row across Z and AA: the pane shows it as one range, columns in sheet order.
+            t.Sheet.Range("Z2").Value = 1 : t.Sheet.Range("AA2").Value = 2 : t.Sheet.Range("AB2").Value = 3
+            Dim wide = t.ColumnChart("E30", "Z2:AB2")
+            t.Pane(wide, SourceId, "TaskPaneChartChangeSource", Sub(pane) Assert.Equal("Sheet1!$Z$2:Sheet1!$AB$2", t.Find(pane, "TxtFront1").Text))
         End Using
     End Sub
 
