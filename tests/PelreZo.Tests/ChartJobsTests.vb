@@ -355,6 +355,14 @@ Public Class ChartJobsTests
             Assert.Equal("#N/A", CStr(t.NamedRange(stacked, "_TOP100MARK_Y").Cells(1, 1).Text))
             Assert.Equal(1.0, CDbl(t.NamedRange(stacked, "_TOP100MARK_Y").Cells(2, 1).Value))
             Assert.Equal("", CStr(t.NamedRange(stacked, "_TOP100MARK_LAB").Cells(2, 1).Text))
+
+            ' Then two charts at once: the plain formatting panel again, none of the stacked ones.
+            t.SelectCharts(column, variance)
+            t.Pane(Nothing, FormatId, "TaskPaneChartGeneral",
+                   Sub(pane)
+                       Assert.True(t.Find(pane, "PanelFormatting").Visible)
+                       Assert.False(t.Find(pane, "PanelStackedLayerLabels").Visible)
+                   End Sub)
         End Using
     End Sub
 
@@ -633,9 +641,9 @@ Public Class ChartJobsTests
             Return CType(charts.Item(charts.Count), Excel.ChartObject).Chart
         End Function
 
-        ''' <summary>Selects the chart and opens the pane with the ribbon button; act works in it.</summary>
+        ''' <summary>Selects the chart (Nothing: keeps the selection) and opens the pane with the ribbon button; act works in it.</summary>
         Public Sub Pane(chart As Excel.Chart, buttonId As String, paneType As String, act As Action(Of Form))
-            chart.ChartArea.Select()
+            If chart IsNot Nothing Then chart.ChartArea.Select()
             Events.RaiseCommandBarsUpdate()
             ' The pane stays open as Excel's does (the next show hides and shows it again); only
             ' message boxes are noted and closed.
