@@ -243,6 +243,20 @@ Public Class SettingsFormsTests
     End Sub
 
     <Fact>
+    Public Sub SaveWithAWrongFontSizeReportsTheError()
+        Using t As New ExcelTest()
+            t.Drive(SettingsId, "FrmGeneralSettings",
+                    Sub(f)
+                        Press(f, "BtnMenuComments")
+                        Fill(f, "TxtNumberFontSize=abc", "BtnSave")
+                        Press(f, "BtnMenuToolNotes")
+                        Fill(f, "TxtFontSizeNew=abc", "BtnSave")
+                    End Sub)
+            Assert.Equal({VELBENO_Language.MsgSettingsSaveError, VELBENO_Language.MsgSettingsSaveError}, t.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsExportThenImportRestoresAndATamperedFileIsRefused()
         Using t As New ExcelTest()
             Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "hforms-" & Guid.NewGuid().ToString("N") & ".config")
@@ -361,6 +375,8 @@ Public Class SettingsFormsTests
         Public ReadOnly Addin As New AddinModule()
         ''' <summary>The captions of the other windows (message boxes) that opened, in order.</summary>
         Public ReadOnly Dialogs As New List(Of String)
+        ''' <summary>The texts of the message boxes that opened, in order (Mono keeps one in a field).</summary>
+        Public ReadOnly Messages As New List(Of String)
         Private ReadOnly ui As New UiThreadContext()
 
         Public Sub New()
@@ -387,6 +403,8 @@ Public Class SettingsFormsTests
                                    Return
                                End If
                                Dialogs.Add(form.Text)
+                               Dim field = form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                               If field IsNot Nothing Then Messages.Add(CStr(field.GetValue(form)))
                                Dim yes = form.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.Text.Replace("&", "") = "Yes")
                                If yes IsNot Nothing Then yes.PerformClick()
                            End Sub
