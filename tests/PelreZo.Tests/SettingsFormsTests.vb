@@ -257,6 +257,35 @@ Public Class SettingsFormsTests
     End Sub
 
     <Fact>
+    Public Sub ShortcutDuplicatesListOnlyTheEntriesSharingTheShortcut()
+        Using t As New ExcelTest()
+            Dim keep = Enumerable.Range(1, 3).Select(Function(i) AddinSettings("AdxShortcut" & i)).ToArray()
+            Dim entries As String() = Nothing
+            Try
+                t.Drive(SettingsId, "FrmGeneralSettings",
+                        Sub(f)
+                            Press(f, "BtnMenuShortcuts")
+                            Dim list = CType(f.Controls.Find("LvShortcuts", True)(0), ListView)
+                            list.Items(0).SubItems(2).Text = "SHIFT+A"
+                            list.Items(1).SubItems(2).Text = "SHIFT+A"
+                            list.Items(2).SubItems(2).Text = "CTRL+SHIFT+A"
+                            entries = list.Items.Cast(Of ListViewItem)().Take(2).Select(Function(i) i.Text & " / " & i.SubItems(1).Text & " / SHIFT+A").ToArray()
+                            Press(f, "BtnSave")
+                        End Sub)
+                ' CTRL+SHIFT+A holds SHIFT+A as text but is another shortcut: not listed.
+                Dim nl = Environment.NewLine
+                Assert.Contains(nl & nl & String.Join(nl, entries) & nl & nl, t.Messages(0))
+            Finally
+                For i As Integer = 1 To 3
+                    AddinSettings("AdxShortcut" & i) = keep(i - 1)
+                Next
+                AddinSettings.Save()
+                t.Addin.ShortcutAssignment()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsExportThenImportRestoresAndATamperedFileIsRefused()
         Using t As New ExcelTest()
             Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "hforms-" & Guid.NewGuid().ToString("N") & ".config")
