@@ -113,6 +113,15 @@ Public Class FootballStackedAndTornadoWizardTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TornadoWizardReportsAnAddressExcelCannotRead()
+        Using t As New ChartTest()
+            Dim chart = t.CreateThrough(TornadoId, {"TxtFront1=" & t.Addr("B2:B4"), "CbxFront1=#0", "TxtBack1=no such range", "CbxBack1=#1", "TxtDest=" & t.Addr("E2")})
+            Assert.Null(chart)
+            Assert.Contains(VELBENO_Language.MsgBoxTITLE, t.Dialogs)
+        End Using
+    End Sub
+
     ''' <summary>The values of the series of that name, as numbers.</summary>
     Private Shared Function Values(chart As Excel.Chart, seriesName As String) As Double()
         Return Items(Series(chart, seriesName).Values).Select(Function(v) CDbl(v)).ToArray()
