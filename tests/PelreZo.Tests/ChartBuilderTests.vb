@@ -124,13 +124,19 @@ Public Class ChartBuilderTests
             t.Sheet.Name = "Bob's"
             ' The range picker is Excel's InputBox(Type:=8); the stand-in answers with B2:B4.
             t.App.InputBoxHandler = Function(prompt, title, dflt, type) t.Sheet.Range("B2:B4")
+            Dim front As String
             Using form As New FrmChtCreatorBarWIZ()
                 form.Show()
                 CType(form.Controls.Find("BtnFrontAdd1", True).Single(), Button).PerformClick()
-                Dim picked As Excel.Range = t.App.Range(form.Controls.Find("TxtFront1", True).Single().Text)
+                front = form.Controls.Find("TxtFront1", True).Single().Text
+                Dim picked As Excel.Range = t.App.Range(front)
                 Assert.Equal("Bob's", picked.Worksheet.Name)
                 Assert.Equal("$B$2:$B$4", picked.Address())
             End Using
+            ' The picked range builds the chart on that sheet, its cells linked one by one.
+            Dim chart = t.CreateThrough(BarId, {"TxtFront1=" & front, "CbxFront1=0", "TxtDest=" & t.Addr("D2")})
+            t.AssertAddinChart(chart, "BAR", "_DATA_FRONT")
+            Assert.Equal({10.0, 20.0, 30.0}, Values(chart, "Front"))
         End Using
     End Sub
 
@@ -206,7 +212,7 @@ Public Class ChartBuilderTests
         End Sub
 
         Public Function Addr(cells As String) As String
-            Return "'" & Sheet.Name & "'!" & Sheet.Range(cells).Address()
+            Return "'" & Sheet.Name.Replace("'", "''") & "'!" & Sheet.Range(cells).Address()
         End Function
 
         ''' <summary>
