@@ -971,10 +971,10 @@ Partial Public Class FrmChtCreatorStepWIZ
                     Next i
 
                     'Marker formats
-                    lstMFormats1.Add(CbxFormatMarkers11.SelectedIndex)
                     ' Marker formats follow the range slots too; a kept range without a selection
                     ' adds -1, which the fallback further down replaces. Unlike the range and
                     ' number format lists, group 1 here starts at CbxFormatMarkers11.
+                    lstMFormats1.Add(CbxFormatMarkers11.SelectedIndex)
                     If CheckLine12.Checked And TxtLine12.Text <> "" Then lstMFormats1.Add(CbxFormatMarkers12.SelectedIndex)
                     If CheckLine13.Checked And TxtLine13.Text <> "" Then lstMFormats1.Add(CbxFormatMarkers13.SelectedIndex)
                     If CheckLine14.Checked And TxtLine14.Text <> "" Then lstMFormats1.Add(CbxFormatMarkers14.SelectedIndex)

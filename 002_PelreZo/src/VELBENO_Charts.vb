@@ -59,10 +59,8 @@ Partial Public Class VELBENO_Charts
                         ' visited.
                         For j As Integer = xlNames.Count To 1 Step -1
                             xlNameTmp = xlNames.Item(j)
-                            If xlNameTmp IsNot Nothing Then
-                                If xlNameTmp IsNot Nothing And Left(xlNameTmp.Name, VELBENO_Language.Prefix.Length) = VELBENO_Language.Prefix Then
-                                    xlNameTmp.Delete()
-                                End If
+                            If xlNameTmp IsNot Nothing AndAlso Left(xlNameTmp.Name, VELBENO_Language.Prefix.Length) = VELBENO_Language.Prefix Then
+                                xlNameTmp.Delete()
                             End If
                             VELBENO_COM.Release(xlNameTmp)
                             xlNameTmp = Nothing

@@ -72,10 +72,8 @@ Partial Public Class VELBENO_ChartsNEW
                         ' names after it.
                         For ii As Integer = xlNamesCount To 1 Step -1
                             xlName = xlNames.Item(ii)
-                            If xlName IsNot Nothing Then
-                                If xlName IsNot Nothing And Left(xlName.Name, VELBENO_Language.Prefix.Length) = VELBENO_Language.Prefix Then
-                                    xlName.Delete()
-                                End If
+                            If xlName IsNot Nothing AndAlso Left(xlName.Name, VELBENO_Language.Prefix.Length) = VELBENO_Language.Prefix Then
+                                xlName.Delete()
                             End If
                             VELBENO_COM.Release(xlName)
                             xlName = Nothing
