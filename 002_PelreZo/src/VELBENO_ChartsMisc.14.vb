@@ -114,12 +114,14 @@ Partial Public Class VELBENO_ChartsMisc
                     Next
 
                     ' highestMin only moves down from 0 and highestMax only moves up from 0, so
-                    ' the shared range always includes zero. They are not reset between groups.
+                    ' the shared range always includes zero. They are reset at the start of each group.
                     Dim highestMin As Double = 0
                     Dim highestMax As Double = 0
 
                     For Each lstCht In lstGroups
                         If lstCht.Count > 0 Then
+                            highestMin = 0
+                            highestMax = 0
                             For Each itemCht In lstCht
                                 If itemCht.Item4.Contains("F") Then
                                     tmpChtObj = xlChObjs.Item(itemCht.Item2)
@@ -160,12 +162,13 @@ Partial Public Class VELBENO_ChartsMisc
                                                 xlAxes.MinimumScaleIsAuto = True
                                                 xlAxes.MaximumScaleIsAuto = True
                                             Case Else
+                                                xlAxes = Nothing
                                         End Select
-                                        If highestMin > xlAxes.MinimumScale Then highestMin = xlAxes.MinimumScale
-                                        If highestMax < xlAxes.MaximumScale Then highestMax = xlAxes.MaximumScale
+                                        If xlAxes IsNot Nothing AndAlso highestMin > xlAxes.MinimumScale Then highestMin = xlAxes.MinimumScale
+                                        If xlAxes IsNot Nothing AndAlso highestMax < xlAxes.MaximumScale Then highestMax = xlAxes.MaximumScale
                                         ' The axis is only needed to read and set the scale, so it
                                         ' is removed from the chart again.
-                                        xlAxes.Delete()
+                                        If xlAxes IsNot Nothing Then xlAxes.Delete()
                                     End If
                                     xlCht = Nothing
                                     tmpChtObj = Nothing
@@ -199,6 +202,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             xlAxes.MinimumScale = highestMin
                                             xlAxes.MaximumScaleIsAuto = False
                                         Case Else
+                                            xlAxes = Nothing
                                     End Select
 
                                     Select Case itemCht.Item1
@@ -262,11 +266,12 @@ Partial Public Class VELBENO_ChartsMisc
                                                 xlAxes.MaximumScaleIsAuto = True
                                             End If
                                         Case Else
+                                            xlAxes = Nothing
                                     End Select
 
-                                    Dim axisRange As Double = xlAxes.MaximumScale - xlAxes.MinimumScale
+                                    Dim axisRange As Double = If(xlAxes IsNot Nothing, xlAxes.MaximumScale - xlAxes.MinimumScale, 0)
 
-                                    xlAxes.Delete()
+                                    If xlAxes IsNot Nothing Then xlAxes.Delete()
 
                                     Select Case itemCht.Item1
                                         Case "COLUMN", "LINE", "STEP", "VARIANCEHORABS", "VARIANCEHORREL", "VARIANCEAREAZERO", "VARIANCEAREAINPUT", "WATERFALLHOR", "VARIANCEWATHOR", "FOOTHOR", "STACKEDHORSTD"
@@ -331,6 +336,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             xlAxes.MinimumScale = xlAxes.MinimumScale
                                             xlAxes.MaximumScaleIsAuto = False
                                         Case Else
+                                            xlAxes = Nothing
                                     End Select
 
                                     Select Case itemCht.Item1

@@ -188,15 +188,19 @@ Partial Public Class VELBENO_ChartsMisc
                           CurrentAxis.MinimumScaleIsAuto = True
                           CurrentAxis.MaximumScaleIsAuto = True
 
+                        Case Else
+
+                          CurrentAxis = Nothing
+
                       End Select
 
                       ' MinValue and MaxValue start at 0, so the shared range always includes
                       ' zero. Example: auto ranges 20–80 and 10–60 give a shared range of 0–80.
-                      If MinValue > CurrentAxis.MinimumScale Then MinValue = CurrentAxis.MinimumScale
-                      If MaxValue < CurrentAxis.MaximumScale Then MaxValue = CurrentAxis.MaximumScale
+                      If Not CurrentAxis Is Nothing AndAlso MinValue > CurrentAxis.MinimumScale Then MinValue = CurrentAxis.MinimumScale
+                      If Not CurrentAxis Is Nothing AndAlso MaxValue < CurrentAxis.MaximumScale Then MaxValue = CurrentAxis.MaximumScale
                       ' The axis is deleted once its range is read, and the next pass turns it on
                       ' again through HasAxis before writing the shared range.
-                      CurrentAxis.Delete()
+                      If Not CurrentAxis Is Nothing Then CurrentAxis.Delete()
 
                     End If
 
@@ -239,6 +243,10 @@ Partial Public Class VELBENO_ChartsMisc
                         CurrentAxis.MinimumScaleIsAuto = False
                         CurrentAxis.MinimumScale = MinValue
                         CurrentAxis.MaximumScaleIsAuto = False
+
+                      Case Else
+
+                        CurrentAxis = Nothing
 
                     End Select
 
@@ -321,12 +329,16 @@ Partial Public Class VELBENO_ChartsMisc
                           CurrentAxis.MinimumScaleIsAuto = True
                           CurrentAxis.MaximumScaleIsAuto = True
 
+                        Case Else
+
+                          CurrentAxis = Nothing
+
                       End Select
 
                       ' The span of the automatic range in axis units, used below as the divisor.
-                      differenceResult = CurrentAxis.MaximumScale - CurrentAxis.MinimumScale
+                      If Not CurrentAxis Is Nothing Then differenceResult = CurrentAxis.MaximumScale - CurrentAxis.MinimumScale
 
-                      CurrentAxis.Delete()
+                      If Not CurrentAxis Is Nothing Then CurrentAxis.Delete()
 
                       Select Case ChartObject.Item1
 
@@ -407,6 +419,10 @@ Partial Public Class VELBENO_ChartsMisc
                         CurrentAxis.MinimumScaleIsAuto = False
                         CurrentAxis.MinimumScale = CurrentAxis.MinimumScale
                         CurrentAxis.MaximumScaleIsAuto = False
+
+                      Case Else
+
+                        CurrentAxis = Nothing
 
                     End Select
 
