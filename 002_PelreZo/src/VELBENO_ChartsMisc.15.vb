@@ -47,7 +47,8 @@ Partial Public Class VELBENO_ChartsMisc
         ' since each group keeps only a minimum and maximum.
         For SheetID As Integer = CurrentSheets.Count To 1 Step -1
 
-          CurrentSheet = CurrentSheets.Item(SheetID)
+          CurrentSheet = TryCast(CurrentSheets.Item(SheetID), Excel.Worksheet)
+          If CurrentSheet Is Nothing Then Continue For
           CurrentChartObjects = CurrentSheet.ChartObjects
 
           If CurrentChartObjects.Count > 0 Then
@@ -118,14 +119,19 @@ Partial Public Class VELBENO_ChartsMisc
                       MasterChartList(8).Add(Tuple.Create(NameTid, CurrentChartObject.Name, NameCht, TopShapeName))
                   End Select
 
-                  CurrentShape = Nothing
-
                 End If
 
               Catch ex As Exception
 
               End Try
 
+              VELBENO_COM.Release(CurrentShape)
+              VELBENO_COM.Release(CurrentPlotArea)
+              VELBENO_COM.Release(CurrentShapes)
+              VELBENO_COM.Release(CurrentChart)
+              VELBENO_COM.Release(CurrentChartObject)
+              CurrentShape = Nothing
+              CurrentPlotArea = Nothing
               CurrentShapes = Nothing
               CurrentChart = Nothing
               CurrentChartObject = Nothing
@@ -464,6 +470,8 @@ Partial Public Class VELBENO_ChartsMisc
 
           End If
 
+          VELBENO_COM.Release(CurrentChartObjects)
+          VELBENO_COM.Release(CurrentSheet)
           CurrentChartObjects = Nothing
           CurrentSheet = Nothing
 
