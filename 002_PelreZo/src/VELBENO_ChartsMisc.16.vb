@@ -114,6 +114,8 @@ Partial Public Class VELBENO_ChartsMisc
                       SER1 = SER
                       Exit For
                     End If
+                    VELBENO_COM.Release(SER)
+                    SER = Nothing
                   Next
 
                 Else
@@ -124,6 +126,8 @@ Partial Public Class VELBENO_ChartsMisc
                       SER1 = SER
                       Exit For
                     End If
+                    VELBENO_COM.Release(SER)
+                    SER = Nothing
                   Next
 
                 End If
