@@ -88,6 +88,8 @@ Partial Public Class VELBENO_ChartsMisc
                                             FirstCOLAreaSeries = Sr
                                             Exit For
                                         End If
+                                        VELBENO_COM.Release(Sr)
+                                        Sr = Nothing
                                     Next
                                 Else
                                     For i = SCH.Count To 1 Step -1
@@ -96,6 +98,8 @@ Partial Public Class VELBENO_ChartsMisc
                                             FirstCOLAreaSeries = Sr
                                             Exit For
                                         End If
+                                        VELBENO_COM.Release(Sr)
+                                        Sr = Nothing
                                     Next
                                 End If
 
@@ -228,10 +232,13 @@ Partial Public Class VELBENO_ChartsMisc
                                 For i = RRF.Count To 1 Step -1
                                     Rng = RRF.Item(i)
                                     Rng.Value = ValueSet
+                                    VELBENO_COM.Release(Rng)
                                     Rng = Nothing
                                 Next
                             End If
+                            VELBENO_COM.Release(RRF)
                             RRF = Nothing
+                            VELBENO_COM.Release(xLname)
                             xLname = Nothing
                         Else
                             'Change just the selected point
@@ -244,8 +251,11 @@ Partial Public Class VELBENO_ChartsMisc
                                 Rng = RRF.Item(Point)
                                 Rng.Value = ValueSet
                             End If
+                            VELBENO_COM.Release(Rng)
                             Rng = Nothing
+                            VELBENO_COM.Release(RRF)
                             RRF = Nothing
+                            VELBENO_COM.Release(xLname)
                             xLname = Nothing
                         End If
                     End If
