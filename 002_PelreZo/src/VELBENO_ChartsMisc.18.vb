@@ -59,8 +59,8 @@ Partial Public Class VELBENO_ChartsMisc
 
                     oSeriesAll = oChart.SeriesCollection()
 
-                    If Not oShapes.Item(1) Is Nothing Then
-                        oShapesT = oShapes.Item(1)
+                    oShapesT = oShapes.Item(1)
+                    If Not oShapesT Is Nothing Then
 
                         Dim ChartName As String = oShapesT.Name
                         ' Zero-based index of the second underscore. For "X_Y_BAR#P" the
@@ -100,6 +100,9 @@ Partial Public Class VELBENO_ChartsMisc
                                         If oSeries.Formula.Contains(ChartPrefixTmp & "_LAB_BACK_VAL_MN") Then oSeries_Neg = oSeries
                                     End If
 
+                                    If oSeries IsNot oSeries_Pos AndAlso oSeries IsNot oSeries_Neg Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
+
                                 Next iSeries
 
                             Case "LINE", "STEP"
@@ -125,6 +128,7 @@ Partial Public Class VELBENO_ChartsMisc
                                     If oSeries.Formula.Contains(ChartPrefixTmp & "_LAB_DATA_" & SeriesNumberLab & "_VAL_PL") Then oSeries_Pos = oSeries
                                     If oSeries.Formula.Contains(ChartPrefixTmp & "_LAB_DATA_" & SeriesNumberLab & "_VAL_MN") Then oSeries_Neg = oSeries
 
+                                    If oSeries IsNot oSeries_Pos AndAlso oSeries IsNot oSeries_Neg Then VELBENO_COM.Release(oSeries)
                                     oSeries = Nothing
 
                                 Next
@@ -142,6 +146,8 @@ Partial Public Class VELBENO_ChartsMisc
                                         If oSeries.Formula.Contains(ChartPrefixTmp & "_LAB_BACK_VAL") Then oSeries_Pos = oSeries
                                     End If
 
+                                    If oSeries IsNot oSeries_Pos AndAlso oSeries IsNot oSeries_Neg Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                             ' Series = 1 selects the "_DATA_LAB_MNPOS" series; any other value
@@ -156,6 +162,8 @@ Partial Public Class VELBENO_ChartsMisc
                                         If oSeries.Formula.Contains(ChartPrefixTmp & "_DATA_LAB_PLPOS") Then oSeries_Pos = oSeries
                                     End If
 
+                                    If oSeries IsNot oSeries_Pos AndAlso oSeries IsNot oSeries_Neg Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                             ' A Series value outside 1 to 8 matches no case, so no labels are
@@ -190,6 +198,8 @@ Partial Public Class VELBENO_ChartsMisc
                                             If oSeries.Formula.Contains(ChartPrefixTmp & "_DATA_LAB_POS8") Then oSeries_Pos = oSeries
 
                                     End Select
+                                    If oSeries IsNot oSeries_Pos AndAlso oSeries IsNot oSeries_Neg Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                         End Select
@@ -258,6 +268,7 @@ Partial Public Class VELBENO_ChartsMisc
                                                 End Select
                                         End Select
 
+                                        VELBENO_COM.Release(oDLabel)
                                         oDLabel = Nothing
 
                                     Next iDLabel
@@ -327,6 +338,7 @@ Partial Public Class VELBENO_ChartsMisc
                             ' both label sets stay at matching angles.
                             If oSeries_Neg.HasDataLabels() Then
 
+                                VELBENO_COM.Release(oDLabels)
                                 oDLabels = oSeries_Neg.DataLabels()
 
                                 If Point = 0 Then 'Tutti
@@ -375,6 +387,7 @@ Partial Public Class VELBENO_ChartsMisc
                                                 End Select
                                         End Select
 
+                                        VELBENO_COM.Release(oDLabel)
                                         oDLabel = Nothing
 
                                     Next iDLabel
