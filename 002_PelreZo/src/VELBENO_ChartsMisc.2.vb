@@ -126,6 +126,7 @@ Partial Public Class VELBENO_Formatting
                                 Else
                                     rng1.Value(Type.Missing) = CutVal
                                 End If
+                                VELBENO_COM.Release(rng1)
                                 rng1 = Nothing
                             Next
                         Else
@@ -135,6 +136,7 @@ Partial Public Class VELBENO_Formatting
                             Else
                                 rng1.Value(Type.Missing) = CutVal
                             End If
+                            VELBENO_COM.Release(rng1)
                             rng1 = Nothing
                         End If
                     End If
