@@ -96,12 +96,14 @@ Partial Public Class VELBENO_ChartsMisc
                                     ' later hits overwrite earlier ones, so the lowest-index
                                     ' matching series is the one kept.
                                     For i = serieCollection.Count() To 1 Step -1
+                                        If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                         serieObj = serieCollection.Item(i)
                                         If serieObj.Formula.Contains(chtName & "_LAB_FRONT_VAL_PL") Then serieFront = serieObj
                                         If serieObj.Formula.Contains(chtName & "_LAB_FRONT_VAL_MN") Then serieBack = serieObj
                                     Next
                                 Else
                                     For i = serieCollection.Count() To 1 Step -1
+                                        If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                         serieObj = serieCollection.Item(i)
                                         If serieObj.Formula.Contains(chtName & "_LAB_BACK_VAL_PL") Then serieFront = serieObj
                                         If serieObj.Formula.Contains(chtName & "_LAB_BACK_VAL_MN") Then serieBack = serieObj
@@ -123,6 +125,7 @@ Partial Public Class VELBENO_ChartsMisc
                                     serieObj = serieCollection.Item(i)
                                     If serieObj.Formula.Contains(chtName & "_LAB_DATA_" & serieIDX & "_VAL_PL") Then serieFront = serieObj
                                     If serieObj.Formula.Contains(chtName & "_LAB_DATA_" & serieIDX & "_VAL_MN") Then serieBack = serieObj
+                                    If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                     serieObj = Nothing
                                 Next
 
@@ -130,11 +133,13 @@ Partial Public Class VELBENO_ChartsMisc
                             Case "FOOTHOR", "FOOTVER"
                                 If Series = 1 Then
                                     For i = serieCollection.Count() To 1 Step -1
+                                        If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                         serieObj = serieCollection.Item(i)
                                         If serieObj.Formula.Contains(chtName & "_LAB_FRONT_VAL") Then serieFront = serieObj
                                     Next
                                 Else
                                     For i = serieCollection.Count() To 1 Step -1
+                                        If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                         serieObj = serieCollection.Item(i)
                                         If serieObj.Formula.Contains(chtName & "_LAB_BACK_VAL") Then serieFront = serieObj
                                     Next
@@ -146,11 +151,13 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' Only serieFront is set.
                                 If Series = 1 Then
                                     For i = serieCollection.Count() To 1 Step -1
+                                        If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                         serieObj = serieCollection.Item(i)
                                         If serieObj.Formula.Contains(chtName & "_DATA_LAB_MNPOS") Then serieFront = serieObj
                                     Next
                                 Else
                                     For i = serieCollection.Count() To 1 Step -1
+                                        If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                         serieObj = serieCollection.Item(i)
                                         If serieObj.Formula.Contains(chtName & "_DATA_LAB_PLPOS") Then serieFront = serieObj
                                     Next
@@ -158,6 +165,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' find data label series
                             Case "STACKEDHORSTD", "STACKEDVERSTD"
                                 For i = serieCollection.Count() To 1 Step -1
+                                    If Not serieObj Is Nothing AndAlso Not serieObj Is serieFront AndAlso Not serieObj Is serieBack Then VELBENO_COM.Release(serieObj)
                                     serieObj = serieCollection.Item(i)
                                     ' Only Series 1 to 8 map to a POS name. Any other value leaves
                                     ' serieFront Nothing and nothing moves.
@@ -235,6 +243,7 @@ Partial Public Class VELBENO_ChartsMisc
                         ' minus labels stay lined up.
                         If Not IsNothing(serieBack) Then
                             If serieBack.HasDataLabels = True Then
+                                VELBENO_COM.Release(DataLabels)
                                 DataLabels = serieBack.DataLabels
                                 If Point = 0 Then
                                     Dim cont_DataLabels As Int32
