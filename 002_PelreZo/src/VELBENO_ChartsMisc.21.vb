@@ -85,6 +85,8 @@ Partial Public Class VELBENO_ChartsMisc
                                         If oSeries.Formula.Contains(strVariance & "_LAB_BACK_VAL_PL") Then oSeries1 = oSeries
                                         If oSeries.Formula.Contains(strVariance & "_LAB_BACK_VAL_MN") Then oSeries2 = oSeries
                                     End If
+                                    If oSeries IsNot oSeries1 AndAlso oSeries IsNot oSeries2 Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                             Case "LINE", "STEP"
@@ -97,9 +99,7 @@ Partial Public Class VELBENO_ChartsMisc
                                     oSeries = oSeriesCollection.Item(intSerie)
                                     If oSeries.Formula.Contains(strVariance & "_LAB_DATA_" & intOrderNumber & "_VAL_PL") Then oSeries1 = oSeries
                                     If oSeries.Formula.Contains(strVariance & "_LAB_DATA_" & intOrderNumber & "_VAL_MN") Then oSeries2 = oSeries
-                                    ' Only this branch drops the loop reference. In the others,
-                                    ' the last series read stays in oSeries until Finally releases
-                                    ' it.
+                                    If oSeries IsNot oSeries1 AndAlso oSeries IsNot oSeries2 Then VELBENO_COM.Release(oSeries)
                                     oSeries = Nothing
                                 Next
 
@@ -113,6 +113,8 @@ Partial Public Class VELBENO_ChartsMisc
                                     Else
                                         If oSeries.Formula.Contains(strVariance & "_LAB_BACK_VAL") Then oSeries1 = oSeries
                                     End If
+                                    If oSeries IsNot oSeries1 AndAlso oSeries IsNot oSeries2 Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                             Case "TORNADO"
@@ -123,6 +125,8 @@ Partial Public Class VELBENO_ChartsMisc
                                     Else
                                         If oSeries.Formula.Contains(strVariance & "_DATA_LAB_PLPOS") Then oSeries1 = oSeries
                                     End If
+                                    If oSeries IsNot oSeries1 AndAlso oSeries IsNot oSeries2 Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                             Case "STACKEDHORSTD", "STACKEDVERSTD"
@@ -148,6 +152,8 @@ Partial Public Class VELBENO_ChartsMisc
                                         Case 8
                                             If oSeries.Formula.Contains(strVariance & "_DATA_LAB_POS8") Then oSeries1 = oSeries
                                     End Select
+                                    If oSeries IsNot oSeries1 AndAlso oSeries IsNot oSeries2 Then VELBENO_COM.Release(oSeries)
+                                    oSeries = Nothing
                                 Next
 
                         End Select
