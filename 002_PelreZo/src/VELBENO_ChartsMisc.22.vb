@@ -91,6 +91,8 @@ Partial Public Class VELBENO_ChartsMisc
                                     ' contains the ID counts as a match.
                                     If xlSeries.Formula.Contains(strFrontObjID) Then xlFrontSeries = xlSeries
                                     If xlSeries.Formula.Contains(strBackObjID) Then xlBackSeries = xlSeries
+                                    If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                    xlSeries = Nothing
                                 Next i
                             Else
                                 strFrontObjID = strPrefix & "_LAB_BACK_VAL" & "_PL"
@@ -99,6 +101,8 @@ Partial Public Class VELBENO_ChartsMisc
                                     xlSeries = xlSeriesCol.Item(i)
                                     If xlSeries.Formula.Contains(strFrontObjID) Then xlFrontSeries = xlSeries
                                     If xlSeries.Formula.Contains(strBackObjID) Then xlBackSeries = xlSeries
+                                    If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                    xlSeries = Nothing
                                 Next i
                             End If
 
@@ -119,6 +123,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 xlSeries = xlSeriesCol.Item(i)
                                 If xlSeries.Formula.Contains(strPrefix & "_LAB_DATA_" & chartLineIndex & "_VAL" & "_PL") Then xlFrontSeries = xlSeries
                                 If xlSeries.Formula.Contains(strPrefix & "_LAB_DATA_" & chartLineIndex & "_VAL" & "_MN") Then xlBackSeries = xlSeries
+                                If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
                                 xlSeries = Nothing
                             Next i
 
@@ -131,12 +136,16 @@ Partial Public Class VELBENO_ChartsMisc
                                 For i As Integer = xlSeriesCol.Count To 1 Step -1
                                     xlSeries = xlSeriesCol.Item(i)
                                     If xlSeries.Formula.Contains(strFrontObjID) Then xlFrontSeries = xlSeries
+                                    If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                    xlSeries = Nothing
                                 Next i
                             Else
                                 strFrontObjID = strPrefix & "_LAB_BACK_VAL"
                                 For i As Integer = xlSeriesCol.Count To 1 Step -1
                                     xlSeries = xlSeriesCol.Item(i)
                                     If xlSeries.Formula.Contains(strFrontObjID) Then xlBackSeries = xlSeries
+                                    If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                    xlSeries = Nothing
                                 Next i
                             End If
 
@@ -147,12 +156,16 @@ Partial Public Class VELBENO_ChartsMisc
                                 For i As Integer = xlSeriesCol.Count To 1 Step -1
                                     xlSeries = xlSeriesCol.Item(i)
                                     If xlSeries.Formula.Contains(strFrontObjID) Then xlFrontSeries = xlSeries
+                                    If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                    xlSeries = Nothing
                                 Next i
                             Else
                                 strFrontObjID = strPrefix & "_DATA_LAB_" & "PLPOS"
                                 For i As Integer = xlSeriesCol.Count To 1 Step -1
                                     xlSeries = xlSeriesCol.Item(i)
                                     If xlSeries.Formula.Contains(strFrontObjID) Then xlBackSeries = xlSeries
+                                    If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                    xlSeries = Nothing
                                 Next i
                             End If
 
@@ -182,6 +195,8 @@ Partial Public Class VELBENO_ChartsMisc
                             For i As Integer = xlSeriesCol.Count To 1 Step -1
                                 xlSeries = xlSeriesCol.Item(i)
                                 If xlSeries.Formula.Contains(strFrontObjID) Then xlFrontSeries = xlSeries
+                                If xlSeries IsNot xlFrontSeries AndAlso xlSeries IsNot xlBackSeries Then VELBENO_COM.Release(xlSeries)
+                                xlSeries = Nothing
                             Next i
 
                     End Select
@@ -229,8 +244,9 @@ Partial Public Class VELBENO_ChartsMisc
                                     xlDtln.Position = labelPosFront
                                     ' A value of 0 degrees removes any rotation the user applied.
                                     xlDtln.Orientation = 0
-                                    ' Cleared in each pass, so the Finally block only releases a
+                                    ' Released and cleared in each pass, so the Finally block only releases a
                                     ' label that is still held when an exception stops the loop.
+                                    VELBENO_COM.Release(xlDtln)
                                     xlDtln = Nothing
                                 Next i
                             Else
@@ -241,6 +257,7 @@ Partial Public Class VELBENO_ChartsMisc
                             End If
 
                         End If
+                        VELBENO_COM.Release(xlDataLabels)
                         xlDataLabels = Nothing
                     End If
 
@@ -252,6 +269,7 @@ Partial Public Class VELBENO_ChartsMisc
                                     xlDtln = xlDataLabels.Item(i)
                                     xlDtln.Position = labelPosBack
                                     xlDtln.Orientation = 0
+                                    VELBENO_COM.Release(xlDtln)
                                     xlDtln = Nothing
                                 Next i
                             Else
