@@ -104,8 +104,11 @@ Partial Public Class VELBENO_ChartsMisc
                             cellRng.NumberFormat = Format
                         End If
                     End If
+                    VELBENO_COM.Release(cellRng)
                     cellRng = Nothing
+                    VELBENO_COM.Release(chtRng)
                     chtRng = Nothing
+                    VELBENO_COM.Release(nm)
                     nm = Nothing
                 End If
 
@@ -188,7 +191,9 @@ Partial Public Class VELBENO_ChartsMisc
                             chtRng.Value = 0
                         End If
                     End If
+                    VELBENO_COM.Release(chtRng)
                     chtRng = Nothing
+                    VELBENO_COM.Release(nm)
                     nm = Nothing
                 End If
 
@@ -284,10 +289,13 @@ Partial Public Class VELBENO_ChartsMisc
                                         ' exception stops the loop, and labels already moved stay
                                         ' moved.
                                         l.Position = XlDataLabelPosition.xlLabelPositionLeft
+                                        VELBENO_COM.Release(l)
                                         l = Nothing
                                     Next
                                 End If
+                                VELBENO_COM.Release(ls)
                                 ls = Nothing
+                                VELBENO_COM.Release(s)
                                 s = Nothing
                             Next
                         Case "RIGHT"
@@ -305,10 +313,13 @@ Partial Public Class VELBENO_ChartsMisc
                                     For j As Integer = 1 To ls.Count
                                         l = ls.Item(j)
                                         l.Position = XlDataLabelPosition.xlLabelPositionRight
+                                        VELBENO_COM.Release(l)
                                         l = Nothing
                                     Next
                                 End If
+                                VELBENO_COM.Release(ls)
                                 ls = Nothing
+                                VELBENO_COM.Release(s)
                                 s = Nothing
                             Next
                         Case "UP"
@@ -326,10 +337,13 @@ Partial Public Class VELBENO_ChartsMisc
                                     For j As Integer = 1 To ls.Count
                                         l = ls.Item(j)
                                         l.Position = XlDataLabelPosition.xlLabelPositionAbove
+                                        VELBENO_COM.Release(l)
                                         l = Nothing
                                     Next
                                 End If
+                                VELBENO_COM.Release(ls)
                                 ls = Nothing
+                                VELBENO_COM.Release(s)
                                 s = Nothing
                             Next
                         Case "DOWN"
@@ -347,10 +361,13 @@ Partial Public Class VELBENO_ChartsMisc
                                     For j As Integer = 1 To ls.Count
                                         l = ls.Item(j)
                                         l.Position = XlDataLabelPosition.xlLabelPositionBelow
+                                        VELBENO_COM.Release(l)
                                         l = Nothing
                                     Next
                                 End If
+                                VELBENO_COM.Release(ls)
                                 ls = Nothing
+                                VELBENO_COM.Release(s)
                                 s = Nothing
                             Next
                         ' SHOW and HIDE use a separate "_LAYLAB_SHOW_SWITCH" cell and leave the
@@ -367,7 +384,9 @@ Partial Public Class VELBENO_ChartsMisc
                             chtRng.Value = 0
                     End Select
 
+                    VELBENO_COM.Release(chtRng)
                     chtRng = Nothing
+                    VELBENO_COM.Release(nm)
                     nm = Nothing
                 End If
 
