@@ -104,7 +104,9 @@ Partial Public Class VELBENO_ChartsMisc
                                 TempRng = TopLine.RefersToRange
                                 TempRng.Value = 0
                         End Select
+                        VELBENO_COM.Release(TempRng)
                         TempRng = Nothing
+                        VELBENO_COM.Release(TopLine)
                         TopLine = Nothing
                     End If
                 End If
