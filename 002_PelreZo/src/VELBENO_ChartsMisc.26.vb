@@ -304,7 +304,6 @@ Partial Public Class VELBENO_ChartsMisc
                                             oDataLabel.Font.Size -= 1
                                         Case "DEFAULT"
                                             oDataLabel.Font.Size = My.Settings.StyleActiveFontDLabelsFont.Size
-                                            oDataLabel.Font.Color = My.Settings.StyleActiveFontDLabelsColor
                                         Case "SHOW"
                                             oDataLabel.Format.TextFrame2.TextRange.Font.Fill.Transparency = 0
                                         Case "HIDE"
