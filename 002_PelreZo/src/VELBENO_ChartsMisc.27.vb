@@ -128,6 +128,8 @@ Partial Public Class VELBENO_ChartsMisc
                                         MySerieTemp = MySeriesCollection.Item(intSerie)
                                         If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
                                         If MySerieTemp.Formula.Contains(strOutlineName) Then MySerieCustomLabel = MySerieTemp
+                                        If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                        MySerieTemp = Nothing
                                     Next
                                 Else
                                     strSeriesName = mstFirstPartName & "_LAB_BACK_VAL_PL"
@@ -136,6 +138,8 @@ Partial Public Class VELBENO_ChartsMisc
                                         MySerieTemp = MySeriesCollection.Item(intSerie)
                                         If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
                                         If MySerieTemp.Formula.Contains(strOutlineName) Then MySerieCustomLabel = MySerieTemp
+                                        If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                        MySerieTemp = Nothing
                                     Next
                                 End If
 
@@ -159,6 +163,7 @@ Partial Public Class VELBENO_ChartsMisc
                                     MySerieTemp = MySeriesCollection.Item(intSerie)
                                     If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
                                     If MySerieTemp.Formula.Contains(strOutlineName) Then MySerieCustomLabel = MySerieTemp
+                                    If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
                                     MySerieTemp = Nothing
                                 Next
 
@@ -170,12 +175,16 @@ Partial Public Class VELBENO_ChartsMisc
                                     For intSerie As Integer = MySeriesCollection.Count To 1 Step -1
                                         MySerieTemp = MySeriesCollection.Item(intSerie)
                                         If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
+                                        If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                        MySerieTemp = Nothing
                                     Next
                                 Else
                                     strSeriesName = mstFirstPartName & "_LAB_BACK_VAL"
                                     For intSerie As Integer = MySeriesCollection.Count To 1 Step -1
                                         MySerieTemp = MySeriesCollection.Item(intSerie)
                                         If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
+                                        If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                        MySerieTemp = Nothing
                                     Next
                                 End If
 
@@ -187,12 +196,16 @@ Partial Public Class VELBENO_ChartsMisc
                                     For intSerie As Integer = MySeriesCollection.Count To 1 Step -1
                                         MySerieTemp = MySeriesCollection.Item(intSerie)
                                         If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
+                                        If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                        MySerieTemp = Nothing
                                     Next
                                 Else
                                     strSeriesName = mstFirstPartName & "_DATA_LAB_PLPOS"
                                     For intSerie As Integer = MySeriesCollection.Count To 1 Step -1
                                         MySerieTemp = MySeriesCollection.Item(intSerie)
                                         If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
+                                        If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                        MySerieTemp = Nothing
                                     Next
                                 End If
 
@@ -273,6 +286,8 @@ Partial Public Class VELBENO_ChartsMisc
                                 For intSerie As Integer = MySeriesCollection.Count To 1 Step -1
                                     MySerieTemp = MySeriesCollection.Item(intSerie)
                                     If MySerieTemp.Formula.Contains(strSeriesName) Then MySerieData = MySerieTemp
+                                    If MySerieTemp IsNot MySerieData AndAlso MySerieTemp IsNot MySerieCustomLabel Then VELBENO_COM.Release(MySerieTemp)
+                                    MySerieTemp = Nothing
                                 Next
 
                         End Select
@@ -340,20 +355,20 @@ Partial Public Class VELBENO_ChartsMisc
                                                     ' an OLE colour number. Text or an empty cell in
                                                     ' that range raises an error, which lands in the
                                                     ' Catch below.
-                                                    .Font.Color = ColorTranslator.FromOle(CellAuxi.Value())
+                                                    MyLabel.Font.Color = ColorTranslator.FromOle(CellAuxi.Value())
                                                     CellAuxi = Nothing
                                                     CellAuxi = FormattedLabel.Item(intLabel)
                                                     ' A flag of exactly 1 turns the glow on with the
                                                     ' saved colour and radius. Any other value sets the
                                                     ' radius to 0, which removes the glow.
                                                     If CellAuxi.Value() = 1 Then
-                                                        With .Format.TextFrame2.TextRange.Font.Glow
+                                                        With MyLabel.Format.TextFrame2.TextRange.Font.Glow
                                                             .Color.RGB = RGB(myColor.R, myColor.G, myColor.B)
                                                             .Transparency = 0
                                                             .Radius = mdblOutlineRadius
                                                         End With
                                                     Else
-                                                        .Format.TextFrame2.TextRange.Font.Glow.Radius = 0
+                                                        MyLabel.Format.TextFrame2.TextRange.Font.Glow.Radius = 0
                                                     End If
                                                     CellAuxi = Nothing
                                                     CellsAuxiCusLabel = Nothing
@@ -404,7 +419,7 @@ Partial Public Class VELBENO_ChartsMisc
 
                                             Case "STACKEDHORSTD", "STACKEDVERSTD" 'And UpperData(Series) <= 0
                                                 .Position = Excel.XlDataLabelPosition.xlLabelPositionCenter
-                                                For intLabel As Integer = 1 To MyDLabels.Count
+                                                For intLabel As Integer = Point To Point
                                                     MyLabel = MyDLabels.Item(intLabel)
                                                     CellsAuxiCusLabel = MyChartName.RefersToRange
                                                     FormattedLabel = MyOutlineName.RefersToRange
