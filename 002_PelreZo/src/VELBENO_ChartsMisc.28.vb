@@ -80,7 +80,12 @@ Partial Public Class VELBENO_ChartsMisc
                             ' series with the lowest index. Example: with ID 2 and a shape named
                             ' "X_Y_7#3", the formula must contain "X_Y_7_VL2_LAB_POS" (before the
                             ' prefix swap).
-                            If oSer.Formula.Contains(oShapeNameContains & "_VL" & ID & "_LAB_POS") Then oSer2 = oSer
+                            If oSer.Formula.Contains(oShapeNameContains & "_VL" & ID & "_LAB_POS") Then
+                                If Not IsNothing(oSer2) Then Release(oSer2)
+                                oSer2 = oSer
+                            Else
+                                Release(oSer)
+                            End If
                             ' Clearing oSer here leaves the matched series held only by oSer2 when
                             ' the Finally block runs.
                             oSer = Nothing
@@ -120,6 +125,7 @@ Partial Public Class VELBENO_ChartsMisc
 
                                     ' oDL is cleared on each pass, so Release(oDL) below only gets
                                     ' a label if an exception left the loop early.
+                                    Release(oDL)
                                     oDL = Nothing
                                 Next i
                             End If
@@ -207,7 +213,12 @@ Partial Public Class VELBENO_ChartsMisc
                             oSer = oSers.Item(i)
                             ' As in VL_IncreaseDecrease, oSer2 ends on the lowest-index series
                             ' whose formula contains the key.
-                            If oSer.Formula.Contains(oShapeNameContains & "_VL" & ID & "_LAB_POS") Then oSer2 = oSer
+                            If oSer.Formula.Contains(oShapeNameContains & "_VL" & ID & "_LAB_POS") Then
+                                If Not IsNothing(oSer2) Then Release(oSer2)
+                                oSer2 = oSer
+                            Else
+                                Release(oSer)
+                            End If
                             oSer = Nothing
                         Next i
 
@@ -259,6 +270,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             End Try
                                     End Select
 
+                                    Release(oDL)
                                     oDL = Nothing
                                 Next i
                             End If
