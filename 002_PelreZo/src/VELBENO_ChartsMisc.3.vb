@@ -178,19 +178,23 @@ Partial Public Class VELBENO_ChartsMisc
                                     ' searched from the last one down. The highest-index series
                                     ' that mentions the name wins.
                                     For iSeries As Integer = xlSeriesCollection.Count To 1 Step -1
+                                        VELBENO_COM.Release(xlSeries)
                                         xlSeries = xlSeriesCollection.Item(iSeries)
                                         ' An empty gefundenerName is contained in every formula,
                                         ' so in that case the last series is taken.
                                         If xlSeries.Formula.Contains(gefundenerName) Then
+                                            VELBENO_COM.Release(xlPoints)
                                             xlPoints = xlSeries.Points(Missing.Value)
                                             Exit For
                                         End If
                                         ' Cleared so that xlSeries is Nothing when no series
                                         ' matches.
+                                        VELBENO_COM.Release(xlSeries)
                                         xlSeries = Nothing
                                     Next
 
                                     For iPoint = 1 To xlPoints.Count
+                                        VELBENO_COM.Release(xlPoint)
                                         xlPoint = xlPoints.Item(iPoint)
 
                                         ' Only the two relative chart types use the relative-axis
@@ -359,7 +363,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' but only the one point at ID + 1 is fetched.
                                 For iSeries As Integer = xlSeriesCollection.Count To 1 Step -1
                                     xlSeries = xlSeriesCollection.Item(iSeries)
-                                    If xlSeries.Formula.Contains(gefundenerName) Then
+                                    If isMatch AndAlso xlSeries.Formula.Contains(gefundenerName) Then
                                         xlPoints = xlSeries.Points(Missing.Value)
                                         ' Points are 1-based in Excel, hence ID + 1.
                                         xlPoint = xlPoints.Item(ID + 1)
