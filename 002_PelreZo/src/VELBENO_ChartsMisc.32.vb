@@ -668,9 +668,9 @@ Partial Public Class VELBENO_Resize
                         Dim withBAR, withROW, withFOOTNOTE, withX_Connection As Boolean
                         ' In VB a local declared inside a loop without an initializer keeps its
                         ' value from the previous pass. These resets, together with
-                        ' contentsize_page, labelinclude and datalabels below, stop one chart's
-                        ' count and flags from carrying into the next chart of the selection.
-                        ' count and value are not reset, so they still start with the previous
+                        ' contentsize_page, labelinclude, datalabels and value below, stop one
+                        ' chart's count and flags from carrying into the next chart of the
+                        ' selection. count is not reset, so it still starts with the previous
                         ' chart's last value.
                         withBAR = False
                         withROW = False
@@ -679,6 +679,7 @@ Partial Public Class VELBENO_Resize
                         contentsize_page = 0
                         labelinclude = False
                         datalabels = False
+                        value = 0
 
                         Select Case sName
                             Case "COLUMN", "VARIANCEHORABS"
@@ -980,9 +981,8 @@ Partial Public Class VELBENO_Resize
                                     If sereach.Name.Contains(".5 LAB") Then withROW = True
                                     If sereach.Formula.Contains("_DATA_LABEL") AndAlso sereach.Formula.Contains("_LAYLAB_POS") Then datalabels = True
 
-                                    ' Unlike the single-chart path, this branch does not scan
-                                    ' LAB_FREE positions, so only point and category counts set
-                                    ' the size here.
+                                    ' As in the single-chart path, point and category counts and
+                                    ' LAB_FREE positions set the size here.
                                     count = points.Count
                                     If count > contentsize_page Then contentsize_page = count
                                     Try
@@ -991,6 +991,15 @@ Partial Public Class VELBENO_Resize
                                     Catch ex As Exception
 
                                     End Try
+                                    If sereach.Formula.Contains("LAB_FREE") Then
+                                        Try
+                                            For index As Integer = LBound(sereach.XValues) To UBound(sereach.XValues)
+                                                value = sereach.XValues(index)
+                                                If IsNumeric(value) And value > contentsize_page Then contentsize_page = value
+                                            Next
+                                        Catch ex As Exception
+                                        End Try
+                                    End If
                                     points = Nothing
                                     sereach = Nothing
                                 Next
@@ -1103,6 +1112,20 @@ Partial Public Class VELBENO_Resize
                                 cht.Height = Default_Cht_Height
                         End Select
                     End If
+                    VELBENO_COM.Release(SHAPE)
+                    VELBENO_COM.Release(SHAPES)
+                    VELBENO_COM.Release(SeriesColl)
+                    VELBENO_COM.Release(chtAREA)
+                    VELBENO_COM.Release(cht)
+                    VELBENO_COM.Release(chtCHART)
+                    VELBENO_COM.Release(shp)
+                    SHAPE = Nothing
+                    SHAPES = Nothing
+                    SeriesColl = Nothing
+                    chtAREA = Nothing
+                    cht = Nothing
+                    chtCHART = Nothing
+                    shp = Nothing
                 Next
             End If
         Catch ex As Exception
