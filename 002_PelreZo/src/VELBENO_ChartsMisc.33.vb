@@ -162,6 +162,13 @@ Partial Public Class VELBENO_ChartsMisc
 
                                 If ErrorFlag = True Then GoTo line1
 
+                                VELBENO_COM.Release(o_shape)
+                                o_shape = Nothing
+                                VELBENO_COM.Release(o_shapes)
+                                o_shapes = Nothing
+                                VELBENO_COM.Release(oChart)
+                                oChart = Nothing
+
                             End If
 
 
@@ -182,6 +189,7 @@ Partial Public Class VELBENO_ChartsMisc
 
                         Dim Width_outside As Double = Width
                         Dim Height_outside As Double = Height
+                        Dim First_Chart As Boolean = True
 
                         For i = 1 To SR.Count
                             s_R = SR.Item(i)
@@ -205,7 +213,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' All charts share the destination's left edge.
                                 CO.Left = rngDest.Left
 
-                                If i = 1 Then
+                                If First_Chart Then
                                     CO.Top = rngDest.Top
                                 Else
                                     ' width_sum holds the previous chart's Top and height_sum its
@@ -219,6 +227,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 ' uses the new height.
                                 width_sum = CO.Top
                                 height_sum = CO.Height
+                                First_Chart = False
 
                             End If
 
@@ -383,6 +392,13 @@ line1:
 
                                 If ErrorFlag = True Then GoTo line1
 
+                                VELBENO_COM.Release(o_shape)
+                                o_shape = Nothing
+                                VELBENO_COM.Release(o_shapes)
+                                o_shapes = Nothing
+                                VELBENO_COM.Release(oChart)
+                                oChart = Nothing
+
                             End If
 
                             VELBENO_COM.Release(s_R)
@@ -402,6 +418,7 @@ line1:
 
                         Dim Width_outside As Double = Width
                         Dim Height_outside As Double = Height
+                        Dim First_Chart As Boolean = True
 
                         For i = 1 To SR.Count
                             s_R = SR.Item(i)
@@ -425,7 +442,7 @@ line1:
                                 ' All charts share the destination's top edge.
                                 CO.Top = rngDest.Top
 
-                                If i = 1 Then
+                                If First_Chart Then
                                     CO.Left = rngDest.Left
                                 Else
                                     ' height_sum holds the previous chart's Left and width_sum its
@@ -438,6 +455,7 @@ line1:
                                 ' uses the new width.
                                 height_sum = CO.Left
                                 width_sum = CO.Width
+                                First_Chart = False
 
                             End If
 
@@ -603,6 +621,13 @@ line1:
                                 End Try
 
                                 If ErrorFlag = True Then GoTo line1
+
+                                VELBENO_COM.Release(o_shape)
+                                o_shape = Nothing
+                                VELBENO_COM.Release(o_shapes)
+                                o_shapes = Nothing
+                                VELBENO_COM.Release(oChart)
+                                oChart = Nothing
 
                             End If
 
