@@ -94,7 +94,7 @@ Partial Public Class VELBENO_ChartsMisc
                     ' starts at 1, so the first line gets number 2.
                     For i = 1 To rnames.Count
 
-                        TempName = rnames(i - 1)
+                        TempName = rnames(i)
                         BackStr = TempName.Name
                         If BackStr.Contains(DelimitedName) Then
                             ' Reads the digits between DelimitedName and the next underscore.
