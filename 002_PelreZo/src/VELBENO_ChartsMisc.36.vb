@@ -115,7 +115,7 @@ Partial Public Class VELBENO_ChartsMisc
                         ' throws and the whole command ends in the outer Catch.
                         For nn = 1 To names.Count
 
-                            nName = CType(names(nn - 1), Excel.Name)
+                            nName = CType(names(nn), Excel.Name)
                             wsName = nName.Name
                             If wsName.Contains(sFirstPart) Then
                                 j = wsName.IndexOf("_", sFirstPart.Length) + 1
