@@ -289,6 +289,7 @@ Partial Public Class VELBENO_ChartsMisc
                                     MarkerRangeSingle.Value = 0
                                 End If
 
+                                VELBENO_COM.Release(MarkerRangeSingle)
                                 MarkerRangeSingle = Nothing
                             Next
 
@@ -301,6 +302,7 @@ Partial Public Class VELBENO_ChartsMisc
                             Else
                                 MarkerRangeSingle.Value = 0
                             End If
+                            VELBENO_COM.Release(MarkerRangeSingle)
                             MarkerRangeSingle = Nothing
 
                         End If
