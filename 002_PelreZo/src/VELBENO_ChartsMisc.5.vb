@@ -178,7 +178,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -199,7 +199,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             ' reads Values rather than XValues.
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -244,7 +244,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -295,7 +295,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -323,7 +323,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -354,7 +354,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             Try
                                                 For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                     variable = objSeries.Values(n)
-                                                    If IsNumeric(variable) And variable > size_avg Then
+                                                    If IsNumeric(variable) AndAlso variable > size_avg Then
                                                         size_avg = variable
                                                     End If
                                                 Next
@@ -381,7 +381,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -400,7 +400,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -437,7 +437,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -476,7 +476,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -525,7 +525,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -552,7 +552,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             Try
                                                 For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                     variable = objSeries.Values(n)
-                                                    If IsNumeric(variable) And variable > size_avg Then
+                                                    If IsNumeric(variable) AndAlso variable > size_avg Then
                                                         size_avg = variable
                                                     End If
                                                 Next
@@ -780,7 +780,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -799,7 +799,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -839,7 +839,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -884,7 +884,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             step_correction = 0
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -916,7 +916,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -948,7 +948,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             Try
                                                 For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                     variable = objSeries.Values(n)
-                                                    If IsNumeric(variable) And variable > size_avg Then
+                                                    If IsNumeric(variable) AndAlso variable > size_avg Then
                                                         size_avg = variable
                                                     End If
                                                 Next
@@ -975,7 +975,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -999,7 +999,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -1036,7 +1036,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -1075,7 +1075,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -1099,7 +1099,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                 variable = objSeries.Values(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -1154,7 +1154,7 @@ Partial Public Class VELBENO_ChartsMisc
                                         Try
                                             For n = LBound(objSeries.XValues) To UBound(objSeries.XValues)
                                                 variable = objSeries.XValues(n)
-                                                If IsNumeric(variable) And variable > size_avg Then
+                                                If IsNumeric(variable) AndAlso variable > size_avg Then
                                                     size_avg = variable
                                                 End If
                                             Next
@@ -1186,7 +1186,7 @@ Partial Public Class VELBENO_ChartsMisc
                                             Try
                                                 For n = LBound(objSeries.Values) To UBound(objSeries.Values)
                                                     variable = objSeries.Values(n)
-                                                    If IsNumeric(variable) And variable > size_avg Then
+                                                    If IsNumeric(variable) AndAlso variable > size_avg Then
                                                         size_avg = variable
                                                     End If
                                                 Next
@@ -1474,7 +1474,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 If label_correction = True Then
                                     chartarea.Height = (excelApp.WorksheetFunction.RoundDown(size_avg, 1) * ChtSizeFront)
                                 Else
-                                    chartarea.Height = (excelApp.WorksheetFunction.RoundDown(size_avg, 1) * ChtSizeFront)
+                                    chartarea.Height = (excelApp.WorksheetFunction.RoundDown(size_avg + 0.5, 1) * ChtSizeFront)
                                 End If
                                 ' ------------------------------------------------------------------------------------------------------------------------------------------
 
