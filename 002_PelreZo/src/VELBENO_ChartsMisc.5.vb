@@ -1106,6 +1106,9 @@ Partial Public Class VELBENO_ChartsMisc
                                         Catch ex As Exception
                                         End Try
                                     End If
+                                    If objSeries.Formula.Contains("_LAYLAB_POS") And objSeries.Formula.Contains("_LABEL") Then
+                                        header_fix = True
+                                    End If
                                     If objSeries.Formula.Contains("VAL") = False AndAlso objSeries.Formula.Contains("SCALE") = False AndAlso objSeries.Formula.Contains("LAB_POS") = False Then
 
                                         arraysize = points_axis.Count
@@ -1116,10 +1119,6 @@ Partial Public Class VELBENO_ChartsMisc
                                             If arraysize > size_avg Then size_avg = arraysize
                                         Catch ex As Exception
                                         End Try
-
-                                        If objSeries.Formula.Contains("_LAYLAB_POS") And objSeries.Formula.Contains("_LABEL") Then
-                                            header_fix = True
-                                        End If
 
                                         points_axis = Nothing
                                         objSeries = Nothing

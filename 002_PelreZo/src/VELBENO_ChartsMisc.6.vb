@@ -1343,6 +1343,10 @@ Partial Public Class VELBENO_ChartsMisc
                                             Catch ex As Exception
                                             End Try
                                         End If
+                                        ' Check if there exists a axis and a axis label
+                                        If xlSeries.Formula.Contains("_LAYLAB_POS") = True And xlSeries.Formula.Contains("_LABEL") = True Then
+                                            FixDataLabels = True
+                                        End If
                                         If xlSeries.Formula.Contains("VAL") = False And xlSeries.Formula.Contains("SCALE") = False And xlSeries.Formula.Contains("LAB_POS") = False Then
                                             DataPointColl = xlPoints.Count
                                             If DataPointColl > XMaxValue Then
@@ -1355,10 +1359,6 @@ Partial Public Class VELBENO_ChartsMisc
                                                 End If
                                             Catch ex As Exception
                                             End Try
-                                            ' Check if there exists a axis and a axis label
-                                            If xlSeries.Formula.Contains("_LAYLAB_POS") = True And xlSeries.Formula.Contains("_LABEL") = True Then
-                                                FixDataLabels = True
-                                            End If
                                             xlPoints = Nothing
                                             xlSeries = Nothing
                                         End If
