@@ -65,9 +65,9 @@ Partial Public Class VELBENO_ChartsMisc
                     xlSeriesCollection = xlChart.SeriesCollection
                     xlSeries = xlSeriesCollection(1)
 
-                    If xlShapes.Item(1) IsNot Nothing Then
+                    xlShape = xlShapes.Item(1)
+                    If xlShape IsNot Nothing Then
 
-                        xlShape = xlShapes.Item(1)
 
                         Dim xlShapeNameL As String = xlShape.Name
 
