@@ -254,6 +254,8 @@ Partial Public Class VELBENO_ChartsMisc
                             ErrBarAbs = MySeries.ErrorBars
                             ErrBarAbs.Format.Line.ForeColor.RGB = RGB(VLNeg.R, VLNeg.G, VLNeg.B)
                         End If
+                        Release(ErrBarAbs)
+                        Release(MySeries)
                         ErrBarAbs = Nothing
                         MySeries = Nothing
                     Next
@@ -328,6 +330,7 @@ Partial Public Class VELBENO_ChartsMisc
                             ' anywhere in the name.
                             VL_List.Add(Mid(thisName.Name, VL_Label.Length + 1, thisName.Name.Length - VL_Label.Length))
                         End If
+                        Release(thisName)
                         thisName = Nothing
                     Next
                     Dim VL_Index As Integer = 0
@@ -375,10 +378,18 @@ Partial Public Class VELBENO_ChartsMisc
                                     RNG_RANG3.Value = NewDataLength + 1
                                 End If
                             End If
+                            Release(RNG_RANG1)
+                            Release(RNG_RANG2)
+                            Release(RNG_RANG3)
+                            Release(VL_CustomLineV_NAME)
+                            Release(VL_CustomLineOrizTopName)
+                            Release(VL_CustomLineOrizBottomName)
                             RNG_RANG1 = Nothing
                             RNG_RANG2 = Nothing
+                            RNG_RANG3 = Nothing
                             VL_CustomLineV_NAME = Nothing
                             VL_CustomLineOrizTopName = Nothing
+                            VL_CustomLineOrizBottomName = Nothing
                             VL_FIRST_Q_Name_Text = ""
                             VL_SECOND_Q_Name_Text = ""
                         Next
