@@ -96,6 +96,7 @@ Partial Public Class VELBENO_ChartsMisc
                                 'we've found the related label position series
                                 Exit For
                             End If
+                            VELBENO_COM.Release(objSer)
                             objSer = Nothing
                         Next
                         'Now we have objSer set to the series containing the labels plus the line.
@@ -153,6 +154,7 @@ Partial Public Class VELBENO_ChartsMisc
                             For i = 1 To Lab_collection.Count
                                 EditLab = Lab_collection.Item(i)
                                 EditLab.Format.Line.Visible = MsoTriState.msoFalse
+                                VELBENO_COM.Release(EditLab)
                                 EditLab = Nothing
                             Next
                         End If
@@ -182,6 +184,7 @@ Partial Public Class VELBENO_ChartsMisc
 
                 VELBENO_COM.Release(LvlAbs_Name)
                 VELBENO_COM.Release(LvlRel_Name)
+                VELBENO_COM.Release(L_Names)
 
                 VELBENO_COM.Release(selection)
 
