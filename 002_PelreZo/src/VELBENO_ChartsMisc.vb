@@ -351,22 +351,25 @@ Partial Public Class VELBENO_ChartsMisc
                     ' The number is the text between the first and second underscore. For a name
                     ' like "Pfx_7_Sales" the underscores are at 4 and 6, Mid takes "7", and the
                     ' result becomes 8.
-                    actualNumber = Mid(MyName.Name, namePosition1 + 1, namePosition2 - namePosition1 - 1)
+                    If namePosition2 > 0 AndAlso Integer.TryParse(Mid(MyName.Name, namePosition1 + 1, namePosition2 - namePosition1 - 1), actualNumber) Then
 
-                    ' This keeps one more than the highest number seen, whatever order the names
-                    ' come in, so the returned number is not used by any matching name.
-                    If actualNumber >= currentNumber Then
-                        currentNumber = actualNumber + 1
+                        ' This keeps one more than the highest number seen, whatever order the names
+                        ' come in, so the returned number is not used by any matching name.
+                        If actualNumber >= currentNumber Then
+                            currentNumber = actualNumber + 1
+                        End If
                     End If
                 End If
 
                 ' Each Item call hands back a new COM reference, so it is released on every pass.
                 VELBENO_COM.Release(MyName)
+                MyName = Nothing
             Next
 
         Catch ex As Exception
             Log.Error(ex, "Error during Named Range number creation.")
         Finally
+            VELBENO_COM.Release(MyName)
             VELBENO_COM.Release(MyNames)
             VELBENO_COM.Release(xDoc)
         End Try
