@@ -50,11 +50,10 @@ Public Class VELBENO_ChartsMiscNEW
 
                     M1 = InStr(1, oName.Name, "_")
                     M2 = InStr(M1 + 1, oName.Name, "_")
-                    ' NUM is the text between the first and second "_". It is converted to Integer
-                    ' implicitly, so non-numeric text, or a name without a second "_", throws. The
-                    ' outer Catch then ends the loop and returns the highest number found up to
-                    ' that name.
-                    NUM = Mid(oName.Name, M1 + 1, M2 - M1 - 1)
+                    ' NUM is the text between the first and second "_". A name without a second
+                    ' "_", or with non-numeric text there, counts as 0 and is passed over, so the
+                    ' loop goes on with the remaining names.
+                    If M2 <= M1 OrElse Not Integer.TryParse(Mid(oName.Name, M1 + 1, M2 - M1 - 1), NUM) Then NUM = 0
 
                     ' The result is one more than the largest number in use, or 1 when none match.
                     ' Numbers 1 and 3 give 4, so gaps are not reused.
@@ -468,11 +467,12 @@ Public Class VELBENO_ChartsMiscNEW
                 For r As Integer = 1 To values.GetLength(0)
                     For col As Integer = 1 To values.GetLength(1)
                         Dim cellValue As Object = values(r, col)
-                        ' Blank cells are skipped, so a record's list index matches its cell
-                        ' position only while the range has no gaps. Records are read row by row,
-                        ' left to right.
+                        ' Blank cells give an empty record, so a record's list index always
+                        ' matches its cell position. Records are read row by row, left to right.
                         If cellValue IsNot Nothing Then
                             records.Add(New FormatClass(cellValue.ToString()))
+                        Else
+                            records.Add(New FormatClass(String.Empty))
                         End If
                     Next
                 Next
@@ -499,8 +499,9 @@ Public Class VELBENO_ChartsMiscNEW
                 For col As Integer = 0 To colCount - 1
                     ' Records are written back in the same row-major order as they were read.
                     ' Spare cells are cleared, and records beyond the cell count are dropped.
+                    ' A record read from a blank cell and left untouched stays blank.
                     If index < records.Count Then
-                        values(r, col) = records(index).ToString()
+                        values(r, col) = If(records(index).SwitchHighlight Is Nothing, String.Empty, records(index).ToString())
                         index += 1
                     Else
                         values(r, col) = String.Empty
@@ -672,6 +673,7 @@ Public Class VELBENO_ChartsMiscNEW
                                         oPoints = oSeries.Points
                                         Exit For
                                     End If
+                                    oSeries = Nothing
                                 Next
 
                                 If oSeries IsNot Nothing Then
@@ -1146,6 +1148,19 @@ Public Class VELBENO_ChartsMiscNEW
                                         End If
                                     End If
 
+                                    VELBENO_COM.Release(oPoint)
+                                    VELBENO_COM.Release(oCellC)
+                                    VELBENO_COM.Release(oCellFillA)
+                                    VELBENO_COM.Release(oCellFillR)
+                                    VELBENO_COM.Release(oCellFillG)
+                                    VELBENO_COM.Release(oCellFillB)
+                                    VELBENO_COM.Release(oCellFillPattern)
+                                    VELBENO_COM.Release(oCellLineA)
+                                    VELBENO_COM.Release(oCellLineR)
+                                    VELBENO_COM.Release(oCellLineG)
+                                    VELBENO_COM.Release(oCellLineB)
+                                    VELBENO_COM.Release(oCellLinePattern)
+                                    VELBENO_COM.Release(oCellLineStyle)
                                     oPoint = Nothing
                                     oCellC = Nothing
                                     oCellFillA = Nothing
@@ -1463,7 +1478,7 @@ Public Class VELBENO_ChartsMiscNEW
             Dim BorderColor As Drawing.Color
             Dim BorderPattern As Integer
             Dim BorderStyle As Integer
-            Dim BorderWeight As Integer
+            Dim BorderWeight As Double
 
             If isDefault Then
                 FillColor = Drawing.Color.FromArgb(record.DefaultFillColor)
@@ -1471,9 +1486,9 @@ Public Class VELBENO_ChartsMiscNEW
                 BorderColor = Drawing.Color.FromArgb(record.DefaultBorderColor)
                 BorderPattern = CInt(record.DefaultBorderPattern)
                 BorderStyle = CInt(record.DefaultBorderStyle)
-                ' The stored weight may hold a fraction. CDbl parses it with the current culture,
-                ' and CInt rounds half to even, so "2.5" becomes 2 and "3.5" becomes 4.
-                BorderWeight = CInt(CDbl(record.DefaultBorderWeight))
+                ' The stored weight may hold a fraction, which is kept. CDbl parses it with the
+                ' current culture.
+                BorderWeight = CDbl(record.DefaultBorderWeight)
             Else
 
                 Select Case Scenario
