@@ -388,6 +388,7 @@ Partial Public Class VELBENO_ChartsNEW
                 ' the range when rows or columns are inserted inside it.
                 If Front1 <> "" Then
                     xlRangeFront1 = xlApp.Range(Front1, Type.Missing)
+                    FR1Z = xlRangeFront1.Rows.Count
                     xlNameFront1 = xlNames.Add(stDataF1IN, xlRangeFront1, NamesVisible)
                     ' The cleared name maps blank and text cells to "" and passes numbers and
                     ' errors through. The + between ISBLANK and ISTEXT acts as OR on the
@@ -398,24 +399,28 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If Front2 <> "" Then
                     xlRangeFront2 = xlApp.Range(Front2, Type.Missing)
+                    FR2Z = xlRangeFront2.Rows.Count
                     xlNameFront2 = xlNames.Add(stDataF2IN, xlRangeFront2, NamesVisible)
                     xlNameFR2 = xlNames.Add(stDataF2INc, LocalizeFormula("=IF((ISBLANK(" & stDataF2IN & ") + ISTEXT(" & stDataF2IN & ")), """"," & stDataF2IN & ")"), NamesVisible)
                 End If
 
                 If Front3 <> "" Then
                     xlRangeFront3 = xlApp.Range(Front3, Type.Missing)
+                    FR3Z = xlRangeFront3.Rows.Count
                     xlNameFront3 = xlNames.Add(stDataF3IN, xlRangeFront3, NamesVisible)
                     xlNameFR3 = xlNames.Add(stDataF3INc, LocalizeFormula("=IF((ISBLANK(" & stDataF3IN & ") + ISTEXT(" & stDataF3IN & ")), """"," & stDataF3IN & ")"), NamesVisible)
                 End If
 
                 If Front4 <> "" Then
                     xlRangeFront4 = xlApp.Range(Front4, Type.Missing)
+                    FR4Z = xlRangeFront4.Rows.Count
                     xlNameFront4 = xlNames.Add(stDataF4IN, xlRangeFront4, NamesVisible)
                     xlNameFR4 = xlNames.Add(stDataF4INc, LocalizeFormula("=IF((ISBLANK(" & stDataF4IN & ") + ISTEXT(" & stDataF4IN & ")), """"," & stDataF4IN & ")"), NamesVisible)
                 End If
 
                 If Back1 <> "" Then
                     xlRangeBack1 = xlApp.Range(Back1, Type.Missing)
+                    BK1Z = xlRangeBack1.Rows.Count
                     ' BK_PARAM turns on for any back range, not only for Back1.
                     BK_PARAM = True
                     xlNameBack1 = xlNames.Add(stDataB1IN, xlRangeBack1, NamesVisible)
@@ -424,6 +429,7 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If Back2 <> "" Then
                     xlRangeBack2 = xlApp.Range(Back2, Type.Missing)
+                    BK2Z = xlRangeBack2.Rows.Count
                     BK_PARAM = True
                     xlNameBack2 = xlNames.Add(stDataB2IN, xlRangeBack2, NamesVisible)
                     xlNameBK2 = xlNames.Add(stDataB2INc, LocalizeFormula("=IF((ISBLANK(" & stDataB2IN & ") + ISTEXT(" & stDataB2IN & ")), """"," & stDataB2IN & ")"), NamesVisible)
@@ -431,6 +437,7 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If Back3 <> "" Then
                     xlRangeBack3 = xlApp.Range(Back3, Type.Missing)
+                    BK3Z = xlRangeBack3.Rows.Count
                     BK_PARAM = True
                     xlNameBack3 = xlNames.Add(stDataB3IN, xlRangeBack3, NamesVisible)
                     xlNameBK3 = xlNames.Add(stDataB3INc, LocalizeFormula("=IF((ISBLANK(" & stDataB3IN & ") + ISTEXT(" & stDataB3IN & ")), """"," & stDataB3IN & ")"), NamesVisible)
@@ -438,6 +445,7 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If Back4 <> "" Then
                     xlRangeBack4 = xlApp.Range(Back4, Type.Missing)
+                    BK4Z = xlRangeBack4.Rows.Count
                     BK_PARAM = True
                     xlNameBack4 = xlNames.Add(stDataB4IN, xlRangeBack4, NamesVisible)
                     xlNameBK4 = xlNames.Add(stDataB4INc, LocalizeFormula("=IF((ISBLANK(" & stDataB4IN & ") + ISTEXT(" & stDataB4IN & ")), """"," & stDataB4IN & ")"), NamesVisible)
@@ -445,6 +453,7 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If Axis <> "" Then
                     xlRangeAxis = xlApp.Range(Axis, Type.Missing)
+                    Zaxis1 = xlRangeAxis.Rows.Count
                     AXIS_PARAM = True
                     xlNameAxisRange = xlNames.Add(stDataAfINPUT, xlRangeAxis, NamesVisible)
                     ' Unlike the value ranges, only blanks are cleared here, because category
@@ -454,6 +463,7 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If Comments <> "" Then
                     xlRangeComments = xlApp.Range(Comments, Type.Missing)
+                    Zcomments = xlRangeComments.Rows.Count
                     xlNameComments = xlNames.Add(stDataCmINPUT, xlRangeComments, NamesVisible)
                     xlNameCommentsVL = xlNames.Add(stDataCmINPUTc, LocalizeFormula("=IF(ISBLANK(" & stDataCmINPUT & "),""""," & stDataCmINPUT & ")"), NamesVisible)
                 End If
@@ -597,7 +607,7 @@ Partial Public Class VELBENO_ChartsNEW
                 If Comments <> "" Then
                     For i As Integer = 1 To Zcomments
                         xlObjCellDest = xlSheetCHART.Range(strX & loopindex + i, Type.Missing)
-                        xlObjCellDest.Formula = "=INDEX(" & stDataAfINPUTc & "," & xlNameINDEX & ")"
+                        xlObjCellDest.Formula = "=INDEX(" & stDataCmINPUTc & "," & xlNameINDEX & ")"
                         xlObjCellDest = Nothing
                     Next
 
@@ -871,17 +881,17 @@ Partial Public Class VELBENO_ChartsNEW
                 End If
 
                 If Back4 <> "" Then
-                    strSize.Replace("))", "),ROWS(" & stDataB1IN & "),ROWS(" & stDataB2IN & "),ROWS(" & stDataB3IN & "),ROWS(" & stDataB4IN & "))")
+                    strSize = strSize.Replace("))", "),ROWS(" & stDataB1IN & "),ROWS(" & stDataB2IN & "),ROWS(" & stDataB3IN & "),ROWS(" & stDataB4IN & "))")
                 ElseIf Back3 <> "" Then
-                    strSize.Replace("))", "),ROWS(" & stDataB1IN & "),ROWS(" & stDataB2IN & "),ROWS(" & stDataB3IN & "))")
+                    strSize = strSize.Replace("))", "),ROWS(" & stDataB1IN & "),ROWS(" & stDataB2IN & "),ROWS(" & stDataB3IN & "))")
                 ElseIf Back2 <> "" Then
-                    strSize.Replace("))", "),ROWS(" & stDataB1IN & "),ROWS(" & stDataB2IN & "))")
-                Else
-                    strSize.Replace("))", "),ROWS(" & stDataB1IN & "))")
+                    strSize = strSize.Replace("))", "),ROWS(" & stDataB1IN & "),ROWS(" & stDataB2IN & "))")
+                ElseIf Back1 <> "" Then
+                    strSize = strSize.Replace("))", "),ROWS(" & stDataB1IN & "))")
                 End If
 
                 If Axis <> "" Then
-                    strSize.Replace("))", "),ROWS(" & stDataAfINPUT & "))")
+                    strSize = strSize.Replace("))", "),ROWS(" & stDataAfINPUT & "))")
                 End If
 
                 ' SIZE_CHART, SIZE_VL and SIZE_SUM sit side by side in the first data row, in
@@ -1860,8 +1870,8 @@ Partial Public Class VELBENO_ChartsNEW
 
                 ' InsertChartField receives a cell reference made of the workbook name and the
                 ' label range name.
-                Dim STDATA_LAB_FRPL As String = "=" & xlBook.Name & "!" & nmVAL_FR_PL
-                Dim STDATA_LAB_FRMN As String = "=" & xlBook.Name & "!" & nmVAL_FR_MN
+                Dim STDATA_LAB_FRPL As String = "='" & xlBook.Name.Replace("'", "''") & "'!" & nmVAL_FR_PL
+                Dim STDATA_LAB_FRMN As String = "='" & xlBook.Name.Replace("'", "''") & "'!" & nmVAL_FR_MN
 
                 xlChartSeriesLabelPLFR.HasDataLabels = True
                 xlChartSeriesLabelPLFR.HasLeaderLines = False
@@ -1940,8 +1950,8 @@ Partial Public Class VELBENO_ChartsNEW
 
                 'data labels code part2
                 If BK_PARAM = True Then
-                    Dim STDATA_LAB_FRPL2 As String = "=" & xlBook.Name & "!" & nmVAL_BK_PL
-                    Dim STDATA_LAB_FRMN2 As String = "=" & xlBook.Name & "!" & nmVAL_BK_MN
+                    Dim STDATA_LAB_FRPL2 As String = "='" & xlBook.Name.Replace("'", "''") & "'!" & nmVAL_BK_PL
+                    Dim STDATA_LAB_FRMN2 As String = "='" & xlBook.Name.Replace("'", "''") & "'!" & nmVAL_BK_MN
 
                     xlChartSeriesLabelPLBK.HasDataLabels = True
                     xlChartSeriesLabelPLBK.HasLeaderLines = False

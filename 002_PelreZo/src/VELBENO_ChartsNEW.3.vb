@@ -2419,10 +2419,10 @@ Partial Public Class VELBENO_ChartsNEW
                 Dim DLColumnSize As Double = My.Settings.StyleActiveDataLabelsOutlineRadius
                 Dim DLColumnColor As System.Drawing.Color = My.Settings.StyleActiveDataLabelsOutlineColor
 
-                ' Label links take the form =Book!NAME with the workbook name unquoted, so
-                ' they need a workbook name that is valid without quotes.
-                Dim ValuesLabelFPL As String = "=" & wb.Name & "!" & ColumnLabFrontValPLName
-                Dim ValuesLabelFMN As String = "=" & wb.Name & "!" & ColumnLabFrontValMNName
+                ' Label links take the form ='Book'!NAME with the workbook name quoted, so
+                ' names with spaces stay valid.
+                Dim ValuesLabelFPL As String = "='" & wb.Name.Replace("'", "''") & "'!" & ColumnLabFrontValPLName
+                Dim ValuesLabelFMN As String = "='" & wb.Name.Replace("'", "''") & "'!" & ColumnLabFrontValMNName
 
                 '******************************************************
                 'FRONT RANGE - ABOVE ZERO
@@ -2522,8 +2522,8 @@ Partial Public Class VELBENO_ChartsNEW
 
                 If includesBack Then
 
-                    Dim ValuesLabelBPL As String = "=" & wb.Name & "!" & ColumnLabBackValPLName
-                    Dim ValuesLabelBMN As String = "=" & wb.Name & "!" & ColumnLabBackValMNName
+                    Dim ValuesLabelBPL As String = "='" & wb.Name.Replace("'", "''") & "'!" & ColumnLabBackValPLName
+                    Dim ValuesLabelBMN As String = "='" & wb.Name.Replace("'", "''") & "'!" & ColumnLabBackValMNName
 
                     '******************************************************
                     'BACK RANGE - ABOVE ZERO
