@@ -1218,17 +1218,17 @@ Partial Public Class VELBENO_ChartsNEW
                 End If
 
                 If Back4 <> "" Then
-                    ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "),ROWS(" & ColumnB2InputName & "),ROWS(" & ColumnB3InputName & "),ROWS(" & ColumnB4InputName & "))")
+                    ColumnSizeFormula = ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "),ROWS(" & ColumnB2InputName & "),ROWS(" & ColumnB3InputName & "),ROWS(" & ColumnB4InputName & "))")
                 ElseIf Back3 <> "" Then
-                    ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "),ROWS(" & ColumnB2InputName & "),ROWS(" & ColumnB3InputName & "))")
+                    ColumnSizeFormula = ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "),ROWS(" & ColumnB2InputName & "),ROWS(" & ColumnB3InputName & "))")
                 ElseIf Back2 <> "" Then
-                    ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "),ROWS(" & ColumnB2InputName & "))")
-                Else
-                    ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "))")
+                    ColumnSizeFormula = ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "),ROWS(" & ColumnB2InputName & "))")
+                ElseIf Back1 <> "" Then
+                    ColumnSizeFormula = ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnB1InputName & "))")
                 End If
 
                 If Axis <> "" Then
-                    ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnAXInputName & "))")
+                    ColumnSizeFormula = ColumnSizeFormula.Replace("))", "),ROWS(" & ColumnAXInputName & "))")
                 End If
 
                 ' SIZE_CHART, SIZE_VL and SIZE_SUM sit in columns -3, -2 and -1 of the first
