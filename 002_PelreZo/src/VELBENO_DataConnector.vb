@@ -73,7 +73,7 @@ Public Class VELBENO_DataConnector
         Try
             book = wbXL.ActiveWorkbook
             If Not book Is Nothing Then
-                sheets = book.Sheets
+                sheets = book.Worksheets
                 For s = 1 To sheets.Count
                     activeSheet = DirectCast(sheets.Item(s), Worksheet)
                     pivotTables = activeSheet.PivotTables
@@ -232,7 +232,7 @@ Public Class VELBENO_DataConnector
         Try
             book = wbXL.ActiveWorkbook
             names = book.Names
-            sheets = book.Sheets
+            sheets = book.Worksheets
 
             ' True means no add-in chart has been found yet. A chart counts when the name of its
             ' first embedded shape contains the prefix, and the first hit ends both loops.
@@ -582,9 +582,10 @@ Public Class VELBENO_DataConnector
                                         strVer = item.FieldName
                                     End If
                                 Next item
-                                Dim selectedFilter As Integer
+                                Dim selectedFilter As Integer = 0
                                 ' A missing companion name makes Item throw. That is ignored, and
                                 ' selectedFilter keeps 0.
+                                nm = Nothing
                                 Try
                                     nm = names.Item(topNMIN)
                                 Catch ex As Exception
@@ -666,7 +667,7 @@ Public Class VELBENO_DataConnector
             Dim name As String = ""
             Dim boolCheck As Boolean = False
             book = wbXL.ActiveWorkbook
-            sheets = book.Sheets
+            sheets = book.Worksheets
             For s = 1 To sheets.Count
                 activeSheet = DirectCast(sheets.Item(s), Worksheet)
                 chartObjects = activeSheet.ChartObjects
