@@ -892,14 +892,18 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                 rngColAxisZ = Nothing
                             Next
 
-                            xlNmAxisDataSource.RefersTo = xlSheet.Range(Col7 & x + 1 & ":" & Col7 & (x + cellCountAxis))
-                            xlNmAxisDataSourceRef.RefersTo = xlSheet.Range(Col1 & x + 1 & ":" & Col1 & (x + cellCountAxis))
+                            If Not xlNmAxisDataSource Is Nothing Then
+                                xlNmAxisDataSource.RefersTo = xlSheet.Range(Col7 & x + 1 & ":" & Col7 & (x + cellCountAxis))
+                            End If
+                            If Not xlNmAxisDataSourceRef Is Nothing Then
+                                xlNmAxisDataSourceRef.RefersTo = xlSheet.Range(Col1 & x + 1 & ":" & Col1 & (x + cellCountAxis))
+                            End If
                         Else
-                            ' Only rows beyond the previous room (styleRowCount) get the display
-                            ' flag 1. Existing rows keep the flag already in Col1, so a row set to
-                            ' 0 keeps its axis label hidden. When no rows were added, this loop
-                            ' does not run.
-                            For i As Integer = cellCountAxis To styleRowCount + 1 Step -1
+                            ' Only rows beyond the rows the axis check name covered before get
+                            ' the display flag 1. Existing rows keep the flag already in Col1, so
+                            ' a row set to 0 keeps its axis label hidden. When no rows were added,
+                            ' this loop does not run.
+                            For i As Integer = cellCountAxis To xlNmAxisDataSourceRef.RefersToRange.Count + 1 Step -1
                                 rngColAxisZ = xlSheet.Range(Col1 & (x + i))
                                 rngColAxisZ.Value = 1
                                 rngColAxisZ = Nothing
@@ -1415,7 +1419,6 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         Log.Warn("Warn in label formatting")
                     End Try
 
-                    xlAxisX = CType(xlChart.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary), Excel.Axis)
                     ' In pivot mode axistest was forced true for writing data. PtAxisBool alone
                     ' decides here whether the category axis is shown.
                     If PivotCheck Then
@@ -1424,9 +1427,11 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     ' With axis data, tick labels move to the low side and the category axis is
                     ' switched on. Without it, an existing category axis is deleted.
                     If axistest Then
-                        xlAxisX.TickLabelPosition = XlTickLabelPosition.xlTickLabelPositionLow
                         xlChart.HasAxis(XlAxisType.xlCategory, XlAxisGroup.xlPrimary) = True
+                        xlAxisX = CType(xlChart.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary), Excel.Axis)
+                        xlAxisX.TickLabelPosition = XlTickLabelPosition.xlTickLabelPositionLow
                     ElseIf xlChart.HasAxis(XlAxisType.xlCategory, XlAxisGroup.xlPrimary) = True Then
+                        xlAxisX = CType(xlChart.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary), Excel.Axis)
                         xlAxisX.Delete()
                     End If
 
