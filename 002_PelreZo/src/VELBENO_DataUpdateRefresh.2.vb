@@ -801,7 +801,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                 ' counts as a whole number. For example, height 300 and maxPoints 11.6 give 300 /
                 ' 11 = 27.27, which rounds to 27. Math.Round defaults to banker's rounding, so an
                 ' exact .5 goes to the even neighbour.
-                If chartType = "BAR" Or chartType = "WATERFALLVER" Or chartType = "TORNADO" Or chartType = "VARIANCEWATVER" Or chartType = "STACKEDVERSTD" Or chartType = "FOOTVER" Or chartType = "VARIANCEVERABS" Or chartType = "VARIANCEVERREL" Then
+                If maxPoints < 1 Then
+                    scale = 0
+                ElseIf chartType = "BAR" Or chartType = "WATERFALLVER" Or chartType = "TORNADO" Or chartType = "VARIANCEWATVER" Or chartType = "STACKEDVERSTD" Or chartType = "FOOTVER" Or chartType = "VARIANCEVERABS" Or chartType = "VARIANCEVERREL" Then
                     scale = Math.Round(VELBENO_Language.ChtSizeHeight / myApp.WorksheetFunction.RoundDown(maxPoints, 0), 0)
                 Else
                     scale = Math.Round(VELBENO_Language.ChtSizeWidth / myApp.WorksheetFunction.RoundDown(maxPoints, 0), 0)
