@@ -38,7 +38,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
             seriesCollection = paramChart.SeriesCollection
             ' The first shape embedded in the chart carries the chart type and side flag in its
             ' name.
-            If shapes.Item(1) IsNot Nothing Then
+            If shapes.Count > 0 Then
                 shape = shapes.Item(1)
             Else
                 Exit Sub
