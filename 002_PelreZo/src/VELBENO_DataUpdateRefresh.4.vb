@@ -1845,7 +1845,6 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     '###############################################
                     '# Axis x formatting
                     '###############################################
-                    xlAxis = chtChart.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
                     ' In pivot mode the PtAxisBool flag alone decides whether the category axis is
                     ' shown, whatever names were found.
                     If PivotCheck Then
@@ -1853,13 +1852,15 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     End If
 
                     If blnAxisCol Then
+                        chtChart.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary) = True
+                        xlAxis = chtChart.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
                         'Change tick labels to low; in case they were hidden
                         xlAxis.TickLabelPosition = Excel.XlTickLabelPosition.xlTickLabelPositionLow
-                        chtChart.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary) = True
                         xlAxis = Nothing
                     ElseIf chtChart.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary) = True Then
                         ' Without an axis column, the category axis is removed entirely rather
                         ' than its labels being hidden.
+                        xlAxis = chtChart.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
                         xlAxis.Delete()
                     End If
 
