@@ -1748,17 +1748,18 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         xlSer = Nothing
                     Next
 
-                    xlAxis = CType(xlCh.Axes(XL.XlAxisType.xlCategory, XL.XlAxisGroup.xlPrimary), XL.Axis)
                     ' In pivot mode PtAxisBool alone decides whether the category axis is
                     ' shown, whatever the name lookup found.
                     If PivotCheck Then ExistingInputObjectAxis = PtAxisBool
                     If ExistingInputObjectAxis Then
+                        xlCh.HasAxis(XL.XlAxisType.xlCategory, XL.XlAxisGroup.xlPrimary) = True
+                        xlAxis = CType(xlCh.Axes(XL.XlAxisType.xlCategory, XL.XlAxisGroup.xlPrimary), XL.Axis)
                         ' This puts category labels at the low end of the value axis instead
                         ' of beside the zero line.
                         xlAxis.TickLabelPosition = XL.XlTickLabelPosition.xlTickLabelPositionLow
-                        xlCh.HasAxis(XL.XlAxisType.xlCategory, XL.XlAxisGroup.xlPrimary) = True
                         xlAxis = Nothing
                     ElseIf xlCh.HasAxis(XL.XlAxisType.xlCategory, XL.XlAxisGroup.xlPrimary) = True Then
+                        xlAxis = CType(xlCh.Axes(XL.XlAxisType.xlCategory, XL.XlAxisGroup.xlPrimary), XL.Axis)
                         xlAxis.Delete()
                     End If
 
