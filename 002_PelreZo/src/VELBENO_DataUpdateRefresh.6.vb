@@ -1127,8 +1127,12 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             Next
 
                             ' The label name and the flag name both span the axis count.
-                            nDataAxis.RefersTo = wsCalc.Range(LabelStartFrontColumn & ChartDataHardMarkStartLine + 1 & ":" & LabelStartFrontColumn & ChartDataHardMarkStartLine + AxisColumns)
-                            nDataAxisCheck.RefersTo = wsCalc.Range(BackBeforeColumn & ChartDataHardMarkStartLine + 1 & ":" & BackBeforeColumn & ChartDataHardMarkStartLine + AxisColumns)
+                            If Not nDataAxis Is Nothing Then
+                                nDataAxis.RefersTo = wsCalc.Range(LabelStartFrontColumn & ChartDataHardMarkStartLine + 1 & ":" & LabelStartFrontColumn & ChartDataHardMarkStartLine + AxisColumns)
+                            End If
+                            If Not nDataAxisCheck Is Nothing Then
+                                nDataAxisCheck.RefersTo = wsCalc.Range(BackBeforeColumn & ChartDataHardMarkStartLine + 1 & ":" & BackBeforeColumn & ChartDataHardMarkStartLine + AxisColumns)
+                            End If
 
                         Else
 
@@ -1827,8 +1831,6 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         Log.Warn("Warn in label formatting")
                     End Try
 
-                    ChtAx = Cht.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary)
-
                     ' In the pivot path the caller's flag decides the axis, overriding the forced
                     ' True that was used for the label rebuild.
                     If PivotCheck Then
@@ -1838,9 +1840,11 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     ' When labels are managed here, the category axis is shown with tick labels at
                     ' the low end. Otherwise an existing category axis is removed.
                     If NewInsGenName Then
-                        ChtAx.TickLabelPosition = XlTickLabelPosition.xlTickLabelPositionLow
                         Cht.HasAxis(XlAxisType.xlCategory, XlAxisGroup.xlPrimary) = True
+                        ChtAx = Cht.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary)
+                        ChtAx.TickLabelPosition = XlTickLabelPosition.xlTickLabelPositionLow
                     ElseIf Cht.HasAxis(XlAxisType.xlCategory, XlAxisGroup.xlPrimary) = True Then
+                        ChtAx = Cht.Axes(XlAxisType.xlCategory, XlAxisGroup.xlPrimary)
                         ChtAx.Delete()
                     End If
 
