@@ -909,9 +909,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             DataFieldNegativeInput.RefersTo = xlWksCalc.Range(ColNegative & (DataFieldOrderRow + 1) & ":" & ColNegative & (DataFieldOrderRow + RefersAmount2))
                         End If
 
-                        ' Pivot data always gets axis label formulas. Whether the axis is
-                        ' shown is decided from PtAxisBool at the end.
-                        AxisCheck = True
+                        ' Pivot data gets axis label formulas whenever both axis names exist.
+                        ' Whether the axis is shown is decided from PtAxisBool at the end.
+                        AxisCheck = DataFieldAxis IsNot Nothing AndAlso DatafieldAxisCheck IsNot Nothing
                         For elem = 1 To RefersAmount3
                             TargetRange = xlWksCalc.Range(ColLabels & (DataFieldOrderRow + elem))
                             TargetRange.Value = SerieList_LABELS(elem - 1)
@@ -1014,12 +1014,17 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             DataFieldAxis.RefersTo = xlWksCalc.Range(ColAxisOut & (DataFieldOrderRow + 1) & ":" & ColAxisOut & (DataFieldOrderRow + RefersAmount3))
                             DatafieldAxisCheck.RefersTo = xlWksCalc.Range(ColCheck & (DataFieldOrderRow + 1) & ":" & ColCheck & (DataFieldOrderRow + RefersAmount3))
                         Else
-                            ' Only rows beyond the old reserved block get the check flag 1.
-                            ' Rows that already existed keep whatever flag they had. Example:
-                            ' with 6 reserved rows and 9 axis items, rows 7, 8 and 9 are set.
-                            For elem = RefersAmount3 To ReservedRowCount + 1 Step -1
+                            ' Rows beyond the old reserved block, and rows whose axis cell was
+                            ' cleared, get the check flag 1. Other rows keep whatever flag they
+                            ' had. Example: with 6 reserved rows and 9 axis items, rows 7, 8
+                            ' and 9 are set.
+                            For elem = RefersAmount3 To 1 Step -1
                                 PartialColumnRef = xlWksCalc.Range(ColCheck & (DataFieldOrderRow + elem))
-                                PartialColumnRef.Value = 1
+                                TargetRange = xlWksCalc.Range(ColAxisOut & (DataFieldOrderRow + elem))
+                                If elem > ReservedRowCount OrElse Not CBool(TargetRange.HasFormula) Then
+                                    PartialColumnRef.Value = 1
+                                End If
+                                TargetRange = Nothing
                                 PartialColumnRef = Nothing
                             Next
                             For elem = 1 To RefersAmount3
@@ -1610,7 +1615,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         Log.Warn("Warn in label formatting")
                     End Try
 
-                    ' The category axis is fetched here despite the variable name.
+                    ' The category axis is made present and fetched here despite the
+                    ' variable name.
+                    xlCht1.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary) = True
                     yAxisLeft = xlCht1.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
                     ' In pivot mode the caller's flag decides axis visibility, even though
                     ' axis formulas were always written for pivot data above.

@@ -874,9 +874,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             XLNameWkDataFrontNInput.RefersTo = XLWSh.Range(WksFirstColumnP2 & CStr(iniRow + 1) & ":" & WksFirstColumnP2 & CStr(iniRow + C2))
                         End If
 
-                        ' Pivot sources always rebuild the axis labels from the category names
-                        ' written here.
-                        blnNameExists = True
+                        ' Pivot sources rebuild the axis labels from the category names written
+                        ' here whenever both axis names exist.
+                        blnNameExists = XLNameWkDataAxis IsNot Nothing AndAlso XLNameWkDataAxisCheck IsNot Nothing
                         For Ci As Integer = 1 To C11
                             XLRngPrep = XLWSh.Range(WksFirstColumnP3 & CStr(iniRow + Ci))
                             XLRngPrep.Value = ListNamesDataScale(Ci - 1)

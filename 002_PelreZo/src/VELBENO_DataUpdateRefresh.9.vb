@@ -309,9 +309,9 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             Next b1
                             xlNameDataHighInput.RefersTo = Calc_Sheet.Range(Cj5 & CStr(Original_Row + 1) & ":" & Cj5 & CStr(Original_Row + BackSize))
                         End If
-                        ' The pivot path always builds the axis columns. Whether the axis is shown
-                        ' is decided later, by PtAxisBool.
-                        PresentChart = True
+                        ' The pivot path builds the axis columns whenever both axis names exist.
+                        ' Whether the axis is shown is decided later, by PtAxisBool.
+                        PresentChart = xlNameDataAxis IsNot Nothing AndAlso xlNameDataAxisCheck IsNot Nothing
                         For Ca1 As Int32 = 1 To Axis1Size
                             xlRng31 = Calc_Sheet.Range(Ck5 & CStr(Original_Row + Ca1)) : xlRng31.Value = xlValsCatXName(Ca1 - 1) : xlRng31 = Nothing
                         Next Ca1
