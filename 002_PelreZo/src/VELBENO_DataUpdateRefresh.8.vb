@@ -1086,7 +1086,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                     XLNameWkDataDataPointsXAxis.RefersTo = XLWSh.Range(WksFirstColumnP7 & CStr(iniRow + 1) & ":" & WksFirstColumnP7 & CStr(iniRow + (C1 * 2 - 1)))
 
                     ' In pivot mode every axis flag is reset to 1. With cell sources, only rows
-                    ' past the earlier iniRows get 1, so flags set by hand on existing rows
+                    ' past the earlier category count get 1, so flags set by hand on existing rows
                     ' survive a refresh.
                     If blnNameExists Then
                         If PivotCheck Then
@@ -1113,11 +1113,13 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             XLNameWkDataAxisCheck.RefersTo = XLWSh.Range(WksFirstColumn0 & CStr(iniRow + 1) & ":" & WksFirstColumn0 & CStr(iniRow + C11))
 
                         Else
-                            For Ci As Integer = C11 To iniRows + 1 Step -1
+                            XLRngMarkerBackLine = XLNameWkDataAxisCheck.RefersToRange
+                            For Ci As Integer = C11 To XLRngMarkerBackLine.Count + 1 Step -1
                                 XLRngMarkerFrontLine = XLWSh.Range(WksFirstColumn0 & CStr(iniRow + Ci))
                                 XLRngMarkerFrontLine.Value = 1
                                 XLRngMarkerFrontLine = Nothing
                             Next
+                            XLRngMarkerBackLine = Nothing
 
                             For Ci As Integer = 1 To C11
                                 XLRngMarkerFrontLine = XLWSh.Range(WksFirstColumn0 & CStr(iniRow + Ci))
