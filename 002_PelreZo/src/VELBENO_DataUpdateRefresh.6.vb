@@ -1136,11 +1136,12 @@ Partial Public Class VELBENO_DataUpdateRefresh
 
                         Else
 
-                            ' Only rows added beyond the old row count get flag 1. Existing rows
-                            ' keep their flag, so a 0 entered there survives a refresh. Example: 5
-                            ' old rows and 8 axis cells set rows 8, 7 and 6. When there are no
-                            ' more rows than before, the loop does not run.
-                            For iCnt = AxisColumns To SumsFound + 1 Step -1
+                            ' Only rows added beyond the rows the axis check name covered before
+                            ' get flag 1. Existing rows keep their flag, so a 0 entered there
+                            ' survives a refresh. Example: 5 old rows and 8 axis cells set rows 8,
+                            ' 7 and 6. When there are no more rows than before, the loop does not
+                            ' run.
+                            For iCnt = AxisColumns To nDataAxisCheck.RefersToRange.Count + 1 Step -1
                                 FrontDataColumnCumulativeA = wsCalc.Range(BackBeforeColumn & ChartDataHardMarkStartLine + iCnt)
                                 FrontDataColumnCumulativeA.Value = 1
                                 FrontDataColumnCumulativeA = Nothing

@@ -380,11 +380,11 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             xlNameDataAxis.RefersTo = Calc_Sheet.Range(CN5 & CStr(Original_Row + 1) & ":" & CN5 & CStr(Original_Row + Axis1Size))
                             xlNameDataAxisCheck.RefersTo = Calc_Sheet.Range(CH4 & CStr(Original_Row + 1) & ":" & CH4 & CStr(Original_Row + Axis1Size))
                         Else
-                            ' The range path sets the show flag to 1 only for rows past the old
-                            ' data count, so flags already present in the first rows are kept.
-                            ' With 6 old rows and 9 axis cells, rows 7-9 get 1. A flag of 0 turns
-                            ' that row's category label into "".
-                            For D21 As Int32 = Axis1Size To InitialRowsSize + 1 Step -1
+                            ' The range path sets the show flag to 1 only for rows past the rows
+                            ' the axis check name covered before, so flags already present in the
+                            ' first rows are kept. With 6 old rows and 9 axis cells, rows 7-9 get
+                            ' 1. A flag of 0 turns that row's category label into "".
+                            For D21 As Int32 = Axis1Size To xlNameDataAxisCheck.RefersToRange.Count + 1 Step -1
                                 xlRng36 = Calc_Sheet.Range(CH4 & CStr(Original_Row + D21)) : xlRng36.Value = 1 : xlRng36 = Nothing
                             Next D21
                             For D21 As Int32 = 1 To Axis1Size
@@ -663,15 +663,16 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         Log.Warn("Warn in label formatting")
                     End Try
 
-                    xlAx = xlCht.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary)
                     ' For pivot data, PtAxisBool alone decides the axis and overrides the True set
                     ' while the pivot columns were filled. Without an axis, any existing primary
                     ' category axis is deleted.
                     If PivotCheck = True Then : PresentChart = PtAxisBool : End If
                     If PresentChart = True Then
-                        xlAx.TickLabelPosition = Microsoft.Office.Interop.Excel.XlTickLabelPosition.xlTickLabelPositionLow
                         xlCht.HasAxis(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary) = True
+                        xlAx = xlCht.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary)
+                        xlAx.TickLabelPosition = Microsoft.Office.Interop.Excel.XlTickLabelPosition.xlTickLabelPositionLow
                     ElseIf xlCht.HasAxis(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary) = True Then
+                        xlAx = xlCht.Axes(Microsoft.Office.Interop.Excel.XlAxisType.xlCategory, Microsoft.Office.Interop.Excel.XlAxisGroup.xlPrimary)
                         xlAx.Delete()
                     End If
                     ChangeChartSize(xlCht, ChtSizeF, ChtSizeB, False, "", 0, False, False, "")
