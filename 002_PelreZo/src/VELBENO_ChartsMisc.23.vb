@@ -262,14 +262,12 @@ Partial Public Class VELBENO_ChartsMisc
                                     ' For example, "_DATA_LAB_POS3" becomes "_DATA_LAB_VAL3".
                                     na = ns.Item(Replace(ExprPos, "POS", "VAL"))
                                 ElseIf ChartType = "VARIANCEHORREL" Or ChartType = "VARIANCEVERREL" Then
-                                    ' Only a front expression is rewritten here. When Series is
-                                    ' not 1, ExprPos holds "_LAB_BACK_VAL_PL", so Replace finds
-                                    ' nothing and the back label name itself is looked up. The
-                                    ' same holds for the waterfall branch.
-                                    na = ns.Item(Replace(ExprPos, "_LAB_FRONT_VAL_PL", "_DATA_POSSUM"))
+                                    ' Front and back labels both show the POSSUM cells of the
+                                    ' chart prefix; the waterfall branch likewise shows LABWART.
+                                    na = ns.Item(ChartPrefix & "_DATA_POSSUM")
                                     nc = ns.Item(ExprDatakachelFormat)
                                 ElseIf ChartType = "WATERFALLHOR" Or ChartType = "WATERFALLVER" Or ChartType = "VARIANCEWATHOR" Or ChartType = "VARIANCEWATVER" Then
-                                    na = ns.Item(Replace(ExprPos, "_LAB_FRONT_VAL_PL", "_DATA_LABWART"))
+                                    na = ns.Item(ChartPrefix & "_DATA_LABWART")
                                 ElseIf ChartType = "TORNADO" Then
                                     ' "_DATA_LAB_MNPOS" becomes "_DATA_LAB_MN", and
                                     ' "_DATA_LAB_PLPOS" becomes "_DATA_LAB_PL".
@@ -308,10 +306,10 @@ Partial Public Class VELBENO_ChartsMisc
                                 If ChartType = "STACKEDHORSTD" Or ChartType = "STACKEDVERSTD" Then
                                     na = ns.Item(Replace(ExprPos, "POS", "VAL"))
                                 ElseIf ChartType = "VARIANCEHORREL" Or ChartType = "VARIANCEVERREL" Then
-                                    na = ns.Item(Replace(ExprPos, "_LAB_FRONT_VAL_PL", "_DATA_POSSUM"))
+                                    na = ns.Item(ChartPrefix & "_DATA_POSSUM")
                                     nc = ns.Item(ExprDatakachelFormat)
                                 ElseIf ChartType = "WATERFALLHOR" Or ChartType = "WATERFALLVER" Or ChartType = "VARIANCEWATHOR" Or ChartType = "VARIANCEWATVER" Then
-                                    na = ns.Item(Replace(ExprPos, "_LAB_FRONT_VAL_PL", "_DATA_LABWART"))
+                                    na = ns.Item(ChartPrefix & "_DATA_LABWART")
                                 ElseIf ChartType = "TORNADO" Then
                                     na = ns.Item(Replace(ExprPos, "POS", ""))
                                 ElseIf ChartType = "FOOTVER" Or ChartType = "FOOTHOR" Or ChartType = "COLUMN" Or ChartType = "BAR" Or ChartType = "LINE" Or ChartType = "STEP" Or ChartType = "VARIANCEHORABS" Or ChartType = "VARIANCEVERABS" Or ChartType = "VARIANCEAREAZERO" Or ChartType = "VARIANCEAREAINPUT" Then
@@ -350,11 +348,11 @@ Partial Public Class VELBENO_ChartsMisc
 
                                 ' We change the format of both the labels and the corresponding input cell (for non-input cells only where possible)
                                 If ChartType = "WATERFALLHOR" Or ChartType = "WATERFALLVER" Or ChartType = "VARIANCEWATHOR" Or ChartType = "VARIANCEWATVER" Then
-                                    na = ns.Item(Replace(ExprNeg, "_LAB_FRONT_VAL_MN", "_DATA_LABWART"))
+                                    na = ns.Item(ChartPrefix & "_DATA_LABWART")
                                 ElseIf ChartType = "VARIANCEHORREL" Or ChartType = "VARIANCEVERREL" Then
-                                    ' "_LAB_FRONT_VAL_MN" becomes "_DATA_NEGSUM", which pairs with
-                                    ' "_DATA_POSSUM" on the positive side.
-                                    na = ns.Item(Replace(ExprNeg, "_LAB_FRONT_VAL_MN", "_DATA_NEGSUM"))
+                                    ' "_DATA_NEGSUM" pairs with "_DATA_POSSUM" on the positive
+                                    ' side.
+                                    na = ns.Item(ChartPrefix & "_DATA_NEGSUM")
                                     nc = ns.Item(ExprDatakachelFormat)
                                 ElseIf ChartType = "FOOTVER" Or ChartType = "FOOTHOR" Or ChartType = "COLUMN" Or ChartType = "BAR" Or ChartType = "LINE" Or ChartType = "STEP" Or ChartType = "VARIANCEHORABS" Or ChartType = "VARIANCEVERABS" Or ChartType = "VARIANCEAREAZERO" Or ChartType = "VARIANCEAREAINPUT" Then
                                     na = ns.Item(ExprNeg)
@@ -383,9 +381,9 @@ Partial Public Class VELBENO_ChartsMisc
 
                             Else
                                 If ChartType = "WATERFALLHOR" Or ChartType = "WATERFALLVER" Or ChartType = "VARIANCEWATHOR" Or ChartType = "VARIANCEWATVER" Then
-                                    na = ns.Item(Replace(ExprNeg, "_LAB_FRONT_VAL_MN", "_DATA_LABWART"))
+                                    na = ns.Item(ChartPrefix & "_DATA_LABWART")
                                 ElseIf ChartType = "VARIANCEHORREL" Or ChartType = "VARIANCEVERREL" Then
-                                    na = ns.Item(Replace(ExprNeg, "_LAB_FRONT_VAL_MN", "_DATA_NEGSUM"))
+                                    na = ns.Item(ChartPrefix & "_DATA_NEGSUM")
                                     nc = ns.Item(ExprDatakachelFormat)
                                 ElseIf ChartType = "FOOTVER" Or ChartType = "FOOTHOR" Or ChartType = "COLUMN" Or ChartType = "BAR" Or ChartType = "LINE" Or ChartType = "STEP" Or ChartType = "VARIANCEHORABS" Or ChartType = "VARIANCEVERABS" Or ChartType = "VARIANCEAREAZERO" Or ChartType = "VARIANCEAREAINPUT" Then
                                     na = ns.Item(ExprNeg)

@@ -254,8 +254,8 @@ Partial Public Class VELBENO_Labels
 
                                 ElseIf MainSeriesName = "VARIANCEHORREL" Or MainSeriesName = "VARIANCEVERREL" Then
                                     ' Relative variance labels on the positive side read from the
-                                    ' POSSUM name, which is found by swapping the label suffix.
-                                    objName = objNames.Item(Replace(Prefix2, "_LAB_FRONT_VAL_PL", "_DATA_POSSUM"), Missing.Value, Missing.Value)
+                                    ' POSSUM name of the chart prefix.
+                                    objName = objNames.Item(prefix & "_DATA_POSSUM", Missing.Value, Missing.Value)
                                     rData = objName.RefersToRange
                                     rPoint = rData.Item(i)
 
@@ -268,7 +268,7 @@ Partial Public Class VELBENO_Labels
                                 ElseIf MainSeriesName = "WATERFALLHOR" Or MainSeriesName = "WATERFALLVER" Or MainSeriesName = "VARIANCEWATHOR" Or MainSeriesName = "VARIANCEWATVER" Then
                                     ' Waterfall types read their label text from the shared
                                     ' LABWART name.
-                                    objName = objNames.Item(Replace(Prefix2, "_LAB_FRONT_VAL_PL", "_DATA_LABWART"), Missing.Value, Missing.Value)
+                                    objName = objNames.Item(prefix & "_DATA_LABWART", Missing.Value, Missing.Value)
                                     rData = objName.RefersToRange
                                     rPoint = rData.Item(i)
 
@@ -312,7 +312,7 @@ Partial Public Class VELBENO_Labels
                                 If MainSeriesName = "WATERFALLHOR" Or MainSeriesName = "WATERFALLVER" Or MainSeriesName = "VARIANCEWATHOR" Or MainSeriesName = "VARIANCEWATVER" Then
                                     ' Negative waterfall labels read from the same LABWART name as
                                     ' the positive ones, point by point.
-                                    objName = objNames.Item(Replace(Prefix3, "_LAB_FRONT_VAL_MN", "_DATA_LABWART"), Missing.Value, Missing.Value)
+                                    objName = objNames.Item(prefix & "_DATA_LABWART", Missing.Value, Missing.Value)
                                     rData = objName.RefersToRange
                                     rPoint = rData.Item(i)
 
@@ -325,7 +325,7 @@ Partial Public Class VELBENO_Labels
                                 ElseIf MainSeriesName = "VARIANCEHORREL" Or MainSeriesName = "VARIANCEVERREL" Then
                                     ' Relative variance labels on the negative side read from the
                                     ' NEGSUM name.
-                                    objName = objNames.Item(Replace(Prefix3, "_LAB_FRONT_VAL_MN", "_DATA_NEGSUM"), Missing.Value, Missing.Value)
+                                    objName = objNames.Item(prefix & "_DATA_NEGSUM", Missing.Value, Missing.Value)
                                     rData = objName.RefersToRange
                                     rPoint = rData.Item(i)
 
