@@ -375,7 +375,7 @@ Partial Public Class VELBENO_LibrarySQL
                 ' Update the database
                 Try
                     Dim itemToRename As FolderNode = CType(node.Tag, FolderNode)
-                    Dim command As New SQLiteCommand("UPDATE Folders SET FolderName = @Name, FolderModifiedOn = @ModifiedOn, FolderModifiedBy = @ModifiedBy WHERE FolderID = @ID", connection)
+                    Using command As New SQLiteCommand("UPDATE Folders SET FolderName = @Name, FolderModifiedOn = @ModifiedOn, FolderModifiedBy = @ModifiedBy WHERE FolderID = @ID", connection)
                     command.Parameters.AddWithValue("@Name", newName)
                     command.Parameters.AddWithValue("@ModifiedOn", itemCreatedOn)
                     command.Parameters.AddWithValue("@ModifiedBy", modifiedBy)
@@ -383,6 +383,7 @@ Partial Public Class VELBENO_LibrarySQL
                     ' The database is written before the node text, so a failed update leaves the
                     ' tree showing the old name.
                     command.ExecuteNonQuery()
+                    End Using
                     ' Rename and reset the node
                     itemToRename.Name = newName
                     node.Text = newName
@@ -398,12 +399,13 @@ Partial Public Class VELBENO_LibrarySQL
                 ' Update the database
                 Try
                     Dim itemToRename As ItemNode = CType(node.Tag, ItemNode)
-                    Dim command As New SQLiteCommand("UPDATE Data SET ItemName = @Name, ItemModifiedOn = @ModifiedOn, ItemModifiedBy = @ModifiedBy WHERE ItemID = @ID", connection)
+                    Using command As New SQLiteCommand("UPDATE Data SET ItemName = @Name, ItemModifiedOn = @ModifiedOn, ItemModifiedBy = @ModifiedBy WHERE ItemID = @ID", connection)
                     command.Parameters.AddWithValue("@Name", newName)
                     command.Parameters.AddWithValue("@ModifiedOn", itemCreatedOn)
                     command.Parameters.AddWithValue("@ModifiedBy", modifiedBy)
                     command.Parameters.AddWithValue("@ID", itemToRename.ID)
                     command.ExecuteNonQuery()
+                    End Using
                     ' Rename and reset the node
                     itemToRename.Name = newName
                     node.Text = newName
