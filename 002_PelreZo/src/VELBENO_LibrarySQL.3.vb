@@ -133,7 +133,12 @@ Partial Public Class VELBENO_LibrarySQL
                 ' UsersList. Nothing here writes to the library database; only UsersList and the
                 ' grid change, and SaveUserData deletes the users no longer in UsersList.
                 UsersList.RemoveAt(selectedIndex)
-                dgv.Rows.Remove(dgv.SelectedRows(0))
+                If dgv.DataSource Is Nothing Then
+                    dgv.Rows.Remove(dgv.SelectedRows(0))
+                Else
+                    dgv.DataSource = Nothing
+                    dgv.DataSource = UsersList
+                End If
             Else
                 MsgBox(LibMsgPleaseSelectItemsFirst, vbInformation, MsgBoxTITLE)
                 Exit Sub
