@@ -301,7 +301,9 @@ Partial Public Class VELBENO_LibrarySQL
                         If reader.Read() AndAlso Not reader.IsDBNull(0) Then
                             Dim imageData As Byte() = CType(reader("ItemFileImage"), Byte())
                             Using ms As New MemoryStream(imageData)
-                                PboxImage.Image = Image.FromStream(ms)
+                                Using img As Image = Image.FromStream(ms)
+                                    PboxImage.Image = New Bitmap(img)
+                                End Using
                             End Using
                         Else
                             PboxImage.Image = Nothing
@@ -361,6 +363,7 @@ Partial Public Class VELBENO_LibrarySQL
             Dim originalCalculation As Microsoft.Office.Interop.Excel.XlCalculation = xlApp.Calculation
             Dim tempFilePath As String = Nothing
             Dim tempPngPath As String = Nothing
+            Dim workbookClosed As Boolean = False
 
             Try
                 ' Set up Excel environment for programmatic operations
@@ -428,6 +431,8 @@ Partial Public Class VELBENO_LibrarySQL
                         End Try
                     Next
 
+                Else
+                    Throw New Exception("Unsupported selection type for the library item.")
                 End If
 
                 ' Paste inserts whatever the branch above placed on the clipboard. For a Range,
@@ -501,6 +506,7 @@ Partial Public Class VELBENO_LibrarySQL
                 xlApp.DisplayAlerts = True
                 ' The workbook is closed before its file is read back.
                 oWorkbook.Close(SaveChanges:=False)
+                workbookClosed = True
 
                 ' Encrypt BLOB and prepare for UPDATE
                 Dim blobData = LibraryConnector.EncryptBlob(File.ReadAllBytes(tempFilePath))
@@ -527,6 +533,16 @@ Partial Public Class VELBENO_LibrarySQL
                 VELBENO_Language.boolLibraryAddInsert = False
                 Log.Error(ex, "Error while adding Excel shape to the library.")
             Finally
+
+                ' Close the temp workbook if an earlier step did not
+                If oWorkbook IsNot Nothing AndAlso Not workbookClosed Then
+                    Try
+                        oWorkbook.Close(SaveChanges:=False)
+                    Catch ex As Exception
+                        Log.Info("Cannot close temp workbook")
+                    End Try
+                End If
+                xlApp.DisplayAlerts = True
 
                 ' Clean up temp file
                 Try
