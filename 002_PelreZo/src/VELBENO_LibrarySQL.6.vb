@@ -30,6 +30,7 @@ Partial Public Class VELBENO_LibrarySQL
             Dim xlRowsDestination As Excel.Range = Nothing
             Dim xlNames As Excel.Names = Nothing
             Dim xlName As Excel.Name = Nothing
+            Dim workbookClosed As Boolean = False
             Dim chartObjects As Microsoft.Office.Interop.Excel.ChartObjects = Nothing
             Dim chartObject As Microsoft.Office.Interop.Excel.ChartObject = Nothing
             Dim chart As Microsoft.Office.Interop.Excel.Chart = Nothing
@@ -144,6 +145,7 @@ Partial Public Class VELBENO_LibrarySQL
                 ' Closing releases Excel's hold on the saved file, which the read below and
                 ' the delete in Finally rely on. False avoids a save prompt.
                 xlWorkbook.Close(False)
+                workbookClosed = True
 
                 ' Reading the xlsx file into a byte array and encrypt the blob
                 Dim xlsxImageData As Byte() = LibraryConnector.EncryptBlob(File.ReadAllBytes(tempXlsxPath))
@@ -176,6 +178,13 @@ Partial Public Class VELBENO_LibrarySQL
                 VELBENO_Language.boolLibraryAddInsert = False
                 Log.Error(ex, "Error while adding Excel range to the library.")
             Finally
+                If xlWorkbook IsNot Nothing AndAlso Not workbookClosed Then
+                    Try
+                        xlWorkbook.Close(False)
+                    Catch ex As Exception
+                        Log.Info("Cannot close staging workbook")
+                    End Try
+                End If
                 ' Delete can the temp image from hell
                 Try
                     ' The path is still Nothing when a failure comes before it is assigned,
@@ -199,6 +208,7 @@ Partial Public Class VELBENO_LibrarySQL
                 xlApp.ScreenUpdating = True
                 xlApp.EnableEvents = True
                 xlApp.Calculation = originalCalculationMode
+                xlApp.DisplayAlerts = True
                 ' Ends the copy mode started by the range copy above.
                 xlApp.CutCopyMode = Nothing
                 ' Release COM objects
@@ -233,6 +243,7 @@ Partial Public Class VELBENO_LibrarySQL
             Dim xlRangeDestination As Excel.Range = Nothing
             Dim xlShapes As Excel.Shapes = Nothing
             Dim xlShape As Excel.Shape = Nothing
+            Dim workbookClosed As Boolean = False
             Dim chartObjects As Microsoft.Office.Interop.Excel.ChartObjects = Nothing
             Dim chartObject As Microsoft.Office.Interop.Excel.ChartObject = Nothing
             Dim chart As Microsoft.Office.Interop.Excel.Chart = Nothing
@@ -351,6 +362,7 @@ Partial Public Class VELBENO_LibrarySQL
                 ' Closing releases Excel's hold on the saved file before it is read and
                 ' deleted.
                 xlWorkbook.Close(False)
+                workbookClosed = True
 
                 ' Reading the xlsx file into a byte array and encrypt the blob
                 Dim xlsxImageData As Byte() = LibraryConnector.EncryptBlob(File.ReadAllBytes(tempXlsxPath))
@@ -380,6 +392,13 @@ Partial Public Class VELBENO_LibrarySQL
                 VELBENO_Language.boolLibraryAddInsert = False
                 Log.Error(ex, "Error while adding Excel image to the library.")
             Finally
+                If xlWorkbook IsNot Nothing AndAlso Not workbookClosed Then
+                    Try
+                        xlWorkbook.Close(False)
+                    Catch ex As Exception
+                        Log.Info("Cannot close staging workbook")
+                    End Try
+                End If
                 ' Delete can the temp image from hell
                 Try
                     ' The path is still Nothing when a failure comes before it is assigned,
@@ -401,6 +420,7 @@ Partial Public Class VELBENO_LibrarySQL
                 xlApp.ScreenUpdating = True
                 xlApp.EnableEvents = True
                 xlApp.Calculation = originalCalculationMode
+                xlApp.DisplayAlerts = True
                 ' Release COM objects
                 VELBENO_COM.Release(chart)
                 VELBENO_COM.Release(chartObject)
