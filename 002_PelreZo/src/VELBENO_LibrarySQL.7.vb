@@ -93,7 +93,7 @@ Partial Public Class VELBENO_LibrarySQL
                 XlApp.DisplayAlerts = False
                 ' Saving over the file just opened would normally raise an overwrite prompt, so
                 ' alerts are suppressed for this call.
-                XlCurrentBk.SaveAs(tempFilename, AccessMode:=XlSaveAsAccessMode.xlNoChange)
+                XlCurrentBk.SaveAs(tempFilename, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
                 ' The re-saved copy is closed without saving before its bytes are read below.
                 XlApp.DisplayAlerts = True
                 ' Only need to close the curent work book
@@ -124,6 +124,13 @@ Partial Public Class VELBENO_LibrarySQL
             Catch ex As Exception
                 boolLibraryAddInsert = False
                 Log.[Error](ex, "Error while adding Excel workbook to the library.")
+                Try
+                    If XlCurrentBk IsNot Nothing Then
+                        XlCurrentBk.Close(False)
+                    End If
+                Catch ex2 As Exception
+
+                End Try
 
             Finally
                 ' Clean up the temporary files
