@@ -36,8 +36,10 @@ Partial Public Class VELBENO_LibrarySQL
 
                 ' Set worksheet variables
                 OpenWbk = app.ActiveWorkbook
-                WBKsActiveSheet = OpenWbk.Worksheets
-                wSH1 = OpenWbk.ActiveSheet
+                If OpenWbk IsNot Nothing Then
+                    WBKsActiveSheet = OpenWbk.Worksheets
+                    wSH1 = OpenWbk.ActiveSheet
+                End If
 
                 'Retrieve the file and create a temp xlsx
                 Using selectCommand As New SQLiteCommand("SELECT ItemFileName FROM Data WHERE ItemID = @id", connection)
@@ -56,11 +58,14 @@ Partial Public Class VELBENO_LibrarySQL
                                         New String(itemName.Select(
                                             Function(c) If(Array.IndexOf(Path.GetInvalidFileNameChars(), c) >= 0, "_"c, c)
                                             ).ToArray()) & ".xlsx")
-                                ' A file of that name already in the folder is reused as is, not
-                                ' overwritten with the blob.
-                                If File.Exists(tempXlsxPath) = False Then
+                                ' A file of that name already in the folder is overwritten with
+                                ' the blob, unless Excel holds it open from an earlier insert:
+                                ' then that open workbook is brought forward.
+                                Try
                                     File.WriteAllBytes(tempXlsxPath, fileBlob)
-                                End If
+                                Catch ex As IOException
+                                    Log.Info("Temp workbook is open; the open copy is used")
+                                End Try
                             End If
                         End If
                     End Using
@@ -120,7 +125,15 @@ Partial Public Class VELBENO_LibrarySQL
             Dim chart As Excel.Chart = Nothing
 
             'Capture prior state
-            Dim priorCalculation As Excel.XlCalculation = app.Calculation
+            Dim priorCalculation As Excel.XlCalculation = Excel.XlCalculation.xlCalculationAutomatic
+            Dim calculationCaptured As Boolean = False
+            Try
+                priorCalculation = app.Calculation
+                calculationCaptured = True
+            Catch ex As Exception
+                ' Calculation cannot be read while no workbook is open
+            End Try
+            Dim newWorkbookClosed As Boolean = False
             Dim workbooks As Excel.Workbooks = Nothing
             Dim tempXlsxPath As String = ""
             Dim xlsxName As String
@@ -129,7 +142,7 @@ Partial Public Class VELBENO_LibrarySQL
             Try
                 app.ScreenUpdating = False
                 app.EnableEvents = False
-                app.Calculation = Excel.XlCalculation.xlCalculationManual
+                If calculationCaptured Then app.Calculation = Excel.XlCalculation.xlCalculationManual
 
                 ' Open a new workbook and insert the picture inside
                 workbooks = app.Workbooks
@@ -222,6 +235,7 @@ Partial Public Class VELBENO_LibrarySQL
                     ' The workbook is closed without saving again before its bytes are read, so
                     ' Excel no longer holds the file open.
                     newWorkbook.Close(False)
+                    newWorkbookClosed = True
                     ' Only the workbook is encrypted; the preview PNG is stored as plain bytes.
                     ' Both columns change in one UPDATE, and an itemId with no row updates nothing
                     ' without raising an error.
@@ -273,10 +287,19 @@ Partial Public Class VELBENO_LibrarySQL
                 End Try
 
 
+                If newWorkbook IsNot Nothing AndAlso Not newWorkbookClosed Then
+                    Try
+                        newWorkbook.Close(False)
+                    Catch ex As Exception
+                        Log.Info("Cannot close temp workbook")
+                    End Try
+                End If
+
                 ' Restore prior state
                 app.ScreenUpdating = True
                 app.EnableEvents = True
-                app.Calculation = priorCalculation
+                app.DisplayAlerts = True
+                If calculationCaptured Then app.Calculation = priorCalculation
 
                 VELBENO_COM.Release(chart)
                 VELBENO_COM.Release(chartObject)
@@ -355,6 +378,7 @@ Normal_Exit:
             Dim slide As PowerPoint.Slide = Nothing
             Dim PPTs As PowerPoint.Presentations = Nothing
             Dim newPre As PowerPoint.Presentation = Nothing
+            Dim newPreClosed As Boolean = False
             Dim tempPptxPath As String
             Dim tempPngPath As String
             Try
@@ -382,6 +406,7 @@ Normal_Exit:
                 app.DisplayAlerts = True
                 ' The copy must be closed before File.ReadAllBytes reads it back.
                 newPre.Close()
+                newPreClosed = True
 
                 ' Get the temp png
                 tempPngPath = Replace(tempPptxPath, ".pptx", ".png")
@@ -433,6 +458,15 @@ Normal_Exit:
                     Log.Info("Cannot delete temp PNG file")
                 End Try
 
+                app.DisplayAlerts = True
+                If newPre IsNot Nothing AndAlso Not newPreClosed Then
+                    Try
+                        newPre.Close()
+                    Catch ex As Exception
+                        Log.Info("Cannot close temp presentation")
+                    End Try
+                End If
+
                 VELBENO_COM.Release(newPre)
                 VELBENO_COM.Release(PPTs)
                 VELBENO_COM.Release(slide)
@@ -462,6 +496,7 @@ Normal_Exit:
             Dim CustomLayouts As PowerPoint.CustomLayouts = Nothing
             Dim TheLayout As PowerPoint.CustomLayout = Nothing
             Dim TempSlide As PowerPoint.Slide = Nothing
+            Dim newPreClosed As Boolean = False
             Dim tempPptxPath As String
             Dim tempPngPath As String
 
@@ -501,6 +536,7 @@ Normal_Exit:
                 newPre.SaveAs(tempPptxPath)
                 app.DisplayAlerts = True
                 newPre.Close()
+                newPreClosed = True
                 ' Get the temp png
                 tempPngPath = Replace(tempPptxPath, ".pptx", ".png")
                 ' The preview is exported from the source slide, after the new presentation is
@@ -550,6 +586,15 @@ Normal_Exit:
                 Catch ex As Exception
                     Log.Info("Cannot delete temp PNG file")
                 End Try
+
+                app.DisplayAlerts = True
+                If newPre IsNot Nothing AndAlso Not newPreClosed Then
+                    Try
+                        newPre.Close()
+                    Catch ex As Exception
+                        Log.Info("Cannot close temp presentation")
+                    End Try
+                End If
 
                 VELBENO_COM.Release(TempSlide)
                 VELBENO_COM.Release(TheLayout)
