@@ -124,6 +124,12 @@ Partial Public Class VELBENO_LibrarySQL
 
                 VELBENO_Language.boolLibraryAddInsert = False
                 Log.Error(ex, "Error while importing image from file to the ppt library.")
+                targetApp.DisplayAlerts = True
+                Try
+                    If Not appPresentation Is Nothing Then appPresentation.Close()
+                Catch exi As Exception
+
+                End Try
 
             Finally
 

@@ -118,6 +118,12 @@ Partial Public Class VELBENO_LibrarySQL
             Catch ex As Exception
                 VELBENO_Language.boolLibraryAddInsert = False
                 Log.Error(ex, "Error adding ppt shape to the library")
+                app.DisplayAlerts = True
+                Try
+                    If Not presen Is Nothing Then presen.Close()
+                Catch exi As Exception
+
+                End Try
             Finally
                 Try
                     ' tempFileToAnalyze is still unset when the method exits early or the shape
@@ -251,6 +257,12 @@ Partial Public Class VELBENO_LibrarySQL
             Catch ex As Exception
                 VELBENO_Language.boolLibraryAddInsert = False
                 Log.Error(ex, "Error adding ppt image to the library")
+                app.DisplayAlerts = True
+                Try
+                    If Not presen Is Nothing Then presen.Close()
+                Catch exi As Exception
+
+                End Try
             Finally
                 Try
                     If Not String.IsNullOrWhiteSpace(tempFileToAnalyze) Then
@@ -464,7 +476,7 @@ Partial Public Class VELBENO_LibrarySQL
                     slide2.Copy()
                     ' The slide goes directly after the current one. For example, with slide 3
                     ' current the copy becomes slide 4, and the old slide 4 moves to 5.
-                    slide3 = slides.Paste(curSlide.SlideIndex + 1)
+                    slide3 = slides.Paste(curSlide.SlideIndex + 1).Item(1)
                     presen2.Close()
                     ' This runs after Close, so the user's view moves to the newly pasted slide.
                     view.GotoSlide(slide3.SlideIndex)
@@ -529,9 +541,11 @@ Partial Public Class VELBENO_LibrarySQL
                             Else
                                 ' Sanitize itemName to remove invalid filename characters
                                 Dim sanitizedName As String = New String(itemName.Select(Function(c) If(Array.IndexOf(Path.GetInvalidFileNameChars(), c) >= 0, "_"c, c)).ToArray())
-                                tempFile = Path.Combine(appFolder, sanitizedName & ".pptx")
-                                ' An existing file with this name is reused and the stored bytes
-                                ' are not written. The copy already on disk is the one that opens.
+                                Dim itemFolder As String = Path.Combine(appFolder, Guid.NewGuid().ToString())
+                                Directory.CreateDirectory(itemFolder)
+                                tempFile = Path.Combine(itemFolder, sanitizedName & ".pptx")
+                                ' Each opening gets its own folder, so the stored bytes are written
+                                ' and no earlier copy on disk is opened.
                                 If IO.File.Exists(tempFile) Then
                                     ' Already a file with the same name present
                                 Else
