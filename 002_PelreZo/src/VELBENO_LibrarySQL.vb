@@ -11,6 +11,7 @@ Partial Public Class VELBENO_LibrarySQL
 
     Private Shared DateFormat As String = "yyyy-MM-dd HH:mm:ss"
     Private Shared UsersList As New BindingList(Of UserData)
+    Private Shared DeleteDepth As Integer = 0
 
     Public Shared Sub CreateSharedLibraryFile(dbPath As String, dbName As String, adminName As String, adminLogin As String, adminPassword As String, appCheck As String)
         Try
@@ -323,10 +324,10 @@ Partial Public Class VELBENO_LibrarySQL
             For Each node As TreeNode In nodes
                 If node IsNot Nothing AndAlso TypeOf node.Tag Is FolderNode Then
 
-                    ' Everything from the first "(" on is dropped to remove an earlier count, so
-                    ' repeated calls do not stack suffixes. A folder named "Reports (old)" with 2
-                    ' children shows as "Reports (2)".
-                    Dim baseName As String = node.Text.Split("(")(0).Trim()
+                    ' The text is rebuilt from the folder's stored name, so repeated calls do not
+                    ' stack suffixes. A folder named "Reports (old)" with 2 children shows as
+                    ' "Reports (old) (2)".
+                    Dim baseName As String = CType(node.Tag, FolderNode).Name
                     node.Text = $"{baseName} ({node.Nodes.Count})"
                     'ImageIndex
                     If node.Nodes.Count = 0 Then
@@ -427,11 +428,13 @@ Partial Public Class VELBENO_LibrarySQL
             ' still deleted and rows already removed stay removed.
             If node.Parent IsNot Nothing Then
                 ' First remove all child nodes
+                DeleteDepth += 1
                 For i = node.Nodes.Count - 1 To 0 Step -1
-                    ' Each recursive call shows its own message box, so one success message
-                    ' appears per deleted node.
+                    ' Nested calls show no success message; only the outermost call reports
+                    ' one for the whole delete.
                     DeleteFolder(node.Nodes(i), TV, connection) ' Recursion
                 Next
+                DeleteDepth -= 1
 
                 ' Removing the object from the database
                 If TypeOf node.Tag Is FolderNode Then
@@ -450,7 +453,9 @@ Partial Public Class VELBENO_LibrarySQL
 
                 ' Remove node from tree
                 node.Remove()
-                MsgBox(VELBENO_Language.LibMsgFolderDeletedSuccessfully, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
+                If DeleteDepth = 0 Then
+                    MsgBox(VELBENO_Language.LibMsgFolderDeletedSuccessfully, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
+                End If
             End If
         Catch ex As Exception
             Log.Error(ex, "Error in DeleteFolder procedure")
