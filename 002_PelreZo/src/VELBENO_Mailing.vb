@@ -128,7 +128,7 @@ Public Class VELBENO_Mailing
             For i As Integer = 1 To outlookRow.Count
                 'loop through records
                 outlookCell = outlookCells.Item(i, rCol)
-                myList.Add(outlookCell.Value)
+                myList.Add(If(outlookCell.Value, ""))
                 Release(outlookCell)
             Next
             ' Each distinct value in column rCol becomes one mail. Rows that share a value are
@@ -156,12 +156,12 @@ Public Class VELBENO_Mailing
                     xlR.PasteSpecial(XlPasteType.xlPasteFormats, XlPasteSpecialOperation.xlPasteSpecialOperationNone)
 
                     xlR.Select()
-                    xlRN = xlR.Rows
+                    xlRN = rCopyH.Rows
                     Dim cellAddress As String
-                    ' xlR is the single cell A1 here. Whichever branch runs, the next paste starts
-                    ' one row below cellAddress.
+                    ' xlR is the single cell A1 here and xlRN holds the header rows. Whichever
+                    ' branch runs, the next paste starts one row below cellAddress.
                     If xlRN.Count > 1 Then
-                        cellAddress = xlR.End(XlDirection.xlDown).Address()
+                        cellAddress = xlR.Offset(xlRN.Count - 1, 0).Address()
                     Else
                         cellAddress = xlR.Address()
                     End If
@@ -238,6 +238,7 @@ Public Class VELBENO_Mailing
                             FileName = "Copy of " & xlBO.Name & " " & Format(Now, "dd-mmm-yyyy h-mm-ss") & ".xlsx"
                         End If
                         FullFileName = xPath & FileName
+                        xlBK.SaveAs(FullFileName, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
 
 
                     ElseIf PathToFile <> "" Then
@@ -263,6 +264,7 @@ Public Class VELBENO_Mailing
                             End If
                             If FullFileName = "False" Then Exit Sub
                         End If
+                        xlBK.SaveAs(FullFileName, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
                     End If
 
                 ElseIf SendingType = "PDF" Then
@@ -802,6 +804,7 @@ Public Class VELBENO_Mailing
                             FileName = "Selection of " & xlBO.Name & " " & Format(Now, "dd-mmm-yyyy hh-mm-ss") & ".xlsx"
                         End If
                         FullFileName = xPath & FileName
+                        xlBK.SaveAs(FullFileName, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
                     ElseIf PathToFile <> "" Then
                         If Save = False Then
                             Dim xPath As String = Path.GetTempPath()
@@ -820,6 +823,7 @@ Public Class VELBENO_Mailing
                             End If
                             If FullFileName = "False" Then Exit Sub
                         End If
+                        xlBK.SaveAs(FullFileName, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
                     End If
 
                     If outlookObj IsNot Nothing Then
@@ -1357,6 +1361,7 @@ Public Class VELBENO_Mailing
                 ' evaluated against their full data first.
                 If ShowVals Then
                     For i As Integer = 1 To xlShsBk2.Count
+                        If Not TypeOf xlShsBk2.Item(i) Is Microsoft.Office.Interop.Excel.Worksheet Then Continue For
                         xlSh = CType(xlShsBk2.Item(i), Microsoft.Office.Interop.Excel.Worksheet)
                         xlShsScreen2 = xlSh.UsedRange
                         xlShsScreen2.Copy()
@@ -1378,7 +1383,7 @@ Public Class VELBENO_Mailing
                 Dim itemsX As New List(Of String)
 
                 For i As Integer = 1 To xlShsSel.Count
-                    ' Both this cast and the one in the deletion loop assume worksheets. A
+                    ' This cast assumes worksheets. A
                     ' selected chart sheet makes the cast fail, and that failure ends in the outer
                     ' Catch.
                     xlSh = CType(xlShsSel.Item(i), Microsoft.Office.Interop.Excel.Worksheet)
@@ -1393,14 +1398,14 @@ Public Class VELBENO_Mailing
                 ' This loop runs backwards because deleting a sheet shifts the index of every
                 ' later sheet. A forward loop would skip the sheet that follows each one deleted.
                 For i As Integer = xlShsBk2.Count To 1 Step -1
-                    xlSh = CType(xlShsBk2.Item(i), Microsoft.Office.Interop.Excel.Worksheet)
+                    Dim shX As Object = xlShsBk2.Item(i)
                     ' A window always has at least one selected sheet, so this loop never tries to
                     ' delete every sheet of the new workbook.
-                    If itemsX.Contains(xlSh.Name) Then
+                    If itemsX.Contains(shX.Name) Then
                     Else
-                        xlSh.Delete()
+                        shX.Delete()
                     End If
-                    xlSh = Nothing
+                    shX = Nothing
                 Next
 
                 xlApp.DisplayAlerts = True
@@ -1461,6 +1466,7 @@ Public Class VELBENO_Mailing
                         FileName = "Selected sheets of " & xlBK.Name & " " & Format(Now, "dd-mmm-yyyy h-mm-ss") & ".xlsx"
                     End If
                     FullFileName = xPath & FileName
+                    xlBk2.SaveAs(FullFileName, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
                 ElseIf PathToFile <> "" Then
                     If Save = False Then
                         Dim xPath As String = Path.GetTempPath()
@@ -1479,6 +1485,7 @@ Public Class VELBENO_Mailing
                         End If
                         If FullFileName = "False" Then Exit Sub
                     End If
+                    xlBk2.SaveAs(FullFileName, FileFormat:=XlFileFormat.xlOpenXMLWorkbook, AccessMode:=XlSaveAsAccessMode.xlNoChange)
                 End If
 
                 If outlookObj IsNot Nothing Then
@@ -1701,7 +1708,8 @@ Public Class VELBENO_Mailing
 
                 ' SaveCopyAs writes the file without changing the open workbook's path, name or
                 ' saved state. It keeps the workbook's own file format whatever extension
-                ' FullFileName has.
+                ' FullFileName has, so a saved workbook's own extension is used for the copy.
+                If Path.GetExtension(xlBK.Name) <> "" Then FullFileName = Path.ChangeExtension(FullFileName, Path.GetExtension(xlBK.Name))
                 xlBK.SaveCopyAs(FullFileName)
 
                 If outlookObj IsNot Nothing Then
