@@ -69,6 +69,14 @@ Partial Public Class VELBENO_ChartsMisc
                             Catch ex As Exception
                             End Try
                         End If
+                        VELBENO_COM.Release(charObj)
+                        charObj = Nothing
+                        VELBENO_COM.Release(charObjs)
+                        charObjs = Nothing
+                        VELBENO_COM.Release(chart)
+                        chart = Nothing
+                        VELBENO_COM.Release(drawingItem)
+                        drawingItem = Nothing
                     Next
                 End If
             Catch ex As Exception
