@@ -8,7 +8,7 @@ Imports System.Xml.Serialization
 
 Partial Public Class VELBENO_Settings
 
-    Private Shared Function ImportSpecificSetting(ByVal category As XElement, ByVal XMLsettingName As String, ByVal MySettingType As Object, ByVal counter As Integer) As Object
+    Private Shared Function ImportSpecificSetting(ByVal category As XElement, ByVal XMLsettingName As String, ByVal MySettingType As Object, ByRef counter As Integer) As Object
         Try
             ' Cases compare Type objects, so MySettingType must be a Type; any type not listed
             ' reaches the final Return Nothing.
