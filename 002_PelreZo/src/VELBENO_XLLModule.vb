@@ -231,7 +231,7 @@ Public Class VELBENO_XLLModule
                         ' Item1 of the pixel dimensions is the width and Item2 the height.
                         WidthPixels = AddinModule.GetPixelDimensions(c).Item1
                     Catch ex As Exception
-                        Return ADXExcelError.xlErrRef.ToString()
+                        Return ADXExcelError.xlErrRef
                     End Try
 
                     Return WidthPixels
@@ -274,7 +274,7 @@ Public Class VELBENO_XLLModule
                         HeightPixels = AddinModule.GetPixelDimensions(r).Item2
 
                     Catch ex As Exception
-                        Return ADXExcelError.xlErrRef.ToString()
+                        Return ADXExcelError.xlErrRef
                     End Try
                     Return HeightPixels
                 Catch ex As Exception
@@ -308,7 +308,7 @@ Public Class VELBENO_XLLModule
                         End With
                         SizePixels = AddinModule.GetPixelDimensions(SelectedRange)
                     Catch ex As Exception
-                        Return ADXExcelError.xlErrRef.ToString()
+                        Return ADXExcelError.xlErrRef
                     End Try
                     ' Gives width and height as one text value, so 64 by 20 pixels becomes
                     ' "64x20".
