@@ -135,9 +135,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl1 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl1 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl1 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl1 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl1 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -238,9 +238,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl2 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl2 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl2 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl2 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl2 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -340,9 +340,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl3 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl3 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl3 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl3 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl3 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -442,9 +442,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl4 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl4 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl4 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl4 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl4 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -544,9 +544,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl5 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl5 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl5 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl5 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl5 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -646,9 +646,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl6 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl6 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl6 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl6 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl6 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -748,9 +748,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl7 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl7 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl7 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl7 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl7 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -850,9 +850,9 @@ ByVal FontColor8 As Color)
             Case XlPattern.xlPatternLightDown
                 HchStl8 = Drawing2D.HatchStyle.LightDownwardDiagonal
             Case XlPattern.xlPatternLightHorizontal
-                HchStl8 = Drawing2D.HatchStyle.LightUpwardDiagonal
-            Case XlPattern.xlPatternLightUp
                 HchStl8 = Drawing2D.HatchStyle.NarrowHorizontal
+            Case XlPattern.xlPatternLightUp
+                HchStl8 = Drawing2D.HatchStyle.LightUpwardDiagonal
             Case XlPattern.xlPatternLightVertical
                 HchStl8 = Drawing2D.HatchStyle.NarrowVertical
             Case XlPattern.xlPatternOutlinedDiamond
@@ -1344,7 +1344,8 @@ ByVal FontColor8 As Color)
         End If
         ' The label font is always 10 pt before being passed with DPI to VELBENO_DPI.DPI_SetFont. A
         ' large saved size therefore cannot push labels out of segments only 20 px high.
-        Dim f1 As Font = VELBENO_DPI.DPI_SetFont(New Font(FontName, 10, FntStyle), DPI)
+        Dim f0 As Font = New Font(FontName, 10, FntStyle)
+        Dim f1 As Font = VELBENO_DPI.DPI_SetFont(f0, DPI)
         ' Label brush n takes label colour n, so every series' labels can differ from those of the
         ' other series.
         Dim br11 = New SolidBrush(FontColor1)
@@ -2681,6 +2682,17 @@ ByVal FontColor8 As Color)
         g.DrawString(dl138, f1, br18, Pos.X + 96, Pos.Y - 202, sf)
         g.DrawString(dl139, f1, br18, Pos.X + 136, Pos.Y - 212, sf)
         g.DrawString(dl140, f1, br18, Pos.X + 176, Pos.Y - 210, sf)
+        br11.Dispose()
+        br12.Dispose()
+        br13.Dispose()
+        br14.Dispose()
+        br15.Dispose()
+        br16.Dispose()
+        br17.Dispose()
+        br18.Dispose()
+        f1.Dispose()
+        f0.Dispose()
+        sf.Dispose()
 
         ' The 1.5 px black baseline runs from Pos to Pos.X+220. It is drawn after the segments, so
         ' it lies over the bottom edges of series 1. The columns span Pos.X+15 to Pos.X+205, which
