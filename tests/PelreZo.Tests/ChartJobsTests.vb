@@ -444,8 +444,8 @@ Public Class ChartJobsTests
                        CType(t.Find(pane, "BtnReplaceMissing"), Button).PerformClick()
                        CType(t.Find(pane, "CbxPoint"), ComboBox).SelectedIndex = 2
                        CType(t.Find(pane, "BtnResetPosition"), Button).PerformClick()
-                       ' The style's size (it also colours the point's - label), then its font: the colour (a Color
-                       ' setting) goes to Excel as a colour number.
+                       ' The style's size (it leaves the colour of the point's - label, as of its + label), then its
+                       ' font: the colour (a Color setting) goes to Excel as a colour number.
                        CType(t.Find(pane, "BtnDefaultSize"), Button).PerformClick()
                        colorAfterSize = CInt(minus.Item(2).Font.Color)
                        CType(t.Find(pane, "BtnDefaultFormat"), Button).PerformClick()
@@ -455,7 +455,7 @@ Public Class ChartJobsTests
             Assert.Equal(size0, labels.Item(2).Font.Size)
             Assert.False(CBool(labels.Item(2).Font.Bold))
             Dim styleColor As Integer = Drawing.ColorTranslator.ToOle(CType(AddinSettings("StyleActiveFontDLabelsColor"), Drawing.Color))
-            Assert.Equal(styleColor, colorAfterSize)
+            Assert.Equal(&HFF, colorAfterSize)
             Assert.Equal(styleColor, CInt(labels.Item(2).Font.Color))
 
             ' Waterfall: its label carriers stand on the bar tops; the format goes on the label cell they show.
