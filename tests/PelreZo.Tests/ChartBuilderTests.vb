@@ -84,6 +84,20 @@ Public Class ChartBuilderTests
     End Sub
 
     <Fact>
+    Public Sub ColumnChartsBesideAnUnnumberedNameGetNumbersOfTheirOwn()
+        Using t As New ChartTest()
+            ' A name of the book that starts like the add-in's names but has no number in it.
+            t.Book.Names.Add(VELBENO_Language.Prefix & "Notes", "=" & t.Addr("A2"))
+            Dim first = t.CreateThrough(ColumnId, {"TxtFront1=" & t.Addr("B2:B4"), "CbxFront1=0", "TxtDest=" & t.Addr("D2")})
+            Dim second = t.CreateThrough(ColumnId, {"TxtFront1=" & t.Addr("C2:C4"), "CbxFront1=0", "TxtDest=" & t.Addr("D20")})
+            Dim firstPrefix = t.AssertAddinChart(first, "COLUMN", "_DATA_FRONT")
+            Assert.NotEqual(firstPrefix, t.AssertAddinChart(second, "COLUMN", "_DATA_FRONT"))
+            Assert.Equal({10.0, 20.0, 30.0}, Values(first, "Front"))
+            Assert.Equal({12.0, 18.0, 33.0}, Values(second, "Front"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ColumnWizardRefusesAnEmptyDataRange()
         Using t As New ChartTest()
             Dim chart = t.CreateThrough(ColumnId, {"CbxFront1=0", "TxtDest=" & t.Addr("D2")})
