@@ -29,6 +29,23 @@ Public Class ChartBuilderTests
     End Sub
 
     <Fact>
+    Public Sub ColumnChartWithoutAxisResizesOnEveryRefresh()
+        Using t As New ChartTest()
+            Dim chart = t.CreateThrough(ColumnId, {"TxtFront1=" & t.Addr("B2:B4"), "CbxFront1=0", "TxtDest=" & t.Addr("D2")})
+            t.AssertAddinChart(chart, "COLUMN", "_DATA_FRONT")
+            ' Without axis data a refresh leaves the chart with no category axis; the next refresh
+            ' still sizes the chart to its new point count.
+            VELBENO_DataUpdateRefresh.RefreshChartDataCOLUMN(chart, t.Addr("B2:B4"))
+            Assert.False(CBool(chart.HasAxis(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)))
+            Dim widthOfThree As Double = chart.ChartArea.Width
+            t.Sheet.Range("B5").Value = 40
+            VELBENO_DataUpdateRefresh.RefreshChartDataCOLUMN(chart, t.Addr("B2:B5"))
+            Assert.Equal({10.0, 20.0, 30.0, 40.0}, Values(chart, "Front"))
+            Assert.True(chart.ChartArea.Width > widthOfThree, "width " & chart.ChartArea.Width & " after 4 points, " & widthOfThree & " after 3")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BarChartFromTheWizardAndItsRefresh()
         Using t As New ChartTest()
             Dim chart = t.CreateThrough(BarId, {"TxtFront1=" & t.Addr("B2:B4"), "CbxFront1=0", "TxtBack1=" & t.Addr("C2:C4"), "CbxBack1=1", "CheckBack1", "TxtDest=" & t.Addr("D2")})
