@@ -330,6 +330,10 @@ Public Class LibraryTests
                 Press(frm, "BtnUpPersonal")
                 Assert.Equal({"Old", "Budgets"}, Query(libFile, "SELECT FolderName FROM Folders WHERE FolderParentID = 1 ORDER BY FolderSortOrder").Select(Function(r) CStr(r(0))).ToArray())
                 Assert.Same(second, root.Nodes(0))
+                ' A name with a parenthesis keeps it before the count.
+                d.Inputs.Enqueue("Old (2019)")
+                Menu(frm, "TSPersonalChangeFolderName")
+                Assert.Equal("Old (2019) (0)", second.Text)
                 Menu(frm, "TSPersonalDeleteFolder")
                 Assert.Equal({"Budgets"}, Query(libFile, "SELECT FolderName FROM Folders WHERE FolderParentID = 1").Select(Function(r) CStr(r(0))).ToArray())
                 Assert.Same(folder, Assert.Single(root.Nodes.Cast(Of TreeNode)()))
