@@ -547,6 +547,21 @@ Public Class LibraryTests
                 Assert.Equal(Microsoft.Office.Core.MsoShapeType.msoPicture, target.Shapes.Item(2).Type)
                 Assert.Equal(Microsoft.Office.Core.MsoShapeType.msoPicture, target.Shapes.Item(3).Type)
 
+                ' Changed and stored again under the same name, then inserted with no workbook
+                ' open: the new content opens.
+                sheet.Range("A1").Value = "Total 2"
+                ClickNode(frm, "TreeViewMenuPersonal", root)
+                d.Inputs.Enqueue("Whole book")
+                Menu(frm, "TSPersonalAddWorkbook")
+                Dim sheetName = sheet.Name
+                While host.ExcelApp.Workbooks.Count > 0
+                    host.ExcelApp.Workbooks(1).Close(False)
+                End While
+                ClickNode(frm, "TreeViewMenuPersonal", root.Nodes.Cast(Of TreeNode)().Last(Function(n) n.Text.StartsWith("Whole book")))
+                Menu(frm, "TSPersonalAdd")
+                Assert.Equal(1, host.ExcelApp.Workbooks.Count)
+                Assert.Equal("Total 2", CStr(CType(host.ExcelApp.ActiveWorkbook.Sheets(sheetName), Excel.Worksheet).Range("A1").Value))
+
                 frm.Close()
             Finally
                 Console.WriteLine(String.Join(ControlChars.Lf, d.Seen))
