@@ -728,6 +728,7 @@ Public Class LibraryTests
                 ' ... and removes him again.
                 Member(Of DataGridView)(frm, "DataGridViewUsers").Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Login").Value) = "rob").Selected = True
                 Press(frm, "btnUserRemove")
+                Assert.Contains(PelreZo.VELBENO_Language.LibMsgUserRemoveSuccess, d.Seen.Last())
                 Press(frm, "btnUserSave")
                 Assert.Equal({"ADMIN|ann"}, Query(sharedFile, "SELECT UserRole || '|' || UserLogin FROM Users").Select(Function(r) CStr(r(0))).ToArray())
 
