@@ -289,6 +289,9 @@ Public Class LifeCycleTests
             Dim expected As Object = If(functionName.Contains("Size"), CObj(w & "x" & h), CObj(CDbl(If(functionName.Contains("Height"), h, w))))
             Assert.Equal(expected, sheet.Range("D1").Value)
             Assert.Equal(CStr(expected) & "!", sheet.Range("D2").Value)
+            ' No range to measure: #REF!, not text.
+            sheet.Range("D3").Formula = "=" & functionName & "(5)"
+            Assert.Equal(-2146826265, sheet.Range("D3").Value) ' #REF!
 
             AddinModule.isWorking = False ' unlicensed: #N/A
             Assert.Equal(-2146826246, sheet.Range("D1").Value) ' #N/A
