@@ -20,7 +20,7 @@ Public Class LibraryTests
         Public ReadOnly Answers As New Queue(Of String)
         ' A window is known by itself and its title: Mono shows every file dialog in one window.
         Private ReadOnly handled As New HashSet(Of Tuple(Of Form, String))
-        Private ReadOnly pendingFiles As New Dictionary(Of Tuple(Of Form, String), String)
+        Private ReadOnly pending As New Dictionary(Of Tuple(Of Form, String), String)
         Private ReadOnly timer As Threading.Timer
         Private disposed As Boolean
 
@@ -68,7 +68,7 @@ Public Class LibraryTests
             Dim texts = AllControls(form).Select(Function(c) c.GetType().Name & "=" & c.Text).ToList()
             Dim fieldTexts = form.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(form)))
             SyncLock Seen
-                If Not pendingFiles.ContainsKey(key) Then Seen.Add(form.GetType().Name & " [" & form.Text & "] " & String.Join(" | ", fieldTexts) & " :: " & String.Join(" | ", texts))
+                If Not pending.ContainsKey(key) Then Seen.Add(form.GetType().Name & " [" & form.Text & "] " & String.Join(" | ", fieldTexts) & " :: " & String.Join(" | ", texts))
             End SyncLock
             Dim answer = If(Answers.Count > 0, AllControls(form).OfType(Of Button)().FirstOrDefault(Function(b) b.Text = Answers.Peek()), Nothing)
             If answer IsNot Nothing Then
@@ -76,27 +76,22 @@ Public Class LibraryTests
                 answer.PerformClick()
                 Return
             End If
-            ' A file dialog: its file name box is the combo box one can type in.
+            ' A file dialog: its file name box is the combo box one can type in. Else a text box and the form's accept button.
             Dim accept = AllControls(form).OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Open" OrElse b.Text = "Save")
-            Dim fileName = If(accept Is Nothing, Nothing, AllControls(form).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown))
-            If fileName IsNot Nothing Then
-                ' It may still be filling itself: its answer is kept and given again until it closes.
-                If Not pendingFiles.ContainsKey(key) AndAlso Inputs.Count > 0 Then pendingFiles(key) = Inputs.Dequeue()
-                If pendingFiles.ContainsKey(key) Then
-                    fileName.Text = pendingFiles(key)
+            Dim field As Control = If(accept Is Nothing, Nothing, AllControls(form).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown))
+            If field Is Nothing Then
+                accept = TryCast(form.AcceptButton, Button)
+                field = If(accept Is Nothing, Nothing, AllControls(form).OfType(Of TextBox)().FirstOrDefault())
+            End If
+            If field IsNot Nothing Then
+                ' It may still be filling itself, or not yet take the click: its answer is kept and given again until it closes.
+                If Not pending.ContainsKey(key) AndAlso Inputs.Count > 0 Then pending(key) = Inputs.Dequeue()
+                If pending.ContainsKey(key) Then
+                    field.Text = pending(key)
                     accept.PerformClick()
                     SyncLock handled
                         handled.Remove(key)
                     End SyncLock
-                    Return
-                End If
-            End If
-            Dim box = AllControls(form).OfType(Of TextBox)().FirstOrDefault()
-            If box IsNot Nothing AndAlso Inputs.Count > 0 Then
-                box.Text = Inputs.Dequeue()
-                Dim ok = TryCast(form.AcceptButton, Button)
-                If ok IsNot Nothing Then
-                    ok.PerformClick()
                     Return
                 End If
             End If
