@@ -1113,13 +1113,11 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             XLNameWkDataAxisCheck.RefersTo = XLWSh.Range(WksFirstColumn0 & CStr(iniRow + 1) & ":" & WksFirstColumn0 & CStr(iniRow + C11))
 
                         Else
-                            XLRngMarkerBackLine = XLNameWkDataAxisCheck.RefersToRange
-                            For Ci As Integer = C11 To XLRngMarkerBackLine.Count + 1 Step -1
+                            For Ci As Integer = C11 To XLNameWkDataAxisCheck.RefersToRange.Count + 1 Step -1
                                 XLRngMarkerFrontLine = XLWSh.Range(WksFirstColumn0 & CStr(iniRow + Ci))
                                 XLRngMarkerFrontLine.Value = 1
                                 XLRngMarkerFrontLine = Nothing
                             Next
-                            XLRngMarkerBackLine = Nothing
 
                             For Ci As Integer = 1 To C11
                                 XLRngMarkerFrontLine = XLWSh.Range(WksFirstColumn0 & CStr(iniRow + Ci))
