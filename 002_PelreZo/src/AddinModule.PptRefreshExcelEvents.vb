@@ -26,7 +26,7 @@ Partial Public Class AddinModule
             Dim SHP_MAIN As PowerPoint.Shape = Nothing
             Dim SLIDE_ACTIVE As PowerPoint.Slide = Nothing
 
-            Dim GetOutData As String = ""
+            Dim refreshOutcome As String = ""
 
             Try
                 ' The refresh manager pane is hidden before shapes are refreshed.
@@ -47,8 +47,8 @@ Partial Public Class AddinModule
                 ' The label is inside the Try, so jumping there still runs the Finally releases.
                 If noExcel Then GoTo CLEAN_UP_EXIT
 
-                Dim ErrorOccured1 As Boolean = False
-                Dim ErrorOccured2 As Boolean = False
+                Dim showErrorMessage As Boolean = False
+                Dim showInfoMessage As Boolean = False
                 Dim UnsupportedChecksList As New List(Of VELBENO_PPT.LinkTagInfo)
                 ' This stays 0 when the selection is not shapes or no selected shape carries the
                 ' tag. That leads to the "no connections" message.
@@ -88,45 +88,45 @@ Partial Public Class AddinModule
                                 SLIDE_ACTIVE = VIEW.Slide                                    '<<< Aktywny slajd
 
                                 Try
-                                    GetOutData = VELBENO_PPT.RefreshImage(ID_LINK, TAG_LOCATION, TAG_FILENAME, TAG_SHEET, TAG_ORIGIN, SHP_MAIN, SLIDE_ACTIVE, UnsupportedChecksList)
+                                    refreshOutcome = VELBENO_PPT.RefreshImage(ID_LINK, TAG_LOCATION, TAG_FILENAME, TAG_SHEET, TAG_ORIGIN, SHP_MAIN, SLIDE_ACTIVE, UnsupportedChecksList)
 
                                     ' VB cases don't fall through, so empty cases such as
                                     ' RNG_SCENARIO_1 and CHT_SCENARIO_1 to 3 leave both flags
                                     ' unset. Any result not listed also counts as success.
-                                    ' ErrorOccured1 selects the error message and ErrorOccured2
+                                    ' showErrorMessage selects the error message and showInfoMessage
                                     ' the info message.
-                                    Select Case GetOutData
+                                    Select Case refreshOutcome
                                         Case "RNG_SCENARIO_1"
                                         Case "RNG_SCENARIO_2"
-                                            ErrorOccured2 = True
+                                            showInfoMessage = True
                                         Case "RNG_SCENARIO_3"
-                                            ErrorOccured1 = True
+                                            showErrorMessage = True
                                         Case "RNG_SCENARIO_4"
-                                            ErrorOccured1 = True
+                                            showErrorMessage = True
                                         Case "RNG_SCENARIO_5"
-                                            ErrorOccured2 = True
+                                            showInfoMessage = True
 
                                         Case "CHT_SCENARIO_1"
                                         Case "CHT_SCENARIO_2"
                                         Case "CHT_SCENARIO_3"
                                         Case "CHT_SCENARIO_4"
-                                            ErrorOccured2 = True
+                                            showInfoMessage = True
                                         Case "CHT_SCENARIO_5"
-                                            ErrorOccured2 = True
+                                            showInfoMessage = True
                                         Case "CHT_SCENARIO_6"
-                                            ErrorOccured2 = True
+                                            showInfoMessage = True
                                         Case "CHT_SCENARIO_7"
-                                            ErrorOccured1 = True
+                                            showErrorMessage = True
                                         Case "CHT_SCENARIO_8"
-                                            ErrorOccured1 = True
+                                            showErrorMessage = True
                                         Case "CHT_SCENARIO_9"
-                                            ErrorOccured1 = True
+                                            showErrorMessage = True
                                     End Select
                                 Catch ex As Exception
                                     ' A shape whose refresh throws is still counted in
                                     ' passedNumber, so the summary reports an error rather than
                                     ' "no connections".
-                                    ErrorOccured1 = True
+                                    showErrorMessage = True
                                 End Try
 
                                 ' This counts every tagged shape, whatever its refresh outcome.
@@ -162,37 +162,37 @@ Partial Public Class AddinModule
                             SLIDE_ACTIVE = VIEW.Slide                                    '<<< Aktywny slajd
 
                             Try
-                                GetOutData = VELBENO_PPT.RefreshImage(ID_LINK, TAG_LOCATION, TAG_FILENAME, TAG_SHEET, TAG_ORIGIN, SHP_MAIN, SLIDE_ACTIVE, UnsupportedChecksList)
+                                refreshOutcome = VELBENO_PPT.RefreshImage(ID_LINK, TAG_LOCATION, TAG_FILENAME, TAG_SHEET, TAG_ORIGIN, SHP_MAIN, SLIDE_ACTIVE, UnsupportedChecksList)
 
-                                Select Case GetOutData
+                                Select Case refreshOutcome
                                     Case "RNG_SCENARIO_1"
                                     Case "RNG_SCENARIO_2"
-                                        ErrorOccured2 = True
+                                        showInfoMessage = True
                                     Case "RNG_SCENARIO_3"
-                                        ErrorOccured1 = True
+                                        showErrorMessage = True
                                     Case "RNG_SCENARIO_4"
-                                        ErrorOccured1 = True
+                                        showErrorMessage = True
                                     Case "RNG_SCENARIO_5"
-                                        ErrorOccured2 = True
+                                        showInfoMessage = True
 
                                     Case "CHT_SCENARIO_1"
                                     Case "CHT_SCENARIO_2"
                                     Case "CHT_SCENARIO_3"
                                     Case "CHT_SCENARIO_4"
-                                        ErrorOccured2 = True
+                                        showInfoMessage = True
                                     Case "CHT_SCENARIO_5"
-                                        ErrorOccured2 = True
+                                        showInfoMessage = True
                                     Case "CHT_SCENARIO_6"
-                                        ErrorOccured2 = True
+                                        showInfoMessage = True
                                     Case "CHT_SCENARIO_7"
-                                        ErrorOccured1 = True
+                                        showErrorMessage = True
                                     Case "CHT_SCENARIO_8"
-                                        ErrorOccured1 = True
+                                        showErrorMessage = True
                                     Case "CHT_SCENARIO_9"
-                                        ErrorOccured1 = True
+                                        showErrorMessage = True
                                 End Select
                             Catch ex As Exception
-                                ErrorOccured1 = True
+                                showErrorMessage = True
                             End Try
 
                             ' With a single selected shape the count can only be 0 or 1.
@@ -209,11 +209,11 @@ Partial Public Class AddinModule
                 If passedNumber = 0 Then
                     MsgBox(VELBENO_Language.MsgPowerPointNoConnections, vbInformation, VELBENO_Language.MsgBoxTITLE)
                     GoTo CLEAN_UP_EXIT
-                ElseIf ErrorOccured1 Then
-                    ' The checks run in order, so ErrorOccured1 takes precedence over
-                    ' ErrorOccured2. The success message appears only when neither flag is set.
+                ElseIf showErrorMessage Then
+                    ' The checks run in order, so showErrorMessage takes precedence over
+                    ' showInfoMessage. The success message appears only when neither flag is set.
                     MsgBox(VELBENO_Language.MsgPowerPointManualRefreshError, vbInformation, VELBENO_Language.MsgBoxTITLE)
-                ElseIf ErrorOccured2 Then
+                ElseIf showInfoMessage Then
                     MsgBox(VELBENO_Language.MsgPowerPointManualRefreshInfo, vbInformation, VELBENO_Language.MsgBoxTITLE)
                 Else
                     MsgBox(VELBENO_Language.MsgPowerPointRefreshSuccessful, vbInformation, VELBENO_Language.MsgBoxTITLE)
