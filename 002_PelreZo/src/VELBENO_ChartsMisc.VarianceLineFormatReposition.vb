@@ -26,7 +26,7 @@ Partial Public Class VELBENO_ChartsMisc
             Dim AssociatedShapeCust As Shape = Nothing
             Dim paramCht As Chart = Nothing
             Dim MySeriesCollection As SeriesCollection = Nothing
-            Dim REMOVED_abs As Series = Nothing
+            Dim labelSeries As Series = Nothing
             Dim THIS_RNG As Range = Nothing
             Dim RNG_RANG3 As Range = Nothing
             Dim RNG_RANG4 As Range = Nothing
@@ -69,17 +69,17 @@ Partial Public Class VELBENO_ChartsMisc
                         Dim LAB_VL_VAL_POS_FINAL_Name_Text As String = ChartSpecificPrefix & "_VL" & VL_index & "_LAB_VAL_FINAL"
                         Dim LAB_VL_POS_Name_Text As String = "_VL" & VL_index.ToString & "_LAB_POS"
                         ' The label series is the first one whose formula refers to
-                        ' "_VL<n>_LAB_POS". If none matches, REMOVED_abs is Nothing and the next
+                        ' "_VL<n>_LAB_POS". If none matches, labelSeries is Nothing and the next
                         ' line throws. The outer handler only logs, so no cell is changed.
                         For g = 1 To MySeriesCollection.Count()
-                            REMOVED_abs = MySeriesCollection.Item(g)
-                            If REMOVED_abs.Formula.Contains(LAB_VL_POS_Name_Text) Then
+                            labelSeries = MySeriesCollection.Item(g)
+                            If labelSeries.Formula.Contains(LAB_VL_POS_Name_Text) Then
                                 Exit For
                             Else
-                                REMOVED_abs = Nothing
+                                labelSeries = Nothing
                             End If
                         Next
-                        theDataLabels = DirectCast(REMOVED_abs.DataLabels, DataLabels)
+                        theDataLabels = DirectCast(labelSeries.DataLabels, DataLabels)
 
                         NEW_VERT_LABEL_SWITCH_ABS = WB_Names.Item(LAB_VL_VAL_VIS_SWITCH_ABS_Name_Text)
                         NEW_VERT_LABEL_VALUE_ABS = WB_Names.Item(LAB_VL_VAL_POS_ABS_Name_Text)
@@ -173,7 +173,7 @@ Partial Public Class VELBENO_ChartsMisc
                 Release(RNG_RANG3)
                 Release(THIS_RNG)
 
-                Release(REMOVED_abs)
+                Release(labelSeries)
                 Release(MySeriesCollection)
                 Release(paramCht)
                 Release(AssociatedShapeCust)
