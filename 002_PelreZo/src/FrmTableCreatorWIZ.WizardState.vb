@@ -1,6 +1,6 @@
 Partial Public Class FrmTableCreatorWIZ
 
-    ' Wizard state that Sub New (FrmTableCreatorWIZ.3.Designer.vb) sets and the step, drag and
+    ' Wizard state that Sub New (FrmTableCreatorWIZ.ConstructorAndLayoutControls.vb) sets and the step, drag and
     ' create routines read; the same fields as in the chart wizards.
     Private draggedIndex As Integer
     Private mouseDownPoint As System.Drawing.Point
