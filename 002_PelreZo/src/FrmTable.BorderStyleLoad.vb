@@ -21,7 +21,7 @@ Partial Public Class FrmTable
             ' Read once before branching, so every branch below uses the same preset for the whole
             ' call. Only 0 to 4 are handled. Any other value, including a negative one, matches no
             ' inner Case and leaves Cbx untouched.
-            Dim intCBO As Integer = My.Settings.ChartStyleActiveIndex
+            Dim activePreset As Integer = My.Settings.ChartStyleActiveIndex
 
             ' Element indexes 0 to 34 each map to exactly one setting family. A value of -1
             ' (nothing selected in CbxSettings) or anything above 34 matches no Case and changes
@@ -36,7 +36,7 @@ Partial Public Class FrmTable
                     ' Every inner Select repeats the same five-way preset switch. A sixth preset
                     ' would need a Case 5 in all 35 blocks; any block without it leaves Cbx
                     ' unchanged when that preset is active.
-                    Select Case intCBO
+                    Select Case activePreset
                         ' Assigning SelectedIndex raises SelectedIndexChanged on Cbx when the
                         ' index actually changes, so any handler attached to Cbx runs during this
                         ' load. A value of -1 clears the selection. A value below -1, or not less
@@ -49,7 +49,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 22 'Data1Total
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData1Total(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData1Total(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData1Total(Pos)
@@ -58,7 +58,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 23 'Data2Total
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData2Total(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData2Total(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData2Total(Pos)
@@ -67,7 +67,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 24 'Data3Total
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData3Total(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData3Total(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData3Total(Pos)
@@ -76,7 +76,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 25 'Data4Total
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData4Total(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData4Total(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData4Total(Pos)
@@ -85,7 +85,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 26 'DataABSTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleDataABSTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleDataABSTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleDataABSTotal(Pos)
@@ -94,7 +94,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 27 'DataRELTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleDataRELTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleDataRELTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleDataRELTotal(Pos)
@@ -103,7 +103,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 28 'CategoryGrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleCategoryGrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleCategoryGrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleCategoryGrandTotal(Pos)
@@ -112,7 +112,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 29 'Data1GrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData1GrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData1GrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData1GrandTotal(Pos)
@@ -121,7 +121,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 30 'Data2GrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData2GrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData2GrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData2GrandTotal(Pos)
@@ -130,7 +130,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 31 'Data3GrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData3GrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData3GrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData3GrandTotal(Pos)
@@ -139,7 +139,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 32 'Data4GrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData4GrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData4GrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData4GrandTotal(Pos)
@@ -148,7 +148,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 33 'DataABSGrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleDataABSGrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleDataABSGrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleDataABSGrandTotal(Pos)
@@ -157,7 +157,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 34 'DataRELGrandTotal
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleDataRELGrandTotal(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleDataRELGrandTotal(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleDataRELGrandTotal(Pos)
@@ -168,7 +168,7 @@ Partial Public Class FrmTable
                 ' Index 0 is HeaderCategory. It sits apart from 1 to 6 because the header sequence
                 ' starts with the category column.
                 Case 0 'HeaderCategory
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderCategory(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderCategory(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderCategory(Pos)
@@ -179,7 +179,7 @@ Partial Public Class FrmTable
                 ' Indexes 14 to 20 follow the same column sequence as the totals blocks above:
                 ' Category, Data1 to Data4, DataABS, DataREL.
                 Case 14 'Category
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleCategory(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleCategory(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleCategory(Pos)
@@ -188,7 +188,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 15 'Data1
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData1(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData1(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData1(Pos)
@@ -197,7 +197,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 16 'Data2
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData2(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData2(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData2(Pos)
@@ -206,7 +206,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 17 'Data3
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData3(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData3(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData3(Pos)
@@ -215,7 +215,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 18 'Data4
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleData4(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleData4(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleData4(Pos)
@@ -224,7 +224,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 19 'DataABS
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleDataABS(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleDataABS(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleDataABS(Pos)
@@ -233,7 +233,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 20 'DataREL
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleDataREL(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleDataREL(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleDataREL(Pos)
@@ -244,7 +244,7 @@ Partial Public Class FrmTable
                 ' Indexes 1 to 6 are Header1 to Header4, HeaderABS and HeaderREL. Together with
                 ' index 0 they form the header row.
                 Case 1 'Header1
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeader1(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeader1(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeader1(Pos)
@@ -253,7 +253,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 2 'Header2
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeader2(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeader2(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeader2(Pos)
@@ -262,7 +262,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 3 'Header3
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeader3(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeader3(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeader3(Pos)
@@ -271,7 +271,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 4 'Header4
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeader4(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeader4(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeader4(Pos)
@@ -280,7 +280,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 5 'HeaderABS
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderABS(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderABS(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderABS(Pos)
@@ -289,7 +289,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 6 'HeaderREL
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderREL(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderREL(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderREL(Pos)
@@ -301,7 +301,7 @@ Partial Public Class FrmTable
                 ' REL. The element index for a HeaderGap column is therefore the matching header
                 ' index plus 7, e.g. Header2 (2) and HeaderGap2 (9).
                 Case 7 'HeaderGapCategory
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGapCategory(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGapCategory(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGapCategory(Pos)
@@ -310,7 +310,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 8 'HeaderGap1
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGap1(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGap1(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGap1(Pos)
@@ -319,7 +319,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 9 'HeaderGap2
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGap2(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGap2(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGap2(Pos)
@@ -328,7 +328,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 10 'HeaderGap3
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGap3(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGap3(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGap3(Pos)
@@ -337,7 +337,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 11 'HeaderGap4
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGap4(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGap4(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGap4(Pos)
@@ -346,7 +346,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 12 'HeaderGapABS
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGapABS(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGapABS(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGapABS(Pos)
@@ -355,7 +355,7 @@ Partial Public Class FrmTable
                     End Select
 
                 Case 13 'HeaderGapREL
-                    Select Case intCBO
+                    Select Case activePreset
                         Case 0 : Cbx.SelectedIndex = My.Settings.Table0BorderLineStyleHeaderGapREL(Pos)
                         Case 1 : Cbx.SelectedIndex = My.Settings.Table1BorderLineStyleHeaderGapREL(Pos)
                         Case 2 : Cbx.SelectedIndex = My.Settings.Table2BorderLineStyleHeaderGapREL(Pos)

@@ -22,7 +22,7 @@ Partial Public Class FrmTable
             If isProgrammaticNumberFormat Then Return ' Exit sub to avoid infinite loops
             ' This is read on every keystroke, so switching the active style slot mid-edit sends
             ' later keystrokes to the new slot.
-            Dim lngIndex As Integer = My.Settings.ChartStyleActiveIndex
+            Dim activePreset As Integer = My.Settings.ChartStyleActiveIndex
             ' Only CbxNumberFormat index 12 makes the text box the source of the format. With any
             ' other choice, typing here changes no setting.
             If CbxNumberFormat.SelectedIndex = 12 Then
@@ -31,7 +31,7 @@ Partial Public Class FrmTable
                 ' matching the slot the user is editing.
                 Select Case CbxSettings.SelectedIndex
                     Case 22
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData1Total = TxtNumberFormat.Text
                             Case 1
@@ -48,7 +48,7 @@ Partial Public Class FrmTable
                         ' it.
                         My.Settings.TableActiveNumberFormatData1Total = TxtNumberFormat.Text
                     Case 23
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData2Total = TxtNumberFormat.Text
                             Case 1
@@ -62,7 +62,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData2Total = TxtNumberFormat.Text
                     Case 24
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData3Total = TxtNumberFormat.Text
                             Case 1
@@ -76,7 +76,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData3Total = TxtNumberFormat.Text
                     Case 25
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData4Total = TxtNumberFormat.Text
                             Case 1
@@ -90,7 +90,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData4Total = TxtNumberFormat.Text
                     Case 26
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatDataABSTotal = TxtNumberFormat.Text
                             Case 1
@@ -104,7 +104,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatDataABSTotal = TxtNumberFormat.Text
                     Case 27
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatDataRELTotal = TxtNumberFormat.Text
                             Case 1
@@ -120,7 +120,7 @@ Partial Public Class FrmTable
                     ' Grand-total rows use the same Data1..4, ABS, REL order as totals, shifted by
                     ' seven: 29 pairs with 22 and 34 pairs with 27.
                     Case 29
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData1GrandTotal = TxtNumberFormat.Text
                             Case 1
@@ -134,7 +134,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData1GrandTotal = TxtNumberFormat.Text
                     Case 30
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData2GrandTotal = TxtNumberFormat.Text
                             Case 1
@@ -148,7 +148,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData2GrandTotal = TxtNumberFormat.Text
                     Case 31
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData3GrandTotal = TxtNumberFormat.Text
                             Case 1
@@ -162,7 +162,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData3GrandTotal = TxtNumberFormat.Text
                     Case 32
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData4GrandTotal = TxtNumberFormat.Text
                             Case 1
@@ -176,7 +176,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData4GrandTotal = TxtNumberFormat.Text
                     Case 33
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatDataABSGrandTotal = TxtNumberFormat.Text
                             Case 1
@@ -190,7 +190,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatDataABSGrandTotal = TxtNumberFormat.Text
                     Case 34
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatDataRELGrandTotal = TxtNumberFormat.Text
                             Case 1
@@ -207,7 +207,7 @@ Partial Public Class FrmTable
                     ' Data-row formats sit seven places below the totals: 15 pairs with 22 and 20
                     ' pairs with 27.
                     Case 15
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData1 = TxtNumberFormat.Text
                             Case 1
@@ -221,7 +221,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData1 = TxtNumberFormat.Text
                     Case 16
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData2 = TxtNumberFormat.Text
                             Case 1
@@ -235,7 +235,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData2 = TxtNumberFormat.Text
                     Case 17
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData3 = TxtNumberFormat.Text
                             Case 1
@@ -249,7 +249,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData3 = TxtNumberFormat.Text
                     Case 18
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatData4 = TxtNumberFormat.Text
                             Case 1
@@ -263,7 +263,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatData4 = TxtNumberFormat.Text
                     Case 19
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatDataABS = TxtNumberFormat.Text
                             Case 1
@@ -277,7 +277,7 @@ Partial Public Class FrmTable
                         End Select
                         My.Settings.TableActiveNumberFormatDataABS = TxtNumberFormat.Text
                     Case 20
-                        Select Case lngIndex
+                        Select Case activePreset
                             Case 0
                                 My.Settings.Table0NumberFormatDataREL = TxtNumberFormat.Text
                             Case 1

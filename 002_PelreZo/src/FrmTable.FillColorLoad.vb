@@ -23,7 +23,7 @@ Partial Public Class FrmTable
             ' The preset number comes from ChartStyleActiveIndex, and settings exist only for
             ' presets 0 to 4. Any other value matches no inner Case, so the button is left
             ' unchanged rather than reset.
-            Dim ContextOptionList As Integer = My.Settings.ChartStyleActiveIndex
+            Dim activePreset As Integer = My.Settings.ChartStyleActiveIndex
             ' Select Case compares values, not positions, so the cases may be listed in any order;
             ' here the totals come before the headers. SelectedIndex is -1 when nothing is
             ' selected. That value, or anything above 34, matches no Case and leaves the button as
@@ -35,7 +35,7 @@ Partial Public Class FrmTable
                     ' Every inner Select repeats the same five presets. Adding a preset needs a
                     ' new Case here and in all 34 other blocks, plus a matching setting for each
                     ' of the 35 elements.
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorCategoryTotal
                         Case 1
@@ -48,7 +48,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorCategoryTotal
                     End Select
                 Case 22
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData1Total
                         Case 1
@@ -61,7 +61,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData1Total
                     End Select
                 Case 23
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData2Total
                         Case 1
@@ -74,7 +74,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData2Total
                     End Select
                 Case 24
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData3Total
                         Case 1
@@ -87,7 +87,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData3Total
                     End Select
                 Case 25
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData4Total
                         Case 1
@@ -100,7 +100,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData4Total
                     End Select
                 Case 26
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorDataABSTotal
                         Case 1
@@ -113,7 +113,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorDataABSTotal
                     End Select
                 Case 27
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorDataRELTotal
                         Case 1
@@ -129,7 +129,7 @@ Partial Public Class FrmTable
                 ' above. Offset n here pairs with index n + 21 in the total block; for example, 33
                 ' is the ABS grand total and 26 is the ABS total.
                 Case 28
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorCategoryGrandTotal
                         Case 1
@@ -142,7 +142,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorCategoryGrandTotal
                     End Select
                 Case 29
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData1GrandTotal
                         Case 1
@@ -155,7 +155,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData1GrandTotal
                     End Select
                 Case 30
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData2GrandTotal
                         Case 1
@@ -168,7 +168,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData2GrandTotal
                     End Select
                 Case 31
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData3GrandTotal
                         Case 1
@@ -181,7 +181,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData3GrandTotal
                     End Select
                 Case 32
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData4GrandTotal
                         Case 1
@@ -194,7 +194,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData4GrandTotal
                     End Select
                 Case 33
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorDataABSGrandTotal
                         Case 1
@@ -207,7 +207,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorDataABSGrandTotal
                     End Select
                 Case 34
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorDataRELGrandTotal
                         Case 1
@@ -222,7 +222,7 @@ Partial Public Class FrmTable
                 ' Index 0 is the header category cell. The header block is split: its indices 1 to
                 ' 6 appear further down, after the data cases.
                 Case 0
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderCategory
                         Case 1
@@ -236,7 +236,7 @@ Partial Public Class FrmTable
                     End Select
                 ' 14 to 20 are the data row: Category, Data1 to Data4, DataABS and DataREL.
                 Case 14
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorCategory
                         Case 1
@@ -249,7 +249,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorCategory
                     End Select
                 Case 15
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData1
                         Case 1
@@ -262,7 +262,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData1
                     End Select
                 Case 16
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData2
                         Case 1
@@ -275,7 +275,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData2
                     End Select
                 Case 17
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData3
                         Case 1
@@ -288,7 +288,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData3
                     End Select
                 Case 18
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorData4
                         Case 1
@@ -301,7 +301,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorData4
                     End Select
                 Case 19
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorDataABS
                         Case 1
@@ -314,7 +314,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorDataABS
                     End Select
                 Case 20
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorDataREL
                         Case 1
@@ -329,7 +329,7 @@ Partial Public Class FrmTable
                 ' 1 to 6 finish the header block begun at Case 0: Header1 to Header4, then
                 ' HeaderABS and HeaderREL.
                 Case 1
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeader1
                         Case 1
@@ -342,7 +342,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeader1
                     End Select
                 Case 2
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeader2
                         Case 1
@@ -355,7 +355,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeader2
                     End Select
                 Case 3
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeader3
                         Case 1
@@ -368,7 +368,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeader3
                     End Select
                 Case 4
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeader4
                         Case 1
@@ -381,7 +381,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeader4
                     End Select
                 Case 5
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderABS
                         Case 1
@@ -394,7 +394,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderABS
                     End Select
                 Case 6
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderREL
                         Case 1
@@ -409,7 +409,7 @@ Partial Public Class FrmTable
                 ' 7 to 13 are the header gap row, again Category, 1 to 4, ABS and REL. Only these
                 ' seven, and no other block, read the HeaderGap settings.
                 Case 7
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGapCategory
                         Case 1
@@ -422,7 +422,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderGapCategory
                     End Select
                 Case 8
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGap1
                         Case 1
@@ -435,7 +435,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderGap1
                     End Select
                 Case 9
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGap2
                         Case 1
@@ -448,7 +448,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderGap2
                     End Select
                 Case 10
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGap3
                         Case 1
@@ -461,7 +461,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderGap3
                     End Select
                 Case 11
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGap4
                         Case 1
@@ -474,7 +474,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderGap4
                     End Select
                 Case 12
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGapABS
                         Case 1
@@ -487,7 +487,7 @@ Partial Public Class FrmTable
                             BtnFillColor.BackColor = My.Settings.Table4FillColorHeaderGapABS
                     End Select
                 Case 13
-                    Select Case ContextOptionList
+                    Select Case activePreset
                         Case 0
                             BtnFillColor.BackColor = My.Settings.Table0FillColorHeaderGapREL
                         Case 1

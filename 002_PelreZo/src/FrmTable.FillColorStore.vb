@@ -20,7 +20,7 @@ Partial Public Class FrmTable
             ' The slot is read only once, so every branch writes to the slot that was active on
             ' entry. Only 0–4 have a per-slot setting. Any other value skips the slot copy in
             ' every branch but still updates the TableActive copy.
-            Dim splist As Integer = My.Settings.ChartStyleActiveIndex
+            Dim activePreset As Integer = My.Settings.ChartStyleActiveIndex
             ' The index encodes row kind and column as 7 × kind + column. Row kinds are 0 header,
             ' 1 header gap, 2 body, 3 total and 4 grand total. Columns are 0 category, 1–4 data
             ' 1–4, 5 ABS and 6 REL. For example, 24 = 7 × 3 + 3 is the total row of data 3, which
@@ -33,7 +33,7 @@ Partial Public Class FrmTable
                 Case 21
                     ' With no Case Else, an out-of-range slot writes nothing here and falls
                     ' through to the TableActive line below.
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorCategoryTotal = BtnFillColor.BackColor
                         Case 1
@@ -50,7 +50,7 @@ Partial Public Class FrmTable
                     ' this write as well as all five TableN settings.
                     My.Settings.TableActiveFillColorCategoryTotal = BtnFillColor.BackColor
                 Case 22
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData1Total = BtnFillColor.BackColor
                         Case 1
@@ -64,7 +64,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData1Total = BtnFillColor.BackColor
                 Case 23
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData2Total = BtnFillColor.BackColor
                         Case 1
@@ -78,7 +78,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData2Total = BtnFillColor.BackColor
                 Case 24
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData3Total = BtnFillColor.BackColor
                         Case 1
@@ -92,7 +92,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData3Total = BtnFillColor.BackColor
                 Case 25
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData4Total = BtnFillColor.BackColor
                         Case 1
@@ -106,7 +106,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData4Total = BtnFillColor.BackColor
                 Case 26
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorDataABSTotal = BtnFillColor.BackColor
                         Case 1
@@ -120,7 +120,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorDataABSTotal = BtnFillColor.BackColor
                 Case 27
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorDataRELTotal = BtnFillColor.BackColor
                         Case 1
@@ -136,7 +136,7 @@ Partial Public Class FrmTable
                 ' Indexes 28–34 cover the grand total row, following the total row at 21–27 with
                 ' the same column order.
                 Case 28
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorCategoryGrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -150,7 +150,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorCategoryGrandTotal = BtnFillColor.BackColor
                 Case 29
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData1GrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -164,7 +164,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData1GrandTotal = BtnFillColor.BackColor
                 Case 30
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData2GrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -178,7 +178,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData2GrandTotal = BtnFillColor.BackColor
                 Case 31
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData3GrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -192,7 +192,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData3GrandTotal = BtnFillColor.BackColor
                 Case 32
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData4GrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -206,7 +206,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData4GrandTotal = BtnFillColor.BackColor
                 Case 33
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorDataABSGrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -220,7 +220,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorDataABSGrandTotal = BtnFillColor.BackColor
                 Case 34
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorDataRELGrandTotal = BtnFillColor.BackColor
                         Case 1
@@ -236,7 +236,7 @@ Partial Public Class FrmTable
                 ' Index 0 is the category column of the header row and opens the header block 0–6.
                 ' Indexes 1–6 appear further down.
                 Case 0
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderCategory = BtnFillColor.BackColor
                         Case 1
@@ -251,7 +251,7 @@ Partial Public Class FrmTable
                     My.Settings.TableActiveFillColorHeaderCategory = BtnFillColor.BackColor
                 ' Indexes 14–20 cover the body row: category, data 1–4, ABS, then REL.
                 Case 14
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorCategory = BtnFillColor.BackColor
                         Case 1
@@ -265,7 +265,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorCategory = BtnFillColor.BackColor
                 Case 15
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData1 = BtnFillColor.BackColor
                         Case 1
@@ -279,7 +279,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData1 = BtnFillColor.BackColor
                 Case 16
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData2 = BtnFillColor.BackColor
                         Case 1
@@ -293,7 +293,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData2 = BtnFillColor.BackColor
                 Case 17
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData3 = BtnFillColor.BackColor
                         Case 1
@@ -307,7 +307,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData3 = BtnFillColor.BackColor
                 Case 18
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorData4 = BtnFillColor.BackColor
                         Case 1
@@ -321,7 +321,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorData4 = BtnFillColor.BackColor
                 Case 19
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorDataABS = BtnFillColor.BackColor
                         Case 1
@@ -335,7 +335,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorDataABS = BtnFillColor.BackColor
                 Case 20
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorDataREL = BtnFillColor.BackColor
                         Case 1
@@ -351,7 +351,7 @@ Partial Public Class FrmTable
 
                 ' Indexes 1–6 cover the header row: data 1–4, then ABS, then REL.
                 Case 1
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeader1 = BtnFillColor.BackColor
                         Case 1
@@ -365,7 +365,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeader1 = BtnFillColor.BackColor
                 Case 2
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeader2 = BtnFillColor.BackColor
                         Case 1
@@ -379,7 +379,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeader2 = BtnFillColor.BackColor
                 Case 3
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeader3 = BtnFillColor.BackColor
                         Case 1
@@ -393,7 +393,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeader3 = BtnFillColor.BackColor
                 Case 4
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeader4 = BtnFillColor.BackColor
                         Case 1
@@ -407,7 +407,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeader4 = BtnFillColor.BackColor
                 Case 5
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderABS = BtnFillColor.BackColor
                         Case 1
@@ -421,7 +421,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderABS = BtnFillColor.BackColor
                 Case 6
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderREL = BtnFillColor.BackColor
                         Case 1
@@ -437,7 +437,7 @@ Partial Public Class FrmTable
                 ' Indexes 7–13 cover the header gap row, with the same column order as the header
                 ' row.
                 Case 7
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGapCategory = BtnFillColor.BackColor
                         Case 1
@@ -451,7 +451,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderGapCategory = BtnFillColor.BackColor
                 Case 8
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGap1 = BtnFillColor.BackColor
                         Case 1
@@ -465,7 +465,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderGap1 = BtnFillColor.BackColor
                 Case 9
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGap2 = BtnFillColor.BackColor
                         Case 1
@@ -479,7 +479,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderGap2 = BtnFillColor.BackColor
                 Case 10
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGap3 = BtnFillColor.BackColor
                         Case 1
@@ -493,7 +493,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderGap3 = BtnFillColor.BackColor
                 Case 11
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGap4 = BtnFillColor.BackColor
                         Case 1
@@ -507,7 +507,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderGap4 = BtnFillColor.BackColor
                 Case 12
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGapABS = BtnFillColor.BackColor
                         Case 1
@@ -521,7 +521,7 @@ Partial Public Class FrmTable
                     End Select
                     My.Settings.TableActiveFillColorHeaderGapABS = BtnFillColor.BackColor
                 Case 13
-                    Select Case splist
+                    Select Case activePreset
                         Case 0
                             My.Settings.Table0FillColorHeaderGapREL = BtnFillColor.BackColor
                         Case 1
