@@ -503,12 +503,12 @@ Partial Public Class FrmTableCreatorWIZ
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorColumnWIZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTableCreatorWIZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set while this form is loaded and cleared when it closes.
         VELBENO_Language.IsFormLoadedVELBENO = True
     End Sub
 
-    Private Sub FrmChtCreatorColumnWIZ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmTableCreatorWIZ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
     End Sub
 
