@@ -347,54 +347,54 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
 
                     xlRange = xlApp.Range(TxtFront1.Text)
                     xlChildRange = xlRange.Cells
-                    Dim cellandamentonumberfront As Integer = xlChildRange.Count
+                    Dim frontCellTotal As Integer = xlChildRange.Count
                     xlChildRange = Nothing
                     xlRange = Nothing
                     If CheckFront2.Checked Then
                         xlRange = xlApp.Range(TxtFront2.Text)
                         xlChildRange = xlRange.Cells
-                        cellandamentonumberfront = cellandamentonumberfront + xlChildRange.Count
+                        frontCellTotal = frontCellTotal + xlChildRange.Count
                         xlChildRange = Nothing
                         xlRange = Nothing
                     End If
                     If CheckFront3.Checked Then
                         xlRange = xlApp.Range(TxtFront3.Text)
                         xlChildRange = xlRange.Cells
-                        cellandamentonumberfront = cellandamentonumberfront + xlChildRange.Count
+                        frontCellTotal = frontCellTotal + xlChildRange.Count
                         xlChildRange = Nothing
                         xlRange = Nothing
                     End If
                     If CheckFront4.Checked Then
                         xlRange = xlApp.Range(TxtFront4.Text)
                         xlChildRange = xlRange.Cells
-                        cellandamentonumberfront = cellandamentonumberfront + xlChildRange.Count
+                        frontCellTotal = frontCellTotal + xlChildRange.Count
                         xlChildRange = Nothing
                         xlRange = Nothing
                     End If
 
                     xlRange = xlApp.Range(TxtBack1.Text)
                     xlChildRange = xlRange.Cells
-                    Dim cellandamentonumberback As Integer = xlChildRange.Count
+                    Dim backCellTotal As Integer = xlChildRange.Count
                     xlChildRange = Nothing
                     xlRange = Nothing
                     If CheckBack2.Checked Then
                         xlRange = xlApp.Range(TxtBack2.Text)
                         xlChildRange = xlRange.Cells
-                        cellandamentonumberback = cellandamentonumberback + xlChildRange.Count
+                        backCellTotal = backCellTotal + xlChildRange.Count
                         xlChildRange = Nothing
                         xlRange = Nothing
                     End If
                     If CheckBack3.Checked Then
                         xlRange = xlApp.Range(TxtBack3.Text)
                         xlChildRange = xlRange.Cells
-                        cellandamentonumberback = cellandamentonumberback + xlChildRange.Count
+                        backCellTotal = backCellTotal + xlChildRange.Count
                         xlChildRange = Nothing
                         xlRange = Nothing
                     End If
                     If CheckBack4.Checked Then
                         xlRange = xlApp.Range(TxtBack4.Text)
                         xlChildRange = xlRange.Cells
-                        cellandamentonumberback = cellandamentonumberback + xlChildRange.Count
+                        backCellTotal = backCellTotal + xlChildRange.Count
                         xlChildRange = Nothing
                         xlRange = Nothing
                     End If
@@ -402,7 +402,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                     ' These totals count Front1 and Back1 plus only the ticked extra boxes, and
                     ' the two must be equal. Example: front A1:A6 plus A7:A12 (12 cells) against
                     ' back B1:B10 (10 cells) is rejected.
-                    If cellandamentonumberfront <> cellandamentonumberback Then
+                    If frontCellTotal <> backCellTotal Then
                         MsgBox(VELBENO_Language.MsgTextBoxNotEqualVarCellsNumber, MsgBoxStyle.Information, VELBENO_Language.MsgBoxTITLE)
                         Chk = True
                         Exit Try
