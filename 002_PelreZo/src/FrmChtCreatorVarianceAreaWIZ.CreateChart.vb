@@ -619,10 +619,10 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                     If CbxFormatMarkersFront4.SelectedIndex >= 0 Then
                         listfrontmarkerindex.Add(CbxFormatMarkersFront4.SelectedIndex)
                     End If
-                    Dim valueient1 As Integer = 0
-                    Dim valueient2 As Integer = 0
-                    Dim valueient3 As Integer = 0
-                    Dim valueient4 As Integer = 0
+                    Dim frontMarkerFormat1 As Integer = 0
+                    Dim frontMarkerFormat2 As Integer = 0
+                    Dim frontMarkerFormat3 As Integer = 0
+                    Dim frontMarkerFormat4 As Integer = 0
                     ' The loop starts at 0 so every slot is first reset to -1. The first N slots
                     ' then take the N chosen marker formats in order, and slots past N stay -1.
                     ' Example: only Front2 and Front4 have formats, 3 and 5, so the four values
@@ -630,18 +630,18 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                     For i As Integer = 0 To listfrontmarkerindex.Count
                         Select Case i
                             Case 0
-                                valueient1 = -1
-                                valueient2 = -1
-                                valueient3 = -1
-                                valueient4 = -1
+                                frontMarkerFormat1 = -1
+                                frontMarkerFormat2 = -1
+                                frontMarkerFormat3 = -1
+                                frontMarkerFormat4 = -1
                             Case 1
-                                valueient1 = listfrontmarkerindex.Item(0)
+                                frontMarkerFormat1 = listfrontmarkerindex.Item(0)
                             Case 2
-                                valueient2 = listfrontmarkerindex.Item(1)
+                                frontMarkerFormat2 = listfrontmarkerindex.Item(1)
                             Case 3
-                                valueient3 = listfrontmarkerindex.Item(2)
+                                frontMarkerFormat3 = listfrontmarkerindex.Item(2)
                             Case 4
-                                valueient4 = listfrontmarkerindex.Item(3)
+                                frontMarkerFormat4 = listfrontmarkerindex.Item(3)
                         End Select
                     Next
 
@@ -657,27 +657,27 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                     If CbxFormatMarkersBack4.SelectedIndex >= 0 Then
                         listbackmarkerindex.Add(CbxFormatMarkersBack4.SelectedIndex)
                     End If
-                    Dim valueientback1 As Integer = 0
-                    Dim valueientback2 As Integer = 0
-                    Dim valueientback3 As Integer = 0
-                    Dim valueientback4 As Integer = 0
+                    Dim backMarkerFormat1 As Integer = 0
+                    Dim backMarkerFormat2 As Integer = 0
+                    Dim backMarkerFormat3 As Integer = 0
+                    Dim backMarkerFormat4 As Integer = 0
                     ' Same reset-then-fill rule as the front marker formats, applied to the back
                     ' series.
                     For i As Integer = 0 To listbackmarkerindex.Count
                         Select Case i
                             Case 0
-                                valueientback1 = -1
-                                valueientback2 = -1
-                                valueientback3 = -1
-                                valueientback4 = -1
+                                backMarkerFormat1 = -1
+                                backMarkerFormat2 = -1
+                                backMarkerFormat3 = -1
+                                backMarkerFormat4 = -1
                             Case 1
-                                valueientback1 = listbackmarkerindex.Item(0)
+                                backMarkerFormat1 = listbackmarkerindex.Item(0)
                             Case 2
-                                valueientback2 = listbackmarkerindex.Item(1)
+                                backMarkerFormat2 = listbackmarkerindex.Item(1)
                             Case 3
-                                valueientback3 = listbackmarkerindex.Item(2)
+                                backMarkerFormat3 = listbackmarkerindex.Item(2)
                             Case 4
-                                valueientback4 = listbackmarkerindex.Item(3)
+                                backMarkerFormat4 = listbackmarkerindex.Item(3)
                         End Select
                     Next
 
@@ -714,31 +714,31 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                     ' A -1 left by the loop above means the slot has no marker format, so it falls
                     ' back to the data format index in the same slot. Example: 3, 5, -1, -1 with
                     ' data format indexes 1, 2, 4, 0 gives 3, 5, 4, 0.
-                    If valueient1 = -1 Then
-                        valueient1 = remotefrontindex1
+                    If frontMarkerFormat1 = -1 Then
+                        frontMarkerFormat1 = remotefrontindex1
                     End If
-                    If valueient2 = -1 Then
-                        valueient2 = remotefrontindex2
+                    If frontMarkerFormat2 = -1 Then
+                        frontMarkerFormat2 = remotefrontindex2
                     End If
-                    If valueient3 = -1 Then
-                        valueient3 = remotefrontindex3
+                    If frontMarkerFormat3 = -1 Then
+                        frontMarkerFormat3 = remotefrontindex3
                     End If
-                    If valueient4 = -1 Then
-                        valueient4 = remotefrontindex4
+                    If frontMarkerFormat4 = -1 Then
+                        frontMarkerFormat4 = remotefrontindex4
                     End If
                     ' Same fallback as the front slots: a back slot with no marker format takes
                     ' the back data format index in the same position.
-                    If valueientback1 = -1 Then
-                        valueientback1 = remotebackindex1
+                    If backMarkerFormat1 = -1 Then
+                        backMarkerFormat1 = remotebackindex1
                     End If
-                    If valueientback2 = -1 Then
-                        valueientback2 = remotebackindex2
+                    If backMarkerFormat2 = -1 Then
+                        backMarkerFormat2 = remotebackindex2
                     End If
-                    If valueientback3 = -1 Then
-                        valueientback3 = remotebackindex3
+                    If backMarkerFormat3 = -1 Then
+                        backMarkerFormat3 = remotebackindex3
                     End If
-                    If valueientback4 = -1 Then
-                        valueientback4 = remotebackindex4
+                    If backMarkerFormat4 = -1 Then
+                        backMarkerFormat4 = remotebackindex4
                     End If
 
 
@@ -748,7 +748,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                             ' the lookup fields and the pivot options.
                             VELBENO_Charts.VarianceAreaZeroLine(TxtDest.Text, frontrange1, backrange1, remotefrontindex1, remotebackindex1,
                                                             varianceType, frontmarker1, frontmarker2, frontmarker3, frontmarker4,
-                                                            valueient1, valueient2, valueient3, valueient4,
+                                                            frontMarkerFormat1, frontMarkerFormat2, frontMarkerFormat3, frontMarkerFormat4,
                                                             remotefrontindex2, remotefrontindex3, remotefrontindex4,
                                                             remotebackindex2, remotebackindex3, remotebackindex4,
                                                             frontrange2, frontrange3, frontrange4,
@@ -759,8 +759,8 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
                         Case "STANDARD"
                             VELBENO_Charts.VarianceAreaStandard(TxtDest.Text, frontrange1, backrange1, remotefrontindex1, remotebackindex1,
                                                             varianceType, CheckColorUnderChart.Checked, frontmarker1, frontmarker2, frontmarker3, frontmarker4,
-                                                            valueient1, valueient2, valueient3, valueient4, backmarker1, backmarker2, backmarker3, backmarker4,
-                                                            valueientback1, valueientback2, valueientback3, valueientback4,
+                                                            frontMarkerFormat1, frontMarkerFormat2, frontMarkerFormat3, frontMarkerFormat4, backmarker1, backmarker2, backmarker3, backmarker4,
+                                                            backMarkerFormat1, backMarkerFormat2, backMarkerFormat3, backMarkerFormat4,
                                                             remotefrontindex2, remotefrontindex3, remotefrontindex4,
                                                             remotebackindex2, remotebackindex3, remotebackindex4,
                                                             frontrange2, frontrange3, frontrange4,
