@@ -1252,18 +1252,18 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         End If
                     Next
 
-                    Dim fxx As String
+                    Dim labelNumberFormat As String
                     If Not xlNmFrontDataSource Is Nothing Then
                         ' The number format of row r1 is copied to rows r1 to cellCount of the
                         ' front label value range.
                         rngColAxisW = xlNmFrontDataSource.RefersToRange
                         rngColAxisY = rngColAxisW.Item(r1)
-                        fxx = CStr(rngColAxisY.NumberFormat)
+                        labelNumberFormat = CStr(rngColAxisY.NumberFormat)
                         rngColAxisY = Nothing
 
                         For i As Integer = r1 To cellCount
                             rngFormatCell = rngColAxisW.Item(i)
-                            rngFormatCell.NumberFormat = fxx
+                            rngFormatCell.NumberFormat = labelNumberFormat
                             rngFormatCell = Nothing
                         Next
                         rngColAxisW = Nothing
@@ -1274,61 +1274,61 @@ Partial Public Class VELBENO_DataUpdateRefresh
                         ' its own row r1.
                         rngColAxisW = xlNmBackDataSource.RefersToRange
                         rngColAxisY = rngColAxisW.Item(r1)
-                        fxx = CStr(rngColAxisY.NumberFormat)
+                        labelNumberFormat = CStr(rngColAxisY.NumberFormat)
                         rngColAxisY = Nothing
 
                         For i As Integer = r1 To cellCount
                             rngFormatCell = rngColAxisW.Item(i)
-                            rngFormatCell.NumberFormat = fxx
+                            rngFormatCell.NumberFormat = labelNumberFormat
                             rngFormatCell = Nothing
                         Next
                         rngColAxisW = Nothing
                     End If
 
                     '  Labels
-                    Dim datapointgrep2 As Boolean = False
+                    Dim fontReadFailed As Boolean = False
                     ' A failure anywhere in label formatting is logged as a warning, and the
                     ' refresh goes on to the axis and size steps.
                     Try
                         For i As Integer = 1 To xlSers.Count
                             xlSer = xlSers.Item(i)
-                            Dim fnxx, ffxx, fbxx, fixx, fuxx, fsxx, fcxx As Object
-                            Dim ftxx As XlDataLabelPosition
-                            Dim dlf As Single
-                            Dim rr8 As Integer
+                            Dim templateFontName, templateFontSize, templateFontBold, templateFontItalic, templateFontUnderline, templateFontStrikethrough, templateFontColor As Object
+                            Dim templatePosition As XlDataLabelPosition
+                            Dim templateTransparency As Single
+                            Dim templateIndex As Integer
                             Dim rngAddress As String
                             If xlSer.Formula.Contains(ColFrontLabelValue) Then
                                 xlLbs = CType(xlSer.DataLabels(), Excel.DataLabels)
                                 ' When the series has fewer labels than r1, its last label becomes
-                                ' the template. The loop starting at rr8 rewrites the template
+                                ' the template. The loop starting at templateIndex rewrites the template
                                 ' label as well.
                                 If xlLbs.Count < r1 Then
-                                    rr8 = xlLbs.Count
+                                    templateIndex = xlLbs.Count
                                 Else
-                                    rr8 = r1
+                                    templateIndex = r1
                                 End If
-                                xlLb = xlLbs.Item(rr8)
+                                xlLb = xlLbs.Item(templateIndex)
 
                                 ' If any template property cannot be read, fonts are not copied to
                                 ' the labels of this series. Transparency and position are still
                                 ' written.
                                 Try
-                                    fnxx = xlLb.Font.Name
-                                    ffxx = xlLb.Font.Size
-                                    fbxx = xlLb.Font.Bold
-                                    fixx = xlLb.Font.Italic
-                                    fuxx = xlLb.Font.Underline
-                                    fsxx = xlLb.Font.Strikethrough
-                                    fcxx = xlLb.Font.Color
-                                    ftxx = xlLb.Position
-                                    dlf = xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency
+                                    templateFontName = xlLb.Font.Name
+                                    templateFontSize = xlLb.Font.Size
+                                    templateFontBold = xlLb.Font.Bold
+                                    templateFontItalic = xlLb.Font.Italic
+                                    templateFontUnderline = xlLb.Font.Underline
+                                    templateFontStrikethrough = xlLb.Font.Strikethrough
+                                    templateFontColor = xlLb.Font.Color
+                                    templatePosition = xlLb.Position
+                                    templateTransparency = xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency
                                 Catch ex As Exception
-                                    datapointgrep2 = True
+                                    fontReadFailed = True
                                 End Try
 
                                 xlLb = Nothing
 
-                                For j As Integer = rr8 To cellCount
+                                For j As Integer = templateIndex To cellCount
                                     xlLb = xlLbs.Item(j)
                                     rngCell = xlNmFrontDataSource.RefersToRange
                                     rngColAxisW = rngCell.Item(j)
@@ -1336,19 +1336,19 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                     ' Each label is linked to its own cell of the label value
                                     ' range and shows the category name instead of the value.
                                     xlLb.Formula = "=" & xlSheet.Name & "!" & rngAddress
-                                    xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency = dlf
-                                    xlLb.Position = ftxx
+                                    xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency = templateTransparency
+                                    xlLb.Position = templatePosition
                                     xlLb.ShowCategoryName = True
                                     xlLb.ShowValue = False
-                                    If Not datapointgrep2 Then
+                                    If Not fontReadFailed Then
                                         With xlLb.Font
-                                            .Name = fnxx
-                                            .Size = ffxx
-                                            .Bold = fbxx
-                                            .Italic = fixx
-                                            .Underline = fuxx
-                                            .Strikethrough = fsxx
-                                            .Color = fcxx
+                                            .Name = templateFontName
+                                            .Size = templateFontSize
+                                            .Bold = templateFontBold
+                                            .Italic = templateFontItalic
+                                            .Underline = templateFontUnderline
+                                            .Strikethrough = templateFontStrikethrough
+                                            .Color = templateFontColor
                                         End With
                                     End If
                                     rngColAxisW = Nothing
@@ -1359,51 +1359,51 @@ Partial Public Class VELBENO_DataUpdateRefresh
                             End If
                             ' The flag is reset, so a failed read on one series does not stop font
                             ' copying on the next.
-                            datapointgrep2 = False
+                            fontReadFailed = False
 
                             If xlSer.Formula.Contains(ColBackLabelValue) Then
                                 xlLbs = CType(xlSer.DataLabels(), Excel.DataLabels)
                                 If xlLbs.Count < r1 Then
-                                    rr8 = xlLbs.Count
+                                    templateIndex = xlLbs.Count
                                 Else
-                                    rr8 = r1
+                                    templateIndex = r1
                                 End If
-                                xlLb = xlLbs.Item(rr8)
+                                xlLb = xlLbs.Item(templateIndex)
                                 Try
-                                    fnxx = xlLb.Font.Name
-                                    ffxx = xlLb.Font.Size
-                                    fbxx = xlLb.Font.Bold
-                                    fixx = xlLb.Font.Italic
-                                    fuxx = xlLb.Font.Underline
-                                    fsxx = xlLb.Font.Strikethrough
-                                    fcxx = xlLb.Font.Color
-                                    ftxx = xlLb.Position
-                                    dlf = xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency
+                                    templateFontName = xlLb.Font.Name
+                                    templateFontSize = xlLb.Font.Size
+                                    templateFontBold = xlLb.Font.Bold
+                                    templateFontItalic = xlLb.Font.Italic
+                                    templateFontUnderline = xlLb.Font.Underline
+                                    templateFontStrikethrough = xlLb.Font.Strikethrough
+                                    templateFontColor = xlLb.Font.Color
+                                    templatePosition = xlLb.Position
+                                    templateTransparency = xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency
                                 Catch ex As Exception
-                                    datapointgrep2 = True
+                                    fontReadFailed = True
                                 End Try
 
                                 xlLb = Nothing
 
-                                For j As Integer = rr8 To cellCount
+                                For j As Integer = templateIndex To cellCount
                                     xlLb = xlLbs.Item(j)
                                     rngCell = xlNmBackDataSource.RefersToRange
                                     rngColAxisW = rngCell.Item(j)
                                     rngAddress = rngColAxisW.Address
                                     xlLb.Formula = "=" & xlSheet.Name & "!" & rngAddress
-                                    xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency = dlf
-                                    xlLb.Position = ftxx
+                                    xlLb.Format.TextFrame2.TextRange.Font.Fill.Transparency = templateTransparency
+                                    xlLb.Position = templatePosition
                                     xlLb.ShowCategoryName = True
                                     xlLb.ShowValue = False
-                                    If Not datapointgrep2 Then
+                                    If Not fontReadFailed Then
                                         With xlLb.Font
-                                            .Name = fnxx
-                                            .Size = ffxx
-                                            .Bold = fbxx
-                                            .Italic = fixx
-                                            .Underline = fuxx
-                                            .Strikethrough = fsxx
-                                            .Color = fcxx
+                                            .Name = templateFontName
+                                            .Size = templateFontSize
+                                            .Bold = templateFontBold
+                                            .Italic = templateFontItalic
+                                            .Underline = templateFontUnderline
+                                            .Strikethrough = templateFontStrikethrough
+                                            .Color = templateFontColor
                                         End With
                                     End If
                                     rngColAxisW = Nothing
@@ -1412,7 +1412,7 @@ Partial Public Class VELBENO_DataUpdateRefresh
                                 Next
                                 xlLbs = Nothing
                             End If
-                            datapointgrep2 = False
+                            fontReadFailed = False
                             xlSer = Nothing
                         Next
                     Catch ex As Exception
