@@ -2,7 +2,7 @@ Imports NLog
 
 ''' <summary>
 ''' The welcome screen that LVverify shows once a licence is accepted on the License button after
-''' an earlier refusal (AddinModule.5.vb). It greets the user, shows the version, and leads to the
+''' an earlier refusal (AddinModule.WorkbookEventsAndLicensing.vb). It greets the user, shows the version, and leads to the
 ''' documentation and the support address.
 ''' </summary>
 Partial Public Class FrmWelcome

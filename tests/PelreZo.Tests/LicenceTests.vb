@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class LicenceTests
 
-    ' AdxRBtnOthersLicense (AddinModule.6.designer.vb): the one control DisableFeatures leaves on.
+    ' AdxRBtnOthersLicense (AddinModule.ContextMenuAndTaskPanes.Designer.vb): the one control DisableFeatures leaves on.
     Private Const LicenseButtonId As String = "adxRibbonButton_a2786e6fb7ed445d89e08b7ed604a7d7"
 
     <Fact>
