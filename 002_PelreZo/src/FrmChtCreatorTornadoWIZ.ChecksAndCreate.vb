@@ -527,7 +527,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
 
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmChtCreatorTornadoWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Try
             ' Escape closes the wizard without creating anything.
             If e.KeyCode = Keys.Escape Then
@@ -538,13 +538,13 @@ Partial Public Class FrmChtCreatorTornadoWIZ
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmChtCreatorTornadoWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This flag stays True while the form is open and is cleared in FormClosed.
         VELBENO_Language.IsFormLoadedVELBENO = True
         BtnCreate.Focus()
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmChtCreatorTornadoWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
     End Sub
 

@@ -38,7 +38,7 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
     End Sub
 
 
-    Private Sub FrmChtCreatorVarianceWIZ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmChtCreatorVarianceAreaWIZ_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' Only Escape is handled. All other keys pass through unchanged.
             If e.KeyCode = Keys.Escape Then Me.Close() 'Press Escape to quit
@@ -47,14 +47,14 @@ Partial Public Class FrmChtCreatorVarianceAreaWIZ
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmChtCreatorVarianceAreaWIZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The flag is raised here and lowered in FormClosed, so it stays true only while this form
         ' is open.
         VELBENO_Language.IsFormLoadedVELBENO = True
         ' Focus goes to BtnCreate, even though that button is only shown on the last step.
         BtnCreate.Focus()
     End Sub
-    Private Sub FrmChtCreatorVarianceWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmChtCreatorVarianceAreaWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
     End Sub
     Private Sub ShowStep(ByVal stepID As Integer)

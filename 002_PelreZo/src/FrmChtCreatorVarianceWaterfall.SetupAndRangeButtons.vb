@@ -238,7 +238,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
 
     'Handles the click event of the helpbutton. Disables the
     'helpbutton and shows a tooltip pic.
-    Private Sub FrmChtColumn_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles MyBase.HelpButtonClicked
+    Private Sub FrmChtCreatorVarianceWaterfall_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles MyBase.HelpButtonClicked
         Try
             ' The Draw handler paints only the picture and never this text. The tooltip stays for
             ' up to 50000 ms.
@@ -247,7 +247,7 @@ Partial Public Class FrmChtCreatorVarianceWaterfall
             ' button is clicked.
             e.Cancel = True
         Catch ex As Exception
-            log.Error(ex, "Error in FrmChtColumn_HelpButtonClicked event")
+            log.Error(ex, "Error in FrmChtCreatorVarianceWaterfall_HelpButtonClicked event")
         End Try
     End Sub
     Private Sub ToolTip1_Popup(sender As Object, e As PopupEventArgs) Handles ToolTip1.Popup

@@ -431,7 +431,7 @@ err_exit:
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmChtCreatorVarianceWaterfallWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Try
             Select Case e.KeyCode
                 ' Escape closes the wizard the same way as Cancel, without creating a chart.
@@ -444,13 +444,13 @@ err_exit:
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmChtCreatorVarianceWaterfallWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' IsFormLoadedVELBENO stays True only while this form is open; FormClosed clears it.
         VELBENO_Language.IsFormLoadedVELBENO = True
         Me.BtnCreate.Focus()
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmChtCreatorVarianceWaterfallWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
     End Sub
 

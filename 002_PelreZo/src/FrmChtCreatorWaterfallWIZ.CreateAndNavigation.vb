@@ -382,7 +382,7 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
 
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmChtCreatorWaterfallWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Try
             ' Escape closes the wizard without creating a chart.
             If e.KeyCode = Keys.Escape Then
@@ -393,14 +393,14 @@ Partial Public Class FrmChtCreatorWaterfallWIZ
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmChtCreatorWaterfallWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This flag is set while the wizard is open and cleared again in FormClosed.
         VELBENO_Language.IsFormLoadedVELBENO = True
 
         BtnCreate.Focus()
     End Sub
 
-    Private Sub FrmChtCreatorVarianceWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmChtCreatorWaterfallWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
     End Sub
 

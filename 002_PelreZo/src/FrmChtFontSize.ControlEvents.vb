@@ -183,7 +183,7 @@ Partial Public Class FrmChtFontSize
 
     End Sub
 
-    Private Sub FrmChtScenarios_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmChtFontSize_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
         Try
 
@@ -195,7 +195,7 @@ Partial Public Class FrmChtFontSize
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in FrmChtScenarios_FormClosed event")
+            Log.Error(ex, "Error in FrmChtFontSize_FormClosed event")
 
         Finally
 
@@ -574,7 +574,7 @@ Partial Public Class FrmChtFontSize
 
 #End Region
 
-    Private Sub FrmChtScenarios_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmChtFontSize_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Closing can start while a wait cursor is still set, so the cursor is reset before the
         ' form goes away.
         Cursor.Current = Cursors.Default

@@ -114,7 +114,7 @@ Partial Public Class FrmChtFontSize
 
     End Sub
 
-    Private Sub FrmChartSettingsActual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmChtFontSize_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' FormReloading catches and logs its own errors, so the loading panel below is still
             ' hidden when loading the settings fails.
@@ -126,7 +126,7 @@ Partial Public Class FrmChtFontSize
             PanelLoading.Visible = False
 
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChartSettingsActual_Load event")
+            Log.Error(ex, "Error in FrmChtFontSize_Load event")
 
         Finally
             Cursor.Current = Cursors.Default

@@ -106,7 +106,7 @@ Partial Public Class FrmChtScenarios
     ''' This order matters. FormReloading sets FrmLoaded first. Setting SelectedIndex to 0 then
     ''' raises SelectedIndexChanged, which reloads again with CurrentScenario 1.
     ''' </summary>
-    Private Sub FrmChartSettingsActual_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FrmChtScenarios_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         Try
             FormReloading()
@@ -117,7 +117,7 @@ Partial Public Class FrmChtScenarios
             PanelLoading.Size = New Size(1, 1)
             PanelLoading.Visible = False
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChartSettingsActual_Load event")
+            Log.Error(ex, "Error in FrmChtScenarios_Load event")
         Finally
             Cursor.Current = Cursors.Default
         End Try

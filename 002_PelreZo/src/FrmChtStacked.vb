@@ -63,7 +63,7 @@ Partial Public Class FrmChtStacked
         MyDialog.CustomColors = My.Settings.CustomColors
     End Sub
 
-    Private Sub FrmChartSettingsStacked_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmChtStacked_Load(sender As Object, e As EventArgs) Handles Me.Load
         PatternsLoad(CbxFillPattern8, ImageListPatternScenarios, False)
         PatternsLoad(CbxFillPattern7, ImageListPatternScenarios, False)
         PatternsLoad(CbxFillPattern6, ImageListPatternScenarios, False)
@@ -109,7 +109,7 @@ Partial Public Class FrmChtStacked
         PanelLoading.Visible = False
     End Sub
 
-    Private Sub FrmChartSettingsStacked_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmChtStacked_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         VELBENO_Language.FrmLoaded = False
 
     End Sub

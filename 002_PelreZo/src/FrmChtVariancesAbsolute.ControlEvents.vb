@@ -425,7 +425,7 @@ Partial Public Class FrmChtVariancesAbsolute
 #End Region
 
 
-    Private Sub FrmChartSettingsVariancesAbsolute_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmChtVariancesAbsolute_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Clearing FrmLoaded first means selection changes raised while the form is closing no
         ' longer reach RefreshCharts.
         FrmLoaded = False

@@ -76,7 +76,7 @@ Partial Public Class FrmChtVariancesAbsolute
     End Sub
 
 
-    Private Sub FrmChartSettingsVariancesAbsolute_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmChtVariancesAbsolute_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 
@@ -123,7 +123,7 @@ Partial Public Class FrmChtVariancesAbsolute
             PanelLoading.Visible = False
 
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChartSettingsVariancesAbsolute_Load event")
+            Log.Error(ex, "Error in FrmChtVariancesAbsolute_Load event")
         Finally
             ' The cursor is reset here whether loading succeeds or fails.
             Cursor.Current = Cursors.Default

@@ -258,7 +258,7 @@ Partial Public Class FrmChtVariancesRelative
 
 #Region "Buttons"
 
-    Private Sub FrmChartSettingsVariancesRelative_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmChtVariancesRelative_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' Clearing the flag turns every SelectedIndexChanged handler on this form into a no-op
         ' during teardown. It has to be True again only after the controls are filled, or loading

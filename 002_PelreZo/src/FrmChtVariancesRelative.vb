@@ -93,7 +93,7 @@ Partial Public Class FrmChtVariancesRelative
     ''' loaded, then the flag is set, then the charts are drawn, and only then is the loading panel
     ''' hidden.
     ''' </summary>
-    Private Sub FrmChartSettingsVariancesRelative_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmChtVariancesRelative_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' The last argument is True for line images and False for marker images.
             PatternsLoad(CbxLinePattern1, ImageListLinePattern, True)
@@ -134,7 +134,7 @@ Partial Public Class FrmChtVariancesRelative
             PanelLoading.Size = New Size(1, 1)
             PanelLoading.Visible = False
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChartSettingsVariancesRelative_Load event")
+            Log.Error(ex, "Error in FrmChtVariancesRelative_Load event")
         Finally
             ' The cursor is reset whether or not loading succeeded.
             Cursor.Current = Cursors.Default

@@ -89,7 +89,7 @@ Partial Public Class FrmLibraryPowerPoint
 #End Region
 
 #Region "Start & Close Form"
-    Private Sub FrmLibraryExcel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmLibraryPowerPoint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' isSearching is still False at load, so this always hides every panel here.
             HideAllPanels()
@@ -114,7 +114,7 @@ Partial Public Class FrmLibraryPowerPoint
             (Screen.PrimaryScreen.WorkingArea.Height - Me.Height) \ 2)
 
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmLibraryExcel_Load event")
+            Log.Error(ex, "Error in FrmLibraryPowerPoint_Load event")
         End Try
     End Sub
 

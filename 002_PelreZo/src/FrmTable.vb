@@ -197,16 +197,16 @@ Partial Public Class FrmTable
             Log.Error(ex, "Error while loading settings")
         End Try
     End Sub
-    Private Sub FrmToolFonts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTable_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Cursor.Current = Cursors.Default
         ' This is also set in SettingsLoad. If the index is already 0, setting it again raises no
         ' SelectedIndexChanged.
         CbxColumnsRows.SelectedIndex = 0
     End Sub
-    Private Sub FrmToolFonts_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmTable_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Cursor.Current = Cursors.Default
     End Sub
-    Private Sub FrmToolFonts_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub FrmTable_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Cursor.Current = Cursors.Default
     End Sub
 End Class

@@ -51,7 +51,7 @@ Partial Public Class TaskPaneChartChangeSource
 
     End Sub
 
-    Private Sub TaskPaneChartVarianceLine_ADXBeforeTaskPaneShow(ByVal sender As Object, ByVal e As ObroVik.XL.ADXBeforeTaskPaneShowEventArgs) Handles Me.ADXBeforeTaskPaneShow
+    Private Sub TaskPaneChartChangeSource_ADXBeforeTaskPaneShow(ByVal sender As Object, ByVal e As ObroVik.XL.ADXBeforeTaskPaneShowEventArgs) Handles Me.ADXBeforeTaskPaneShow
         ' The shared flag decides visibility. While it is False the pane stays hidden and none of
         ' the reset below runs.
         Me.Visible = VELBENO_Language.TaskPaneVisibility
@@ -135,11 +135,11 @@ Partial Public Class TaskPaneChartChangeSource
         End Try
     End Sub
 
-    Private Sub TaskPaneChangeSource_ADXAfterTaskPaneShow_ADXAfterTaskPaneHide(ByVal sender As Object, ByVal e As ObroVik.XL.ADXAfterTaskPaneHideEventArgs) Handles Me.ADXAfterTaskPaneHide
+    Private Sub TaskPaneChangeSource_ADXAfterTaskPaneHide(ByVal sender As Object, ByVal e As ObroVik.XL.ADXAfterTaskPaneHideEventArgs) Handles Me.ADXAfterTaskPaneHide
         Try
             VELBENO_Language.FrmLoaded = False
         Catch ex As Exception
-            Log.Error(ex, "Error in TaskPaneChangeSource_ADXAfterTaskPaneShow_ADXAfterTaskPaneHide event")
+            Log.Error(ex, "Error in TaskPaneChangeSource_ADXAfterTaskPaneHide event")
         End Try
     End Sub
 
