@@ -12,7 +12,7 @@ Partial Public Class AddinModule
   ''' Checks if selection is not drawing object.
   ''' </summary>
   ''' <returns>Object returns true if selection is right type false if selection type is incorrect</returns>
-  Private Function CheckSelection_NEW_BACKUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUP() As Object
+  Private Function CheckSelectionBackup() As Object
     Dim sel As Object = Nothing, chtArea As ChartArea = Nothing, plotArea As PlotArea = Nothing, cht As Chart = Nothing
     Dim Shapes As Shapes = Nothing, Shape As Shape = Nothing, sh As Shape = Nothing, chtAreaShape As ChartArea = Nothing
     Dim pnt As Point = Nothing, s As Series = Nothing, cg As ChartGroup = Nothing, cht_obj As ChartObject = Nothing
@@ -190,7 +190,7 @@ GraphTypeChart:
         Log.Error(ex, "Error in check selection TryExit false")
       End Try
       VELBENO_Language.isCheckSelectionTrue = False
-      CheckSelection_NEW_BACKUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUP = False
+      CheckSelectionBackup = False
     Else
       Try
         AdxRContextMenuMAIN.Visible = True
@@ -198,7 +198,7 @@ GraphTypeChart:
         Log.Error(ex, "Error in check selection TryExit true")
       End Try
       VELBENO_Language.isCheckSelectionTrue = True
-      CheckSelection_NEW_BACKUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUUP = True
+      CheckSelectionBackup = True
     End If
   End Function
 
