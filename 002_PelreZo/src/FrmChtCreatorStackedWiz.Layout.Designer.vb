@@ -1,7 +1,7 @@
 ' Layout of the stacked chart wizard. Its controls are those of the line chart wizard with the
 ' lines as layers, the marker column of each layer replaced by the layer's label, and one page
 ' more: the settings page (step 4: totals, the 100 % line, the side of the layer labels) before
-' the destination page (step 5). So it is laid out as FrmChtCreatorLineWIZ.8.Designer.vb lays out
+' the destination page (step 5). So it is laid out as FrmChtCreatorLineWIZ.Layout.Designer.vb lays out
 ' that wizard; like it, it reads its button images and icon from the step chart wizard's
 ' resources.
 Partial Public Class FrmChtCreatorStackedWiz

@@ -1,6 +1,6 @@
 ' The step creator is the line creator's twin: the same controls, laid out alike, drawing a step
 ' chart. Its construction, range pickers, tooltip and help are therefore the line creator's
-' (FrmChtCreatorLine.2.vb).
+' (FrmChtCreatorLine.SetupAndRangePicking.vb).
 Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 
