@@ -55,23 +55,23 @@ Partial Public Class FrmChtCreatorStackedWiz
     End Sub
 
     '------------------------------------------------- Events ------------------------------------------------------
-    Private Sub FrmChtCreatorLineWIZ_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub FrmChtCreatorStackedWiz_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Try
             ' Escape closes the form the same way the Cancel button does.
             If e.KeyCode = Keys.Escape Then Me.Close()
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChtCreatorLineWIZ_KeyDown event")
+            Log.Error(ex, "Error in FrmChtCreatorStackedWiz_KeyDown event")
         End Try
     End Sub
 
-    Private Sub FrmChtCreatorLineWIZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmChtCreatorStackedWiz_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The shared flag is set on load and cleared in FormClosed. The two handlers must stay
         ' paired, or the flag stays set after the form is gone.
         VELBENO_Language.IsFormLoadedVELBENO = True
         BtnCreate.Focus()
     End Sub
 
-    Private Sub FrmChtCreatorLineWIZ_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmChtCreatorStackedWiz_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         VELBENO_Language.IsFormLoadedVELBENO = False
     End Sub
 

@@ -212,7 +212,7 @@ Partial Public Class FrmChtCreatorStep
         End Try
     End Sub
 
-    Private Sub FrmChtColumn_HelpButtonClicked(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.HelpButtonClicked
+    Private Sub FrmChtCreatorStep_HelpButtonClicked(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.HelpButtonClicked
         Try
             ' Setting e.Cancel keeps the form out of context-help cursor mode. The text "1" is
             ' only a non-empty placeholder, because ToolTip1_Draw paints the image and never the
@@ -220,7 +220,7 @@ Partial Public Class FrmChtCreatorStep
             ToolTip1.Show("1", Me.LblTooltip, 50000)
             e.Cancel = True
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChtColumn_HelpButtonClicked event")
+            Log.Error(ex, "Error in FrmChtCreatorStep_HelpButtonClicked event")
         End Try
     End Sub
 
