@@ -149,12 +149,9 @@ Partial Public Class FrmChtStacked
 #Region "Screen Events"
 
     ''' <summary>
-    ''' This handler is wired to BtnBorderColor8 and sets that button's colour. The number in the
-    ''' method name and in the log text counts from the other end: handler 1 serves button 8, 2
-    ''' serves 7, and so on down to 8 serving 1. The same mirrored wiring holds for every handler in
-    ''' this region, so a logged method name points to the opposite-numbered control.
+    ''' This handler is wired to BtnBorderColor8 and sets that button's colour.
     ''' </summary>
-    Private Sub BtnBorderColor1_Click(sender As Object, e As EventArgs) Handles BtnBorderColor8.Click
+    Private Sub BtnBorderColor8_Click(sender As Object, e As EventArgs) Handles BtnBorderColor8.Click
         Try
             ' One dialog instance serves all 24 colour buttons. Custom colours defined from any
             ' button are therefore offered from every other, and the dialog's Color is not set
@@ -170,72 +167,17 @@ Partial Public Class FrmChtStacked
         Catch ex As Exception
             ' Logging without rethrowing keeps an exception from leaving the event handler, and
             ' the button keeps whatever colour it had.
-            Log.Error(ex, "Error in BtnBorderColor1_Click event")
+            Log.Error(ex, "Error in BtnBorderColor8_Click event")
         End Try
     End Sub
 
     ''' <summary>
     ''' Wired to BtnBorderColor7.
     ''' </summary>
-    Private Sub BtnBorderColor2_Click(sender As Object, e As EventArgs) Handles BtnBorderColor7.Click
+    Private Sub BtnBorderColor7_Click(sender As Object, e As EventArgs) Handles BtnBorderColor7.Click
         Try
             If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BtnBorderColor7.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnBorderColor2_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnBorderColor3_Click(sender As Object, e As EventArgs) Handles BtnBorderColor6.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnBorderColor6.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnBorderColor3_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnBorderColor4_Click(sender As Object, e As EventArgs) Handles BtnBorderColor5.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnBorderColor5.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnBorderColor4_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnBorderColor5_Click(sender As Object, e As EventArgs) Handles BtnBorderColor4.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnBorderColor4.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnBorderColor5_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnBorderColor6_Click(sender As Object, e As EventArgs) Handles BtnBorderColor3.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnBorderColor3.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnBorderColor6_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnBorderColor7_Click(sender As Object, e As EventArgs) Handles BtnBorderColor2.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnBorderColor2.BackColor = MyDialog.Color
             End If
             My.Settings.CustomColors = MyDialog.CustomColors
         Catch ex As Exception
@@ -243,17 +185,72 @@ Partial Public Class FrmChtStacked
         End Try
     End Sub
 
+    Private Sub BtnBorderColor6_Click(sender As Object, e As EventArgs) Handles BtnBorderColor6.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnBorderColor6.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnBorderColor6_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnBorderColor5_Click(sender As Object, e As EventArgs) Handles BtnBorderColor5.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnBorderColor5.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnBorderColor5_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnBorderColor4_Click(sender As Object, e As EventArgs) Handles BtnBorderColor4.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnBorderColor4.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnBorderColor4_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnBorderColor3_Click(sender As Object, e As EventArgs) Handles BtnBorderColor3.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnBorderColor3.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnBorderColor3_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnBorderColor2_Click(sender As Object, e As EventArgs) Handles BtnBorderColor2.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnBorderColor2.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnBorderColor2_Click event")
+        End Try
+    End Sub
+
     ''' <summary>
-    ''' Wired to BtnBorderColor1, the last of the mirrored border handlers.
+    ''' Wired to BtnBorderColor1, the last of the border handlers.
     ''' </summary>
-    Private Sub BtnBorderColor8_Click(sender As Object, e As EventArgs) Handles BtnBorderColor1.Click
+    Private Sub BtnBorderColor1_Click(sender As Object, e As EventArgs) Handles BtnBorderColor1.Click
         Try
             If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BtnBorderColor1.BackColor = MyDialog.Color
             End If
             My.Settings.CustomColors = MyDialog.CustomColors
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnBorderColor8_Click event")
+            Log.Error(ex, "Error in BtnBorderColor1_Click event")
         End Try
     End Sub
 
@@ -262,90 +259,10 @@ Partial Public Class FrmChtStacked
     ''' opposite-numbered button, and the shared dialog's custom colours are stored after every
     ''' pick.
     ''' </summary>
-    Private Sub BtnFillColor1_Click(sender As Object, e As EventArgs) Handles BtnFillColor8.Click
+    Private Sub BtnFillColor8_Click(sender As Object, e As EventArgs) Handles BtnFillColor8.Click
         Try
             If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BtnFillColor8.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor1_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFillColor2_Click(sender As Object, e As EventArgs) Handles BtnFillColor7.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor7.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor2_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFillColor3_Click(sender As Object, e As EventArgs) Handles BtnFillColor6.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor6.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor3_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFillColor4_Click(sender As Object, e As EventArgs) Handles BtnFillColor5.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor5.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor4_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFillColor5_Click(sender As Object, e As EventArgs) Handles BtnFillColor4.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor4.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor5_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFillColor6_Click(sender As Object, e As EventArgs) Handles BtnFillColor3.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor3.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor6_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFillColor7_Click(sender As Object, e As EventArgs) Handles BtnFillColor2.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor2.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFillColor7_Click event")
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Wired to BtnFillColor1.
-    ''' </summary>
-    Private Sub BtnFillColor8_Click(sender As Object, e As EventArgs) Handles BtnFillColor1.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFillColor1.BackColor = MyDialog.Color
             End If
             My.Settings.CustomColors = MyDialog.CustomColors
         Catch ex As Exception
@@ -353,80 +270,105 @@ Partial Public Class FrmChtStacked
         End Try
     End Sub
 
+    Private Sub BtnFillColor7_Click(sender As Object, e As EventArgs) Handles BtnFillColor7.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor7.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor7_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFillColor6_Click(sender As Object, e As EventArgs) Handles BtnFillColor6.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor6.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor6_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFillColor5_Click(sender As Object, e As EventArgs) Handles BtnFillColor5.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor5.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor5_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFillColor4_Click(sender As Object, e As EventArgs) Handles BtnFillColor4.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor4.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor4_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFillColor3_Click(sender As Object, e As EventArgs) Handles BtnFillColor3.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor3.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor3_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFillColor2_Click(sender As Object, e As EventArgs) Handles BtnFillColor2.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor2.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor2_Click event")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Wired to BtnFillColor1.
+    ''' </summary>
+    Private Sub BtnFillColor1_Click(sender As Object, e As EventArgs) Handles BtnFillColor1.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFillColor1.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFillColor1_Click event")
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Wired to BtnFontColor8. Font colours go to both previews as the last group of eight
     ''' arguments.
     ''' </summary>
-    Private Sub BtnFontColor1_Click(sender As Object, e As EventArgs) Handles BtnFontColor8.Click
+    Private Sub BtnFontColor8_Click(sender As Object, e As EventArgs) Handles BtnFontColor8.Click
         Try
             If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BtnFontColor8.BackColor = MyDialog.Color
             End If
             My.Settings.CustomColors = MyDialog.CustomColors
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor1_Click event")
+            Log.Error(ex, "Error in BtnFontColor8_Click event")
         End Try
     End Sub
 
-    Private Sub BtnFontColor2_Click(sender As Object, e As EventArgs) Handles BtnFontColor7.Click
+    Private Sub BtnFontColor7_Click(sender As Object, e As EventArgs) Handles BtnFontColor7.Click
         Try
             If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BtnFontColor7.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor2_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFontColor3_Click(sender As Object, e As EventArgs) Handles BtnFontColor6.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFontColor6.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor3_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFontColor4_Click(sender As Object, e As EventArgs) Handles BtnFontColor5.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFontColor5.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor4_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFontColor5_Click(sender As Object, e As EventArgs) Handles BtnFontColor4.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFontColor4.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor5_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFontColor6_Click(sender As Object, e As EventArgs) Handles BtnFontColor3.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFontColor3.BackColor = MyDialog.Color
-            End If
-            My.Settings.CustomColors = MyDialog.CustomColors
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor6_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnFontColor7_Click(sender As Object, e As EventArgs) Handles BtnFontColor2.Click
-        Try
-            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-                BtnFontColor2.BackColor = MyDialog.Color
             End If
             My.Settings.CustomColors = MyDialog.CustomColors
         Catch ex As Exception
@@ -434,17 +376,72 @@ Partial Public Class FrmChtStacked
         End Try
     End Sub
 
+    Private Sub BtnFontColor6_Click(sender As Object, e As EventArgs) Handles BtnFontColor6.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFontColor6.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFontColor6_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFontColor5_Click(sender As Object, e As EventArgs) Handles BtnFontColor5.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFontColor5.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFontColor5_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFontColor4_Click(sender As Object, e As EventArgs) Handles BtnFontColor4.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFontColor4.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFontColor4_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFontColor3_Click(sender As Object, e As EventArgs) Handles BtnFontColor3.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFontColor3.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFontColor3_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnFontColor2_Click(sender As Object, e As EventArgs) Handles BtnFontColor2.Click
+        Try
+            If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                BtnFontColor2.BackColor = MyDialog.Color
+            End If
+            My.Settings.CustomColors = MyDialog.CustomColors
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFontColor2_Click event")
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Wired to BtnFontColor1.
     ''' </summary>
-    Private Sub BtnFontColor8_Click(sender As Object, e As EventArgs) Handles BtnFontColor1.Click
+    Private Sub BtnFontColor1_Click(sender As Object, e As EventArgs) Handles BtnFontColor1.Click
         Try
             If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BtnFontColor1.BackColor = MyDialog.Color
             End If
             My.Settings.CustomColors = MyDialog.CustomColors
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor8_Click event")
+            Log.Error(ex, "Error in BtnFontColor1_Click event")
         End Try
     End Sub
 
@@ -453,87 +450,10 @@ Partial Public Class FrmChtStacked
     ''' ImageListLinePatternScenarios. The image list therefore needs at least as many images as the
     ''' combo has items; otherwise the Images indexer throws and the error is only logged.
     ''' </summary>
-    Private Sub CbxBorderPattern1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern8.DrawItem
+    Private Sub CbxBorderPattern8_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern8.DrawItem
         Try
             ' Index is -1 when there is no item to draw, such as the closed box with nothing
             ' selected. Indexing the image list with -1 would throw.
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern1_DrawItem event")
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Same drawing for CbxBorderPattern7; all eight border pattern combos share
-    ''' ImageListLinePatternScenarios, so their item lists must line up with the same images.
-    ''' </summary>
-    Private Sub CbxBorderPattern2_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern7.DrawItem
-        Try
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern2_DrawItem event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderPattern3_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern6.DrawItem
-        Try
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern3_DrawItem event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderPattern4_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern5.DrawItem
-        Try
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern4_DrawItem event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderPattern5_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern4.DrawItem
-        Try
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern5_DrawItem event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderPattern6_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern3.DrawItem
-        Try
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern6_DrawItem event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderPattern7_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern2.DrawItem
-        Try
-            If e.Index <> -1 Then
-                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
-            End If
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern7_DrawItem event")
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Handles CbxBorderPattern1.
-    ''' </summary>
-    Private Sub CbxBorderPattern8_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern1.DrawItem
-        Try
             If e.Index <> -1 Then
                 e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
             End If
@@ -543,77 +463,88 @@ Partial Public Class FrmChtStacked
     End Sub
 
     ''' <summary>
-    ''' MeasureItem is raised only when the combo's DrawMode is OwnerDrawVariable. Each item gets
-    ''' the image list's ImageSize, so a pattern image fits its row without clipping. Handles
-    ''' CbxBorderPattern8.
+    ''' Same drawing for CbxBorderPattern7; all eight border pattern combos share
+    ''' ImageListLinePatternScenarios, so their item lists must line up with the same images.
     ''' </summary>
-    Private Sub CbxBorderPattern1_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern8.MeasureItem
+    Private Sub CbxBorderPattern7_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern7.DrawItem
         Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern1_MeasureItem event")
+            Log.Error(ex, "Error in CbxBorderPattern7_DrawItem event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern2_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern7.MeasureItem
+    Private Sub CbxBorderPattern6_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern6.DrawItem
         Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern2_MeasureItem event")
+            Log.Error(ex, "Error in CbxBorderPattern6_DrawItem event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern3_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern6.MeasureItem
+    Private Sub CbxBorderPattern5_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern5.DrawItem
         Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern3_MeasureItem event")
+            Log.Error(ex, "Error in CbxBorderPattern5_DrawItem event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern4_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern5.MeasureItem
+    Private Sub CbxBorderPattern4_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern4.DrawItem
         Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern4_MeasureItem event")
+            Log.Error(ex, "Error in CbxBorderPattern4_DrawItem event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern5_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern4.MeasureItem
+    Private Sub CbxBorderPattern3_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern3.DrawItem
         Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern5_MeasureItem event")
+            Log.Error(ex, "Error in CbxBorderPattern3_DrawItem event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern6_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern3.MeasureItem
+    Private Sub CbxBorderPattern2_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern2.DrawItem
         Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern6_MeasureItem event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderPattern7_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern2.MeasureItem
-        Try
-            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
-            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern7_MeasureItem event")
+            Log.Error(ex, "Error in CbxBorderPattern2_DrawItem event")
         End Try
     End Sub
 
     ''' <summary>
     ''' Handles CbxBorderPattern1.
     ''' </summary>
-    Private Sub CbxBorderPattern8_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern1.MeasureItem
+    Private Sub CbxBorderPattern1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles CbxBorderPattern1.DrawItem
+        Try
+            If e.Index <> -1 Then
+                e.Graphics.DrawImage(ImageListLinePatternScenarios.Images(e.Index), e.Bounds.Left, e.Bounds.Top)
+            End If
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern1_DrawItem event")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' MeasureItem is raised only when the combo's DrawMode is OwnerDrawVariable. Each item gets
+    ''' the image list's ImageSize, so a pattern image fits its row without clipping. Handles
+    ''' CbxBorderPattern8.
+    ''' </summary>
+    Private Sub CbxBorderPattern8_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern8.MeasureItem
         Try
             e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
             e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
@@ -622,42 +553,108 @@ Partial Public Class FrmChtStacked
         End Try
     End Sub
 
+    Private Sub CbxBorderPattern7_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern7.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern7_MeasureItem event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderPattern6_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern6.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern6_MeasureItem event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderPattern5_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern5.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern5_MeasureItem event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderPattern4_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern4.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern4_MeasureItem event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderPattern3_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern3.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern3_MeasureItem event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderPattern2_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern2.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern2_MeasureItem event")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Handles CbxBorderPattern1.
+    ''' </summary>
+    Private Sub CbxBorderPattern1_MeasureItem(sender As Object, e As MeasureItemEventArgs) Handles CbxBorderPattern1.MeasureItem
+        Try
+            e.ItemHeight = ImageListLinePatternScenarios.ImageSize.Height
+            e.ItemWidth = ImageListLinePatternScenarios.ImageSize.Width
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderPattern1_MeasureItem event")
+        End Try
+    End Sub
+
     ' Prevent typing.
-    Private Sub CbxBorderPattern1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern8.KeyPress
+    Private Sub CbxBorderPattern8_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern8.KeyPress
         ' Marking every KeyPress as handled drops typed characters, so the selection can only come
         ' from the list. Arrow keys raise KeyDown rather than KeyPress, so they can still move the
         ' selection.
         e.Handled = True
     End Sub
 
-    Private Sub CbxBorderPattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern7.KeyPress
+    Private Sub CbxBorderPattern7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern7.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxBorderPattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern6.KeyPress
+    Private Sub CbxBorderPattern6_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern6.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxBorderPattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern5.KeyPress
+    Private Sub CbxBorderPattern5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern5.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxBorderPattern5_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern4.KeyPress
+    Private Sub CbxBorderPattern4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern4.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxBorderPattern6_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern3.KeyPress
+    Private Sub CbxBorderPattern3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern3.KeyPress
         e.Handled = True
     End Sub
 
-    Private Sub CbxBorderPattern7_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern2.KeyPress
+    Private Sub CbxBorderPattern2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern2.KeyPress
         e.Handled = True
     End Sub
 
     ''' <summary>
     ''' Handles CbxBorderPattern1.
     ''' </summary>
-    Private Sub CbxBorderPattern8_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern1.KeyPress
+    Private Sub CbxBorderPattern1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxBorderPattern1.KeyPress
         e.Handled = True
     End Sub
 

@@ -11,113 +11,54 @@ Partial Public Class FrmChtStacked
 
 #Region "Events"
     ''' <summary>
-    ''' The number in each handler's name mirrors the control in its Handles clause, so handler 4
-    ''' takes BtnFontColor5 and handler 8 takes BtnFontColor1. The Handles clause decides which
-    ''' control is wired, and the log text follows the handler's name. The same mirroring runs
-    ''' through every handler below.
+    ''' The log text follows the handler's name.
     ''' </summary>
-    Private Sub BtnFontColor4_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor5.BackColorChanged
+    Private Sub BtnFontColor5_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor5.BackColorChanged
         Try
             ' Previews are redrawn only once VELBENO_Language.FrmLoaded is True, so colour
             ' changes made before that flag is set do not trigger a redraw.
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor4_BackColorChanged event")
-        End Try
-    End Sub
-
-    Private Sub BtnFontColor5_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor4.BackColorChanged
-        Try
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
             Log.Error(ex, "Error in BtnFontColor5_BackColorChanged event")
         End Try
     End Sub
 
-    Private Sub BtnFontColor6_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor3.BackColorChanged
+    Private Sub BtnFontColor4_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor4.BackColorChanged
         Try
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor6_BackColorChanged event")
+            Log.Error(ex, "Error in BtnFontColor4_BackColorChanged event")
         End Try
     End Sub
 
-    Private Sub BtnFontColor7_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor2.BackColorChanged
+    Private Sub BtnFontColor3_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor3.BackColorChanged
         Try
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor7_BackColorChanged event")
+            Log.Error(ex, "Error in BtnFontColor3_BackColorChanged event")
         End Try
     End Sub
 
-    Private Sub BtnFontColor8_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor1.BackColorChanged
+    Private Sub BtnFontColor2_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor2.BackColorChanged
         Try
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnFontColor8_BackColorChanged event")
+            Log.Error(ex, "Error in BtnFontColor2_BackColorChanged event")
+        End Try
+    End Sub
+
+    Private Sub BtnFontColor1_BackColorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFontColor1.BackColorChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnFontColor1_BackColorChanged event")
         End Try
     End Sub
 
     ''' <summary>
     ''' Fill pattern changes only redraw the previews; no other control depends on them.
     ''' </summary>
-    Private Sub CbxFillPattern1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern8.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern1_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern7.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern2_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern6.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern3_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern5.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern4_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern5_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern4.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern5_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern6_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern3.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern6_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern7_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern2.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxFillPattern7_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxFillPattern8_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern1.SelectedIndexChanged
+    Private Sub CbxFillPattern8_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern8.SelectedIndexChanged
         Try
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
@@ -125,11 +66,67 @@ Partial Public Class FrmChtStacked
         End Try
     End Sub
 
+    Private Sub CbxFillPattern7_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern7.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern7_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxFillPattern6_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern6.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern6_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxFillPattern5_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern5.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern5_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxFillPattern4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern4.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern4_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxFillPattern3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern3.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern3_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxFillPattern2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern2.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern2_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxFillPattern1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxFillPattern1.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxFillPattern1_SelectedIndexChanged event")
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Border pattern 8 governs border style 8 alone; the other border pattern handlers repeat this
     ''' for their own layer.
     ''' </summary>
-    Private Sub CbxBorderPattern1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern8.SelectedIndexChanged
+    Private Sub CbxBorderPattern8_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern8.SelectedIndexChanged
         Try
             ' Index 0 is the only pattern that leaves the border style selectable. Any other
             ' pattern forces the style back to index 0 and locks it.
@@ -144,11 +141,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern1_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern8_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern7.SelectedIndexChanged
+    Private Sub CbxBorderPattern7_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern7.SelectedIndexChanged
         Try
             If CbxBorderPattern7.SelectedIndex = 0 Then
                 CbxBorderStyle7.Enabled = True
@@ -158,11 +155,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern2_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern7_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern6.SelectedIndexChanged
+    Private Sub CbxBorderPattern6_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern6.SelectedIndexChanged
         Try
             If CbxBorderPattern6.SelectedIndex = 0 Then
                 CbxBorderStyle6.Enabled = True
@@ -172,11 +169,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern3_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern6_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern5.SelectedIndexChanged
+    Private Sub CbxBorderPattern5_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern5.SelectedIndexChanged
         Try
             If CbxBorderPattern5.SelectedIndex = 0 Then
                 CbxBorderStyle5.Enabled = True
@@ -186,11 +183,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern4_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern5_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern5_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern4.SelectedIndexChanged
+    Private Sub CbxBorderPattern4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern4.SelectedIndexChanged
         Try
             If CbxBorderPattern4.SelectedIndex = 0 Then
                 CbxBorderStyle4.Enabled = True
@@ -200,11 +197,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern5_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern4_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern6_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern3.SelectedIndexChanged
+    Private Sub CbxBorderPattern3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern3.SelectedIndexChanged
         Try
             If CbxBorderPattern3.SelectedIndex = 0 Then
                 CbxBorderStyle3.Enabled = True
@@ -214,11 +211,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern6_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern3_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern7_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern2.SelectedIndexChanged
+    Private Sub CbxBorderPattern2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern2.SelectedIndexChanged
         Try
             If CbxBorderPattern2.SelectedIndex = 0 Then
                 CbxBorderStyle2.Enabled = True
@@ -228,11 +225,11 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern7_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern2_SelectedIndexChanged event")
         End Try
     End Sub
 
-    Private Sub CbxBorderPattern8_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern1.SelectedIndexChanged
+    Private Sub CbxBorderPattern1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderPattern1.SelectedIndexChanged
         Try
             If CbxBorderPattern1.SelectedIndex = 0 Then
                 CbxBorderStyle1.Enabled = True
@@ -242,70 +239,14 @@ Partial Public Class FrmChtStacked
             End If
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderPattern8_SelectedIndexChanged event")
+            Log.Error(ex, "Error in CbxBorderPattern1_SelectedIndexChanged event")
         End Try
     End Sub
 
     ''' <summary>
     ''' Border style changes only redraw the previews.
     ''' </summary>
-    Private Sub CbxBorderStyle1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle8.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle1_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle7.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle2_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle6.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle3_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle5.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle4_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle5_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle4.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle5_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle6_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle3.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle6_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle7_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle2.SelectedIndexChanged
-        Try
-            If VELBENO_Language.FrmLoaded Then RefreshCharts()
-        Catch ex As Exception
-            Log.Error(ex, "Error in CbxBorderStyle7_SelectedIndexChanged event")
-        End Try
-    End Sub
-
-    Private Sub CbxBorderStyle8_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle1.SelectedIndexChanged
+    Private Sub CbxBorderStyle8_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle8.SelectedIndexChanged
         Try
             If VELBENO_Language.FrmLoaded Then RefreshCharts()
         Catch ex As Exception
@@ -313,71 +254,126 @@ Partial Public Class FrmChtStacked
         End Try
     End Sub
 
+    Private Sub CbxBorderStyle7_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle7.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle7_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderStyle6_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle6.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle6_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderStyle5_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle5.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle5_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderStyle4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle4.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle4_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderStyle3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle3.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle3_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderStyle2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle2.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle2_SelectedIndexChanged event")
+        End Try
+    End Sub
+
+    Private Sub CbxBorderStyle1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbxBorderStyle1.SelectedIndexChanged
+        Try
+            If VELBENO_Language.FrmLoaded Then RefreshCharts()
+        Catch ex As Exception
+            Log.Error(ex, "Error in CbxBorderStyle1_SelectedIndexChanged event")
+        End Try
+    End Sub
+
     ''' <summary>
-    ''' Each layer button edits the text box carrying the button's number, not the number in the
-    ''' handler's name.
+    ''' Each layer button edits the text box carrying the button's number.
     ''' </summary>
-    Private Sub BtnLayerName1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName8.Click
+    Private Sub BtnLayerName8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName8.Click
         Try
             EditLayerName(TxtLayerName8)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName1_Click event")
+            Log.Error(ex, "Error in BtnLayerName8_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLayerName2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName7.Click
+    Private Sub BtnLayerName7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName7.Click
         Try
             EditLayerName(TxtLayerName7)
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName2_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnLayerName3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName6.Click
-        Try
-            EditLayerName(TxtLayerName6)
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName3_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnLayerName4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName5.Click
-        Try
-            EditLayerName(TxtLayerName5)
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName4_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnLayerName5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName4.Click
-        Try
-            EditLayerName(TxtLayerName4)
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName5_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnLayerName6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName3.Click
-        Try
-            EditLayerName(TxtLayerName3)
-        Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName6_Click event")
-        End Try
-    End Sub
-
-    Private Sub BtnLayerName7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName2.Click
-        Try
-            EditLayerName(TxtLayerName2)
         Catch ex As Exception
             Log.Error(ex, "Error in BtnLayerName7_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLayerName8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName1.Click
+    Private Sub BtnLayerName6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName6.Click
+        Try
+            EditLayerName(TxtLayerName6)
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnLayerName6_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnLayerName5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName5.Click
+        Try
+            EditLayerName(TxtLayerName5)
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnLayerName5_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnLayerName4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName4.Click
+        Try
+            EditLayerName(TxtLayerName4)
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnLayerName4_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnLayerName3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName3.Click
+        Try
+            EditLayerName(TxtLayerName3)
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnLayerName3_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnLayerName2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName2.Click
+        Try
+            EditLayerName(TxtLayerName2)
+        Catch ex As Exception
+            Log.Error(ex, "Error in BtnLayerName2_Click event")
+        End Try
+    End Sub
+
+    Private Sub BtnLayerName1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLayerName1.Click
         Try
             EditLayerName(TxtLayerName1)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLayerName8_Click event")
+            Log.Error(ex, "Error in BtnLayerName1_Click event")
         End Try
     End Sub
 
