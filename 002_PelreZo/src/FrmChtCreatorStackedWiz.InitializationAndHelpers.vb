@@ -648,37 +648,37 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Layer buttons pass destination = False, so a layer range may be a single row or a single
     ''' column. The return value is ignored, because a rejection has already been shown to the user.
     ''' </summary>
-    Private Sub BtnLineAdd11_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd11.Click
+    Private Sub BtnLayerAdd11_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd11.Click
         Try
 
             ClickEvents(TxtLayer11, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd11_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd11_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd12_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd12.Click
+    Private Sub BtnLayerAdd12_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd12.Click
         Try
 
             ClickEvents(TxtLayer12, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd12_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd12_Click event")
         End Try
     End Sub
-    Private Sub BtnLineAdd13_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd13.Click
+    Private Sub BtnLayerAdd13_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd13.Click
         Try
 
             ClickEvents(TxtLayer13, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd13_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd13_Click event")
         End Try
     End Sub
-    Private Sub BtnLineAdd14_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd14.Click
+    Private Sub BtnLayerAdd14_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd14.Click
         Try
 
             ClickEvents(TxtLayer14, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd14_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd14_Click event")
         End Try
     End Sub
 
@@ -719,36 +719,36 @@ Partial Public Class FrmChtCreatorStackedWiz
         End Try
     End Sub
 
-    Private Sub BtnLineAdd21_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd21.Click
+    Private Sub BtnLayerAdd21_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd21.Click
         Try
 
             ClickEvents(TxtLayer21, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd21_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd21_Click event")
         End Try
     End Sub
-    Private Sub BtnLineAdd22_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd22.Click
+    Private Sub BtnLayerAdd22_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd22.Click
         Try
 
             ClickEvents(TxtLayer22, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd22_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd22_Click event")
         End Try
     End Sub
-    Private Sub BtnLineAdd23_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd23.Click
+    Private Sub BtnLayerAdd23_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd23.Click
         Try
 
             ClickEvents(TxtLayer23, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd23_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd23_Click event")
         End Try
     End Sub
-    Private Sub BtnLineAdd24_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd24.Click
+    Private Sub BtnLayerAdd24_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd24.Click
         Try
 
             ClickEvents(TxtLayer24, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd24_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd24_Click event")
         End Try
     End Sub
 

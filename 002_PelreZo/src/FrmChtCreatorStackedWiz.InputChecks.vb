@@ -109,99 +109,99 @@ Partial Public Class FrmChtCreatorStackedWiz
 	''' Setting Handled discards each typed character, so the format comes from the list items
 	''' rather than free text. The same rule applies to every format box in this region.
 	''' </summary>
-	Private Sub CbxFormatLine11_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer11.KeyPress
+	Private Sub CbxFormatLayer11_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer11.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine12_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer12.KeyPress
+	Private Sub CbxFormatLayer12_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer12.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine13_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer13.KeyPress
+	Private Sub CbxFormatLayer13_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer13.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine14_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer14.KeyPress
+	Private Sub CbxFormatLayer14_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer14.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine21_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer21.KeyPress
+	Private Sub CbxFormatLayer21_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer21.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine22_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer22.KeyPress
+	Private Sub CbxFormatLayer22_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer22.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine23_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer23.KeyPress
+	Private Sub CbxFormatLayer23_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer23.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine24_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer24.KeyPress
+	Private Sub CbxFormatLayer24_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer24.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine31_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer31.KeyPress
+	Private Sub CbxFormatLayer31_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer31.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine32_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer32.KeyPress
+	Private Sub CbxFormatLayer32_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer32.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine33_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer33.KeyPress
+	Private Sub CbxFormatLayer33_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer33.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine34_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer34.KeyPress
+	Private Sub CbxFormatLayer34_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer34.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine41_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer41.KeyPress
+	Private Sub CbxFormatLayer41_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer41.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine42_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer42.KeyPress
+	Private Sub CbxFormatLayer42_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer42.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine43_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer43.KeyPress
+	Private Sub CbxFormatLayer43_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer43.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine44_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer44.KeyPress
+	Private Sub CbxFormatLayer44_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer44.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine51_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer51.KeyPress
+	Private Sub CbxFormatLayer51_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer51.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine52_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer52.KeyPress
+	Private Sub CbxFormatLayer52_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer52.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine53_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer53.KeyPress
+	Private Sub CbxFormatLayer53_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer53.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine54_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer54.KeyPress
+	Private Sub CbxFormatLayer54_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer54.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine61_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer61.KeyPress
+	Private Sub CbxFormatLayer61_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer61.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine62_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer62.KeyPress
+	Private Sub CbxFormatLayer62_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer62.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine63_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer63.KeyPress
+	Private Sub CbxFormatLayer63_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer63.KeyPress
 		e.Handled = True
 	End Sub
 
-	Private Sub CbxFormatLine64_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer64.KeyPress
+	Private Sub CbxFormatLayer64_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CbxFormatLayer64.KeyPress
 		e.Handled = True
 	End Sub
 

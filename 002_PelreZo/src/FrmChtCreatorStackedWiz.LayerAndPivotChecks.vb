@@ -8,12 +8,9 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Every CheckedChanged handler in this class ties one checkbox to its row of inputs. Ticking
     ''' enables the row. Unticking disables it and wipes it, so anything typed before unticking is
-    ''' lost and ticking again starts from an empty row. Handlers are bound by the Handles clause,
-    ''' not by their names. This one is named CheckLine24 but handles CheckLayer24, so renaming a
-    ''' control means updating the Handles clause, while renaming the method leaves the binding as
-    ''' it is.
+    ''' lost and ticking again starts from an empty row.
     ''' </summary>
-    Private Sub CheckLine24_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer24.CheckedChanged
+    Private Sub CheckLayer24_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer24.CheckedChanged
 
         ' Exceptions are logged and swallowed so a failing handler does not escape the event. If a
         ' step throws, the steps before it stay applied, and the row can be left partly enabled or
@@ -48,20 +45,17 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            ' The message names the handler method, not the control, so log entries read
-            ' CheckLine24 for the CheckLayer24 box. Keep the text in step if the method is
-            ' renamed.
-            Log.Error(ex, "Error in CheckLine24_CheckedChanged event")
+            ' The message names the handler method; keep the text in step if it is renamed.
+            Log.Error(ex, "Error in CheckLayer24_CheckedChanged event")
 
         End Try
 
     End Sub
 
     ''' <summary>
-    ''' Same row pattern as CheckLayer24, for CheckLayer31. The method name again differs from the
-    ''' handled control.
+    ''' Same row pattern as CheckLayer24, for CheckLayer31.
     ''' </summary>
-    Private Sub CheckLine31_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer31.CheckedChanged
+    Private Sub CheckLayer31_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer31.CheckedChanged
 
         Try
 
@@ -87,8 +81,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            ' The logged name is the method name CheckLine31, not the control name.
-            Log.Error(ex, "Error in CheckLine31_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer31_CheckedChanged event")
 
         End Try
 
@@ -97,7 +90,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer32, bound through the Handles clause.
     ''' </summary>
-    Private Sub CheckLine32_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer32.CheckedChanged
+    Private Sub CheckLayer32_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer32.CheckedChanged
 
         Try
 
@@ -123,7 +116,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine32_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer32_CheckedChanged event")
 
         End Try
 
@@ -132,7 +125,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer33.
     ''' </summary>
-    Private Sub CheckLine33_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer33.CheckedChanged
+    Private Sub CheckLayer33_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer33.CheckedChanged
 
         Try
 
@@ -158,7 +151,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine33_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer33_CheckedChanged event")
 
         End Try
 
@@ -167,7 +160,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer34.
     ''' </summary>
-    Private Sub CheckLine34_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer34.CheckedChanged
+    Private Sub CheckLayer34_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer34.CheckedChanged
 
         Try
 
@@ -193,7 +186,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine34_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer34_CheckedChanged event")
 
         End Try
 
@@ -202,7 +195,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer41.
     ''' </summary>
-    Private Sub CheckLine41_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer41.CheckedChanged
+    Private Sub CheckLayer41_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer41.CheckedChanged
 
         Try
 
@@ -228,7 +221,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine41_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer41_CheckedChanged event")
 
         End Try
 
@@ -237,7 +230,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer42.
     ''' </summary>
-    Private Sub CheckLine42_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer42.CheckedChanged
+    Private Sub CheckLayer42_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer42.CheckedChanged
 
         Try
 
@@ -263,7 +256,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine42_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer42_CheckedChanged event")
 
         End Try
 
@@ -272,7 +265,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer43.
     ''' </summary>
-    Private Sub CheckLine43_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer43.CheckedChanged
+    Private Sub CheckLayer43_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer43.CheckedChanged
 
         Try
 
@@ -298,7 +291,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine43_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer43_CheckedChanged event")
 
         End Try
 
@@ -307,7 +300,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer44.
     ''' </summary>
-    Private Sub CheckLine44_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer44.CheckedChanged
+    Private Sub CheckLayer44_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer44.CheckedChanged
 
         Try
 
@@ -333,7 +326,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine44_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer44_CheckedChanged event")
 
         End Try
 
@@ -342,7 +335,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer51.
     ''' </summary>
-    Private Sub CheckLine51_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer51.CheckedChanged
+    Private Sub CheckLayer51_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer51.CheckedChanged
 
         Try
 
@@ -368,7 +361,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine51_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer51_CheckedChanged event")
 
         End Try
 
@@ -377,7 +370,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer52.
     ''' </summary>
-    Private Sub CheckLine52_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer52.CheckedChanged
+    Private Sub CheckLayer52_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer52.CheckedChanged
 
         Try
 
@@ -403,7 +396,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine52_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer52_CheckedChanged event")
 
         End Try
 
@@ -412,7 +405,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer53.
     ''' </summary>
-    Private Sub CheckLine53_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer53.CheckedChanged
+    Private Sub CheckLayer53_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer53.CheckedChanged
 
         Try
 
@@ -438,7 +431,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine53_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer53_CheckedChanged event")
 
         End Try
 
@@ -447,7 +440,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer54.
     ''' </summary>
-    Private Sub CheckLine54_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer54.CheckedChanged
+    Private Sub CheckLayer54_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer54.CheckedChanged
 
         Try
 
@@ -473,7 +466,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine54_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer54_CheckedChanged event")
 
         End Try
 
@@ -482,7 +475,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer61.
     ''' </summary>
-    Private Sub CheckLine61_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer61.CheckedChanged
+    Private Sub CheckLayer61_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer61.CheckedChanged
 
         Try
 
@@ -508,7 +501,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine61_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer61_CheckedChanged event")
 
         End Try
 
@@ -517,7 +510,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer62.
     ''' </summary>
-    Private Sub CheckLine62_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer62.CheckedChanged
+    Private Sub CheckLayer62_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer62.CheckedChanged
 
         Try
 
@@ -543,7 +536,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine62_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer62_CheckedChanged event")
 
         End Try
 
@@ -552,7 +545,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer63.
     ''' </summary>
-    Private Sub CheckLine63_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer63.CheckedChanged
+    Private Sub CheckLayer63_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer63.CheckedChanged
 
         Try
 
@@ -578,7 +571,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine63_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer63_CheckedChanged event")
 
         End Try
 
@@ -587,7 +580,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' <summary>
     ''' Same row pattern for CheckLayer64.
     ''' </summary>
-    Private Sub CheckLine64_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer64.CheckedChanged
+    Private Sub CheckLayer64_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer64.CheckedChanged
 
         Try
 
@@ -613,7 +606,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckLine64_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer64_CheckedChanged event")
 
         End Try
 
@@ -755,7 +748,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' This handles CheckPivotLayerLabel1, although the method is named CheckPivotMarkers1. Only
     ''' the marker style combo depends on this box.
     ''' </summary>
-    Private Sub CheckPivotMarkers1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel1.CheckedChanged
+    Private Sub CheckPivotLayerLabel1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel1.CheckedChanged
 
         Try
 
@@ -775,7 +768,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
             ' The log text names the method, CheckPivotMarkers1, not the CheckPivotLayerLabel1
             ' control.
-            Log.Error(ex, "Error in CheckPivotMarkers1_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLayerLabel1_CheckedChanged event")
 
         End Try
 
@@ -785,7 +778,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' This box is also unticked from CheckPivotLine2_CheckedChanged. When it was ticked, that
     ''' raises this handler in the middle of that one.
     ''' </summary>
-    Private Sub CheckPivotMarkers2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel2.CheckedChanged
+    Private Sub CheckPivotLayerLabel2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel2.CheckedChanged
 
         Try
 
@@ -801,7 +794,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckPivotMarkers2_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLayerLabel2_CheckedChanged event")
 
         End Try
 
@@ -811,7 +804,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Also unticked from CheckPivotLine3_CheckedChanged, which raises this handler when the box
     ''' was ticked.
     ''' </summary>
-    Private Sub CheckPivotMarkers3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel3.CheckedChanged
+    Private Sub CheckPivotLayerLabel3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel3.CheckedChanged
 
         Try
 
@@ -827,7 +820,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckPivotMarkers3_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLayerLabel3_CheckedChanged event")
 
         End Try
 
@@ -837,7 +830,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Also unticked from CheckPivotLine4_CheckedChanged, which raises this handler when the box
     ''' was ticked.
     ''' </summary>
-    Private Sub CheckPivotMarkers4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel4.CheckedChanged
+    Private Sub CheckPivotLayerLabel4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel4.CheckedChanged
 
         Try
 
@@ -855,7 +848,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckPivotMarkers4_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLayerLabel4_CheckedChanged event")
 
         End Try
 
@@ -865,7 +858,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Also unticked from CheckPivotLine5_CheckedChanged, which raises this handler when the box
     ''' was ticked.
     ''' </summary>
-    Private Sub CheckPivotMarkers5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel5.CheckedChanged
+    Private Sub CheckPivotLayerLabel5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel5.CheckedChanged
 
         Try
 
@@ -882,7 +875,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckPivotMarkers5_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLayerLabel5_CheckedChanged event")
 
         End Try
 
@@ -892,7 +885,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Also unticked from CheckPivotLine6_CheckedChanged, which raises this handler when the box
     ''' was ticked.
     ''' </summary>
-    Private Sub CheckPivotMarkers6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel6.CheckedChanged
+    Private Sub CheckPivotLayerLabel6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel6.CheckedChanged
 
         Try
 
@@ -908,7 +901,7 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in CheckPivotMarkers6_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLayerLabel6_CheckedChanged event")
 
         End Try
 

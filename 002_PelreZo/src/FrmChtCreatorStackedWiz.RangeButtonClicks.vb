@@ -27,19 +27,16 @@ Partial Public Class FrmChtCreatorStackedWiz
     End Sub
 
     ''' <summary>
-    ''' The Handles clause, not the method name, binds this handler to BtnLayerCancel11. The
-    ''' "Line" in the method name does not match the "Layer" in the control name. Renaming the
-    ''' control means editing Handles. The log text below carries the method name, so search the
-    ''' log by that name.
+    ''' The log text below carries the method name, so search the log by that name.
     ''' </summary>
-    Private Sub BtnLineCancel11_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel11.Click
+    Private Sub BtnLayerCancel11_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel11.Click
         Try
             ' Only the range text is emptied here. CbxFormatLayer11 keeps its value, unlike
             ' the check box handlers below, which also reset the format box when a layer is
             ' switched off.
             Me.TxtLayer11.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel11_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel11_Click event")
         End Try
     End Sub
 
@@ -47,27 +44,27 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same as the other cancel handlers: only TxtLayer12 is emptied. CheckLayer12 and
     ''' CbxFormatLayer12 are left as they are.
     ''' </summary>
-    Private Sub BtnLineCancel12_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel12.Click
+    Private Sub BtnLayerCancel12_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel12.Click
         Try
             Me.TxtLayer12.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel12_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel12_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel13_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel13.Click
+    Private Sub BtnLayerCancel13_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel13.Click
         Try
             Me.TxtLayer13.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel13_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel13_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel14_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel14.Click
+    Private Sub BtnLayerCancel14_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel14.Click
         Try
             Me.TxtLayer14.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel14_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel14_Click event")
         End Try
     End Sub
 
@@ -107,35 +104,35 @@ Partial Public Class FrmChtCreatorStackedWiz
         End Try
     End Sub
 
-    Private Sub BtnLineCancel21_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel21.Click
+    Private Sub BtnLayerCancel21_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel21.Click
         Try
             Me.TxtLayer21.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel21_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel21_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel22_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel22.Click
+    Private Sub BtnLayerCancel22_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel22.Click
         Try
             Me.TxtLayer22.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel22_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel22_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel23_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel23.Click
+    Private Sub BtnLayerCancel23_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel23.Click
         Try
             Me.TxtLayer23.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel23_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel23_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel24_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel24.Click
+    Private Sub BtnLayerCancel24_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel24.Click
         Try
             Me.TxtLayer24.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel24_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel24_Click event")
         End Try
     End Sub
 
@@ -155,71 +152,70 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Every layer range picker passes False for both flags to ClickEvents. Only the
     ''' destination and label pickers set one of them to True.
     ''' </summary>
-    Private Sub BtnLineAdd31_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd31.Click
+    Private Sub BtnLayerAdd31_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd31.Click
         Try
             Call ClickEvents(Me.TxtLayer31, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd31_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd31_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd32_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd32.Click
+    Private Sub BtnLayerAdd32_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd32.Click
         Try
             Call ClickEvents(Me.TxtLayer32, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd32_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd32_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd33_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd33.Click
+    Private Sub BtnLayerAdd33_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd33.Click
         Try
             Call ClickEvents(Me.TxtLayer33, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd33_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd33_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd34_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd34.Click
+    Private Sub BtnLayerAdd34_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd34.Click
         Try
             Call ClickEvents(Me.TxtLayer34, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd34_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd34_Click event")
         End Try
     End Sub
 
     ''' <summary>
-    ''' The method says "Line" but Handles binds it to BtnLayerCancel31. Keep the two in step
-    ''' when renaming, because the log message uses the method name.
+    ''' Keep the log message in step when renaming, because it uses the method name.
     ''' </summary>
-    Private Sub BtnLineCancel31_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel31.Click
+    Private Sub BtnLayerCancel31_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel31.Click
         Try
             Me.TxtLayer31.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel31_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel31_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel32_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel32.Click
+    Private Sub BtnLayerCancel32_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel32.Click
         Try
             Me.TxtLayer32.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel32_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel32_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel33_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel33.Click
+    Private Sub BtnLayerCancel33_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel33.Click
         Try
             Me.TxtLayer33.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel33_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel33_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel34_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel34.Click
+    Private Sub BtnLayerCancel34_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel34.Click
         Try
             Me.TxtLayer34.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel34_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel34_Click event")
         End Try
     End Sub
 
@@ -227,67 +223,67 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same flags as the other layer range pickers. Only the target box changes between these
     ''' handlers.
     ''' </summary>
-    Private Sub BtnLineAdd41_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd41.Click
+    Private Sub BtnLayerAdd41_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd41.Click
         Try
             Call ClickEvents(Me.TxtLayer41, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd41_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd41_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd42_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd42.Click
+    Private Sub BtnLayerAdd42_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd42.Click
         Try
             Call ClickEvents(Me.TxtLayer42, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd42_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd42_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd43_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd43.Click
+    Private Sub BtnLayerAdd43_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd43.Click
         Try
             Call ClickEvents(Me.TxtLayer43, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd43_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd43_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd44_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd44.Click
+    Private Sub BtnLayerAdd44_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd44.Click
         Try
             Call ClickEvents(Me.TxtLayer44, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd44_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd44_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel41_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel41.Click
+    Private Sub BtnLayerCancel41_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel41.Click
         Try
             Me.TxtLayer41.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel41_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel41_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel42_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel42.Click
+    Private Sub BtnLayerCancel42_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel42.Click
         Try
             Me.TxtLayer42.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel42_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel42_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel43_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel43.Click
+    Private Sub BtnLayerCancel43_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel43.Click
         Try
             Me.TxtLayer43.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel43_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel43_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel44_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel44.Click
+    Private Sub BtnLayerCancel44_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel44.Click
         Try
             Me.TxtLayer44.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel44_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel44_Click event")
         End Try
     End Sub
 
@@ -295,67 +291,67 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same flags as the other layer range pickers. A different box here needs only the text
     ''' box argument changed.
     ''' </summary>
-    Private Sub BtnLineAdd51_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd51.Click
+    Private Sub BtnLayerAdd51_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd51.Click
         Try
             Call ClickEvents(Me.TxtLayer51, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd51_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd51_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd52_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd52.Click
+    Private Sub BtnLayerAdd52_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd52.Click
         Try
             Call ClickEvents(Me.TxtLayer52, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd52_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd52_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd53_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd53.Click
+    Private Sub BtnLayerAdd53_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd53.Click
         Try
             Call ClickEvents(Me.TxtLayer53, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd53_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd53_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd54_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd54.Click
+    Private Sub BtnLayerAdd54_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd54.Click
         Try
             Call ClickEvents(Me.TxtLayer54, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd54_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd54_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel51_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel51.Click
+    Private Sub BtnLayerCancel51_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel51.Click
         Try
             Me.TxtLayer51.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel51_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel51_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel52_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel52.Click
+    Private Sub BtnLayerCancel52_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel52.Click
         Try
             Me.TxtLayer52.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel52_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel52_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel53_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel53.Click
+    Private Sub BtnLayerCancel53_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel53.Click
         Try
             Me.TxtLayer53.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel53_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel53_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel54_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel54.Click
+    Private Sub BtnLayerCancel54_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel54.Click
         Try
             Me.TxtLayer54.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel54_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel54_Click event")
         End Try
     End Sub
 
@@ -363,67 +359,67 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same flags as the other layer range pickers. Any error goes to the log under this
     ''' method's name.
     ''' </summary>
-    Private Sub BtnLineAdd61_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd61.Click
+    Private Sub BtnLayerAdd61_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd61.Click
         Try
             Call ClickEvents(Me.TxtLayer61, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd61_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd61_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd62_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd62.Click
+    Private Sub BtnLayerAdd62_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd62.Click
         Try
             Call ClickEvents(Me.TxtLayer62, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd62_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd62_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd63_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd63.Click
+    Private Sub BtnLayerAdd63_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd63.Click
         Try
             Call ClickEvents(Me.TxtLayer63, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd63_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd63_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineAdd64_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd64.Click
+    Private Sub BtnLayerAdd64_Click(sender As Object, e As EventArgs) Handles BtnLayerAdd64.Click
         Try
             Call ClickEvents(Me.TxtLayer64, False, False)
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineAdd64_Click event")
+            Log.Error(ex, "Error in BtnLayerAdd64_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel61_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel61.Click
+    Private Sub BtnLayerCancel61_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel61.Click
         Try
             Me.TxtLayer61.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel61_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel61_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel62_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel62.Click
+    Private Sub BtnLayerCancel62_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel62.Click
         Try
             Me.TxtLayer62.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel62_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel62_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel63_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel63.Click
+    Private Sub BtnLayerCancel63_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel63.Click
         Try
             Me.TxtLayer63.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel63_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel63_Click event")
         End Try
     End Sub
 
-    Private Sub BtnLineCancel64_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel64.Click
+    Private Sub BtnLayerCancel64_Click(sender As Object, e As EventArgs) Handles BtnLayerCancel64.Click
         Try
             Me.TxtLayer64.Clear()
         Catch ex As Exception
-            Log.Error(ex, "Error in BtnLineCancel64_Click event")
+            Log.Error(ex, "Error in BtnLayerCancel64_Click event")
         End Try
     End Sub
 
@@ -537,7 +533,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' off. Checking again only re-enables the controls; the cleared values are not restored
     ''' and must be picked again.
     ''' </summary>
-    Private Sub CheckLine12_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer12.CheckedChanged
+    Private Sub CheckLayer12_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer12.CheckedChanged
         Try
             ' CheckedChanged also fires when code sets Checked, not only on a user click.
             ' Setting Checked to False from code therefore also empties TxtLayer12 and
@@ -562,7 +558,7 @@ Partial Public Class FrmChtCreatorStackedWiz
                 Me.BtnLayerCancel12.Enabled = False
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckLine12_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer12_CheckedChanged event")
         End Try
     End Sub
 
@@ -570,7 +566,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same rule as layer 12. Unchecking empties TxtLayer13 and resets CbxFormatLayer13;
     ''' checking only re-enables the four controls.
     ''' </summary>
-    Private Sub CheckLine13_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer13.CheckedChanged
+    Private Sub CheckLayer13_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer13.CheckedChanged
         Try
             If Me.CheckLayer13.Checked = True Then
                 Me.TxtLayer13.Enabled = True
@@ -586,7 +582,7 @@ Partial Public Class FrmChtCreatorStackedWiz
                 Me.BtnLayerCancel13.Enabled = False
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckLine13_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer13_CheckedChanged event")
         End Try
     End Sub
 
@@ -594,7 +590,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same rule as layer 12. Unchecking empties TxtLayer14 and resets CbxFormatLayer14;
     ''' checking only re-enables the four controls.
     ''' </summary>
-    Private Sub CheckLine14_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer14.CheckedChanged
+    Private Sub CheckLayer14_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer14.CheckedChanged
         Try
             If Me.CheckLayer14.Checked = True Then
                 Me.TxtLayer14.Enabled = True
@@ -610,7 +606,7 @@ Partial Public Class FrmChtCreatorStackedWiz
                 Me.BtnLayerCancel14.Enabled = False
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckLine14_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer14_CheckedChanged event")
         End Try
     End Sub
 
@@ -618,7 +614,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same rule as layer 12, applied to the layer 21 controls. A range picked before
     ''' unchecking is lost and must be picked again.
     ''' </summary>
-    Private Sub CheckLine21_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer21.CheckedChanged
+    Private Sub CheckLayer21_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer21.CheckedChanged
         Try
             If Me.CheckLayer21.Checked = True Then
                 Me.TxtLayer21.Enabled = True
@@ -634,7 +630,7 @@ Partial Public Class FrmChtCreatorStackedWiz
                 Me.BtnLayerCancel21.Enabled = False
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckLine21_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer21_CheckedChanged event")
         End Try
     End Sub
 
@@ -642,7 +638,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same rule as layer 12, applied to the layer 22 controls. A range picked before
     ''' unchecking is lost and must be picked again.
     ''' </summary>
-    Private Sub CheckLine22_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer22.CheckedChanged
+    Private Sub CheckLayer22_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer22.CheckedChanged
         Try
             If Me.CheckLayer22.Checked = True Then
                 Me.TxtLayer22.Enabled = True
@@ -658,7 +654,7 @@ Partial Public Class FrmChtCreatorStackedWiz
                 Me.BtnLayerCancel22.Enabled = False
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckLine22_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer22_CheckedChanged event")
         End Try
     End Sub
 
@@ -666,7 +662,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     ''' Same rule as layer 12, applied to the layer 23 controls. Keep the enable and disable
     ''' lists matched, so no control stays enabled after its layer is switched off.
     ''' </summary>
-    Private Sub CheckLine23_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer23.CheckedChanged
+    Private Sub CheckLayer23_CheckedChanged(sender As Object, e As EventArgs) Handles CheckLayer23.CheckedChanged
         Try
             If Me.CheckLayer23.Checked = True Then
                 Me.TxtLayer23.Enabled = True
@@ -682,7 +678,7 @@ Partial Public Class FrmChtCreatorStackedWiz
                 Me.BtnLayerCancel23.Enabled = False
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckLine23_CheckedChanged event")
+            Log.Error(ex, "Error in CheckLayer23_CheckedChanged event")
         End Try
     End Sub
 
