@@ -517,7 +517,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
     ''' Pivot labels and the typed label ranges exclude each other. While this box is ticked, both
     ''' ranges are emptied and locked so no earlier range is left behind.
     ''' </summary>
-    Private Sub CheckPivotLabelLeft_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLabels.CheckedChanged
+    Private Sub CheckPivotLabels_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLabels.CheckedChanged
         Try
             If CheckPivotLabels.Checked Then
                 ' Each label row is emptied before its buttons are disabled, so nothing typed
@@ -542,7 +542,7 @@ Partial Public Class FrmChtCreatorTornadoWIZ
                 BtnRightCancel.Enabled = True
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in CheckPivotLabelLeft_CheckedChanged event")
+            Log.Error(ex, "Error in CheckPivotLabels_CheckedChanged event")
         End Try
     End Sub
 

@@ -116,9 +116,9 @@ Partial Public Class FrmChtFontSize
 
     End Sub
 
-    Private Sub BtnSaveScenarios_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
+    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
 
-        Log.InfoExtended("BEG", "BtnSaveScenarios_Click", 2008)
+        Log.InfoExtended("BEG", "BtnSave_Click", 2008)
 
         Try
 
@@ -139,7 +139,7 @@ Partial Public Class FrmChtFontSize
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in BtnSaveScenarios_Click event")
+            Log.Error(ex, "Error in BtnSave_Click event")
 
             MsgBox(VELBENO_Language.MsgSettingsSaveError, MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
 
@@ -150,11 +150,11 @@ Partial Public Class FrmChtFontSize
 
         End Try
 
-        Log.InfoExtended("END", "BtnSaveScenarios_Click", 2022)
+        Log.InfoExtended("END", "BtnSave_Click", 2022)
 
     End Sub
 
-    Private Sub BtnUndoScenarios_Click(sender As Object, e As EventArgs) Handles BtnUndo.Click
+    Private Sub BtnUndo_Click(sender As Object, e As EventArgs) Handles BtnUndo.Click
 
         Try
 
@@ -170,7 +170,7 @@ Partial Public Class FrmChtFontSize
 
         Catch ex As Exception
 
-            Log.Error(ex, "Error in BtnUndoScenarios_Click event")
+            Log.Error(ex, "Error in BtnUndo_Click event")
 
             MsgBox(VELBENO_Language.MsgSettingsReloadError, MsgBoxStyle.Exclamation, VELBENO_Language.MsgBoxTITLE)
 

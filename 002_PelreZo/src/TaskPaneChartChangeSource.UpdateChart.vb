@@ -11,7 +11,7 @@ Partial Public Class TaskPaneChartChangeSource
     ''' shows a message and leaves at Exit Try, so nothing in the workbook changes. A failure after
     ''' the checks is only logged.
     ''' </summary>
-    Private Sub BtnCreate_Click(sender As System.Object, e As System.EventArgs) Handles BtnUpdate.Click
+    Private Sub BtnUpdate_Click(sender As System.Object, e As System.EventArgs) Handles BtnUpdate.Click
         Log.InfoExtended("BEG")
         ' The application object comes from AddinModule and is not released in Finally.
         Dim XLApp As Excel.Application = AddinModule.CurrentInstance.ExcelApp
