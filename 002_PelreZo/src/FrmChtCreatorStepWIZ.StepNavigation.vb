@@ -65,7 +65,7 @@ Partial Public Class FrmChtCreatorStepWIZ
                 Me.Close()
             End If
         Catch ex As Exception
-            Log.Error(ex, "Error in FrmChtCreatorLineWIZ_KeyDown event")
+            Log.Error(ex, "Error in FrmChtCreatorStepWIZ_KeyDown event")
         End Try
     End Sub
 

@@ -118,7 +118,7 @@ Partial Public Class TaskPaneChartChangeSource
                 PanelMain.Size = New Size(276, (BtnUpdate.Location.Y + 50))
 
             Catch ex As Exception
-                Log.Error(ex, "Error in TaskPaneChangeSource_ADXAfterTaskPaneShow_ADXBeforeTaskPaneShow event")
+                Log.Error(ex, "Error in TaskPaneChartChangeSource_ADXBeforeTaskPaneShow event")
             End Try
 
         End If
@@ -131,7 +131,7 @@ Partial Public Class TaskPaneChartChangeSource
             VELBENO_Language.FrmLoaded = True
             VELBENO_Language.TaskPaneVisibility = True
         Catch ex As Exception
-            Log.Error(ex, "Error in TaskPaneChangeSource_ADXAfterTaskPaneShow_ADXAfterTaskPaneShow event")
+            Log.Error(ex, "Error in TaskPaneChangeSource_ADXAfterTaskPaneShow event")
         End Try
     End Sub
 
