@@ -28,7 +28,7 @@ Partial Public Class VELBENO_LibrarySQL
             Dim wSH3 As Excel.Worksheet = Nothing
             Dim NewWorkbook As Excel.Workbook = Nothing
             Dim xWin As Excel.Windows = Nothing
-            Dim xWinows As Excel.Window = Nothing
+            Dim xWindow As Excel.Window = Nothing
             Dim tempXlsxPath As String = ""
 
             Try
@@ -95,7 +95,7 @@ Partial Public Class VELBENO_LibrarySQL
 
                 ' COM references are released from the most derived object back to the collections
                 ' they came from.
-                VELBENO_COM.Release(xWinows)
+                VELBENO_COM.Release(xWindow)
                 VELBENO_COM.Release(xWin)
                 VELBENO_COM.Release(NewWorkbook)
                 VELBENO_COM.Release(wSH3)
