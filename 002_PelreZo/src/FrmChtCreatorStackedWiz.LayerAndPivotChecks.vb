@@ -745,8 +745,7 @@ Partial Public Class FrmChtCreatorStackedWiz
     End Sub
 
     ''' <summary>
-    ''' This handles CheckPivotLayerLabel1, although the method is named CheckPivotMarkers1. Only
-    ''' the marker style combo depends on this box.
+    ''' Only the marker style combo depends on this box.
     ''' </summary>
     Private Sub CheckPivotLayerLabel1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckPivotLayerLabel1.CheckedChanged
 
@@ -766,8 +765,6 @@ Partial Public Class FrmChtCreatorStackedWiz
 
         Catch ex As Exception
 
-            ' The log text names the method, CheckPivotMarkers1, not the CheckPivotLayerLabel1
-            ' control.
             Log.Error(ex, "Error in CheckPivotLayerLabel1_CheckedChanged event")
 
         End Try
