@@ -194,6 +194,15 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                     CbxSeriesFirst.Visible = False
                     CbxFirstPoint.Enabled = False
                     CbxSecondPoint.Enabled = False
+                    ' Hidden, a tornado's series combos still carry the selected line's series.
+                    If LoadChartName = "TORNADO" Then
+                        CbxSeriesFirst.Items.Clear()
+                        CbxSeriesFirst.Items.Add(VELBENO_Language.TPSeriesTorNameFront)
+                        CbxSeriesFirst.Items.Add(VELBENO_Language.TPSeriesTorNameBack)
+                        CbxSeriesSecond.Items.Clear()
+                        CbxSeriesSecond.Items.Add(VELBENO_Language.TPSeriesTorNameFront)
+                        CbxSeriesSecond.Items.Add(VELBENO_Language.TPSeriesTorNameBack)
+                    End If
                 End If
 
             ElseIf LoadChartName = "STACKEDHORSTD" Or LoadChartName = "STACKEDVERSTD" Then

@@ -169,6 +169,9 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                 SrcIndexF = xlNmRng0.Formula.ToString
                                 SrcIndexS = xlNmRng1.Formula.ToString
                                 If SrcIndexF.Contains(xlNmRngSeriesAddrF.Address) Or SrcIndexF.Contains(SrcVal1) Then 'line contains link of seriesAddrF
+                                    ' Both points of a tornado line are on one series.
+                                    CbxSeriesFirst.SelectedIndex = 0
+                                    CbxSeriesSecond.SelectedIndex = 0
                                     CbxFirstPoint.SelectedIndex = -1
                                     CbxFirstPoint.Items.Clear()
 
@@ -181,8 +184,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     FirstSeriesCountF = xlCellsRng.Count
                                     Dim StrItemF As String
 
-                                    ' Index 1 selects the plus labels. Any other value, including
-                                    ' -1, selects the minus labels.
+                                    ' Index 1 (the back series) selects the plus labels, index 0
+                                    ' the minus labels.
                                     If CbxSeriesFirst.SelectedIndex = 1 Then
                                         StrItemF = xlShapeFrontName & "_DATA_LAB_PL"
                                     Else
@@ -234,6 +237,8 @@ Partial Public Class TaskPaneChartVarianceLineEdit
                                     Next
 
                                 ElseIf SrcIndexF.Contains(xlNmRngSeriesAddrS.Address) Or SrcIndexF.Contains(SrcVal2) Then
+                                    CbxSeriesFirst.SelectedIndex = 1
+                                    CbxSeriesSecond.SelectedIndex = 1
                                     CbxFirstPoint.SelectedIndex = -1
                                     CbxFirstPoint.Items.Clear()
 
