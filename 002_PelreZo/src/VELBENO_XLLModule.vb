@@ -217,7 +217,7 @@ Public Class VELBENO_XLLModule
                     Try
                         With CType(AddinModule.CurrentInstance.ExcelApp, Excel.Application)
 
-                            ws = .ActiveSheet 'Use your own Excel.Worksheet object
+                            ws = RangeToCheck.Worksheet
 
                             ' Excel's Cells is one-based while the reference's indices are used as
                             ' zero-based, so a RowFirst of 0 maps to worksheet row 1.
@@ -262,7 +262,7 @@ Public Class VELBENO_XLLModule
                     Try
                         With CType(AddinModule.CurrentInstance.ExcelApp, Excel.Application)
 
-                            ws = .ActiveSheet 'Use your own Excel.Worksheet object
+                            ws = RangeToCheck.Worksheet
 
                             SelectedRange = .Range( _
                                 ws.Cells(RangeToCheck.RowFirst + 1, RangeToCheck.ColumnFirst + 1), _
@@ -298,7 +298,7 @@ Public Class VELBENO_XLLModule
                     Try
                         With CType(AddinModule.CurrentInstance.ExcelApp, Excel.Application)
 
-                            ws = .ActiveSheet 'Use your own Excel.Worksheet object
+                            ws = RangeToCheck.Worksheet
 
                             SelectedRange = .Range( _
                                 ws.Cells(RangeToCheck.RowFirst + 1, RangeToCheck.ColumnFirst + 1), _

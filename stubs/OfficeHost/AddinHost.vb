@@ -66,7 +66,7 @@ Public Class AddinHost
     End Function
 
     Private Shared Function ToXllRef(r As Excel.Range) As ADXExcelRef
-        Return New ADXExcelRef(r.Row - 1, r.Row + r.Rows.Count - 2, r.Column - 1, r.Column + r.Columns.Count - 2)
+        Return New ADXExcelRef(r.Row - 1, r.Row + r.Rows.Count - 2, r.Column - 1, r.Column + r.Columns.Count - 2, r.Worksheet)
     End Function
 
     ''' <summary>The class registered under the ProgId, as COM would find it.</summary>

@@ -277,6 +277,7 @@ Public Class LifeCycleTests
             AddinModule.isWorking = True
             Dim sheet As Excel.Worksheet = host.ExcelApp.Workbooks.Add().ActiveSheet
             sheet.Range("A1:B2").ColumnWidth = 20
+            sheet.Range("A1:B2").RowHeight = 30
             sheet.Range("D1").Formula = "=" & functionName & "(A1:B2)"
             sheet.Range("D2").Formula = "=" & functionName & "(A1:B2,RAND())&""!"""
 
@@ -289,6 +290,10 @@ Public Class LifeCycleTests
             Dim expected As Object = If(functionName.Contains("Size"), CObj(w & "x" & h), CObj(CDbl(If(functionName.Contains("Height"), h, w))))
             Assert.Equal(expected, sheet.Range("D1").Value)
             Assert.Equal(CStr(expected) & "!", sheet.Range("D2").Value)
+            ' A range on another sheet is measured on its own sheet, not on the active one.
+            Dim other As Excel.Worksheet = CType(sheet.Parent, Excel.Workbook).Worksheets.Add()
+            other.Range("D1").Formula = "=" & functionName & "('" & sheet.Name & "'!A1:B2)"
+            Assert.Equal(expected, other.Range("D1").Value)
             ' No range to measure: #REF!, not text.
             sheet.Range("D3").Formula = "=" & functionName & "(5)"
             Assert.Equal(-2146826265, sheet.Range("D3").Value) ' #REF!

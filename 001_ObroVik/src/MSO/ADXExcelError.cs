@@ -9,12 +9,13 @@ namespace ObroVik.MSO
 
  /// <summary>
  /// A reference to a rectangle of cells that a host passes to a worksheet function for a range
- /// argument: zero-based first and last row and column of the sheet.
+ /// argument: zero-based first and last row and column of the sheet, and the worksheet they are on.
  /// </summary>
  public class ADXExcelRef
  {
-  public ADXExcelRef(int rowFirst, int rowLast, int columnFirst, int columnLast)
+  public ADXExcelRef(int rowFirst, int rowLast, int columnFirst, int columnLast, object worksheet = null)
   {
+   Worksheet = worksheet;
    RowFirst = rowFirst;
    RowLast = rowLast;
    ColumnFirst = columnFirst;
@@ -25,5 +26,6 @@ namespace ObroVik.MSO
   public int RowLast { get; private set; }
   public int ColumnFirst { get; private set; }
   public int ColumnLast { get; private set; }
+  public object Worksheet { get; private set; }
  }
 }
