@@ -92,7 +92,7 @@ Partial Public Class AddinModule
 
                                     ' VB cases don't fall through, so empty cases such as
                                     ' RNG_SCENARIO_1 and CHT_SCENARIO_1 to 3 leave both flags
-                                    ' unset. Any result not listed also counts as success.
+                                    ' unset. Nothing, a refresh that failed, counts as an error.
                                     ' showErrorMessage selects the error message and showInfoMessage
                                     ' the info message.
                                     Select Case refreshOutcome
@@ -120,6 +120,8 @@ Partial Public Class AddinModule
                                         Case "CHT_SCENARIO_8"
                                             showErrorMessage = True
                                         Case "CHT_SCENARIO_9"
+                                            showErrorMessage = True
+                                        Case Else
                                             showErrorMessage = True
                                     End Select
                                 Catch ex As Exception
@@ -189,6 +191,8 @@ Partial Public Class AddinModule
                                     Case "CHT_SCENARIO_8"
                                         showErrorMessage = True
                                     Case "CHT_SCENARIO_9"
+                                        showErrorMessage = True
+                                    Case Else
                                         showErrorMessage = True
                                 End Select
                             Catch ex As Exception

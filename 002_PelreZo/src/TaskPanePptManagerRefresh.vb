@@ -587,8 +587,8 @@ Partial Public Class TaskPanePptManagerRefresh
                                     ' clears the Tag. CHECK uses icon 2 and keeps infoList for the
                                     ' replacement list. ERROR uses icon 1 and keeps infoList,
                                     ' whose first Message is shown. The icon indexes follow
-                                    ' ImageListIcons: 0 UpdateOK, 1 UpdateERROR, 2 UpdateINFO. A
-                                    ' code not listed here leaves the row as it was.
+                                    ' ImageListIcons: 0 UpdateOK, 1 UpdateERROR, 2 UpdateINFO.
+                                    ' Nothing, a refresh that failed, goes to the Catch as ERROR.
                                     Case "RNG_SCENARIO_1" ' Everything ok
                                         addedShape = GetNewlyAddedShape(pptSlide)
                                         newShapeTags = addedShape.Tags
@@ -695,6 +695,8 @@ Partial Public Class TaskPanePptManagerRefresh
                                         lvItem.ImageIndex = 1
                                         lvItem.Text = "ERROR"
                                         lvItem.Tag = infoList
+                                    Case Else
+                                        Throw New InvalidOperationException("The refresh gave no outcome.")
                                 End Select
                             Catch ex As Exception
                                 errorFound = True

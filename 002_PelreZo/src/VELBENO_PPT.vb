@@ -1252,6 +1252,8 @@ Public Class VELBENO_PPT
                     ' others are released, since only the chosen chart is returned.
                     If c IsNot Nothing Then
                         cht = c
+                        ' The chosen chart is returned, so Finally must not release it.
+                        c = Nothing
                         ' Found exact match for stored name
                         ' IMPORTANT: Release other candidates (the other charts with same ID)
                         For Each otherChart In allCharts
@@ -1267,7 +1269,7 @@ Public Class VELBENO_PPT
                         For Each cCandidate In allCharts
                             Dim det As New ChartTargetDetails()
                             det.ChartName = cCandidate.Name
-                            det.WorksheetName = WS.Name
+                            det.WorksheetName = result.FoundDetails.WorksheetName
                             det.WorkbookFullPath = GetLocalExcelPath(targetWb.FullName)
                             det.LinkedWorkbook = targetWb
                             det.LinkedChart = cCandidate
@@ -1327,6 +1329,8 @@ Public Class VELBENO_PPT
             End If
 
         Catch ex As Exception
+            result.Status = ChartStatus.ExternalError
+            result.Message = ex.Message
         Finally
             VELBENO_COM.Release(c)
             VELBENO_COM.Release(nm)
@@ -1632,7 +1636,7 @@ Public Class VELBENO_PPT
     End Sub
 
     ''' <summary>
-    ''' RefreshImage has a branch for every member.
+    ''' RefreshImage acts on every member except ExternalError, which it answers with Nothing.
     ''' </summary>
     Public Enum ChartStatus
         PerfectMatch            ' Name OK, Location OK.
@@ -1644,6 +1648,7 @@ Public Class VELBENO_PPT
         RangeMissing            ' Link Object Gone
         SheetBroken             ' Local/Same-File link to deleted sheet
         ChartMissing            ' Sheet exists (or was renamed) but Chart gone
+        ExternalError           ' Other
 
     End Enum
 
