@@ -4,7 +4,7 @@ namespace ObroVik.PP
 {
  /// <summary>
  /// Collects the presentation, document window and host window handle for one event; Dispose
- /// releases the presentation wrapper.
+ /// releases the presentation and document window wrappers.
  /// </summary>
  internal class PowerPointContextArgs : IDisposable
  {
@@ -44,6 +44,11 @@ namespace ObroVik.PP
    {
     presentation.Dispose();
     presentation = null;
+   }
+   if (window != null)
+   {
+    window.Dispose();
+    window = null;
    }
    powerPointApplication = null;
   }
